@@ -1,0 +1,21 @@
+Imports R_Common
+
+Public Class Logger
+    Private Shared loLogger As R_LoggerBase
+
+    Private Sub New()
+    End Sub
+
+    Public Shared ReadOnly Property Log As R_LoggerBase
+        Get
+            Return loLogger
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Runs once before Log is first read, so all callers share one logger.
+    ''' </summary>
+    Shared Sub New()
+        loLogger = New R_LoggerBase(GetType(Logger))
+    End Sub
+End Class

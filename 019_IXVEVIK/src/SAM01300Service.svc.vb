@@ -1,0 +1,30 @@
+Imports System.ServiceModel
+Imports System.ServiceModel.Activation
+Imports R_Exception = R_Common.R_Exception
+Imports R_Utility = R_Common.R_Utility
+Imports R_BackGlobalVar = R_BackEnd.R_BackGlobalVar
+
+Public Class SAM01300Service
+    Implements ISAM01300Service
+
+
+    Public Sub Svc_R_Delete(poEntity As SAM01300Back.SAM01300DTO) Implements ISAM01300Service.Svc_R_Delete
+        Dim loException As New R_Exception()
+        Dim loCls As New SAM01300Back.SAM01300Cls
+
+        Try
+            loCls.R_Delete(poEntity)
+        Catch ex As Exception
+            loException.Add(ex)
+        End Try
+
+        loException.ConvertAndThrowToServiceExceptionIfErrors()
+    End Sub
+    Public Function Svc_R_GetRecord(poEntity As SAM01300Back.SAM01300DTO) As SAM01300Back.SAM01300DTO Implements ISAM01300Service.Svc_R_GetRecord
+
+    End Function
+    Public Function Svc_R_Save(poEntity As SAM01300Back.SAM01300DTO, poCRUDMode As R_Common.eCRUDMode) As SAM01300Back.SAM01300DTO Implements ISAM01300Service.Svc_R_Save
+
+    End Function
+
+End Class

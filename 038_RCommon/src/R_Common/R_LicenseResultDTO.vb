@@ -1,0 +1,2 @@
+Namespace R_Common
+End Namespace

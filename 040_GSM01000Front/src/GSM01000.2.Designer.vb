@@ -1,0 +1,55 @@
+Partial Class GSM01000
+    Inherits R_FrontEnd.R_FormBase
+
+    Friend WithEvents R_RadGroupBox1 As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents txtTransCode As R_FrontEnd.R_RadTextBox
+    Friend WithEvents txtTransName As R_FrontEnd.R_RadTextBox
+    Friend WithEvents R_RadLabel1 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadGroupBox2 As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents txtUpdateDate As R_FrontEnd.R_RadTextBox
+    Friend WithEvents txtUpdateBy As R_FrontEnd.R_RadTextBox
+    Friend WithEvents R_RadLabel3 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel2 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel8 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel7 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel6 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel9 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel4 As R_FrontEnd.R_RadLabel
+    Friend WithEvents cbIncremental As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents txtSuffix As R_FrontEnd.R_RadTextBox
+    Friend WithEvents txtPrefix As R_FrontEnd.R_RadTextBox
+    Friend WithEvents R_RadLabel10 As R_FrontEnd.R_RadLabel
+    Friend WithEvents cmbPeriodMode As R_FrontEnd.R_RadDropDownList
+    Friend WithEvents cmbByDept As R_FrontEnd.R_RadDropDownList
+    Friend WithEvents R_RadGroupBox3 As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents lbDept As R_FrontEnd.R_RadLabel
+    Friend WithEvents lbApproval As R_FrontEnd.R_RadLabel
+    Friend WithEvents cbUseThird As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents cbEnableApproval As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents cmbByDept1 As R_FrontEnd.R_RadDropDownList
+    Friend WithEvents cmbApprovalMode As R_FrontEnd.R_RadDropDownList
+    Friend WithEvents btnEdit As R_FrontEnd.R_Edit
+    Friend WithEvents btnSave As R_FrontEnd.R_Save
+    Friend WithEvents btnCancel As R_FrontEnd.R_Cancel
+    Friend WithEvents btnNumbering As R_FrontEnd.R_Detail
+    Friend WithEvents btnApproval As R_FrontEnd.R_Detail
+    Friend WithEvents btnParameter As R_FrontEnd.R_Detail
+    Friend WithEvents bsGSM01000 As System.Windows.Forms.BindingSource
+    Friend WithEvents bsGSM01000List As System.Windows.Forms.BindingSource
+    Friend WithEvents conGSM01000 As R_FrontEnd.R_Conductor
+    Friend WithEvents bsCmbByDept As System.Windows.Forms.BindingSource
+    Friend WithEvents bsCmbPeriodMode As System.Windows.Forms.BindingSource
+    Friend WithEvents bsCmbApprovalMode As System.Windows.Forms.BindingSource
+    Friend WithEvents bsCmbByDept1 As System.Windows.Forms.BindingSource
+    Friend WithEvents spinSeq4 As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents spinSeq3 As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents spinSeq2 As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents spinSeq1 As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents gvTransCode As R_FrontEnd.R_RadGridView
+    Friend WithEvents spinLength As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents errProvider As R_FrontEnd.R_ErrorProvider
+    Friend WithEvents R_RadGroupBox4 As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents lblLength As R_FrontEnd.R_RadLabel
+    Friend WithEvents lblExampleFormat As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadGroupBox5 As R_FrontEnd.R_RadGroupBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class GST0210
+    Inherits R_FrontEnd.R_FormBase
+
+    Friend WithEvents R_RadGridView1 As R_FrontEnd.R_RadGridView
+    Friend WithEvents rcCompanyExceptionSecurityPolicy As R_FrontEnd.R_Conductor
+    Friend WithEvents R_Edit1 As R_FrontEnd.R_Edit
+    Friend WithEvents rdForceExpiration As R_FrontEnd.R_Detail
+    Friend WithEvents R_Delete1 As R_FrontEnd.R_Delete
+    Friend WithEvents R_Add1 As R_FrontEnd.R_Add
+    Friend WithEvents R_Cancel1 As R_FrontEnd.R_Cancel
+    Friend WithEvents R_Save1 As R_FrontEnd.R_Save
+    Friend WithEvents R_RadGroupBox4 As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents R_RadLabel5 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel6 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel7 As R_FrontEnd.R_RadLabel
+    Friend WithEvents rrseInvalidLogonCountWillBeResettedAfter As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents rrseWillBeLockedAfter As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents rrseDurationForLockout As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents rrcbInvalidLogonCountWillBeRessetedAfter As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbWillBeLockedAfter As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbDurationForLockout As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents R_RadGroupBox1 As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents rrgbPasswordExpirationOption As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents rrsePasswordExpirationEvery As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents R_RadLabel11 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel8 As R_FrontEnd.R_RadLabel
+    Friend WithEvents rrrbPasswordExpirationAtCertainDayOfMonth As R_FrontEnd.R_RadRadioButton
+    Friend WithEvents rrsePasswordExpirationAtCertainDayOfMonth As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents rrrbPasswordExpirationAfter As R_FrontEnd.R_RadRadioButton
+    Friend WithEvents R_RadLabel3 As R_FrontEnd.R_RadLabel
+    Friend WithEvents rrsePasswordExpirationAfter As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents R_RadLabel4 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel2 As R_FrontEnd.R_RadLabel
+    Friend WithEvents R_RadLabel1 As R_FrontEnd.R_RadLabel
+    Friend WithEvents rrseEnforcePasswordHistoryFor As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents rrseYouCanChangeYourPasswordAfter As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents rrseMinimumPasswordLength As R_FrontEnd.R_RadSpinEditor
+    Friend WithEvents rrgbPasswordMustMeetComplexityRequirement As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents rrcbCantContainUserId As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbSpecialCharacter As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbNumber As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrgbLetterContain As R_FrontEnd.R_RadGroupBox
+    Friend WithEvents rrcbLowercase As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbUppercase As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbLetter As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbPasswordMustMeetComplexityRequirement As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbEnforcePasswordHistoryFor As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbPasswordExpiration As R_FrontEnd.R_RadCheckBox
+    Friend WithEvents rrcbYouCanChangeYourPasswordAfter As R_FrontEnd.R_RadCheckBox
+End Class
