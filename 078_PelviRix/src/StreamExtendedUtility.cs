@@ -9,7 +9,7 @@ namespace PelviRix
 {
     public class StreamExtendedUtility<E>
     {
-        public static IEnumerable<E> GetDatasImpl(List<E> poDatas)
+        public static IEnumerable<E> GetDatasImpl(IEnumerable<E> poDatas)
         {
             foreach (E item in poDatas)
             {

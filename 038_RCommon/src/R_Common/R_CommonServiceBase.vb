@@ -8,6 +8,7 @@ Namespace R_Common
         NormalMode
         AddMode
         EditMode
+        UpdateMode = EditMode
         DeleteMode
     End Enum
 

@@ -2,7 +2,7 @@ Namespace R_Common
     ''' <summary>
     ''' Every entity used with R_ICommonServicebase must inherit from this class.
     ''' </summary>
-    Public MustInherit Class R_DTOBase
+    Partial Public MustInherit Class R_DTOBase
 
     End Class
 End Namespace

@@ -3,6 +3,6 @@ Namespace R_Common
 ''' Empty base; derived DTOs need their own Serializable attribute, since it is not inherited.
 ''' </summary>
 <Serializable()> _
-Public Class R_DTOBase
+Partial Public Class R_DTOBase
 End Class
 End Namespace

@@ -70,6 +70,10 @@ Namespace R_Common
     <Serializable()>
     Public Structure R_EmailEngineCommandPar
         Public COMPANY_ID As String
+        ''' <summary>
+        ''' Blank sends through the company's own SMTP account.
+        ''' </summary>
+        Public CSMTP_TYPE_ID As String
         Public USER_ID As String
         Public PROGRAM_ID As String
         Public Message As R_EmailEngineMessage

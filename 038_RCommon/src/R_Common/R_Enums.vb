@@ -11,6 +11,24 @@ Namespace R_Common
     Public Enum eProcessResultMode
         Success
         Fail
+        ' Other names the screens use for the same two outcomes.
+        Normal = Success
+        eSuccessfull = Success
+        Sukses = Success
+        Succedded = Success
+        NoError = Success
+        Complete = Success
+        SimpleProcessCompleteWithoutWarningAndError = Success
+        [Error] = Fail
+        eCompleteWithError = Fail
+        Gagal = Fail
+        Failed = Fail
+        PartialFinish = Fail
+        ErrorHeader = Fail
+        ErrorBatchMode = Fail
+        ErrorProcess = Fail
+        ErrorMessageFromBackend = Fail
+        SimpleProcessCompleteWithWarningAndError = Fail
     End Enum
 
     Public Enum eBindingMode

@@ -8,7 +8,7 @@ Public Class R_LicenseActivationDTO
 End Class
 
 
-Public Class R_LicenseActivationResult
+Partial Public Class R_LicenseActivationResult
     Public Property IsSuccess As Boolean
     Public Property Exception As String
 End Class

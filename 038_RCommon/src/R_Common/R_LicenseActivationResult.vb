@@ -1,6 +1,6 @@
 Namespace R_Common
     <Serializable()>
-    Public Class R_LicenseActivationResult
+    Partial Public Class R_LicenseActivationResult
         Inherits R_DTOBase
         ''' <summary>
         ''' Returned by both license calls; ERROR_CODE and ERROR_DESC describe a failed check.

@@ -151,8 +151,8 @@ Public Class R_Text
         Dim loResult As New Dictionary(Of H, List(Of D))
         Dim loSelectionMode As FileHelpers.MasterDetail.CommonSelector = FileHelpers.MasterDetail.CommonSelector.MasterIfBegins
         Dim loMasterDetailEngine As FileHelpers.MasterDetail.MasterDetailEngine = Nothing
-        Dim loHeaderConstructor As FileHelpers.RunTime.FixedLengthClassBuilder = Nothing
-        Dim loDetailConstructor As FileHelpers.RunTime.FixedLengthClassBuilder = Nothing
+        Dim loHeaderConstructor As FileHelpers.Dynamic.FixedLengthClassBuilder = Nothing
+        Dim loDetailConstructor As FileHelpers.Dynamic.FixedLengthClassBuilder = Nothing
 
         Try
             ' Log mode needs somewhere to write errors, so a blank error file is rejected before
@@ -188,7 +188,7 @@ Public Class R_Text
                                        Select loInfo).ToList()
 
             'Here is where we actually get FileHelpers to parse things.
-            loHeaderConstructor = New FileHelpers.RunTime.FixedLengthClassBuilder(GetType(H).Name.Trim)
+            loHeaderConstructor = New FileHelpers.Dynamic.FixedLengthClassBuilder(GetType(H).Name.Trim)
             With loHeaderConstructor
                 For Each loHeaderInfo In poHeaderParameterFields
                     ' TrimMode Both strips the padding around each fixed slice so that numeric and
@@ -207,7 +207,7 @@ Public Class R_Text
                                        Order By loInfo.Order
                                        Select loInfo).ToList()
 
-            loDetailConstructor = New FileHelpers.RunTime.FixedLengthClassBuilder(GetType(D).Name.Trim)
+            loDetailConstructor = New FileHelpers.Dynamic.FixedLengthClassBuilder(GetType(D).Name.Trim)
             With loDetailConstructor
                 For Each loDetailInfo In poDetailParameterFields
                     With .AddField(loDetailInfo.FieldName, loDetailInfo.FieldLength, loDetailInfo.FieldType)
@@ -279,8 +279,8 @@ Public Class R_Text
 
         Dim loSelectionMode As FileHelpers.MasterDetail.CommonSelector = FileHelpers.MasterDetail.CommonSelector.MasterIfBegins
         Dim loMasterDetailEngine As FileHelpers.MasterDetail.MasterDetailEngine = Nothing
-        Dim loHeaderConstructor As FileHelpers.RunTime.DelimitedClassBuilder = Nothing
-        Dim loDetailConstructor As FileHelpers.RunTime.DelimitedClassBuilder = Nothing
+        Dim loHeaderConstructor As FileHelpers.Dynamic.DelimitedClassBuilder = Nothing
+        Dim loDetailConstructor As FileHelpers.Dynamic.DelimitedClassBuilder = Nothing
 
         Try
             If peErrorMode = R_ErrorMode.LogErrorAndContinue AndAlso String.IsNullOrWhiteSpace(pcErrorFile) = True Then
@@ -313,7 +313,7 @@ Public Class R_Text
                                        Select loInfo).ToList()
 
             'Here is where we actually get FileHelpers to parse things.
-            loHeaderConstructor = New FileHelpers.RunTime.DelimitedClassBuilder(GetType(H).Name.Trim, pcDelimiter)
+            loHeaderConstructor = New FileHelpers.Dynamic.DelimitedClassBuilder(GetType(H).Name.Trim, pcDelimiter)
             With loHeaderConstructor
                 For Each loHeaderInfo In poHeaderParameterFields
                     With .AddField(loHeaderInfo.FieldName, loHeaderInfo.FieldType)
@@ -335,7 +335,7 @@ Public Class R_Text
                                        Order By loInfo.Order
                                        Select loInfo).ToList()
             'Here is where we actually get FileHelpers to parse things.
-            loDetailConstructor = New FileHelpers.RunTime.DelimitedClassBuilder(GetType(D).Name.Trim, pcDelimiter)
+            loDetailConstructor = New FileHelpers.Dynamic.DelimitedClassBuilder(GetType(D).Name.Trim, pcDelimiter)
             With loDetailConstructor
                 For Each loDetailInfo In poDetailParameterFields
                     With .AddField(loDetailInfo.FieldName, loDetailInfo.FieldType)
@@ -394,7 +394,7 @@ Public Class R_Text
                                                 Optional pnIgnoreFirstLines As Integer = 1, Optional pnMaxRecord As Integer = 0, _
                                                 Optional pcErrorFile As String = "", Optional peErrorMode As R_ErrorMode = R_ErrorMode.ThrowException) As Collections.Generic.List(Of E)
         Dim loEx As New R_Exception
-        Dim loConstructor As FileHelpers.RunTime.FixedLengthClassBuilder = Nothing
+        Dim loConstructor As FileHelpers.Dynamic.FixedLengthClassBuilder = Nothing
         Dim loEngine As FileHelpers.FileHelperEngine = Nothing
         Dim loDT As DataTable = Nothing
         Dim llResult As Collections.Generic.List(Of E) = Nothing
@@ -415,7 +415,7 @@ Public Class R_Text
                                    Order By loInfo.Order
                                    Select loInfo).ToList()
 
-            loConstructor = New FileHelpers.RunTime.FixedLengthClassBuilder(GetType(E).Name.Trim)
+            loConstructor = New FileHelpers.Dynamic.FixedLengthClassBuilder(GetType(E).Name.Trim)
             With loConstructor
                 For Each loInfo In poFixedLengthFields
                     With .AddField(loInfo.FieldName, loInfo.FieldLength, loInfo.FieldType)
@@ -481,7 +481,7 @@ Public Class R_Text
                                                 Optional pnIgnoreFirstLines As Integer = 1, Optional pnMaxRecord As Integer = 0, _
                                                 Optional pcErrorFile As String = "", Optional peErrorMode As R_ErrorMode = R_ErrorMode.ThrowException) As Collections.Generic.List(Of E)
         Dim loEx As New R_Exception
-        Dim loConstructor As FileHelpers.RunTime.DelimitedClassBuilder = Nothing
+        Dim loConstructor As FileHelpers.Dynamic.DelimitedClassBuilder = Nothing
         Dim loEngine As FileHelpers.FileHelperEngine = Nothing
         Dim loDT As DataTable = Nothing
         Dim llResult As Collections.Generic.List(Of E) = Nothing
@@ -507,7 +507,7 @@ Public Class R_Text
                                 Order By loInfo.Order
                                 Select loInfo).ToList()
 
-            loConstructor = New FileHelpers.RunTime.DelimitedClassBuilder(GetType(E).Name.Trim(), pcDelimiter)
+            loConstructor = New FileHelpers.Dynamic.DelimitedClassBuilder(GetType(E).Name.Trim(), pcDelimiter)
             With loConstructor
                 For Each loInfo In poDelimiteFields
                     With .AddField(loInfo.FieldName, loInfo.FieldType)
@@ -574,8 +574,8 @@ Public Class R_Text
         Dim loHdDt() As FileHelpers.MasterDetail.MasterDetails
         Dim loSelectionMode As FileHelpers.MasterDetail.CommonSelector = FileHelpers.MasterDetail.CommonSelector.MasterIfBegins
         Dim loMasterDetailEngine As FileHelpers.MasterDetail.MasterDetailEngine = Nothing
-        Dim loHeaderConstructor As FileHelpers.RunTime.FixedLengthClassBuilder = Nothing
-        Dim loDetailConstructor As FileHelpers.RunTime.FixedLengthClassBuilder = Nothing
+        Dim loHeaderConstructor As FileHelpers.Dynamic.FixedLengthClassBuilder = Nothing
+        Dim loDetailConstructor As FileHelpers.Dynamic.FixedLengthClassBuilder = Nothing
 
         Try
             If peErrorMode = R_ErrorMode.LogErrorAndContinue AndAlso String.IsNullOrWhiteSpace(pcErrorFile) = True Then
@@ -608,7 +608,7 @@ Public Class R_Text
                                        Select loInfo).ToList()
 
             'Here is where we actually get FileHelpers to parse things.
-            loHeaderConstructor = New FileHelpers.RunTime.FixedLengthClassBuilder(GetType(H).Name.Trim)
+            loHeaderConstructor = New FileHelpers.Dynamic.FixedLengthClassBuilder(GetType(H).Name.Trim)
             With loHeaderConstructor
                 For Each loHeaderInfo In poHeaderParameterFields
                     With .AddField(loHeaderInfo.FieldName, loHeaderInfo.FieldLength, loHeaderInfo.FieldType)
@@ -625,7 +625,7 @@ Public Class R_Text
                                        Order By loInfo.Order
                                        Select loInfo).ToList()
 
-            loDetailConstructor = New FileHelpers.RunTime.FixedLengthClassBuilder(GetType(D).Name.Trim)
+            loDetailConstructor = New FileHelpers.Dynamic.FixedLengthClassBuilder(GetType(D).Name.Trim)
             With loDetailConstructor
                 For Each loDetailInfo In poDetailParameterFields
                     With .AddField(loDetailInfo.FieldName, loDetailInfo.FieldLength, loDetailInfo.FieldType)
@@ -695,8 +695,8 @@ Public Class R_Text
         Dim loHdDt() As FileHelpers.MasterDetail.MasterDetails
         Dim loSelectionMode As FileHelpers.MasterDetail.CommonSelector = FileHelpers.MasterDetail.CommonSelector.MasterIfBegins
         Dim loMasterDetailEngine As FileHelpers.MasterDetail.MasterDetailEngine = Nothing
-        Dim loHeaderConstructor As FileHelpers.RunTime.DelimitedClassBuilder = Nothing
-        Dim loDetailConstructor As FileHelpers.RunTime.DelimitedClassBuilder = Nothing
+        Dim loHeaderConstructor As FileHelpers.Dynamic.DelimitedClassBuilder = Nothing
+        Dim loDetailConstructor As FileHelpers.Dynamic.DelimitedClassBuilder = Nothing
 
         Try
             If peErrorMode = R_ErrorMode.LogErrorAndContinue AndAlso String.IsNullOrWhiteSpace(pcErrorFile) = True Then
@@ -727,7 +727,7 @@ Public Class R_Text
                                        Select loInfo).ToList()
 
             'Here is where we actually get FileHelpers to parse things.
-            loHeaderConstructor = New FileHelpers.RunTime.DelimitedClassBuilder(GetType(H).Name.Trim, pcDelimiter)
+            loHeaderConstructor = New FileHelpers.Dynamic.DelimitedClassBuilder(GetType(H).Name.Trim, pcDelimiter)
             With loHeaderConstructor
                 For Each loHeaderInfo In poHeaderParameterFields
                     With .AddField(loHeaderInfo.FieldName, loHeaderInfo.FieldType)
@@ -746,7 +746,7 @@ Public Class R_Text
                                        Order By loInfo.Order
                                        Select loInfo).ToList()
             'Here is where we actually get FileHelpers to parse things.
-            loDetailConstructor = New FileHelpers.RunTime.DelimitedClassBuilder(GetType(D).Name.Trim, pcDelimiter)
+            loDetailConstructor = New FileHelpers.Dynamic.DelimitedClassBuilder(GetType(D).Name.Trim, pcDelimiter)
             With loDetailConstructor
                 For Each loDetailInfo In poDetailParameterFields
                     With .AddField(loDetailInfo.FieldName, loDetailInfo.FieldType)
@@ -818,7 +818,7 @@ Public Class R_Text
     Public Shared Sub R_WriteToFile(poTable As System.Data.DataTable, pcFileName As String, poFixedLengthFields As List(Of R_FixedLengthFieldParameter), _
                                     Optional plWithHeader As Boolean = False, Optional pcErrorFile As String = "", Optional peErrorMode As R_ErrorMode = R_ErrorMode.ThrowException)
         Dim loEx As New R_Exception
-        Dim loConstructor As FileHelpers.RunTime.FixedLengthClassBuilder = Nothing
+        Dim loConstructor As FileHelpers.Dynamic.FixedLengthClassBuilder = Nothing
         Dim loEngine As FileHelpers.FileHelperEngine = Nothing
         Dim llSourceList As Collections.Generic.IList(Of Object)
         Dim lcHeader As New System.Text.StringBuilder
@@ -845,7 +845,7 @@ Public Class R_Text
 
             ' The generated record class takes the table's name, so TableName must be usable as a
             ' class name.
-            loConstructor = New FileHelpers.RunTime.FixedLengthClassBuilder(poTable.TableName.Trim)
+            loConstructor = New FileHelpers.Dynamic.FixedLengthClassBuilder(poTable.TableName.Trim)
 
 
             With loConstructor
@@ -913,7 +913,7 @@ Public Class R_Text
     Public Shared Sub R_WriteToFile(Of E)(poList As Global.System.Collections.Generic.IList(Of E), pcFileName As String, poFixedLengthFields As List(Of R_FixedLengthFieldParameter), _
                                           Optional plWithHeader As Boolean = False, Optional pcErrorFile As String = "", Optional peErrorMode As R_ErrorMode = R_ErrorMode.ThrowException)
         Dim loEx As New R_Exception
-        Dim loConstructor As FileHelpers.RunTime.FixedLengthClassBuilder = Nothing
+        Dim loConstructor As FileHelpers.Dynamic.FixedLengthClassBuilder = Nothing
         Dim loEngine As FileHelpers.FileHelperEngine = Nothing
         Dim llSourceList As Collections.Generic.IList(Of Object)
         Dim lcHeader As New System.Text.StringBuilder
@@ -937,7 +937,7 @@ Public Class R_Text
                                    Order By loInfo.Order
                                    Select loInfo).ToList()
 
-            loConstructor = New FileHelpers.RunTime.FixedLengthClassBuilder(GetType(E).Name.Trim)
+            loConstructor = New FileHelpers.Dynamic.FixedLengthClassBuilder(GetType(E).Name.Trim)
 
 
             With loConstructor
@@ -1000,7 +1000,7 @@ Public Class R_Text
                                     Optional pcDelimiter As String = ",", Optional plIsDoubleQuotedString As Boolean = False, _
                                     Optional plWithHeader As Boolean = False, Optional pcErrorFile As String = "", Optional peErrorMode As R_ErrorMode = R_ErrorMode.ThrowException)
         Dim loEx As New R_Exception
-        Dim loConstructor As FileHelpers.RunTime.DelimitedClassBuilder = Nothing
+        Dim loConstructor As FileHelpers.Dynamic.DelimitedClassBuilder = Nothing
         Dim loEngine As FileHelpers.FileHelperEngine = Nothing
         Dim llSourceList As Collections.Generic.IList(Of Object)
         Dim lcHeader As New System.Text.StringBuilder
@@ -1027,7 +1027,7 @@ Public Class R_Text
 
             ' The record class is named after TableName, so the table needs a name that works as a
             ' class name.
-            loConstructor = New FileHelpers.RunTime.DelimitedClassBuilder(poTable.TableName.Trim, pcDelimiter)
+            loConstructor = New FileHelpers.Dynamic.DelimitedClassBuilder(poTable.TableName.Trim, pcDelimiter)
 
 
             With loConstructor
@@ -1090,7 +1090,7 @@ Public Class R_Text
                                     Optional pcDelimiter As String = ",", Optional plIsDoubleQuotedString As Boolean = False, _
                                     Optional plWithHeader As Boolean = False, Optional pcErrorFile As String = "", Optional peErrorMode As R_ErrorMode = R_ErrorMode.ThrowException)
         Dim loEx As New R_Exception
-        Dim loConstructor As FileHelpers.RunTime.DelimitedClassBuilder = Nothing
+        Dim loConstructor As FileHelpers.Dynamic.DelimitedClassBuilder = Nothing
         Dim loEngine As FileHelpers.FileHelperEngine = Nothing
         Dim llSourceList As Collections.Generic.IList(Of Object)
         Dim lcHeader As New System.Text.StringBuilder
@@ -1115,7 +1115,7 @@ Public Class R_Text
                                 Order By loInfo.Order
                                 Select loInfo).ToList()
 
-            loConstructor = New FileHelpers.RunTime.DelimitedClassBuilder(GetType(E).Name.Trim, pcDelimiter)
+            loConstructor = New FileHelpers.Dynamic.DelimitedClassBuilder(GetType(E).Name.Trim, pcDelimiter)
 
 
             With loConstructor

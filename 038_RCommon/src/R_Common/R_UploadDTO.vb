@@ -6,6 +6,7 @@ Namespace R_Common
     ''' </summary>
     Public Enum eUploadType
         AttachFile
+        Attachment = AttachFile
         ProcessFile
         BatchProcess
     End Enum

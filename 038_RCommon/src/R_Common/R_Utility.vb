@@ -498,7 +498,7 @@ Namespace R_Common
                                                     Select lcColName.ColumnName).ToList()
 
                 Dim loProperties As PropertyInfo() = GetType(t).GetProperties()
-                loReturn = poTable.AsEnumerable().AsParallel().Select(Function(loRow As DataRow)
+                loReturn = poTable.AsEnumerable().AsParallel().AsOrdered().Select(Function(loRow As DataRow)
                                                                           Dim loItem As t = Activator.CreateInstance(Of t)()
                                                                           For Each loPro As PropertyInfo In loProperties.Where(Function(x As PropertyInfo) lcColsStr.Contains(x.Name) AndAlso loRow(x.Name) IsNot DBNull.Value)
                                                                               loPro.SetValue(loItem, loRow(loPro.Name), Nothing)
@@ -516,7 +516,7 @@ Namespace R_Common
                                                     Select lcColName.ColumnName).ToList()
 
                 Dim loProperties As PropertyInfo() = GetType(t).GetProperties()
-                loResult = poRows.AsParallel().Select(Function(loRow As DataRow)
+                loResult = poRows.AsParallel().AsOrdered().Select(Function(loRow As DataRow)
                                                           Dim loItem As t = Activator.CreateInstance(Of t)()
                                                           For Each loPro As PropertyInfo In loProperties.Where(Function(x As PropertyInfo) lcColsStr.Contains(x.Name) AndAlso loRow(x.Name) IsNot DBNull.Value)
                                                               loPro.SetValue(loItem, loRow(loPro.Name), Nothing)

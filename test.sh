@@ -1,0 +1,24 @@
+#!/bin/bash
+# Builds every project of All.slnx, then runs each test assembly (bin/*.Tests.dll) under Mono with
+# the xunit console runner; the last line printed is "N passed, N failed".
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+if ! dotnet build All.slnx -nologo -v q -clp:ErrorsOnly; then
+  echo "0 passed, 1 failed"; exit 1
+fi
+RUNNER="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+XVFB=""; command -v xvfb-run >/dev/null && XVFB="xvfb-run -a"
+rm -rf bin/TestResults; mkdir -p bin/TestResults
+for t in bin/*.Tests.dll; do
+  [ -e "$t" ] || continue
+  $XVFB mono "$RUNNER" "$t" -noshadow -xml "bin/TestResults/$(basename "$t" .dll).xml" || true
+done
+python3 - <<'PY'
+import glob, sys, xml.etree.ElementTree as ET
+p = f = 0
+for x in glob.glob('bin/TestResults/*.xml'):
+    for a in ET.parse(x).getroot().iter('assembly'):
+        p += int(a.get('passed', 0)); f += int(a.get('failed', 0)) + int(a.get('errors', 0))
+print(f"{p} passed, {f} failed")
+sys.exit(1 if f or not p else 0)
+PY
