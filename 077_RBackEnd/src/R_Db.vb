@@ -630,6 +630,15 @@ ExitAttribute:
 
     End Function
 
+    ''' <summary>
+    ''' Without this, a statement and a connection bind to the ParamArray overload above, which runs
+    ''' on a new connection and sends the given one as a SQL parameter. The caller's connection
+    ''' stays open for its later statements.
+    ''' </summary>
+    Public Function SqlExecObjectQuery(Of E)(ByVal pcStatement As String, ByVal poDbConnection As DbConnection) As List(Of E)
+        Return SqlExecObjectQuery(Of E)(pcStatement, poDbConnection, False)
+    End Function
+
     Public Function SqlExecObjectQuery(Of E)(ByVal pcStatement As String, _
                                              ByVal poDbConnection As DbConnection, _
                                              ByVal plAutoCloseConnection As Boolean, _

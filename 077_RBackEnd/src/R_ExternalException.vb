@@ -175,7 +175,7 @@ Public Class R_ExternalException
                 Dim item As DataRow
                 For Each item In loResult.Rows
                     lcOutput = R_Utility.R_GetMessage(item(0).ToString.Trim & "Resources", item(1).ToString.Trim,
-                                                      Nothing, "", True)
+                                                      Nothing, "")
                     lcErrorDetail = item(2).ToString.Trim
 
                     If Not lcErrorDetail = "" Then

@@ -20,7 +20,7 @@ Public Class R_InternalContextInspector
         Dim methodString As String = Path.GetFileName(OperationContext.Current.IncomingMessageHeaders.Action).ToString().Trim()
 
         Try
-            headerIndex = request.Headers.FindHeader(eContextType.Internal.ToString, String.Empty)
+            headerIndex = request.Headers.FindHeader(eContextType.R_InternalContext.ToString, String.Empty)
 
             If Not headerIndex = -1 Then
                 Try
@@ -95,7 +95,7 @@ Public Class R_InternalContextInspector
                 End Try
             End If
 
-            headerIndex = request.Headers.FindHeader(eContextType.Client.ToString, String.Empty)
+            headerIndex = request.Headers.FindHeader(eContextType.R_CustomContext.ToString, String.Empty)
 
             If Not headerIndex = -1 Then
                 Dim dicClient As Dictionary(Of String, Object)
@@ -104,7 +104,7 @@ Public Class R_InternalContextInspector
                 Call R_SetContext(dicClient)
             End If
 
-            headerIndex = request.Headers.FindHeader(eContextType.Streaming.ToString, String.Empty)
+            headerIndex = request.Headers.FindHeader(eContextType.R_StreamingContext.ToString, String.Empty)
 
             If Not headerIndex = -1 Then
                 Dim dicClient As Dictionary(Of String, Object)
@@ -126,11 +126,11 @@ Public Class R_InternalContextInspector
     Public Sub BeforeSendReply(ByRef reply As System.ServiceModel.Channels.Message, ByVal correlationState As Object) Implements System.ServiceModel.Dispatcher.IDispatchMessageInspector.BeforeSendReply
 
         If _GetServerContext() IsNot Nothing Then
-            reply.Headers.Add(MessageHeader.CreateHeader(eContextType.Server.ToString, String.Empty, CType(_GetServerContext(), Dictionary(Of String, Object))))
+            reply.Headers.Add(MessageHeader.CreateHeader(eContextType.R_ServerContext.ToString, String.Empty, CType(_GetServerContext(), Dictionary(Of String, Object))))
         End If
 
         If CType(R_GetContext(), Dictionary(Of String, Object)) IsNot Nothing Then
-            reply.Headers.Add(MessageHeader.CreateHeader(eContextType.Client.ToString, String.Empty, CType(R_GetContext(), Dictionary(Of String, Object))))
+            reply.Headers.Add(MessageHeader.CreateHeader(eContextType.R_CustomContext.ToString, String.Empty, CType(R_GetContext(), Dictionary(Of String, Object))))
         End If
 
     End Sub

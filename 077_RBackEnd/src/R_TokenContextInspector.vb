@@ -21,7 +21,7 @@ Public Class R_TokenContextInspector
         Try
             R_ContextLogger.Log.Debug("call service " & lcServiceName.Trim & " | " & lcOperation.Trim)
             'Get CONTEXT SESSION , CONTEXT TEMPORARY and CONTEXT STREAMING
-            lnIdx = request.Headers.FindHeader(R_Common.R_Context.eContextType.CONTEXT_SESSION.ToString, String.Empty)
+            lnIdx = request.Headers.FindHeader(R_Common.R_Context.eContextType.R_InternalContext.ToString, String.Empty)
             If lnIdx <> -1 Then
                 Try
                     'GET CULTURE INFO FOR DECIMAL SEPARATOR
@@ -101,12 +101,12 @@ Public Class R_TokenContextInspector
             End If
 
             'TEMPORARY
-            lnIdx = request.Headers.FindHeader(R_Common.R_Context.eContextType.CONTEXT_TEMPORARY.ToString, String.Empty)
+            lnIdx = request.Headers.FindHeader(R_Common.R_Context.eContextType.R_CustomContext.ToString, String.Empty)
             If lnIdx <> -1 Then
                 R_Common.R_Context.R_SetContext(request.Headers.GetHeader(Of Dictionary(Of String, Object))(lnIdx))
             End If
 
-            lnIdx = request.Headers.FindHeader(R_Common.R_Context.eContextType.CONTEXT_STREAMING.ToString, String.Empty)
+            lnIdx = request.Headers.FindHeader(R_Common.R_Context.eContextType.R_StreamingContext.ToString, String.Empty)
             If lnIdx <> -1 Then
                 R_Common.R_Context.R_SetStreamingContext(request.Headers.GetHeader(Of Dictionary(Of String, Object))(lnIdx))
             End If
@@ -292,11 +292,11 @@ Public Class R_TokenContextInspector
     Public Sub BeforeSendReply(ByRef reply As System.ServiceModel.Channels.Message, correlationState As Object) Implements System.ServiceModel.Dispatcher.IDispatchMessageInspector.BeforeSendReply
         'Add Context SESSION
         If R_Common.R_Context._GetServerContext() IsNot Nothing Then
-            reply.Headers.Add(System.ServiceModel.Channels.MessageHeader.CreateHeader(R_Common.R_Context.eContextType.CONTEXT_SESSION_SERVER.ToString, String.Empty, R_Common.R_Context._GetServerContext()))
+            reply.Headers.Add(System.ServiceModel.Channels.MessageHeader.CreateHeader(R_Common.R_Context.eContextType.R_ServerContext.ToString, String.Empty, R_Common.R_Context._GetServerContext()))
         End If
         'Add Context TEMPORARY
         If R_Common.R_Context.R_GetContext IsNot Nothing Then
-            reply.Headers.Add(System.ServiceModel.Channels.MessageHeader.CreateHeader(R_Common.R_Context.eContextType.CONTEXT_TEMPORARY.ToString, String.Empty, R_Common.R_Context.R_GetContext))
+            reply.Headers.Add(System.ServiceModel.Channels.MessageHeader.CreateHeader(R_Common.R_Context.eContextType.R_CustomContext.ToString, String.Empty, R_Common.R_Context.R_GetContext))
         End If
     End Sub
 End Class

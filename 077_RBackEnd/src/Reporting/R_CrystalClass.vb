@@ -249,7 +249,7 @@ Namespace Reporting
                     .ReportClientDocument.PreferredViewingLocaleID = CeLocale.ceLocaleIndonesian
                     .ReportClientDocument.LocaleID = CeLocale.ceLocaleIndonesian
                     .ReportClientDocument.ProductLocaleID = CeLocale.ceLocaleIndonesian
-                ElseIf peCulture = eCulture.Japanese Then
+                ElseIf peCulture = eCulture.Japan Then
                     .ReportClientDocument.PreferredViewingLocaleID = CeLocale.ceLocaleJapanese
                     .ReportClientDocument.LocaleID = CeLocale.ceLocaleJapanese
                     .ReportClientDocument.ProductLocaleID = CeLocale.ceLocaleJapanese
