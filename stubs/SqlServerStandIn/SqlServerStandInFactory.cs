@@ -2,6 +2,7 @@
 // under the invariant name "SqlServerStandIn". Each command's T-SQL is rewritten by TSqlRewriter and run
 // by MySqlConnector on MariaDB; parameters, readers and System.Transactions enlistment are MySqlConnector's.
 using System;
+using System.Collections.Concurrent;
 using System.Data;
 using System.Data.Common;
 using MySqlConnector;
@@ -83,9 +84,20 @@ namespace SqlServerStandIn
         {
             _inner.Connection = ((StandInConnection)DbConnection)?.Inner;
             _inner.Transaction = (DbTransaction as StandInTransaction)?.Inner;
-            _inner.CommandText = CommandType == CommandType.Text ? TSqlRewriter.Rewrite(CommandText) : CommandText;
+            _inner.CommandText = CommandType == CommandType.Text ? TSqlRewriter.Rewrite(CommandText, ParameterCount) : CommandText;
             return _inner;
         }
+
+        // Number of parameters of a procedure of the connection's database, looked up once per name.
+        static readonly ConcurrentDictionary<string, int> Arity = new ConcurrentDictionary<string, int>(StringComparer.OrdinalIgnoreCase);
+        int ParameterCount(string procedure) => Arity.GetOrAdd(_inner.Connection.Database + "." + procedure, _ =>
+        {
+            using (var c = new MySqlCommand("SELECT COUNT(*) FROM information_schema.PARAMETERS WHERE SPECIFIC_SCHEMA = DATABASE() AND SPECIFIC_NAME = @p AND ROUTINE_TYPE = 'PROCEDURE'", _inner.Connection))
+            {
+                c.Parameters.AddWithValue("@p", procedure);
+                return Convert.ToInt32(c.ExecuteScalar());
+            }
+        });
 
         public override int ExecuteNonQuery() => Ready().ExecuteNonQuery();
         public override object ExecuteScalar() => Ready().ExecuteScalar();

@@ -8,6 +8,7 @@
 //  - A table-valued function f(args) after FROM/JOIN is a procedure f(args) that leaves its rows in the
 //    temporary table f; the statement then reads a copy of it, `#tvfN`.
 //  - IF (OBJECT_ID('tempdb..#t') IS NULL) .. ELSE .. becomes a compound statement probing `#t`.
+//  - EXEC p with fewer arguments than p has parameters passes NULL for the rest (SQL Server takes their defaults).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -39,7 +40,8 @@ namespace SqlServerStandIn
         static readonly HashSet<string> ListEnd = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
         { "FROM", "INTO", "WHERE", "GROUP", "ORDER", "HAVING", "UNION" };
 
-        public static string Rewrite(string tsql) => string.Join(";\n", new Batch(Tokenize(tsql)).Block(false));
+        // paramCount gives the number of parameters of a procedure, or 0 when it is not known.
+        public static string Rewrite(string tsql, Func<string, int> paramCount = null) => string.Join(";\n", new Batch(Tokenize(tsql), paramCount).Block(false));
 
         static List<T> Tokenize(string s)
         {
@@ -151,7 +153,8 @@ namespace SqlServerStandIn
             readonly List<T> t;
             int i, tvf, probe;
             readonly Dictionary<string, string> tvars = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
-            public Batch(List<T> toks) { t = toks; }
+            readonly Func<string, int> paramCount;
+            public Batch(List<T> toks, Func<string, int> count) { t = toks; paramCount = count; }
 
             public List<string> Block(bool inner)
             {
@@ -290,6 +293,7 @@ namespace SqlServerStandIn
                     if (g.Count == 1 && g[0].K == 'v' && tvars.TryGetValue(g[0].S, out var tt)) g[0] = new T('s', tt);
                     o.Add(Emit(g));
                 }
+                for (int n = paramCount?.Invoke(s[j - 1].S) ?? 0; o.Count < n; ) o.Add("NULL");
                 return $"CALL {Emit(s.GetRange(a, j - a))}({string.Join(", ", o)})";
             }
 
@@ -430,6 +434,7 @@ namespace SqlServerStandIn
         }
 
         static bool IsCharColumn(string n) => n.Length > 1 && (n[0] == 'C' || n[0] == 'c') && char.IsUpper(n[1]);
+        static bool IsFlagColumn(string n) => n.Length > 1 && (n[0] == 'L' || n[0] == 'l') && char.IsUpper(n[1]);
 
         // SELECT [DISTINCT] TOP n .. becomes SELECT .. LIMIT n; SELECT name = expr becomes expr AS name.
         static void Select(List<T> s, int j)
@@ -464,6 +469,8 @@ namespace SqlServerStandIn
             foreach (var g in items)
             {
                 if (o.Count > 0) o.Add(new T('p', ","));
+                // A flag L* given as '0' or '1' is the number: beside a TINYINT(1) flag of a UNION it still reads as Boolean.
+                if (g.Count == 3 && g[1].P("=") && IsFlagColumn(g[0].S) && g[2].K == 's' && (g[2].S == "0" || g[2].S == "1")) g[2] = new T('n', g[2].S);
                 if (g.Count > 2 && g[0].Word && g[1].P("=")) { o.AddRange(g.Skip(2)); o.Add(new T('w', "AS")); o.Add(g[0]); }
                 else o.AddRange(g);
             }

@@ -50,8 +50,11 @@ Public Class StandInDb
         "CREATE PROCEDURE RSP_CombineAndConvertByteToFile (pcCompany VARCHAR(20), pcUser VARCHAR(20), pcGuid VARCHAR(40), pcPath VARCHAR(255)) INSERT INTO FILE_LOG VALUES (pcPath)",
         "CREATE TABLE SAM_TEMPLATE (CPROGRAM_ID VARCHAR(20))",
         "INSERT INTO SAM_TEMPLATE VALUES ('PG1')",
-        "CREATE TABLE SAM_USER_COMPANY_PROGRAM_TEMPLATE (CCOMPANY_ID VARCHAR(20), CUSER_ID VARCHAR(20), CPROGRAM_ID VARCHAR(20), CTEMPLATE_ID VARCHAR(20), LTEMPLATE_BROADCAST CHAR(1))",
-        "INSERT INTO SAM_USER_COMPANY_PROGRAM_TEMPLATE VALUES ('C1','U1','PG1','MINE','0'), ('C1','U2','PG1','SHARED','1'), ('C1','U3','PG1','PRIVATE','0')"}
+        "CREATE TABLE SAM_USER_COMPANY_PROGRAM_TEMPLATE (CCOMPANY_ID VARCHAR(20), CUSER_ID VARCHAR(20), CPROGRAM_ID VARCHAR(20), CTEMPLATE_ID VARCHAR(20), LTEMPLATE_BROADCAST TINYINT(1))",
+        "INSERT INTO SAM_USER_COMPANY_PROGRAM_TEMPLATE VALUES ('C1','U1','PG1','MINE',0), ('C1','U2','PG1','SHARED',1), ('C1','U3','PG1','PRIVATE',0)",
+        "CREATE TABLE GST_UPLOAD_PROCESS_STATUS (CCOMPANY_ID VARCHAR(20), CUSER_ID VARCHAR(20), CKEY_GUID VARCHAR(100), ISTEP INT, CPROCESS_STATUS VARCHAR(255), IFINISH INT)",
+        "CREATE PROCEDURE RSP_WriteUploadProcessStatus (pcCompany VARCHAR(20), pcUser VARCHAR(20), pcGuid VARCHAR(100), piStep INT, pcStatus VARCHAR(255), piFinish INT) " &
+            "INSERT INTO GST_UPLOAD_PROCESS_STATUS VALUES (pcCompany, pcUser, pcGuid, piStep, pcStatus, IFNULL(piFinish, 0))"}
 
     Public Sub New()
         Dim loBuilder As New MySqlConnectionStringBuilder(ConnectionString)
@@ -108,6 +111,7 @@ End Class
 Public Class PivotTemplate
     Public Property CUSER_ID As String
     Public Property CTEMPLATE_ID As String
+    Public Property LTEMPLATE_BROADCAST As Boolean
 End Class
 
 Public Class StandInTests
@@ -373,7 +377,8 @@ Public Class StandInTests
         End Using
     End Sub
 
-    ' R_PivotBack.vb: "name = value" columns in the first SELECT of a UNION ALL.
+    ' R_PivotBack.vb R_LoadPivotTemplateList: "name = value" columns in the first SELECT of a UNION ALL;
+    ' the flag given as '1' beside the TINYINT(1) flag column still reads as Boolean.
     <Fact>
     Public Sub UnionAllStaysOneStatement()
         Dim lcQuery = "SELECT CCOMPANY_ID = '{0}', CUSER_ID = 'SYSTEM', CPROGRAM_ID, CTEMPLATE_ID = 'DEFAULT', LTEMPLATE_BROADCAST = '1' "
@@ -389,7 +394,21 @@ Public Class StandInTests
         lcQuery += "WHERE CCOMPANY_ID = '{0}' AND CUSER_ID <> '{2}' AND CPROGRAM_ID = '{1}' AND LTEMPLATE_BROADCAST = '1' "
         lcQuery = String.Format(lcQuery, "C1", "PG1", "U1")
         Using loConn = Open()
-            Assert.Equal({"DEFAULT", "MINE", "SHARED"}, Query(Of PivotTemplate)(loConn, lcQuery).Select(Function(x) x.CTEMPLATE_ID))
+            Dim loRows = Query(Of PivotTemplate)(loConn, lcQuery)
+            Assert.Equal({"DEFAULT", "MINE", "SHARED"}, loRows.Select(Function(x) x.CTEMPLATE_ID))
+            Assert.Equal({True, False, True}, loRows.Select(Function(x) x.LTEMPLATE_BROADCAST))
+        End Using
+    End Sub
+
+    ' BPM00500CLS.vb (and GSM01030Cls.vb): EXEC of a procedure with fewer arguments than parameters; the rest are NULL.
+    <Fact>
+    Public Sub ExecWithMissingTrailingArguments()
+        Dim lcQuery = "exec RSP_WriteUploadProcessStatus '{0}', '{1}', '{2}', '{3}', '{4}'"
+        lcQuery = String.Format(lcQuery, "C1", "U1", "G1", 1, "Saving")
+        Using loConn = Open()
+            Exec(loConn, lcQuery)
+            Dim loRow = Table(loConn, "SELECT ISTEP, CPROCESS_STATUS, IFINISH FROM GST_UPLOAD_PROCESS_STATUS").Rows(0)
+            Assert.Equal({"1", "Saving", "0"}, loRow.ItemArray.Select(Function(x) CStr(x)))
         End Using
     End Sub
 
