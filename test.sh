@@ -11,7 +11,9 @@ XVFB=""; command -v xvfb-run >/dev/null && XVFB="xvfb-run -a"
 rm -rf bin/TestResults; mkdir -p bin/TestResults
 for t in bin/*.Tests.dll; do
   [ -e "$t" ] || continue
-  $XVFB mono "$RUNNER" "$t" -noshadow -xml "bin/TestResults/$(basename "$t" .dll).xml" || true
+  x="bin/TestResults/$(basename "$t" .dll).xml"
+  $XVFB mono "$RUNNER" "$t" -noshadow -xml "$x" || true
+  [ -s "$x" ] || echo '<assemblies><assembly failed="1"/></assemblies>' > "$x"
 done
 python3 - <<'PY'
 import glob, sys, xml.etree.ElementTree as ET
