@@ -35,7 +35,7 @@ Public Class BPT00400CLS
 			With poEntity
 				' Delete uses the same maintenance procedure as save, with the action code {12}
 				' set to DELETE and placed after the overtime fields, as in R_Saving.
-				lcQuery = lcQuery & String.Format("EXEC RSP_BP_MAINTAIN_WORKKING_PERMIT '{0}','110040','{1}','{2}','{3}','{4}','{5}','{6}','{7}','','{8}','{9}','','','','{10}''{11}','{13}','{14}','{12}','{15}'",
+				lcQuery = lcQuery & String.Format("DECLARE @CWORKING_LIST AS RDT_WORKING_LIST EXEC RSP_BP_MAINTAIN_WORKKING_PERMIT '{0}','110040','{1}','{2}','{3}','{4}','{5}','{6}','{7}','','{8}','{9}','','','','{10}','{11}','{13}','{14}','{12}',@CWORKING_LIST,'{15}'",
 										 EscapeSql(.CPROPERTY_ID),
 										 EscapeSql(.CREFERENCE_DATE),
 										 EscapeSql(.CREFERENCE_NO),

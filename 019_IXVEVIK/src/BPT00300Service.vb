@@ -1,5 +1,4 @@
 Imports BPT00300MODEL = BPT00300Common
-Imports BPT00300BACK = BPT00300Back
 
 
 ''' <summary>

@@ -2,8 +2,6 @@ Imports System.ServiceModel
 Imports R_Common
 Imports R_BackEnd
 
-Imports BPT00300COMMON = BPT00300Common
-Imports BPT00300BACK = BPT00300Back
 
 ''' <summary>
 ''' Streaming counterpart of the service. The list calls take no arguments, and every filter is read

@@ -1,5 +1,4 @@
 Imports BPT00400MODEL = BPT00400Common
-Imports BPT00400BACK = BPT00400Back
 
 ''' <summary>
 ''' WCF entry points for the BPT00400 document screens. Each call builds its own back-end object, so

@@ -63,7 +63,9 @@ namespace SqlServerStandIn
                         if (s[j] == '\'') { if (j + 1 < n && s[j + 1] == '\'') { b.Append('\''); j++; } else break; }
                         else b.Append(s[j]);
                     }
-                    r.Add(new T('s', b.ToString())); i = j + 1; continue;
+                    string v = b.ToString();   // 'True'/'False' (a Boolean's ToString) is 1/0 for TINYINT(1) flags
+                    r.Add(string.Equals(v, "True", StringComparison.OrdinalIgnoreCase) || string.Equals(v, "False", StringComparison.OrdinalIgnoreCase)
+                        ? new T('n', v.Length == 4 ? "1" : "0") : new T('s', v)); i = j + 1; continue;
                 }
                 if (c == '[' || c == '"')
                 {
@@ -358,6 +360,11 @@ namespace SqlServerStandIn
                     var o = new List<T> { new T('w', "CAST"), new T('p', "(") };
                     o.AddRange(expr);
                     o.Add(new T('w', "AS")); o.Add(new T('r', MapType(ty))); o.Add(new T('p', ")"));
+                    // A date text M/d/yyyy [h:mm:ss [AM|PM]] (a .NET date in the invariant or en-US culture) is read as SQL Server does.
+                    if (expr.Count == 1 && expr[0].K == 's' && MapType(ty).StartsWith("DATE", StringComparison.OrdinalIgnoreCase)
+                        && System.Text.RegularExpressions.Regex.IsMatch(expr[0].S, @"^\d{1,2}/\d{1,2}/\d{4}( \d{1,2}:\d{2}:\d{2}( [AP]M)?)?$"))
+                        o = new List<T> { new T('w', "STR_TO_DATE"), new T('p', "("), expr[0], new T('p', ","),
+                            new T('s', expr[0].S.EndsWith("M") ? "%m/%d/%Y %h:%i:%s %p" : "%m/%d/%Y %H:%i:%s"), new T('p', ")") };
                     s.RemoveRange(j, e - j + 1);
                     s.InsertRange(j, o);
                 }

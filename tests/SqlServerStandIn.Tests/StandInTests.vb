@@ -16,8 +16,8 @@ Public Class StandInDb
         "INSERT INTO GSM_DEPARTMENT VALUES ('P1','D0','Head','',0,1,0,0), ('P1','D1','Sales','D0',1,1,0,1), ('P1','D2','Stock','D1',2,0,0,2)",
         "CREATE TABLE GSM_TRANSACTION_DEPARTMENT (CPROPERTY_ID VARCHAR(20), CTRANSACTION_CODE VARCHAR(20), CDEPT_CODE VARCHAR(20))",
         "INSERT INTO GSM_TRANSACTION_DEPARTMENT VALUES ('P1','T1','D1')",
-        "CREATE TABLE GSM_TRANSACTION_CODE (CPROPERTY_ID VARCHAR(20), CTRANSACTION_CODE VARCHAR(20), CTRANSACTION_NAME VARCHAR(50), CMODULE_ID VARCHAR(20))",
-        "INSERT INTO GSM_TRANSACTION_CODE VALUES ('P1','T1','Sale','M1'), ('P1','T2','Move','M9')",
+        "CREATE TABLE GSM_TRANSACTION_CODE (CPROPERTY_ID VARCHAR(20), CTRANSACTION_CODE VARCHAR(20), CTRANSACTION_NAME VARCHAR(50), CMODULE_ID VARCHAR(20), LRESTRICT_EMP_BY_DEPT TINYINT(1), CUPDATE_BY VARCHAR(20), DUPDATE_DATE DATETIME)",
+        "INSERT INTO GSM_TRANSACTION_CODE (CPROPERTY_ID, CTRANSACTION_CODE, CTRANSACTION_NAME, CMODULE_ID) VALUES ('P1','T1','Sale','M1'), ('P1','T2','Move','M9')",
         "CREATE TABLE SAM_PROGRAM (CMODULE_ID VARCHAR(20), CMODULE_NAME VARCHAR(50))",
         "INSERT INTO SAM_PROGRAM VALUES ('M1','Module One  '), ('M1','Module One again')",
         "CREATE TABLE GSM_TRANSACTION_NUMBER (CPROPERTY_ID VARCHAR(20), CTRANSACTION_CODE VARCHAR(20), CCYEAR CHAR(4), CPERIOD_NO CHAR(2), CDEPT_CODE VARCHAR(20), ILAST_NUMBER INT, CUPDATE_BY VARCHAR(20), DUPDATE_DATE DATETIME)",
@@ -185,6 +185,17 @@ Public Class StandInTests
         End Using
     End Sub
 
+    ' GSM01001Cls.vb: a Boolean written as 'True' into a TINYINT(1) flag.
+    <Fact>
+    Public Sub BooleanTextIntoFlag()
+        Using loConn = Open()
+            Dim lcQuery = String.Format("UPDATE GSM_TRANSACTION_CODE SET LRESTRICT_EMP_BY_DEPT = '" + True.ToString + "',CUPDATE_BY='" + "U1" + "',DUPDATE_DATE=GETDATE() " +
+                          "WHERE CPROPERTY_ID = '" + "P1" + "' AND CTRANSACTION_CODE = '" + "T2" + "' ")
+            Assert.Equal(1, Exec(loConn, lcQuery))
+            Assert.Equal({False, True}, Query(Of Boolean)(loConn, "SELECT CAST(IFNULL(LRESTRICT_EMP_BY_DEPT, 0) AS BIT) FROM GSM_TRANSACTION_CODE ORDER BY CTRANSACTION_CODE"))
+        End Using
+    End Sub
+
     ' GSM00500Cls.vb: DELETE without FROM.
     <Fact>
     Public Sub DeleteWithoutFrom()
@@ -333,6 +344,15 @@ Public Class StandInTests
     End Sub
 
     ' GSM01010Cls.vb: '+' between two character columns.
+    ' 048 SAM00200Cls R_BatchProcess: CONVERT(DATETIME, '<VB date text>') of Conversions.ToString(Date).
+    <Fact>
+    Public Sub ConvertDateTimeOfUsDateText()
+        Using loConn = Open()
+            Assert.Equal(New Date(2026, 12, 14, 20, 41, 43), Table(loConn, "SELECT CONVERT(DATETIME, '12/14/2026 20:41:43') AS D").Rows(0)(0))
+            Assert.Equal(New Date(2026, 3, 4, 20, 41, 43), Table(loConn, "SELECT CONVERT(DATETIME, '3/4/2026 8:41:43 PM') AS D").Rows(0)(0))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PlusOnCharacterColumns()
         Dim lcQuery = String.Format("select (CCYEAR + CPERIOD_NO) As cCode,(CCYEAR + CPERIOD_NO) As cDesc from GSM_PERIOD_DT WHERE CPROPERTY_ID = '" + "P1" + "' ORDER BY CCYEAR, CPERIOD_NO")
