@@ -20,7 +20,7 @@ Public Class BPM00100StreamingService
         Dim loParam As New BPM00100Back.BPM00100DTO()
 
         Try
-            loParam.CPROPERTY_ID = CStr(R_Utility.R_GetStreamingContext("CPROPERTY_ID"))
+            loParam.CCOMPANY_ID = CStr(R_Utility.R_GetStreamingContext("CPROPERTY_ID"))
             loParam.CUSER_ID = CStr(R_Utility.R_GetStreamingContext("CUSER_ID"))
             ' CBool turns a missing value into False, so an absent flag reads as unset. A
             ' value that cannot be converted throws InvalidCastException, which the handler

@@ -21,10 +21,30 @@ Public Class SAM01500Service
         loException.ConvertAndThrowToServiceExceptionIfErrors()
     End Sub
     Public Function Svc_R_GetRecord(poEntity As SAM01500Back.SAM01500DTO) As SAM01500Back.SAM01500DTO Implements ISAM01500Service.Svc_R_GetRecord
+        Dim loException As New R_Exception()
+        Dim loRtn As SAM01500Back.SAM01500DTO = Nothing
 
+        Try
+            loRtn = New SAM01500Back.SAM01500Cls().R_GetRecord(poEntity)
+        Catch ex As Exception
+            loException.Add(ex)
+        End Try
+
+        loException.ConvertAndThrowToServiceExceptionIfErrors()
+        Return loRtn
     End Function
     Public Function Svc_R_Save(poEntity As SAM01500Back.SAM01500DTO, poCRUDMode As R_Common.eCRUDMode) As SAM01500Back.SAM01500DTO Implements ISAM01500Service.Svc_R_Save
+        Dim loException As New R_Exception()
+        Dim loRtn As SAM01500Back.SAM01500DTO = Nothing
 
+        Try
+            loRtn = New SAM01500Back.SAM01500Cls().R_Save(poEntity, poCRUDMode)
+        Catch ex As Exception
+            loException.Add(ex)
+        End Try
+
+        loException.ConvertAndThrowToServiceExceptionIfErrors()
+        Return loRtn
     End Function
 
 End Class

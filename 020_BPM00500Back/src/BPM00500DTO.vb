@@ -7,7 +7,7 @@ Imports R_BackEnd
 ''' </summary>
 <Serializable>
 Public Class BPM00500DTO
-    Inherits R_DTOBase
+    Inherits R_BackEnd.R_DTOBase
     Public Property CCOMPANY_ID As String
     Public Property CLANG_ID As String
     Public Property CUSER_ID As String

@@ -8,7 +8,7 @@ Imports BPM00200Common
 ''' </summary>
 <Serializable>
 Public Class BPM00200DTO
-    Inherits R_DTOBase
+    Inherits R_BackEnd.R_DTOBase
 
     Public Property CLANG_ID As String
 

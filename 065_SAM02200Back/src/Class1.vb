@@ -322,7 +322,7 @@ End Class
 
 <Serializable>
 Public Class cmbDTO
-    Inherits R_DTOBase
+    Inherits R_BackEnd.R_DTOBase
     Public Property CCODE As String
 
     Public Property CDESC As String
@@ -330,7 +330,7 @@ End Class
 
 <Serializable>
 Public Class SAM02200DTO
-    Inherits R_DTOBase
+    Inherits R_BackEnd.R_DTOBase
     Public Property CCOMPANY_ID As String
 
     Public Property CPROGRAM_ID As String

@@ -198,7 +198,7 @@ Public Class BPM00100
                 ' When the first rule's user is "All", the current user is recorded as approver;
                 ' otherwise the user picked in the approval popup is recorded. With no rules the
                 ' approver is left unset.
-                If _loRtnSpValidity.FirstOrDefault._CAPPROVAL_USER_ID = "All" Then
+                If _loRtnSpValidity.FirstOrDefault._CAPPROVAL_USER = "All" Then
                     loTmp._CAPPROVAL_USER_ID = R_GlobalVar.UserId
                 Else
                     loTmp._CAPPROVAL_USER_ID = _CUSER_APPROVAL

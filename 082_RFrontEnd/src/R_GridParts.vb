@@ -1,0 +1,154 @@
+Imports Telerik.WinControls.UI
+
+Public Class R_GridViewTextBoxColumn
+    Inherits GridViewTextBoxColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableADD As Boolean
+    Public Property R_EnableEDIT As Boolean
+    Public Property R_UDT As Object
+    Public Property R_IsSingleByte As Boolean
+End Class
+
+Public Class R_GridViewTextBoxMultilineColumn
+    Inherits GridViewTextBoxColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableADD As Boolean
+    Public Property R_EnableEDIT As Boolean
+    Public Property R_UDT As Object
+End Class
+
+Public Class R_GridViewDateTimeColumn
+    Inherits GridViewDateTimeColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableADD As Boolean
+    Public Property R_EnableEDIT As Boolean
+    Public Property R_MinDate As Date
+End Class
+
+Public Class R_GridViewCheckBoxColumn
+    Inherits GridViewCheckBoxColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableADD As Boolean
+    Public Property R_EnableEDIT As Boolean
+End Class
+
+Public Class R_GridViewCheckBoxSelectColumn
+    Inherits GridViewCheckBoxColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableEDIT As Boolean
+End Class
+
+Public Class R_GridViewDecimalColumn
+    Inherits GridViewDecimalColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableADD As Boolean
+    Public Property R_EnableEDIT As Boolean
+
+    Public Property R_ThousandsSeparator As Boolean
+        Get
+            Return ThousandsSeparator
+        End Get
+        Set(value As Boolean)
+            ThousandsSeparator = value
+        End Set
+    End Property
+End Class
+
+Public Class R_GridViewComboBoxColumn
+    Inherits GridViewComboBoxColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableADD As Boolean
+    Public Property R_EnableEDIT As Boolean
+End Class
+
+Public Class R_GridViewImageColumn
+    Inherits GridViewImageColumn
+End Class
+
+Public Class R_GridViewLookUpColumn
+    Inherits GridViewTextBoxColumn
+    Public Property R_ResourceId As String
+    Public Property R_EnableADD As Boolean
+    Public Property R_Title As String
+End Class
+
+''' <summary>A grid filled row by row from its list, not bound; batch saves hand over its rows.</summary>
+Public Class R_RadGridUnbound
+    Inherits R_RadGridView
+
+    Friend Overrides Sub _Fill(poList As Object)
+        Rows.Clear()
+        For Each loItem As Object In CType(poList, IEnumerable)
+            Rows.Add(Columns.Select(Function(c) R_FormBase._Prop(loItem, c.FieldName)).ToArray())
+        Next
+    End Sub
+
+    Friend Overrides ReadOnly Property _BatchData As Object
+        Get
+            Return Rows
+        End Get
+    End Property
+End Class
+
+''' <summary>A grid whose rows the user may drag to another place.</summary>
+Public Class R_RadGridViewDragDrop
+    Inherits R_RadGridView
+End Class
+
+''' <summary>Moves the current row of R_GridUnbound up or down.</summary>
+Public Class R_MoverUnbound
+    Inherits RadPanel
+    Public Property R_GridUnbound As R_RadGridUnbound
+
+    Public Sub New()
+        Dim loUp As New RadButton With {.Text = "▲", .Dock = DockStyle.Top}
+        Dim loDown As New RadButton With {.Text = "▼", .Dock = DockStyle.Bottom}
+        AddHandler loUp.Click, Sub() _Move(-1)
+        AddHandler loDown.Click, Sub() _Move(1)
+        Controls.Add(loUp)
+        Controls.Add(loDown)
+    End Sub
+
+    Private Sub _Move(pnStep As Integer)
+        If R_GridUnbound?.CurrentRow Is Nothing Then Exit Sub
+        Dim lnFrom As Integer = R_GridUnbound.CurrentRow.Index
+        Dim lnTo As Integer = lnFrom + pnStep
+        If lnTo < 0 OrElse lnTo >= R_GridUnbound.Rows.Count Then Exit Sub
+        R_GridUnbound.Rows.Move(lnFrom, lnTo)
+        R_GridUnbound.CurrentRow = R_GridUnbound.Rows(lnTo)
+    End Sub
+End Class
+
+''' <summary>
+''' Moves rows between R_SourceGrid and R_TargetGrid with the buttons placed in it: Add and
+''' Remove move the current row, AddAll and RemoveAll move every row.
+''' </summary>
+Public Class R_MoverUpDown
+    Inherits RadPanel
+    Public Property R_SourceGrid As R_RadGridView
+    Public Property R_TargetGrid As R_RadGridView
+
+    Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+        MyBase.OnControlAdded(e)
+        Dim lcName As String = e.Control.Name.ToLower()
+        If lcName.EndsWith("addall") Then
+            AddHandler e.Control.Click, Sub() _Move(R_SourceGrid, R_TargetGrid, True)
+        ElseIf lcName.EndsWith("add") Then
+            AddHandler e.Control.Click, Sub() _Move(R_SourceGrid, R_TargetGrid, False)
+        ElseIf lcName.EndsWith("removeall") Then
+            AddHandler e.Control.Click, Sub() _Move(R_TargetGrid, R_SourceGrid, True)
+        ElseIf lcName.EndsWith("remove") Then
+            AddHandler e.Control.Click, Sub() _Move(R_TargetGrid, R_SourceGrid, False)
+        End If
+    End Sub
+
+    Private Shared Sub _Move(poFrom As R_RadGridView, poTo As R_RadGridView, plAll As Boolean)
+        Dim loFrom As BindingSource = TryCast(poFrom?.MasterTemplate.DataSource, BindingSource)
+        Dim loTo As BindingSource = TryCast(poTo?.MasterTemplate.DataSource, BindingSource)
+        If loFrom Is Nothing OrElse loTo Is Nothing OrElse loFrom.Current Is Nothing Then Exit Sub
+        For Each loItem As Object In If(plAll, loFrom.List.Cast(Of Object)().ToList(), New List(Of Object) From {loFrom.Current})
+            loFrom.Remove(loItem)
+            loTo.Add(loItem)
+        Next
+    End Sub
+End Class

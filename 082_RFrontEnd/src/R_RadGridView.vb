@@ -1,0 +1,342 @@
+Imports Telerik.WinControls.UI
+
+''' <summary>
+''' A grid that lists through R_ServiceGetListRecord. As a navigator (R_ConductorSource) its
+''' current row feeds the conductor; as a normal grid it adds, edits and deletes rows inline
+''' through its own events, with the record locked while it is edited.
+''' </summary>
+Public Class R_RadGridView
+    Inherits RadGridView
+
+    Public Event R_ServiceGetListRecord(poEntity As Object, ByRef poListEntityResult As Object)
+    Public Event R_ServiceGetRecord(poEntity As Object, ByRef poEntityResult As Object)
+    Public Event R_Display(poEntity As Object, poGridCellCollection As GridViewCellInfoCollection, peGridMode As R_eGridMode)
+    Public Event R_BeforeAdd(ByRef plCancel As Boolean)
+    Public Event R_AfterAdd(poGridCellCollection As GridViewCellInfoCollection)
+    Public Event R_SetAddGridColumn(poGridCellCollection As GridViewCellInfoCollection, poGridColumnCollection As GridViewColumnCollection)
+    Public Event R_SetEditGridColumn(poEntity As Object, poGridCellCollection As GridViewCellInfoCollection, poGridColumnCollection As GridViewColumnCollection)
+    Public Event R_CheckGridAdd(poEntityCollection As Object, ByRef plAllowGridAdd As Boolean)
+    Public Event R_CheckGridEdit(poEntityCollection As Object, ByRef plAllowGridEdit As Boolean)
+    Public Event R_CheckGridDelete(poEntityCollection As Object, ByRef plAllowGridDelete As Boolean)
+    Public Event R_Validation(poGridCellCollection As GridViewCellInfoCollection, peGridMode As R_eGridMode, ByRef plCancel As Boolean, ByRef pcError As String)
+    Public Event R_Saving(ByRef poEntity As Object, poGridCellCollection As GridViewCellInfoCollection, peGridMode As R_eGridMode)
+    Public Event R_ServiceSave(poEntity As Object, peGridMode As R_eGridMode, ByRef poEntityResult As Object)
+    Public Event R_CheckDelete(poEntity As Object, ByRef plAllowDelete As Boolean)
+    Public Event R_BeforeDelete(poEntity As Object, ByRef plAllowDelete As Boolean)
+    Public Event R_ServiceDelete(poEntity As Object)
+    Public Event R_AfterDelete()
+    Public Event R_ServiceSaveBatch(poEntityCollection As Object)
+    Public Event R_CheckBoxValueChanged(plCheckState As Boolean, poCurrentColumn As Object)
+    Public Event R_Before_Open_LookUpForm(sender As Object, e As EditorRequiredEventArgs, ByRef poTargetForm As R_FormBase, ByRef poParameter As Object)
+    Public Event R_Return_LookUp(sender As Object, e As EditorRequiredEventArgs, poReturnObject As Object)
+
+    Public Property R_ConductorSource As R_Conductor
+    Public Property R_ConductorGridSource As R_ConductorGrid
+    Public Property R_GridType As R_eGridType
+    Public Property R_NewRowText As String
+    Public Property R_DataAdded As Boolean
+    Public Property R_EnableOTHER As Boolean
+    Public Property R_DisableDeleteConfirmation As Boolean
+    Public Property R_FontType As R_FontTypeEnumeration.eFontType
+    Private _GridMode As R_eGridMode = R_eGridMode.NoData
+    Private _EditRow As Integer = -1
+    Private _Saved As Object
+    Private _Loading As Boolean
+
+    Public Sub New()
+    End Sub
+
+    Public Sub New(poContainer As IContainer)
+        poContainer.Add(Me)
+    End Sub
+
+    Public ReadOnly Property R_GridMode As R_eGridMode
+        Get
+            Return _GridMode
+        End Get
+    End Property
+
+    Public Property R_AutoSizeColumnsMode As GridViewAutoSizeColumnsMode
+        Get
+            Return AutoSizeColumnsMode
+        End Get
+        Set(value As GridViewAutoSizeColumnsMode)
+            AutoSizeColumnsMode = value
+        End Set
+    End Property
+
+    Public Property R_EnableGrouping As Boolean
+        Get
+            Return EnableGrouping
+        End Get
+        Set(value As Boolean)
+            EnableGrouping = value
+        End Set
+    End Property
+
+    Public Property R_FilteringMode As R_eGridFilter
+        Get
+            Return If(EnableFiltering, R_eGridFilter.ColumnList, R_eGridFilter.None)
+        End Get
+        Set(value As R_eGridFilter)
+            EnableFiltering = value = R_eGridFilter.ColumnList
+        End Set
+    End Property
+
+    Private ReadOnly Property _Inline As Boolean
+        Get
+            Return R_GridType = R_eGridType.Normal AndAlso R_ConductorSource Is Nothing
+        End Get
+    End Property
+
+    Private ReadOnly Property _Source As BindingSource
+        Get
+            Return TryCast(MasterTemplate.DataSource, BindingSource)
+        End Get
+    End Property
+
+    Private ReadOnly Property _List As Object
+        Get
+            Return If(CObj(_Source), MasterTemplate.DataSource)
+        End Get
+    End Property
+
+    Private Function _Cells(pnRow As Integer) As GridViewCellInfoCollection
+        Return If(pnRow < 0 OrElse pnRow >= Rows.Count, Nothing, Rows(pnRow).Cells)
+    End Function
+
+    Private Function _Item(pnRow As Integer) As Object
+        Return If(pnRow < 0 OrElse pnRow >= Rows.Count, Nothing, Rows(pnRow).DataBoundItem)
+    End Function
+
+    ''' <summary>Lists again for poEntity through R_ServiceGetListRecord.</summary>
+    Public Sub R_RefreshGrid(poEntity As Object)
+        Dim loResult As Object = Nothing
+        _Try(Sub()
+                 RaiseEvent R_ServiceGetListRecord(poEntity, loResult)
+                 _Loading = True
+                 Try
+                     _Fill(loResult)
+                 Finally
+                     _Loading = False
+                 End Try
+                 _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
+                 _ShowCurrent()
+             End Sub)
+    End Sub
+
+    Friend Overridable Sub _Fill(poList As Object)
+        If _Source IsNot Nothing Then
+            _Source.DataSource = poList
+        Else
+            MasterTemplate.DataSource = poList
+        End If
+    End Sub
+
+    Friend Overridable ReadOnly Property _BatchData As Object
+        Get
+            Return _List
+        End Get
+    End Property
+
+    ''' <summary>Puts the caret in the cell, e.g. the one a validation found wrong.</summary>
+    Public Sub R_SetCellFocus(poCell As GridViewCellInfo)
+        CurrentRow = poCell.RowInfo
+        CurrentColumn = poCell.ColumnInfo
+        BeginEdit()
+    End Sub
+
+    ''' <summary>Gives each column its header from the screen's resources by R_ResourceId.</summary>
+    Public Sub R_SetTextLanguageBaseGrid()
+        _SetHeaders(R_FrontEndRes._FindResources(If(FindForm(), CObj(Me)).GetType()))
+    End Sub
+
+    Friend Sub _SetHeaders(poRes As Type)
+        For Each loCol As GridViewDataColumn In MasterTemplate.Columns
+            Dim lcText As String = R_FrontEndRes._GetText(poRes, TryCast(R_FormBase._Prop(loCol, "R_ResourceId"), String))
+            If lcText IsNot Nothing Then loCol.HeaderText = lcText
+        Next
+    End Sub
+
+    Private Sub _SetMode(peMode As R_eGridMode)
+        _GridMode = peMode
+        If R_ConductorGridSource IsNot Nothing Then
+            R_ConductorGridSource._SetMode(CType(If(peMode = R_eGridMode.NoData, R_Conductor.e_Mode.None, CInt(peMode)), R_Conductor.e_Mode))
+        End If
+    End Sub
+
+    ''' <summary>Raises R_Display for the current row; a navigator hands its record to its conductor.</summary>
+    Private Sub _ShowCurrent()
+        If CurrentRow Is Nothing OrElse _GridMode <> R_eGridMode.Normal Then Exit Sub
+        Dim loEntity As Object = _Item(CurrentRow.Index)
+        RaiseEvent R_Display(loEntity, _Cells(CurrentRow.Index), R_eGridMode.Normal)
+        If R_ConductorSource IsNot Nothing AndAlso Not R_ConductorSource._Busy AndAlso loEntity IsNot Nothing Then
+            Dim loResult As Object = loEntity
+            RaiseEvent R_ServiceGetRecord(loEntity, loResult)
+            R_ConductorSource.R_GetEntity(loResult)
+        End If
+    End Sub
+
+    ''' <summary>Moving off an added or edited row saves it, or returns to it when it is refused.</summary>
+    Private Sub _CurrentRowChanged(sender As Object, e As CurrentRowChangedEventArgs) Handles Me.CurrentRowChanged
+        If _Loading Then Exit Sub
+        If _EditRow >= 0 AndAlso (e.CurrentRow Is Nothing OrElse e.CurrentRow.Index <> _EditRow) Then
+            If Not _Commit() Then
+                BeginInvoke(New MethodInvoker(Sub() CurrentRow = Rows(_EditRow)))
+                Exit Sub
+            End If
+        End If
+        If _EditRow < 0 Then _ShowCurrent()
+    End Sub
+
+    Private Sub _UserAddedRow(sender As Object, e As GridViewRowEventArgs) Handles Me.UserAddedRow
+        Dim llCancel As Boolean
+        Dim llAllow As Boolean = True
+        If Not _Inline Then Exit Sub
+        _Try(Sub()
+                 RaiseEvent R_CheckGridAdd(_List, llAllow)
+                 If llAllow Then RaiseEvent R_BeforeAdd(llCancel)
+                 If Not llAllow OrElse llCancel Then
+                     Rows.Remove(e.Row)
+                     Exit Sub
+                 End If
+                 _EditRow = e.Row.Index
+                 _SetMode(R_eGridMode.Add)
+                 RaiseEvent R_AfterAdd(e.Row.Cells)
+                 RaiseEvent R_SetAddGridColumn(e.Row.Cells, MasterTemplate.Columns)
+             End Sub)
+    End Sub
+
+    ''' <summary>Editing a row locks its record; columns without R_EnableADD / R_EnableEDIT stay closed.</summary>
+    Private Sub _CellBeginEdit(sender As Object, e As GridViewCellCancelEventArgs) Handles Me.CellBeginEdit
+        If Not _Inline Then Exit Sub
+        Dim lcFlag As String = If(_GridMode = R_eGridMode.Add AndAlso e.RowIndex = _EditRow, "R_EnableADD", "R_EnableEDIT")
+        If e.Column.GetType().GetProperty(lcFlag) IsNot Nothing AndAlso Not R_Conductor._Flag(e.Column, lcFlag) Then
+            e.Cancel = True
+            Exit Sub
+        End If
+        If _EditRow >= 0 Then
+            e.Cancel = e.RowIndex <> _EditRow
+            Exit Sub
+        End If
+        Dim llAllow As Boolean = True
+        Dim loEntity As Object = e.Row.DataBoundItem
+        _Try(Sub()
+                 RaiseEvent R_CheckGridEdit(loEntity, llAllow)
+                 If Not llAllow OrElse Not _LockUnlock(R_eLockUnlock.Lock, loEntity) Then
+                     e.Cancel = True
+                     Exit Sub
+                 End If
+                 _EditRow = e.RowIndex
+                 _SetMode(R_eGridMode.Edit)
+                 RaiseEvent R_SetEditGridColumn(loEntity, e.Row.Cells, MasterTemplate.Columns)
+             End Sub, Sub() e.Cancel = True)
+    End Sub
+
+    ''' <summary>Leaving an added or edited row validates and saves it; a refusal keeps the caret there.</summary>
+    Private Sub _RowValidating(sender As Object, e As RowValidatingEventArgs) Handles Me.RowValidating
+        If e.Row.Index <> _EditRow OrElse (_GridMode <> R_eGridMode.Add AndAlso _GridMode <> R_eGridMode.Edit) Then Exit Sub
+        e.Cancel = Not _Commit()
+    End Sub
+
+    ''' <summary>Validates and saves the row being added or edited; False when it stays open.</summary>
+    Private Function _Commit() As Boolean
+        Dim leMode As R_eGridMode = _GridMode
+        Dim lnRow As Integer = _EditRow
+        Dim loCells As GridViewCellInfoCollection = _Cells(lnRow)
+        Dim llDone As Boolean
+        _Try(Sub()
+                 Dim llCancel As Boolean
+                 Dim lcError As String = ""
+                 RaiseEvent R_Validation(loCells, leMode, llCancel, lcError)
+                 If llCancel Then
+                     If Not String.IsNullOrEmpty(lcError) Then R_RadMessageBox.Show(lcError)
+                     Exit Sub
+                 End If
+                 Dim loEntity As Object = _Item(lnRow)
+                 Dim loResult As Object = Nothing
+                 RaiseEvent R_Saving(loEntity, loCells, leMode)
+                 RaiseEvent R_ServiceSave(loEntity, leMode, loResult)
+                 If leMode = R_eGridMode.Edit Then _LockUnlock(R_eLockUnlock.Unlock, loEntity)
+                 If loResult IsNot Nothing AndAlso loResult IsNot loEntity AndAlso _Source IsNot Nothing Then _Source(lnRow) = loResult
+                 _EditRow = -1
+                 _SetMode(R_eGridMode.Normal)
+                 R_DataAdded = R_DataAdded OrElse leMode = R_eGridMode.Add
+                 RaiseEvent R_Display(_Item(lnRow), _Cells(lnRow), R_eGridMode.Normal)
+                 llDone = True
+             End Sub)
+        Return llDone
+    End Function
+
+    Private Sub _UserDeletingRow(sender As Object, e As GridViewRowCancelEventArgs) Handles Me.UserDeletingRow
+        If Not _Inline OrElse e.Cancel Then Exit Sub
+        Dim loEntity As Object = e.Row.DataBoundItem
+        _Try(Sub()
+                 Dim llAllow As Boolean = True
+                 RaiseEvent R_CheckGridDelete(loEntity, llAllow)
+                 If llAllow Then RaiseEvent R_CheckDelete(loEntity, llAllow)
+                 If llAllow AndAlso Not R_DisableDeleteConfirmation Then llAllow = R_RadMessageBox.Show(R_FrontEndRes._GetMessage("DeleteConfirm"), R_FrontEndRes._GetMessage("Confirm"), MessageBoxButtons.YesNo) = DialogResult.Yes
+                 If llAllow Then RaiseEvent R_BeforeDelete(loEntity, llAllow)
+                 If Not llAllow OrElse Not _LockUnlock(R_eLockUnlock.Lock, loEntity) Then
+                     e.Cancel = True
+                     Exit Sub
+                 End If
+                 Try
+                     RaiseEvent R_ServiceDelete(loEntity)
+                 Finally
+                     _LockUnlock(R_eLockUnlock.Unlock, loEntity)
+                 End Try
+             End Sub, Sub() e.Cancel = True)
+    End Sub
+
+    Private Sub _UserDeletedRow(sender As Object, e As GridViewRowEventArgs) Handles Me.UserDeletedRow
+        If Not _Inline Then Exit Sub
+        _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
+        RaiseEvent R_AfterDelete()
+    End Sub
+
+    Private Sub _CellValueChanged(sender As Object, e As GridViewCellEventArgs) Handles Me.CellValueChanged
+        If TypeOf e.Column Is GridViewCheckBoxColumn Then RaiseEvent R_CheckBoxValueChanged(CBool(If(e.Value, False)), e.Column)
+    End Sub
+
+    ''' <summary>Hands every row to R_ServiceSaveBatch.</summary>
+    Friend Sub _SaveBatch()
+        EndEdit()
+        RaiseEvent R_ServiceSaveBatch(_BatchData)
+    End Sub
+
+    ''' <summary>After its conductor saved: the row shows the new entity, or gets it added.</summary>
+    Friend Sub _FromConductor(poGridEntity As Object, plNew As Boolean)
+        If _Source Is Nothing Then Exit Sub
+        _Loading = True
+        Try
+            If plNew Then
+                _Source.Position = _Source.Add(poGridEntity)
+            ElseIf _Source.Position >= 0 Then
+                _Source(_Source.Position) = poGridEntity
+            End If
+        Finally
+            _Loading = False
+        End Try
+        _SetMode(R_eGridMode.Normal)
+    End Sub
+
+    Friend Sub _RemoveCurrent()
+        If _Source IsNot Nothing AndAlso _Source.Position >= 0 Then _Source.RemoveCurrent()
+        _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
+    End Sub
+
+    Private Function _LockUnlock(peLock As R_eLockUnlock, poEntity As Object) As Boolean
+        Dim loForm As R_FormBase = TryCast(FindForm(), R_FormBase)
+        Return loForm Is Nothing OrElse loForm._LockUnlock(peLock, poEntity)
+    End Function
+
+    Private Sub _Try(poAction As Action, Optional poOnError As Action = Nothing)
+        Try
+            poAction()
+        Catch ex As Exception
+            poOnError?.Invoke()
+            R_FormBase._Display(TryCast(FindForm(), R_FormBase), ex)
+        End Try
+    End Sub
+End Class

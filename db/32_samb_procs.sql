@@ -1,0 +1,7 @@
+-- SAM-B family (SAM00100 currencies, SAM00200, SAM02200, SAM01300/01500, SAM01600): its procedures are the
+-- framework's (RSP_WriteUploadProcessStatus, RFN_CombineByte); the one table 05_screens_schema.sql lacks is the
+-- currency list of SAM00100Back.SAM00100Cls, one list for all companies (SAM_COMPANIES.CLOCAL_CURRENCY and
+-- CBASE_CURRENCY name its codes).
+CREATE TABLE IF NOT EXISTS SAM_CURRENCY (
+  CCURRENCY_CODE VARCHAR(4) NOT NULL PRIMARY KEY, CCURRENCY_NAME VARCHAR(30), CCURRENCY_SYMBOL VARCHAR(10),
+  CCREATE_BY VARCHAR(20), DCREATE_DATE DATETIME, CUPDATE_BY VARCHAR(20), DUPDATE_DATE DATETIME);

@@ -1,0 +1,138 @@
+// Stand-in for the Telerik WinForms control suite, written from the project's callers: the shared
+// element types, enumerations, event arguments and message box that the controls and screens use.
+using System;
+using System.Collections.ObjectModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Telerik.WinControls
+{
+    public enum ElementVisibility { Visible, Hidden, Collapsed }
+
+    /// <summary>A visual part of a control; setting Visibility informs the owner through Changed.</summary>
+    public class RadElement
+    {
+        ElementVisibility visibility;
+        internal event EventHandler Changed;
+        public ElementVisibility Visibility { get => visibility; set { visibility = value; Changed?.Invoke(this, EventArgs.Empty); } }
+        public string Text { get; set; }
+        public Color ForeColor { get; set; }
+        public Color BackColor { get; set; }
+        public Font Font { get; set; }
+        public bool Enabled { get; set; } = true;
+        public object Tag { get; set; }
+    }
+
+    /// <summary>The root element every control exposes as RootElement; its flags are kept only.</summary>
+    public class RootRadElement : RadElement
+    {
+        public bool ApplyShapeToControl { get; set; }
+        public bool UseDefaultDisabledPaint { get; set; }
+    }
+
+    public class TextChangingEventArgs : EventArgs
+    {
+        public TextChangingEventArgs(string oldValue, string newValue) { OldValue = oldValue; NewValue = newValue; }
+        public string OldValue { get; }
+        public string NewValue { get; }
+        public bool Cancel { get; set; }
+    }
+
+    public enum RadMessageIcon { None, Info, Question, Exclamation, Error }
+
+    /// <summary>Message box; shows the standard Windows Forms message box.</summary>
+    public static class RadMessageBox
+    {
+        public static DialogResult Show(string text) => Show(null, text, "", MessageBoxButtons.OK, RadMessageIcon.None);
+        public static DialogResult Show(string text, string caption) => Show(null, text, caption, MessageBoxButtons.OK, RadMessageIcon.None);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons) => Show(null, text, caption, buttons, RadMessageIcon.None);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, RadMessageIcon icon) => Show(null, text, caption, buttons, icon);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, RadMessageIcon icon)
+        {
+            var boxIcon = icon == RadMessageIcon.Info ? MessageBoxIcon.Information : icon == RadMessageIcon.Question ? MessageBoxIcon.Question
+                : icon == RadMessageIcon.Exclamation ? MessageBoxIcon.Exclamation : icon == RadMessageIcon.Error ? MessageBoxIcon.Error : MessageBoxIcon.None;
+            return owner == null ? MessageBox.Show(text, caption ?? "", buttons, boxIcon) : MessageBox.Show(owner, text, caption ?? "", buttons, boxIcon);
+        }
+    }
+}
+
+namespace Telerik.WinControls.Enumerations
+{
+    public enum ToggleState { Off, On, Indeterminate }
+}
+
+namespace Telerik.WinControls.Data
+{
+    /// <summary>Groups grid rows by a field.</summary>
+    public class GroupDescriptor
+    {
+        public GroupDescriptor() { }
+        public GroupDescriptor(string propertyName) { PropertyName = propertyName; }
+        public string PropertyName { get; set; }
+        /// <summary>Header format: {0} takes the field name, {1} the group value.</summary>
+        public string Format { get; set; } = "{0}: {1}";
+    }
+
+    public class GroupDescriptorCollection : Collection<GroupDescriptor>
+    {
+        internal event EventHandler Changed;
+        protected override void InsertItem(int index, GroupDescriptor item) { base.InsertItem(index, item); Changed?.Invoke(this, EventArgs.Empty); }
+        protected override void RemoveItem(int index) { base.RemoveItem(index); Changed?.Invoke(this, EventArgs.Empty); }
+        protected override void ClearItems() { base.ClearItems(); Changed?.Invoke(this, EventArgs.Empty); }
+        protected override void SetItem(int index, GroupDescriptor item) { base.SetItem(index, item); Changed?.Invoke(this, EventArgs.Empty); }
+    }
+}
+
+namespace Telerik.WinControls.UI.Data
+{
+    public class PositionChangedEventArgs : EventArgs
+    {
+        public PositionChangedEventArgs(int position) { Position = position; }
+        public int Position { get; }
+    }
+}
+
+namespace Telerik.WinControls.UI.Export
+{
+    /// <summary>How a column's values are written on export; kept on the column only.</summary>
+    public enum DisplayFormatType
+    {
+        None, GeneralDate, LongDate, MediumDate, ShortDate, LongTime, MediumTime, ShortTime, Currency, Standard,
+        Percent, Fixed, Custom, ShortDateLongTime, DateOnly, ShortDateTimeFormat, LongDatePattern, FormatString, DateTime, Date
+    }
+}
+
+namespace Telerik.WinControls.UI.Localization
+{
+    /// <summary>Texts the grid shows; replace CurrentProvider to translate them.</summary>
+    public class RadGridLocalizationProvider
+    {
+        public static RadGridLocalizationProvider CurrentProvider { get; set; } = new RadGridLocalizationProvider();
+        public virtual string GetLocalizedString(string id) => id == "AddNewRowString" ? "Click here to add a new row" : id;
+    }
+}
+
+namespace Telerik.WinControls.UI
+{
+    using Telerik.WinControls.Enumerations;
+
+    public class LightVisualElement : RadElement
+    {
+        public bool DrawFill { get; set; }
+        public bool DrawBorder { get; set; }
+        internal void Reset() { ForeColor = BackColor = Color.Empty; Font = null; DrawFill = false; }
+    }
+
+    public class StateChangedEventArgs : EventArgs
+    {
+        public StateChangedEventArgs(ToggleState state) { ToggleState = state; }
+        public ToggleState ToggleState { get; }
+    }
+
+    public enum HeaderAlignment { Near, Center, Far }
+    public enum CheckType { None, CheckBox, RadioButton }
+    /// <summary>When a check box cell commits its value: both names commit at once.</summary>
+    public enum EditMode { OnValidate = 0, OnValueChange = 1, OnValueChanged = 1 }
+    public enum GridViewAutoSizeColumnsMode { None, Fill, HeaderCells, AllCells, DisplayedCells }
+    public enum GridViewTimeFilteringMode { Date, DateTime, Day, DateRange, Value, DateAndTime, Time }
+}

@@ -1,0 +1,459 @@
+// Stand-in for the Telerik WinForms control suite, written from the project's callers: the form,
+// buttons, labels, check boxes, text editors, pickers, drop-down lists, group box, panel, page view,
+// progress bar and list view, each built on the matching System.Windows.Forms control.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Globalization;
+using System.Linq;
+using System.Windows.Forms;
+using Telerik.WinControls.Enumerations;
+using Telerik.WinControls.UI.Data;
+
+namespace Telerik.WinControls.UI
+{
+    public class RadForm : Form, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadButton : Button, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public ContentAlignment ImageAlignment { get => ImageAlign; set => ImageAlign = value; }
+        public ContentAlignment TextAlignment { get => TextAlign; set => TextAlign = value; }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadLabel : Label, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public bool BorderVisible { get => BorderStyle != BorderStyle.None; set => BorderStyle = value ? BorderStyle.FixedSingle : BorderStyle.None; }
+        public ContentAlignment TextAlignment { get => TextAlign; set => TextAlign = value; }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    static class Toggle
+    {
+        internal static ToggleState From(CheckState s) => s == CheckState.Checked ? ToggleState.On : s == CheckState.Indeterminate ? ToggleState.Indeterminate : ToggleState.Off;
+        internal static CheckState To(ToggleState s) => s == ToggleState.On ? CheckState.Checked : s == ToggleState.Indeterminate ? CheckState.Indeterminate : CheckState.Unchecked;
+    }
+
+    public class RadCheckBox : CheckBox, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public ToggleState ToggleState { get => Toggle.From(CheckState); set => CheckState = Toggle.To(value); }
+        public bool IsChecked { get => Checked; set => Checked = value; }
+        ToggleState last;
+        public event EventHandler IsCheckedChanged;
+        public event EventHandler<StateChangedEventArgs> ToggleStateChanged;
+        protected override void OnCheckedChanged(EventArgs e) { base.OnCheckedChanged(e); IsCheckedChanged?.Invoke(this, e); RaiseToggle(); }
+        protected override void OnCheckStateChanged(EventArgs e) { base.OnCheckStateChanged(e); RaiseToggle(); }
+        void RaiseToggle()
+        {
+            if (last == ToggleState) return;
+            last = ToggleState;
+            ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(last));
+        }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadRadioButton : RadioButton, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public ToggleState ToggleState { get => Checked ? ToggleState.On : ToggleState.Off; set => Checked = value == ToggleState.On; }
+        public CheckState CheckState { get => Checked ? CheckState.Checked : CheckState.Unchecked; set => Checked = value == CheckState.Checked; }
+        public bool IsChecked { get => Checked; set => Checked = value; }
+        public event EventHandler IsCheckedChanged;
+        public event EventHandler<StateChangedEventArgs> ToggleStateChanged;
+        protected override void OnCheckedChanged(EventArgs e)
+        {
+            base.OnCheckedChanged(e);
+            IsCheckedChanged?.Invoke(this, e);
+            ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(ToggleState));
+        }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    /// <summary>Text box; TextChanging is raised before TextChanged and a cancel restores the old text.</summary>
+    public class RadTextBox : TextBox, ISupportInitialize
+    {
+        string lastText = "";
+        bool reverting;
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        /// <summary>Hint text for an empty box; kept only.</summary>
+        public string NullText { get; set; }
+        public event EventHandler<TextChangingEventArgs> TextChanging;
+        protected override void OnTextChanged(EventArgs e)
+        {
+            if (reverting) return;
+            var args = new TextChangingEventArgs(lastText, Text);
+            TextChanging?.Invoke(this, args);
+            if (args.Cancel) { reverting = true; Text = lastText; reverting = false; return; }
+            lastText = Text;
+            base.OnTextChanged(e);
+        }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    /// <summary>Free-text box with a typed Value: the text read back in the type of the last value set.</summary>
+    public class RadMaskedEditBox : TextBox, ISupportInitialize
+    {
+        object value;
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public string Mask { get; set; }
+        public event EventHandler ValueChanged;
+        public object Value
+        {
+            get
+            {
+                string text = Text;
+                if (text.Length == 0) return null;
+                if (value == null || value is string) return text;
+                if (Convert.ToString(value, CultureInfo.CurrentCulture) == text) return value;
+                try { return Convert.ChangeType(text, value.GetType(), CultureInfo.CurrentCulture); } catch (Exception) { return text; }
+            }
+            set { this.value = value is DBNull ? null : value; Text = Convert.ToString(this.value, CultureInfo.CurrentCulture) ?? ""; }
+        }
+        protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); ValueChanged?.Invoke(this, e); }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadSpinEditor : NumericUpDown
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+    }
+
+    /// <summary>
+    /// A DateTimePicker in a host that can also hold no date: a value outside the picker's range
+    /// (such as DateTime.MinValue) or null empties it and NullText shows instead.
+    /// </summary>
+    public class RadDateTimePickerBase : UserControl, ISupportInitialize
+    {
+        protected readonly DateTimePicker Picker = new DateTimePicker { Dock = DockStyle.Fill };
+        bool isNull, updating;
+        DateTimePickerFormat format = DateTimePickerFormat.Short;
+        string customFormat, nullText = "";
+
+        public RadDateTimePickerBase()
+        {
+            Controls.Add(Picker);
+            Height = Picker.PreferredHeight;
+            Picker.ValueChanged += (s, e) => { if (!updating) { ShowNull(false); RaiseChanged(); } };
+            Picker.CloseUp += (s, e) => { if (isNull) { ShowNull(false); RaiseChanged(); } };
+            Picker.KeyDown += (s, e) => { if (e.KeyCode == Keys.Delete) SetToNullValue(); OnKeyDown(e); };
+        }
+
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public event EventHandler ValueChanged;
+        public event EventHandler NullableValueChanged;
+        public DateTime? NullableValue { get => isNull ? (DateTime?)null : Picker.Value; set => SetValue(value); }
+        public void SetToNullValue() => SetValue(null);
+        public string NullText { get => nullText; set { nullText = value ?? ""; if (isNull) ShowNull(true); } }
+        public DateTimePickerFormat Format { get => format; set { format = value; if (!isNull) Picker.Format = value; } }
+        /// <summary>A .NET date format; a "{0:...}" wrapper is taken off.</summary>
+        public string CustomFormat
+        {
+            get => customFormat;
+            set
+            {
+                customFormat = value != null && value.StartsWith("{0:") && value.EndsWith("}") ? value.Substring(3, value.Length - 4).Trim() : value;
+                if (!isNull) Picker.CustomFormat = customFormat;
+            }
+        }
+        public DateTime MinDate { get => Picker.MinDate; set => Quiet(() => Picker.MinDate = Clamp(value)); }
+        public DateTime MaxDate { get => Picker.MaxDate; set => Quiet(() => Picker.MaxDate = Clamp(value)); }
+        public CultureInfo Culture { get; set; } = CultureInfo.CurrentCulture;
+        public override string Text { get => isNull ? "" : Picker.Text; set { if (DateTime.TryParse(value, out var d)) SetValue(d); } }
+        public new bool Focus() => Picker.Focus();
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+
+        static DateTime Clamp(DateTime d) => d < DateTimePicker.MinimumDateTime ? DateTimePicker.MinimumDateTime : d > DateTimePicker.MaximumDateTime ? DateTimePicker.MaximumDateTime : d;
+        void Quiet(Action a) { updating = true; try { a(); } finally { updating = false; } }
+
+        protected void SetValue(DateTime? value)
+        {
+            bool empty = value == null || value.Value < DateTimePicker.MinimumDateTime || value.Value > DateTimePicker.MaximumDateTime;
+            bool changed = empty != isNull;
+            if (!empty)
+            {
+                var d = value.Value < Picker.MinDate ? Picker.MinDate : value.Value > Picker.MaxDate ? Picker.MaxDate : value.Value;
+                changed |= Picker.Value != d;
+                Quiet(() => Picker.Value = d);
+            }
+            ShowNull(empty);
+            if (changed) RaiseChanged();
+        }
+
+        void ShowNull(bool empty)
+        {
+            isNull = empty;
+            Picker.Format = empty ? DateTimePickerFormat.Custom : format;
+            Picker.CustomFormat = empty ? (nullText.Length == 0 ? " " : "'" + nullText.Replace("'", "") + "'") : customFormat;
+        }
+
+        void RaiseChanged()
+        {
+            ValueChanged?.Invoke(this, EventArgs.Empty);
+            NullableValueChanged?.Invoke(this, EventArgs.Empty);
+            OnTextChanged(EventArgs.Empty);
+        }
+    }
+
+    /// <summary>Date picker; Value is DateTime.MinValue while no date is held.</summary>
+    public class RadDateTimePicker : RadDateTimePickerBase
+    {
+        public DateTime Value { get => NullableValue ?? DateTime.MinValue; set => SetValue(value); }
+    }
+
+    public class RadTimePicker : RadDateTimePickerBase
+    {
+        public RadTimePicker() { Format = DateTimePickerFormat.Time; Picker.ShowUpDown = true; }
+        public DateTime? Value { get => NullableValue; set => SetValue(value); }
+        public DateTime MinValue { get => MinDate; set => MinDate = value; }
+        public DateTime MaxValue { get => MaxDate; set => MaxDate = value; }
+    }
+
+    /// <summary>Drop-down list on a ComboBox; SelectedIndexChanged carries the new position.</summary>
+    public class RadDropDownList : ComboBox, ISupportInitialize
+    {
+        public RadDropDownList() { DropDownStyle = ComboBoxStyle.DropDownList; }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public string AutoCompleteDisplayMember { get; set; }
+        public string AutoCompleteValueMember { get; set; }
+        public string NullText { get; set; }
+        public new event EventHandler<PositionChangedEventArgs> SelectedIndexChanged;
+        protected override void OnSelectedIndexChanged(EventArgs e)
+        {
+            base.OnSelectedIndexChanged(e);
+            SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs(SelectedIndex));
+        }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadCheckedListDataItem
+    {
+        internal RadCheckedDropDownList Owner;
+        bool isChecked;
+        public RadCheckedListDataItem() { }
+        public RadCheckedListDataItem(string text, object value) { Text = text; Value = value; }
+        public string Text { get; set; }
+        public object Value { get; set; }
+        public object DataBoundItem { get; internal set; }
+        public bool Checked { get => isChecked; set { if (isChecked == value) return; isChecked = value; Owner?.ItemChecked(this, true); } }
+        internal void SetChecked(bool value) => isChecked = value;
+        public override string ToString() => Text;
+    }
+
+    public class RadCheckedListDataItemEventArgs : EventArgs
+    {
+        public RadCheckedListDataItemEventArgs(RadCheckedListDataItem item) { Item = item; }
+        public RadCheckedListDataItem Item { get; }
+    }
+
+    /// <summary>The checked items of a RadCheckedDropDownList; Clear unchecks them all.</summary>
+    public class CheckedItemCollection : IEnumerable<RadCheckedListDataItem>
+    {
+        readonly RadCheckedDropDownList owner;
+        internal CheckedItemCollection(RadCheckedDropDownList owner) { this.owner = owner; }
+        List<RadCheckedListDataItem> Current => owner.Items.Where(i => i.Checked).ToList();
+        public int Count => Current.Count;
+        public RadCheckedListDataItem this[int index] => Current[index];
+        public void Clear() { foreach (var item in Current) item.Checked = false; }
+        public IEnumerator<RadCheckedListDataItem> GetEnumerator() => Current.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    /// <summary>
+    /// A read-only box showing the checked texts and a drop-down list of check boxes, filled from
+    /// DataSource (DisplayMember, ValueMember) or from Items.
+    /// </summary>
+    public class RadCheckedDropDownList : UserControl, ISupportInitialize
+    {
+        readonly TextBox box = new TextBox { ReadOnly = true, Dock = DockStyle.Fill, BackColor = SystemColors.Window };
+        readonly CheckedListBox list = new CheckedListBox { CheckOnClick = true, BorderStyle = BorderStyle.None, IntegralHeight = false };
+        readonly ToolStripDropDown popup = new ToolStripDropDown { Padding = Padding.Empty };
+        object dataSource;
+        string displayMember, valueMember, nullText;
+        bool filling;
+
+        public RadCheckedDropDownList()
+        {
+            var arrow = new Button { Text = "v", Dock = DockStyle.Right, Width = 18, TabStop = false };
+            Controls.Add(box);
+            Controls.Add(arrow);
+            Height = box.PreferredHeight;
+            CheckedItems = new CheckedItemCollection(this);
+            popup.Items.Add(new ToolStripControlHost(list) { Padding = Padding.Empty, AutoSize = false });
+            arrow.Click += (s, e) => ShowPopup();
+            box.Click += (s, e) => ShowPopup();
+            list.ItemCheck += (s, e) => { if (!filling) Items[e.Index].Checked = e.NewValue == CheckState.Checked; };
+        }
+
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public List<RadCheckedListDataItem> Items { get; } = new List<RadCheckedListDataItem>();
+        public CheckedItemCollection CheckedItems { get; }
+        public event EventHandler<RadCheckedListDataItemEventArgs> ItemCheckedChanged;
+        public string NullText { get => nullText; set { nullText = value; ShowText(); } }
+        public string DisplayMember { get => displayMember; set { displayMember = value; Fill(); } }
+        public string ValueMember { get => valueMember; set { valueMember = value; Fill(); } }
+        public object DataSource
+        {
+            get => dataSource;
+            set
+            {
+                if (dataSource is IBindingList old) old.ListChanged -= OnListChanged;
+                dataSource = value;
+                if (value is IBindingList bl) bl.ListChanged += OnListChanged;
+                Fill();
+            }
+        }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+
+        void OnListChanged(object sender, ListChangedEventArgs e) => Fill();
+
+        void Fill()
+        {
+            if (dataSource == null) return;
+            var was = new HashSet<object>(Items.Where(i => i.Checked).Select(i => i.Value));
+            Items.Clear();
+            if (ListBindingHelper.GetList(dataSource) is IEnumerable source)
+                foreach (var o in source)
+                {
+                    var item = new RadCheckedListDataItem(Convert.ToString(Member(o, displayMember)), Member(o, valueMember ?? displayMember)) { DataBoundItem = o, Owner = this };
+                    item.SetChecked(item.Value != null && was.Contains(item.Value));
+                    Items.Add(item);
+                }
+            ShowText();
+        }
+
+        static object Member(object item, string name) =>
+            string.IsNullOrEmpty(name) || item == null ? item : TypeDescriptor.GetProperties(item).Find(name, true)?.GetValue(item);
+
+        void ShowPopup()
+        {
+            if (!Enabled) return;
+            filling = true;
+            list.Items.Clear();
+            foreach (var item in Items) { item.Owner = this; list.Items.Add(item, item.Checked); }
+            filling = false;
+            list.Size = new Size(Math.Max(Width, 60), Math.Min(Math.Max(Items.Count, 1) * list.ItemHeight + 6, 240));
+            popup.Items[0].Size = list.Size;
+            popup.Show(this, new Point(0, Height));
+        }
+
+        internal void ItemChecked(RadCheckedListDataItem item, bool raise)
+        {
+            ShowText();
+            if (raise) ItemCheckedChanged?.Invoke(this, new RadCheckedListDataItemEventArgs(item));
+        }
+
+        void ShowText()
+        {
+            var text = string.Join("; ", Items.Where(i => i.Checked).Select(i => i.Text));
+            box.Text = text.Length == 0 ? nullText ?? "" : text;
+            box.ForeColor = text.Length == 0 ? SystemColors.GrayText : SystemColors.WindowText;
+        }
+    }
+
+    public class RadGroupBox : GroupBox, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public string HeaderText { get => Text; set => Text = value; }
+        public HeaderAlignment HeaderAlignment { get; set; }
+        public ContentAlignment HeaderTextAlignment { get; set; }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadPanel : Panel, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    /// <summary>The tab of a page; a Collapsed visibility takes the page out of the tab strip.</summary>
+    public class RadPageViewItem : RadElement { }
+
+    public class RadPageViewPage : TabPage
+    {
+        internal RadPageView Owner;
+        public RadPageViewPage() { Item.Changed += (s, e) => Owner?.ShowPage(this); }
+        public RadPageViewItem Item { get; } = new RadPageViewItem();
+        public SizeF ItemSize { get; set; }
+    }
+
+    public class RadPageViewPageCollection : IEnumerable<RadPageViewPage>
+    {
+        readonly RadPageView owner;
+        internal readonly List<RadPageViewPage> List = new List<RadPageViewPage>();
+        internal RadPageViewPageCollection(RadPageView owner) { this.owner = owner; }
+        public int Count => List.Count;
+        public RadPageViewPage this[int index] => List[index];
+        public RadPageViewPage this[string name] => List.FirstOrDefault(p => p.Name == name);
+        public void Add(RadPageViewPage page) => owner.Controls.Add(page);
+        public void Remove(RadPageViewPage page) { List.Remove(page); owner.TabPages.Remove(page); }
+        public bool Contains(RadPageViewPage page) => List.Contains(page);
+        public int IndexOf(RadPageViewPage page) => List.IndexOf(page);
+        public IEnumerator<RadPageViewPage> GetEnumerator() => List.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    /// <summary>Page view on a TabControl; Pages keeps every page, also those whose tab is collapsed.</summary>
+    public class RadPageView : TabControl, ISupportInitialize
+    {
+        public RadPageView() { Pages = new RadPageViewPageCollection(this); }
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public RadPageViewPageCollection Pages { get; }
+        public RadPageViewPage DefaultPage { get; set; }
+        public RadPageViewPage SelectedPage { get => SelectedTab as RadPageViewPage; set { if (value != null && TabPages.Contains(value)) SelectedTab = value; } }
+        public event EventHandler SelectedPageChanged;
+        protected override void OnSelectedIndexChanged(EventArgs e) { base.OnSelectedIndexChanged(e); SelectedPageChanged?.Invoke(this, e); }
+        protected override void OnControlAdded(ControlEventArgs e)
+        {
+            base.OnControlAdded(e);
+            if (e.Control is RadPageViewPage page && !Pages.Contains(page)) { Pages.List.Add(page); page.Owner = this; }
+        }
+
+        internal void ShowPage(RadPageViewPage page)
+        {
+            bool show = page.Item.Visibility == ElementVisibility.Visible;
+            if (show == TabPages.Contains(page)) return;
+            if (!show) { TabPages.Remove(page); return; }
+            int index = Pages.List.TakeWhile(p => p != page).Count(p => TabPages.Contains(p));
+            TabPages.Insert(index, page);
+        }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadProgressBar : ProgressBar, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public int Value1 { get => Value; set => Value = Math.Max(Minimum, Math.Min(Maximum, value)); }
+        public int Value2 { get; set; }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+
+    public class RadListView : ListBox, ISupportInitialize
+    {
+        public RootRadElement RootElement { get; } = new RootRadElement();
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+    }
+}
