@@ -91,7 +91,7 @@ Public Class UtilityClass
             llRtn = False
 
             loHeaderKey = GetPublicWebAPIHeaderKey()
-            Dim loRtn As PublicTokenValidationResultDTO = loToken.GetPublicAPIInfoByClientId(loHeaderKey.CCLIENT_ID, loHeaderKey.CUSER_ID)
+            Dim loRtn As PublicAPIInfoResultDTO = loToken.PublicGetAPIInfoByClientId(loHeaderKey.CCLIENT_ID, loHeaderKey.CUSER_ID)
 
             If Not (String.IsNullOrWhiteSpace(pcCompanyId)) AndAlso
                 Not (pcCompanyId.Trim.ToLower.Equals(loRtn.CCUSTOMER_ID.Trim.ToLower)) Then

@@ -34,6 +34,7 @@ namespace PelviRix
                 yield return item;
             }
             reader.ReadEndElement();
+            message.Close();
         }
     }
 }

@@ -6,6 +6,13 @@ Imports System.Reflection
 ''' </summary>
 Public Class R_Conductor
     Inherits Component
+    Implements ISupportInitialize
+
+    ''' <summary>The designers bracket their settings with BeginInit/EndInit; nothing waits for them.</summary>
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+    End Sub
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
+    End Sub
 
     Public Enum e_Mode
         None = -1

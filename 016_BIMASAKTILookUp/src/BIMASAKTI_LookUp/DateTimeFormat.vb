@@ -11,5 +11,16 @@ Namespace BIMASAKTI_LookUp
         TimeChar5
         SmallDateAndTime
         LongDateAndTime
+        ' Names other screens use. The server keeps dates as yyyyMMdd text and times as HH:mm, so
+        ' these share the values of DateChar8, TimeChar5 and DateAndTime (YYYYMMDD is yyyyMMdd).
+        yyyyMMdd = DateChar8
+        YearMonthDate = DateChar8
+        UTCDATE = DateChar8
+        ClFormat = DateChar8
+        compact_Date = DateChar8
+        IS_DATE = DateChar8
+        Time = TimeChar5
+        DateTime2 = DateAndTime
+        ddMMyyyy = 7
     End Enum
 End Namespace

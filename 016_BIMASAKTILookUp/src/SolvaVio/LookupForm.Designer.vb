@@ -1,4 +1,4 @@
-Namespace SolvaVio
+Namespace BIMASAKTI_LookUp
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class LookupForm
     Inherits R_FrontEnd.R_FormBase

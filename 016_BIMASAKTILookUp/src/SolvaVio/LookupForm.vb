@@ -4,7 +4,7 @@ Imports Telerik.WinControls.UI
 Imports NorroFen
 Imports SolvaVio_Resources
 
-Namespace SolvaVio
+Namespace BIMASAKTI_LookUp
 Public Class LookupForm
     Inherits R_FormBase
 
@@ -167,8 +167,8 @@ Public Class LookupForm
 
     Private Sub gvLookUp_R_ServiceGetListRecord(ByVal poEntity As Object, ByRef poListEntityResult As Object) Handles gvLookUp.R_ServiceGetListRecord
         Dim loEx As New R_Exception
-        Dim loClientProxy As SolvaVioStreamingServiceRef.SolvaVioStreamingServiceClient = _
-                        R_ServiceClientWrapper.R_GetServiceClient(Of SolvaVioStreamingServiceRef.ISolvaVioStreamingService, SolvaVioStreamingServiceRef.SolvaVioStreamingServiceClient)(e_ServiceClientType.StreamingServiceClient, C_ServiceNamePublicStreaming)
+        Dim loClientProxy As SolvaVioStreamingServiceRef.BIMASAKTI_LookUpStreamingServiceClient = _
+                        R_ServiceClientWrapper.R_GetServiceClient(Of SolvaVioStreamingServiceRef.IBIMASAKTI_LookUpStreamingService, SolvaVioStreamingServiceRef.BIMASAKTI_LookUpStreamingServiceClient)(e_ServiceClientType.StreamingServiceClient, C_ServiceNamePublicStreaming)
         Try
             Dim lcValue As String = ""
 
@@ -211,8 +211,8 @@ Public Class LookupForm
 #Region "Streaming Services"
     Public Shared Function BPL00100(ByVal poParam As SolvaVioStreamingServiceRef.LookUpUnitDTO) As List(Of LookUpUnitListDTO)
         Dim loResult As List(Of LookUpUnitListDTO)
-        Dim loClientProxy As SolvaVioStreamingServiceRef.SolvaVioStreamingServiceClient = _
-                R_ServiceClientWrapper.R_GetServiceClient(Of SolvaVioStreamingServiceRef.ISolvaVioStreamingService, SolvaVioStreamingServiceRef.SolvaVioStreamingServiceClient)(e_ServiceClientType.StreamingServiceClient, C_ServiceNamePublicStreaming)
+        Dim loClientProxy As SolvaVioStreamingServiceRef.BIMASAKTI_LookUpStreamingServiceClient = _
+                R_ServiceClientWrapper.R_GetServiceClient(Of SolvaVioStreamingServiceRef.IBIMASAKTI_LookUpStreamingService, SolvaVioStreamingServiceRef.BIMASAKTI_LookUpStreamingServiceClient)(e_ServiceClientType.StreamingServiceClient, C_ServiceNamePublicStreaming)
         Dim loResultMsg As System.ServiceModel.Channels.Message
         Dim loData As IEnumerable(Of Byte())
         Dim loMsgEx As New R_Exception

@@ -42,7 +42,7 @@ Namespace Controllers
                         loReturn.CUSER_NAME = loResult.CUSER_NAME
                         loReturn.CEMAIL_ADDRESS = loResult.CEMAIL_ADDRESS
 
-                        Dim R_Tokenpar As R_WebAPIUtility.R_TokenGeneratorParameter = CType(HttpContext.Current.Application("tokenpar"), R_WebAPIUtility.R_TokenGeneratorParameter)
+                        Dim R_Tokenpar As R_WebAPIUtility.R_TokenGeneratorParameter = CType(HttpContext.Current.Application(R_PublicTokenConstant.APPLICATION_TOKEN_PARAMETER_NAME), R_WebAPIUtility.R_TokenGeneratorParameter)
                         SyncLock R_Tokenpar
                             R_Tokenpar.CoId = poPar.CCOMPANY_ID
                             R_Tokenpar.UserId = poPar.CUSER_ID

@@ -1,0 +1,25 @@
+-- Seed of the shared lookups for company RCD: the places of the state and city combos, the chart of accounts,
+-- products, journal groups, categories, taxes, departments with their request masters, the languages
+-- (_LANGUAGE). The units of the unit lookup are in 84_bpt_seed.sql.
+INSERT INTO GSB_GEOGRAPHY (CCODE, CPARENT_CODE, CNAME) VALUES
+  ('ID', '', 'Indonesia'), ('DKI', 'ID', 'DKI Jakarta'), ('JBR', 'ID', 'Jawa Barat'),
+  ('JKT', 'DKI', 'Jakarta'), ('BDG', 'JBR', 'Bandung'), ('BGR', 'JBR', 'Bogor');
+INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR) VALUES
+  ('RCD', '1101', 'Cash', 'N', 'B', 'D'), ('RCD', '1102', 'Bank', 'N', 'B', 'D'), ('RCD', '4101', 'Rental Income', 'N', 'I', 'C'),
+  ('RCD', '1100', 'Cash and Bank', 'H', 'B', 'D');
+INSERT INTO GSM_PRODUCT (CCOMPANY_ID, CPRODUCT_ID, CPRODUCT_NAME) VALUES
+  ('RCD', 'PRD001', 'Light Bulb'), ('RCD', 'PRD002', 'Air Filter'), ('RCD', 'PRD003', 'Door Lock');
+INSERT INTO GSM_JOURNAL_GROUP (CCOMPANY_ID, CJRNGRP_TYPE, CJRNGRP_CODE, CJRNGRP_NAME) VALUES
+  ('RCD', '3', 'JG01', 'Maintenance Stock'), ('RCD', '3', 'JG02', 'Office Supplies'), ('RCD', '1', 'JG09', 'Sales');
+INSERT INTO GSM_CATEGORY (CCOMPANY_ID, CCATEGORY_ITEM, CCATEGORY_TYPE, CCATEGORY_CODE, CCATEGORY_DESC, CCATEGORY_PARENT) VALUES
+  ('RCD', '21', 'C', 'ELC', 'Electrical', ''), ('RCD', '21', 'C', 'MEC', 'Mechanical', ''),
+  ('RCD', '21', 'S', 'LMP', 'Lamps', 'ELC'), ('RCD', '21', 'S', 'CBL', 'Cables', 'ELC'), ('RCD', '21', 'S', 'FLT', 'Filters', 'MEC');
+INSERT INTO GSM_TAX (CCOMPANY_ID, CTAX_CODE, CTAX_NAME) VALUES ('RCD', 'VAT11', 'VAT 11%'), ('RCD', 'NOTAX', 'No Tax');
+INSERT INTO GSM_DEPARTMENT (CPROPERTY_ID, CDEPT_CODE, CDEPT_NAME, LACTIVE_FLAG) VALUES
+  ('P001', 'ENG', 'Engineering', 1), ('P001', 'FIN', 'Finance', 1), ('P001', 'OLD', 'Closed Department', 0);
+INSERT INTO ICM_REQUEST_MASTER (CCOMPANY_ID, CDEPT_CODE, CREQUEST_CODE, CREQUEST_DESCRIPTION) VALUES
+  ('RCD', 'ENG', 'SR01', 'Engineering Store Request'), ('RCD', 'FIN', 'SR02', 'Finance Store Request');
+INSERT INTO PJM_REQUEST_MASTER (CCOMPANY_ID, CDEPT_CODE, CREQUEST_CODE, CREQUEST_DESCRIPTION) VALUES
+  ('RCD', 'ENG', 'PR01', 'Engineering Purchase Request');
+INSERT INTO GSB_CODE_INFO (CCLASS_ID, CLANG_ID, CCODE, CNAME) VALUES
+  ('_LANGUAGE', 'EN', 'en', 'English'), ('_LANGUAGE', 'EN', 'id', 'Indonesian'), ('_LANGUAGE', 'EN', 'ja', 'Japanese');
