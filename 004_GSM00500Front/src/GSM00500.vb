@@ -180,7 +180,7 @@ Public Class GSM00500
         Dim lo_ServiceClient As GSM00500StreamingServiceRef.GSM00500StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of GSM00500StreamingServiceRef.IGSM00500StreamingService, GSM00500StreamingServiceRef.GSM00500StreamingServiceClient)(e_ServiceClientType.eserviceClient1StreamingFile, cServiceNameStreaming)
         Dim loException As New R_Common.R_Exception
         Try
-            R_Common.R_Utility.R_SetStreamingContext("cCompanyId", R_FrontEnd.R_GlobalVar.CompId)
+            R_Common.R_Utility.R_SetStreamingContext("CPROPERTY_ID", cmbProperty.SelectedValue)
             Dim getTmp As System.ServiceModel.Channels.Message = lo_ServiceClient.getCmbCenterCode()
             Dim centerCodeContent As IEnumerable(Of Byte()) = R_Common.R_StreamUtility(Of Byte()).ReadFromMessage(getTmp)
             Dim loResult As List(Of GSM00500Common.GSM00500StreamingDTO) = R_Common.R_Utility.R_CombineData(Of GSM00500Common.GSM00500StreamingDTO)(centerCodeContent)
@@ -686,6 +686,7 @@ Public Class GSM00500
             If e.Node.ToString <> e.TargetNode.ToString Then
                 With loTemp
                     ._cCompanyId = R_FrontEnd.R_GlobalVar.CompId
+                    ._CPROPERTY_ID = cmbProperty.SelectedValue
                     ' The drop target's value, its department code, becomes the new parent.
                     ._cParentDept = e.TargetNode.Value
                     ._cDeptCode = e.Node.Value

@@ -34,7 +34,7 @@ Public Class GSM00512
         Dim loClientStreaming As GSM00500StreamingServiceRef.GSM00500StreamingServiceClient
 
         'call service
-        loClientStreaming = R_ServiceClientWrapper.R_GetServiceClient(Of GSM00500StreamingServiceRef.IGSM00500StreamingService, GSM00500StreamingServiceRef.GSM00500StreamingServiceClient)(e_ServiceClientType.RegularService,
+        loClientStreaming = R_ServiceClientWrapper.R_GetServiceClient(Of GSM00500StreamingServiceRef.IGSM00500StreamingService, GSM00500StreamingServiceRef.GSM00500StreamingServiceClient)(e_ServiceClientType.StreamingService,
                                                                                                                                                                            cServiceNameStreaming)
         loEx = New R_Exception
 
@@ -195,7 +195,7 @@ Public Class GSM00512
                     loUserParam.Add(lcParam)
 
                     With lcParam
-                        .Key = "cPropertyId"
+                        .Key = "CPROPERTY_ID"
                         .Value = GCPROPERTY_ID
                     End With
                     loUserParam.Add(lcParam)

@@ -371,7 +371,31 @@ namespace SqlServerStandIn
             }
             Concat(s);
             for (int j = s.Count - 1; j >= 0; j--) if (s[j].Is("SELECT")) Select(s, j);
+            UnionOrder(s);
             return s;
+        }
+
+        // The ORDER BY of a UNION names result columns: a qualified a.col there becomes the alias that the
+        // first SELECT gives a.col, or plain col (SQL Server accepts the qualified form, MariaDB does not).
+        static void UnionOrder(List<T> s)
+        {
+            int union = -1, order = -1;
+            for (int d = 0, j = 0; j < s.Count; j++)
+            {
+                if (s[j].P("(")) d++; else if (s[j].P(")")) d--;
+                else if (d == 0 && s[j].Is("UNION")) union = j;
+                else if (d == 0 && union >= 0 && s[j].Is("ORDER")) order = j;
+            }
+            if (order < 0) return;
+            for (int j = order + 2; j + 2 < s.Count; j++)
+            {
+                if (!(s[j].Word && s[j + 1].P(".") && s[j + 2].Word)) continue;
+                string alias = s[j + 2].S;
+                for (int k = 0; k + 4 < union; k++)
+                    if (s[k].Is(s[j].S) && s[k + 1].P(".") && s[k + 2].Is(s[j + 2].S) && s[k + 3].Is("AS") && s[k + 4].Word) { alias = s[k + 4].S; break; }
+                s.RemoveRange(j, 3);
+                s.Insert(j, new T('w', alias));
+            }
         }
 
         // a + b + .. with a string operand becomes CONCAT(a, b, ..); the deepest chain first.

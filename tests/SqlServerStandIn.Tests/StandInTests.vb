@@ -420,6 +420,17 @@ Public Class StandInTests
         End Using
     End Sub
 
+    ' GSM00510Cls.vb getListUserCopyDepartment: the ORDER BY of a UNION names the first SELECT's column as A.CUSER_ID.
+    <Fact>
+    Public Sub UnionOrderByQualifiedColumn()
+        Dim lcQuery = "SELECT cast(1 as bit) as lSelected, A.CUSER_ID as cUserId FROM SAM_USER_COMPANY_PROGRAM_TEMPLATE A (NOLOCK) WHERE A.CTEMPLATE_ID = 'MINE' " &
+                      " UNION SELECT cast(0 as bit) as lSelected, B.CUSER_ID as cUserId FROM SAM_USER_COMPANY_PROGRAM_TEMPLATE B (NOLOCK) " &
+                      " WHERE B.CTEMPLATE_ID <> 'MINE' ORDER BY A.CUSER_ID DESC"
+        Using loConn = Open()
+            Assert.Equal({"U3", "U2", "U1"}, Table(loConn, lcQuery).Rows.Cast(Of DataRow).Select(Function(x) CStr(x("cUserId"))))
+        End Using
+    End Sub
+
     ' BPM00500CLS.vb (and GSM01030Cls.vb): EXEC of a procedure with fewer arguments than parameters; the rest are NULL.
     <Fact>
     Public Sub ExecWithMissingTrailingArguments()
