@@ -157,6 +157,7 @@ Public Class GSM01000Cls
 
                     If lcExist IsNot Nothing Then
                         loEx.Add(R_Utility.R_GetError(GetType(GSM01000BackResources.Resources_Dummy_Class), "PS011", Nothing, ""))
+                        Exit Try
                     End If
 
                     ' Module, table name, after-approval status, program and report columns are

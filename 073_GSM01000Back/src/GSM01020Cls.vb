@@ -410,6 +410,27 @@ EndProcess:
         Return loRtn
     End Function
 
+    ''' <summary>
+    ''' Name of the department of the property, or "" when the code is unknown (GSM01020 then refuses
+    ''' the approver).
+    ''' </summary>
+    Public Function getCmbDepartmentDESC(ByVal poParam As GSM01020DTO) As String
+        Dim loDb As New R_Db()
+        Dim loCmd As DbCommand = loDb.GetCommand()
+        Dim loPar As DbParameter
+        Dim loTable As DataTable
+
+        loCmd.CommandText = "SELECT CDEPT_NAME FROM GSM_DEPARTMENT WHERE CPROPERTY_ID = @CPROPERTY_ID AND CDEPT_CODE = @CDEPT_CODE"
+        For Each loValue In {New KeyValuePair(Of String, String)("@CPROPERTY_ID", poParam.CPROPERTY_ID), New KeyValuePair(Of String, String)("@CDEPT_CODE", poParam.cDeptCode)}
+            loPar = loDb.GetParameter()
+            loPar.ParameterName = loValue.Key
+            loPar.Value = If(loValue.Value, "")
+            loCmd.Parameters.Add(loPar)
+        Next
+        loTable = loDb.SqlExecQuery(loDb.GetConnection(), loCmd, True)
+        Return If(loTable.Rows.Count = 0, "", loTable.Rows(0)(0).ToString())
+    End Function
+
     Public Function getMaxSeq(ByVal loParam As GSM01020DTO) As Integer
         Dim lcQuery As String
         Dim loDb As R_Db

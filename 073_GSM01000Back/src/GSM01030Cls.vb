@@ -266,7 +266,7 @@ Public Class GSM01030Cls
 
 
                 'Repetitive batch process Main Stuff
-                loList = R_Utility.Deserialize(Of List(Of ExcelDTO))(poBatchProcessPar.BigObject)
+                loList = R_Utility.Deserialize(poBatchProcessPar.BigObject)
                 ' An empty list inserts nothing and only writes the final status, with count 1.
                 For Each pOItemValue In loList
                     'update current Status
