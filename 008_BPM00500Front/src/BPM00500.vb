@@ -108,7 +108,7 @@ Public Class BPM00500
             loResult = R_Utility.R_CombineData(Of BPM00500StreamDTO)(byteResult)
 
             ' The first Nothing entry ends the loop, and later options are left out of the combo.
-            For Each Data In loResult
+            For Each Data As BPM00500StreamDTO In loResult
                 If Data IsNot Nothing Then
                     loRtn.Add(Data)
                 Else
@@ -174,7 +174,7 @@ Public Class BPM00500
             loResult = R_Utility.R_CombineData(Of BPM00500StreamDTO)(byteResult)
 
             ' The first Nothing entry ends the loop, so rows after a null item are dropped.
-            For Each Data In loResult
+            For Each Data As BPM00500StreamDTO In loResult
                 If Data IsNot Nothing Then
                     ' _CAPPROVAL_OPTION starts as the stored option so the combo column shows the
                     ' current value. _CUPDATE_DATE is a year-month-date string copy of the update

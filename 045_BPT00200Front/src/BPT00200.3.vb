@@ -9,10 +9,6 @@ Imports Telerik.WinControls.UI
 Partial Public Class BPT00200
     Inherits R_FormBase
 
-    Private Const cService As String = "BPT00200Service/BPT00200Service.svc"
-    Private Const cServiceStreaming As String = "BPT00200Service/BPT00200StreamingService.svc"
-    Private gcUserId As String
-    Private gcLanguageId As String
 
 #Region "line transaction"
 

@@ -7,10 +7,6 @@ Imports Telerik.WinControls
 Partial Public Class BPT00200
     Inherits R_FrontEnd.R_FormBase
 
-    ''' <summary>
-    ''' Relative address of the WCF service used for get, save and delete.
-    ''' </summary>
-    Private Const cService As String = "BPT00200Service/BPT00200Service.svc"
 
 #Region "Custom Code"
 

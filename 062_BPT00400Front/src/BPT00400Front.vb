@@ -419,6 +419,7 @@ Partial Public Class BPT00400
                     ._CUSER_ID = gcUserId
                     ._CCOMPANY_ID = gcCompanyId
                     ._CLANG_ID = gcLanguageId
+                    ._CREFERENCE_DATE = setStringFromDateTime(._DREFERENCE_DATE, 3)
                 End With
                 doApproveProcess(loCurrentRec)
             End If
@@ -455,6 +456,7 @@ Partial Public Class BPT00400
                     ._CUSER_ID = gcUserId
                     ._CCOMPANY_ID = gcCompanyId
                     ._CLANG_ID = gcLanguageId
+                    ._CREFERENCE_DATE = setStringFromDateTime(._DREFERENCE_DATE, 3)
                 End With
                 doRejectProcess(loCurrentRec)
             End If

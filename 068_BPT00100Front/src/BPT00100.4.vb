@@ -10,10 +10,6 @@ Imports Telerik.WinControls.UI
 Partial Public Class BPT00100
     Inherits R_FrontEnd.R_FormBase
 
-    Private gcCompanyId,
-            gcUserId,
-            gcLanguageId As String
-
     ''' <summary>
     ''' Fills in the values the form does not bind before the record is saved: company, user,
     ''' language, property, the detail grid rows and the string forms of the dates and times.

@@ -49,6 +49,7 @@ Public Class R_FormBase
     End Sub
 
     Public Sub R_DisplayException(poException As Exception)
+        If TypeOf poException Is R_Exception AndAlso Not CType(poException, R_Exception).Haserror Then Exit Sub
         R_RadMessageBox.Show(_ErrorText(poException), R_FrontEndRes._GetMessage("Error"), MessageBoxButtons.OK)
     End Sub
 

@@ -12,7 +12,7 @@ Namespace BPT00300ServiceRef
      System.Runtime.Serialization.DataContractAttribute(Name:="BPT00300DTO", [Namespace]:="http://schemas.datacontract.org/2004/07/BPT00300Back"), _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")> _
     Public Class BPT00300DTO
-        Inherits BPT00300FrontResources.R_DTOBase
+        Inherits R_FrontEnd.R_DTOBase
         
         Private _CACKNOWLEDGED_BY_DATEField As String
         

@@ -89,7 +89,7 @@ Public Class BPM00100ServiceClient
     ''' This blocks until the reply arrives. Service faults and communication errors are thrown here
     ''' rather than reported through an event.
     ''' </summary>
-    Public Function Svc_R_GetRecord(ByVal poEntity As BPM00100Common.BPM00100DTO) As BPM00100Common.BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.Svc_R_GetRecord
+    Public Function Svc_R_GetRecord(ByVal poEntity As BPM00100DTO) As BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.Svc_R_GetRecord
         Return MyBase.Channel.Svc_R_GetRecord(poEntity)
     End Function
     
@@ -98,12 +98,12 @@ Public Class BPM00100ServiceClient
     ''' EndSvc_R_GetRecord on this same client to obtain the record or the error.
     ''' </summary>
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-    Public Function BeginSvc_R_GetRecord(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginSvc_R_GetRecord
+    Public Function BeginSvc_R_GetRecord(ByVal poEntity As BPM00100DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginSvc_R_GetRecord
         Return MyBase.Channel.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
     End Function
     
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-    Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As BPM00100Common.BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.EndSvc_R_GetRecord
+    Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.EndSvc_R_GetRecord
         Return MyBase.Channel.EndSvc_R_GetRecord(result)
     End Function
     
@@ -111,7 +111,7 @@ Public Class BPM00100ServiceClient
     ''' This unpacks the array built in Svc_R_GetRecordAsync, where index 0 must be the entity.
     ''' </summary>
     Private Function OnBeginSvc_R_GetRecord(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-        Dim poEntity As BPM00100Common.BPM00100DTO = CType(inValues(0),BPM00100Common.BPM00100DTO)
+        Dim poEntity As BPM00100DTO = CType(inValues(0),BPM00100DTO)
         Return Me.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
     End Function
     
@@ -119,7 +119,7 @@ Public Class BPM00100ServiceClient
     ''' The single return value is wrapped so the completed handler receives it as e.Results(0).
     ''' </summary>
     Private Function OnEndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As Object()
-        Dim retVal As BPM00100Common.BPM00100DTO = Me.EndSvc_R_GetRecord(result)
+        Dim retVal As BPM00100DTO = Me.EndSvc_R_GetRecord(result)
         Return New Object() {retVal}
     End Function
     
@@ -135,7 +135,7 @@ Public Class BPM00100ServiceClient
         End If
     End Sub
     
-    Public Sub Svc_R_GetRecordAsync(ByVal poEntity As BPM00100Common.BPM00100DTO)
+    Public Sub Svc_R_GetRecordAsync(ByVal poEntity As BPM00100DTO)
         Me.Svc_R_GetRecordAsync(poEntity, Nothing)
     End Sub
     
@@ -143,7 +143,7 @@ Public Class BPM00100ServiceClient
     ''' This returns at once. A failure of the call reaches the caller as e.Error in
     ''' Svc_R_GetRecordCompleted, not as an exception from this method.
     ''' </summary>
-    Public Sub Svc_R_GetRecordAsync(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal userState As Object)
+    Public Sub Svc_R_GetRecordAsync(ByVal poEntity As BPM00100DTO, ByVal userState As Object)
         If (Me.onBeginSvc_R_GetRecordDelegate Is Nothing) Then
             Me.onBeginSvc_R_GetRecordDelegate = AddressOf Me.OnBeginSvc_R_GetRecord
         End If
@@ -156,17 +156,17 @@ Public Class BPM00100ServiceClient
         MyBase.InvokeAsync(Me.onBeginSvc_R_GetRecordDelegate, New Object() {poEntity}, Me.onEndSvc_R_GetRecordDelegate, Me.onSvc_R_GetRecordCompletedDelegate, userState)
     End Sub
     
-    Public Function Svc_R_Save(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode) As BPM00100Common.BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.Svc_R_Save
+    Public Function Svc_R_Save(ByVal poEntity As BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode) As BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.Svc_R_Save
         Return MyBase.Channel.Svc_R_Save(poEntity, poCRUDMode)
     End Function
     
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-    Public Function BeginSvc_R_Save(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginSvc_R_Save
+    Public Function BeginSvc_R_Save(ByVal poEntity As BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginSvc_R_Save
         Return MyBase.Channel.BeginSvc_R_Save(poEntity, poCRUDMode, callback, asyncState)
     End Function
     
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-    Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As BPM00100Common.BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.EndSvc_R_Save
+    Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As BPM00100DTO Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.EndSvc_R_Save
         Return MyBase.Channel.EndSvc_R_Save(result)
     End Function
     
@@ -175,13 +175,13 @@ Public Class BPM00100ServiceClient
     ''' this enum, so the array built there and these indexes must change together.
     ''' </summary>
     Private Function OnBeginSvc_R_Save(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-        Dim poEntity As BPM00100Common.BPM00100DTO = CType(inValues(0),BPM00100Common.BPM00100DTO)
+        Dim poEntity As BPM00100DTO = CType(inValues(0),BPM00100DTO)
         Dim poCRUDMode As R_Common.eCRUDMode = CType(inValues(1),R_Common.eCRUDMode)
         Return Me.BeginSvc_R_Save(poEntity, poCRUDMode, callback, asyncState)
     End Function
     
     Private Function OnEndSvc_R_Save(ByVal result As System.IAsyncResult) As Object()
-        Dim retVal As BPM00100Common.BPM00100DTO = Me.EndSvc_R_Save(result)
+        Dim retVal As BPM00100DTO = Me.EndSvc_R_Save(result)
         Return New Object() {retVal}
     End Function
     
@@ -192,11 +192,11 @@ Public Class BPM00100ServiceClient
         End If
     End Sub
     
-    Public Sub Svc_R_SaveAsync(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode)
+    Public Sub Svc_R_SaveAsync(ByVal poEntity As BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode)
         Me.Svc_R_SaveAsync(poEntity, poCRUDMode, Nothing)
     End Sub
     
-    Public Sub Svc_R_SaveAsync(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
+    Public Sub Svc_R_SaveAsync(ByVal poEntity As BPM00100DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
         If (Me.onBeginSvc_R_SaveDelegate Is Nothing) Then
             Me.onBeginSvc_R_SaveDelegate = AddressOf Me.OnBeginSvc_R_Save
         End If
@@ -214,12 +214,12 @@ Public Class BPM00100ServiceClient
     ''' <summary>
     ''' This blocks until the service finishes, and any failure is thrown here.
     ''' </summary>
-    Public Sub Svc_R_Delete(ByVal poEntity As BPM00100Common.BPM00100DTO) Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.Svc_R_Delete
+    Public Sub Svc_R_Delete(ByVal poEntity As BPM00100DTO) Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.Svc_R_Delete
         MyBase.Channel.Svc_R_Delete(poEntity)
     End Sub
     
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-    Public Function BeginSvc_R_Delete(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginSvc_R_Delete
+    Public Function BeginSvc_R_Delete(ByVal poEntity As BPM00100DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginSvc_R_Delete
         Return MyBase.Channel.BeginSvc_R_Delete(poEntity, callback, asyncState)
     End Function
     
@@ -229,7 +229,7 @@ Public Class BPM00100ServiceClient
     End Sub
     
     Private Function OnBeginSvc_R_Delete(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-        Dim poEntity As BPM00100Common.BPM00100DTO = CType(inValues(0),BPM00100Common.BPM00100DTO)
+        Dim poEntity As BPM00100DTO = CType(inValues(0),BPM00100DTO)
         Return Me.BeginSvc_R_Delete(poEntity, callback, asyncState)
     End Function
     
@@ -249,11 +249,11 @@ Public Class BPM00100ServiceClient
         End If
     End Sub
     
-    Public Sub Svc_R_DeleteAsync(ByVal poEntity As BPM00100Common.BPM00100DTO)
+    Public Sub Svc_R_DeleteAsync(ByVal poEntity As BPM00100DTO)
         Me.Svc_R_DeleteAsync(poEntity, Nothing)
     End Sub
     
-    Public Sub Svc_R_DeleteAsync(ByVal poEntity As BPM00100Common.BPM00100DTO, ByVal userState As Object)
+    Public Sub Svc_R_DeleteAsync(ByVal poEntity As BPM00100DTO, ByVal userState As Object)
         If (Me.onBeginSvc_R_DeleteDelegate Is Nothing) Then
             Me.onBeginSvc_R_DeleteDelegate = AddressOf Me.OnBeginSvc_R_Delete
         End If
@@ -270,12 +270,12 @@ Public Class BPM00100ServiceClient
     ''' The result is typed Object, so callers must cast it. pcAction is passed to the service as
     ''' given.
     ''' </summary>
-    Public Function ActiveInactive(ByVal poParam As BPM00100Common.BPM00100DTO, ByVal pcAction As String) As Object Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.ActiveInactive
+    Public Function ActiveInactive(ByVal poParam As BPM00100DTO, ByVal pcAction As String) As Object Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.ActiveInactive
         Return MyBase.Channel.ActiveInactive(poParam, pcAction)
     End Function
     
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-    Public Function BeginActiveInactive(ByVal poParam As BPM00100Common.BPM00100DTO, ByVal pcAction As String, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginActiveInactive
+    Public Function BeginActiveInactive(ByVal poParam As BPM00100DTO, ByVal pcAction As String, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements BPM00100Front.BPM00100ServiceRef.IBPM00100Service.BeginActiveInactive
         Return MyBase.Channel.BeginActiveInactive(poParam, pcAction, callback, asyncState)
     End Function
     
@@ -289,7 +289,7 @@ Public Class BPM00100ServiceClient
     ''' in ActiveInactiveAsync.
     ''' </summary>
     Private Function OnBeginActiveInactive(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-        Dim poParam As BPM00100Common.BPM00100DTO = CType(inValues(0),BPM00100Common.BPM00100DTO)
+        Dim poParam As BPM00100DTO = CType(inValues(0),BPM00100DTO)
         Dim pcAction As String = CType(inValues(1),String)
         Return Me.BeginActiveInactive(poParam, pcAction, callback, asyncState)
     End Function
@@ -310,11 +310,11 @@ Public Class BPM00100ServiceClient
         End If
     End Sub
     
-    Public Sub ActiveInactiveAsync(ByVal poParam As BPM00100Common.BPM00100DTO, ByVal pcAction As String)
+    Public Sub ActiveInactiveAsync(ByVal poParam As BPM00100DTO, ByVal pcAction As String)
         Me.ActiveInactiveAsync(poParam, pcAction, Nothing)
     End Sub
     
-    Public Sub ActiveInactiveAsync(ByVal poParam As BPM00100Common.BPM00100DTO, ByVal pcAction As String, ByVal userState As Object)
+    Public Sub ActiveInactiveAsync(ByVal poParam As BPM00100DTO, ByVal pcAction As String, ByVal userState As Object)
         If (Me.onBeginActiveInactiveDelegate Is Nothing) Then
             Me.onBeginActiveInactiveDelegate = AddressOf Me.OnBeginActiveInactive
         End If

@@ -29,7 +29,7 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.MemberDTO()
+        Public ReadOnly Property Result() As MemberDTO()
             Get
                 ' Reading Result throws if the call did not succeed. A failed call raises
                 ' TargetInvocationException with the original error as InnerException. A cancelled
@@ -41,7 +41,7 @@ Namespace WS_GetPropertyRef
                 ' Nothing results array throws here, but only after the error check above has
                 ' passed. If slot 0 is Nothing, Result is Nothing. A zero-length array is returned
                 ' as is. Callers must handle both cases, because nothing here rejects them.
-                Return CType(Me.results(0),BPM00100Common.MemberDTO())
+                Return CType(Me.results(0),MemberDTO())
             End Get
         End Property
     End Class
@@ -87,14 +87,14 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.MemberDTO()
+        Public ReadOnly Property Result() As MemberDTO()
             Get
                 ' Profile data is unavailable after a failed or cancelled call. Reading Result
                 ' then throws rather than returning Nothing.
                 Me.RaiseExceptionIfNecessary
                 ' The MemberDTO array comes back exactly as stored. Every handler that reads
                 ' Result gets the same elements and can change them for the others.
-                Return CType(Me.results(0),BPM00100Common.MemberDTO())
+                Return CType(Me.results(0),MemberDTO())
             End Get
         End Property
     End Class
@@ -113,14 +113,14 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.LoginDTO()
+        Public ReadOnly Property Result() As LoginDTO()
             Get
                 ' The cancel check also applies when the call is cancelled before a reply arrives,
                 ' so Result must not be read from a cancelled sign-in.
                 Me.RaiseExceptionIfNecessary
                 ' If slot 0 holds any array type other than LoginDTO(), this cast throws
                 ' InvalidCastException rather than returning Nothing.
-                Return CType(Me.results(0),BPM00100Common.LoginDTO())
+                Return CType(Me.results(0),LoginDTO())
             End Get
         End Property
     End Class
@@ -188,14 +188,14 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.NewsDTO()
+        Public ReadOnly Property Result() As NewsDTO()
             Get
                 ' Screens that list news must check Error first, because this line throws on a
                 ' failed load.
                 Me.RaiseExceptionIfNecessary
                 ' Each read of Result returns the same NewsDTO array, so sorting or filtering it
                 ' in place changes what later readers see.
-                Return CType(Me.results(0),BPM00100Common.NewsDTO())
+                Return CType(Me.results(0),NewsDTO())
             End Get
         End Property
     End Class
@@ -214,12 +214,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.CSHeaderDTO()
+        Public ReadOnly Property Result() As CSHeaderDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' A zero-length CSHeaderDTO array and Nothing are distinct outcomes here. Neither
                 ' is turned into the other.
-                Return CType(Me.results(0),BPM00100Common.CSHeaderDTO())
+                Return CType(Me.results(0),CSHeaderDTO())
             End Get
         End Property
     End Class
@@ -238,14 +238,14 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.UnitDTO()
+        Public ReadOnly Property Result() As UnitDTO()
             Get
                 ' This throws for a cancelled unit load even if a partial reply was stored in
                 ' results.
                 Me.RaiseExceptionIfNecessary
                 ' The UnitDTO array is the stored reference. Copy it before editing if other
                 ' handlers also read Result.
-                Return CType(Me.results(0),BPM00100Common.UnitDTO())
+                Return CType(Me.results(0),UnitDTO())
             End Get
         End Property
     End Class
@@ -264,12 +264,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.MemberDTO()
+        Public ReadOnly Property Result() As MemberDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' Slot 0 must hold a MemberDTO() or be Nothing. Any other type throws
                 ' InvalidCastException on read.
-                Return CType(Me.results(0),BPM00100Common.MemberDTO())
+                Return CType(Me.results(0),MemberDTO())
             End Get
         End Property
     End Class
@@ -289,12 +289,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.CallerCategoryDTO()
+        Public ReadOnly Property Result() As CallerCategoryDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' CallerCategoryDTO() is cast directly, with no conversion step, unlike the String
                 ' results.
-                Return CType(Me.results(0),BPM00100Common.CallerCategoryDTO())
+                Return CType(Me.results(0),CallerCategoryDTO())
             End Get
         End Property
     End Class
@@ -314,11 +314,11 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.PriorityDTO()
+        Public ReadOnly Property Result() As PriorityDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' The PriorityDTO array is returned as is. No ordering is applied here.
-                Return CType(Me.results(0),BPM00100Common.PriorityDTO())
+                Return CType(Me.results(0),PriorityDTO())
             End Get
         End Property
     End Class
@@ -338,12 +338,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.CallTypeDTO()
+        Public ReadOnly Property Result() As CallTypeDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' A cast failure here surfaces only when Result is read, not when the event args
                 ' are built.
-                Return CType(Me.results(0),BPM00100Common.CallTypeDTO())
+                Return CType(Me.results(0),CallTypeDTO())
             End Get
         End Property
     End Class
@@ -363,7 +363,7 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.StatusDTO()
+        Public ReadOnly Property Result() As StatusDTO()
             Get
                 ' If the call fails, reading Result throws TargetInvocationException. The
                 ' StatusDTO array is reached only on success.
@@ -371,7 +371,7 @@ Namespace WS_GetPropertyRef
                 ' The StatusDTO array is returned as stored. A care ticket that fails in transport
                 ' throws on the line above, so an exception here does not mean the service
                 ' rejected the ticket.
-                Return CType(Me.results(0),BPM00100Common.StatusDTO())
+                Return CType(Me.results(0),StatusDTO())
             End Get
         End Property
     End Class
@@ -415,11 +415,11 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.UtilityCustDTO()
+        Public ReadOnly Property Result() As UtilityCustDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' UtilityCustDTO() is cast directly. Nothing in slot 0 gives Nothing.
-                Return CType(Me.results(0),BPM00100Common.UtilityCustDTO())
+                Return CType(Me.results(0),UtilityCustDTO())
             End Get
         End Property
     End Class
@@ -462,11 +462,11 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.PaymentDTO()
+        Public ReadOnly Property Result() As PaymentDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' Each read returns the same PaymentDTO array instance.
-                Return CType(Me.results(0),BPM00100Common.PaymentDTO())
+                Return CType(Me.results(0),PaymentDTO())
             End Get
         End Property
     End Class
@@ -485,12 +485,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.StatusDTO()
+        Public ReadOnly Property Result() As StatusDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' The payment outcome is the StatusDTO array in slot 0. A transport failure never
                 ' reaches this line, because the check above throws first.
-                Return CType(Me.results(0),BPM00100Common.StatusDTO())
+                Return CType(Me.results(0),StatusDTO())
             End Get
         End Property
     End Class
@@ -509,12 +509,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.PayDTO()
+        Public ReadOnly Property Result() As PayDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' If slot 0 holds anything but a PayDTO() or Nothing, this throws
                 ' InvalidCastException.
-                Return CType(Me.results(0),BPM00100Common.PayDTO())
+                Return CType(Me.results(0),PayDTO())
             End Get
         End Property
     End Class
@@ -533,11 +533,11 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.MallDTO()
+        Public ReadOnly Property Result() As MallDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' The MallDTO array is returned without copying or filtering.
-                Return CType(Me.results(0),BPM00100Common.MallDTO())
+                Return CType(Me.results(0),MallDTO())
             End Get
         End Property
     End Class
@@ -557,12 +557,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.ChannelDTO()
+        Public ReadOnly Property Result() As ChannelDTO()
             Get
                 Me.RaiseExceptionIfNecessary
                 ' An empty ChannelDTO array passes through unchanged, so callers must handle zero
                 ' items.
-                Return CType(Me.results(0),BPM00100Common.ChannelDTO())
+                Return CType(Me.results(0),ChannelDTO())
             End Get
         End Property
     End Class
@@ -862,12 +862,12 @@ Namespace WS_GetPropertyRef
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As BPM00100Common.StatusHDDTO()
+        Public ReadOnly Property Result() As StatusHDDTO()
             Get
                 ' A failed reset throws here with the original error as InnerException.
                 Me.RaiseExceptionIfNecessary
                 ' StatusHDDTO() is cast directly, unlike the plain reset, which returns a String.
-                Return CType(Me.results(0),BPM00100Common.StatusHDDTO())
+                Return CType(Me.results(0),StatusHDDTO())
             End Get
         End Property
     End Class

@@ -1,0 +1,59 @@
+Imports System.ServiceModel
+
+Namespace BPT00400ServiceRef
+    ''' <summary>
+    ''' Client of BPT00400Service/BPT00400Service.svc (IBPT00400Service), made by
+    ''' R_ServiceClientWrapper with the binding and address of the service.
+    ''' </summary>
+    Public Class BPT00400ServiceClient
+        Inherits ClientBase(Of IBPT00400Service)
+
+        Public Sub New(ByVal binding As Channels.Binding, ByVal remoteAddress As EndpointAddress)
+            MyBase.New(binding, remoteAddress)
+        End Sub
+
+        Public Function Svc_R_GetRecord(ByVal poEntity As BPT00400DTO) As BPT00400DTO
+            Return Channel.Svc_R_GetRecord(poEntity)
+        End Function
+
+        Public Function Svc_R_Save(ByVal poEntity As BPT00400DTO, ByVal poCRUDMode As R_Common.eCRUDMode) As BPT00400DTO
+            Return Channel.Svc_R_Save(poEntity, poCRUDMode)
+        End Function
+
+        Public Sub Svc_R_Delete(ByVal poEntity As BPT00400DTO)
+            Channel.Svc_R_Delete(poEntity)
+        End Sub
+
+        Public Function getDefaultTermCondition(ByVal poParam As String) As BPT00400DTO
+            Return Channel.getDefaultTermCondition(poParam)
+        End Function
+
+        Public Sub doApproveProcess(ByVal poParam As BPT00400DTO)
+            Channel.doApproveProcess(poParam)
+        End Sub
+
+        Public Sub doRejectProcess(ByVal poParam As BPT00400DTO)
+            Channel.doRejectProcess(poParam)
+        End Sub
+
+        Public Sub doRedraftProcess(ByVal poParam As BPT00400DTO)
+            Channel.doRedraftProcess(poParam)
+        End Sub
+
+        Public Sub doSubmitProcess(ByVal poParam As BPT00400DTO)
+            Channel.doSubmitProcess(poParam)
+        End Sub
+
+        Public Function getReferenceNo(ByVal poParam As BPT00400DTO) As BPT00400DTO
+            Return Channel.getReferenceNo(poParam)
+        End Function
+
+        Public Function getEnableApproveReject(ByVal poParam As String) As Boolean
+            Return Channel.getEnableApproveReject(poParam)
+        End Function
+
+        Public Function checkEditFromTenantApps(ByVal poParam As BPT00400DTO) As Boolean
+            Return Channel.checkEditFromTenantApps(poParam)
+        End Function
+    End Class
+End Namespace
