@@ -3,12 +3,15 @@
 // (system.serviceModel/serviceHostingEnvironment/serviceActivations: relative address, service class,
 // factory), and opens each service through its factory (R_RegularServiceHostFactory /
 // R_StreamingServiceHostFactory) under the base address of the setting R_ServiceHostBaseAddress.
+// As .NET's host would, it names the operations of an inherited generic contract (R_IServicebase(Of T))
+// after R_IServicebaseOf_<T>, where Mono says R_IServicebase`1, so the fronts' actions dispatch.
 // Runs until the process is stopped.
 using System;
 using System.Configuration;
 using System.Linq;
 using System.Reflection;
 using System.ServiceModel.Activation;
+using System.ServiceModel.Description;
 using System.Threading;
 using System.Xml.Linq;
 
@@ -22,14 +25,39 @@ namespace ServiceHost
             Type.GetType(name) ?? Parts.Select(a => a.GetType(name)).FirstOrDefault(t => t != null)
             ?? throw new TypeLoadException("Type " + name + " not found");
 
+        // .NET's name of a generic contract: R_IServicebase`1[BPT00100DTO] is R_IServicebaseOf_BPT00100DTO.
+        static string NetName(Type t) => !t.IsGenericType ? t.Name
+            : t.Name.Split('`')[0] + "Of" + string.Concat(t.GetGenericArguments().Select(a => "_" + NetName(a)));
+
+        // Gives the request, reply and fault actions of each operation declared by a generic contract
+        // the contract name .NET gives it (Mono's descriptions hold the action read-only).
+        static void NameGenericContracts(System.ServiceModel.ServiceHost host)
+        {
+            var messageAction = typeof(MessageDescription).GetField("action", BindingFlags.Instance | BindingFlags.NonPublic);
+            var faultAction = typeof(FaultDescription).GetField("action", BindingFlags.Instance | BindingFlags.NonPublic);
+            foreach (var op in host.Description.Endpoints.SelectMany(e => e.Contract.Operations))
+            {
+                var contract = (op.SyncMethod ?? op.BeginMethod).DeclaringType;
+                if (!contract.IsGenericType) continue;
+                Func<string, string> rename = a => a.Replace("/" + contract.Name + "/", "/" + NetName(contract) + "/");
+                foreach (var m in op.Messages) messageAction.SetValue(m, rename(m.Action));
+                foreach (var f in op.Faults) faultAction.SetValue(f, rename(f.Action));
+            }
+        }
+
         static int Main()
         {
             var baseAddress = new Uri(ConfigurationManager.AppSettings["R_ServiceHostBaseAddress"]);
             var create = typeof(ServiceHostFactory).GetMethod("CreateServiceHost", BindingFlags.Instance | BindingFlags.NonPublic,
                 null, new[] { typeof(Type), typeof(Uri[]) }, null);
+            var services = XDocument.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
+                .Descendants("serviceActivations").Elements("add").ToList();
+            // Each open service holds pool threads waiting for its requests; without spare ones a request
+            // waits for the pool to grow, a minute and more.
+            ThreadPool.GetMinThreads(out int workers, out int ports);
+            ThreadPool.SetMinThreads(workers + 4 * services.Count, ports);
             int opened = 0;
-            foreach (var service in XDocument.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-                         .Descendants("serviceActivations").Elements("add"))
+            foreach (var service in services)
             {
                 var address = new Uri(baseAddress, (string)service.Attribute("relativeAddress"));
                 try
@@ -37,6 +65,7 @@ namespace ServiceHost
                     var factory = Activator.CreateInstance(Find((string)service.Attribute("factory")));
                     var host = (System.ServiceModel.ServiceHost)create.Invoke(factory,
                         new object[] { Find((string)service.Attribute("service")), new[] { address } });
+                    NameGenericContracts(host);
                     host.Open();
                     opened++;
                     Console.WriteLine("open " + address);

@@ -5,7 +5,7 @@ Imports Xunit
 ''' <summary>
 ''' One test a framework job, through the host over HTTP: login, token and licence checks of the
 ''' request inspector, locking, upload with a batch plug-in, the e-mail outbox, templates and the
-''' program list.
+''' program list, and the record operations of R_IServicebase(Of T) under the actions the fronts send.
 ''' </summary>
 Public Class FrameworkTests
     Implements IClassFixture(Of HostFixture)
@@ -148,5 +148,14 @@ Public Class FrameworkTests
 
         Dim loList = R_Utility.R_CombineData(Of AccessButtonBack.ProgramDTO)(R_StreamUtility(Of Byte()).ReadFromMessage(loSvc.getProgramList()))
         Assert.Equal("SAM01400 A,U", String.Join(";", loList.Select(Function(x) x.CPROGRAM_ID & " " & x.CBUTTON_ACCESS)))
+    End Sub
+
+    <Fact>
+    Public Sub InheritedGenericContract_AnswersTheActionsOfTheFrontsProxy()
+        Dim loSvc = _Host.Client(Of BPT00100ServiceRef.IBPT00100Service)("BPT00100Service/BPT00100Service.svc")
+        HostFixture.SetSession(HostFixture.LICENSED, _Host.Login(HostFixture.LICENSED))
+
+        Dim loRec = loSvc.Svc_R_GetRecord(New BPT00100ServiceRef.BPT00100DTO With {._CPROPERTY_ID = "TWR01", ._CREFERENCE_NO = "WP2024010001", ._CLANG_ID = "EN"})
+        Assert.Equal("Andi Fit-out Work Permit Draft", loRec._CPIC_NAME & " " & loRec._CTRANSACTION_NAME & " " & loRec._CTRANSACTION_STATUS_NAME)
     End Sub
 End Class
