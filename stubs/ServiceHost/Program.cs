@@ -55,7 +55,8 @@ namespace ServiceHost
             // Each open service holds pool threads waiting for its requests; without spare ones a request
             // waits for the pool to grow, a minute and more.
             ThreadPool.GetMinThreads(out int workers, out int ports);
-            ThreadPool.SetMinThreads(workers + 4 * services.Count, ports);
+            ThreadPool.GetMaxThreads(out int most, out _);
+            ThreadPool.SetMinThreads(Math.Min(workers + 4 * services.Count, most), ports);
             int opened = 0;
             foreach (var service in services)
             {

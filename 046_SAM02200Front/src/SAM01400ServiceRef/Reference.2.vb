@@ -106,7 +106,7 @@ Namespace SAM01400ServiceRef
         ''' This blocks the calling thread until the service replies, and faults surface as
         ''' exceptions here. The Async form reports them only through the completed event.
         ''' </summary>
-        Public Function Svc_R_GetRecord(ByVal poEntity As SAM02200Common.SAM02200DTO) As SAM02200Common.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.Svc_R_GetRecord
+        Public Function Svc_R_GetRecord(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO) As SAM01400ServiceRef.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.Svc_R_GetRecord
             Return MyBase.Channel.Svc_R_GetRecord(poEntity)
         End Function
         
@@ -115,12 +115,12 @@ Namespace SAM01400ServiceRef
         ''' until the reply arrives and rethrows any fault.
         ''' </summary>
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_GetRecord(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginSvc_R_GetRecord
+        Public Function BeginSvc_R_GetRecord(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginSvc_R_GetRecord
             Return MyBase.Channel.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As SAM02200Common.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.EndSvc_R_GetRecord
+        Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As SAM01400ServiceRef.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.EndSvc_R_GetRecord
             Return MyBase.Channel.EndSvc_R_GetRecord(result)
         End Function
         
@@ -129,7 +129,7 @@ Namespace SAM01400ServiceRef
         ''' If the order changes on one side only, the cast fails at run time, not at compile time.
         ''' </summary>
         Private Function OnBeginSvc_R_GetRecord(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As SAM02200Common.SAM02200DTO = CType(inValues(0),SAM02200Common.SAM02200DTO)
+            Dim poEntity As SAM01400ServiceRef.SAM02200DTO = CType(inValues(0),SAM01400ServiceRef.SAM02200DTO)
             Return Me.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
         End Function
         
@@ -138,7 +138,7 @@ Namespace SAM01400ServiceRef
         ''' Svc_R_GetRecordCompletedEventArgs.
         ''' </summary>
         Private Function OnEndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As SAM02200Common.SAM02200DTO = Me.EndSvc_R_GetRecord(result)
+            Dim retVal As SAM01400ServiceRef.SAM02200DTO = Me.EndSvc_R_GetRecord(result)
             Return New Object() {retVal}
         End Function
         
@@ -161,7 +161,7 @@ Namespace SAM01400ServiceRef
         '''Async Service Call
         '''</summary>
         '''<param name="poEntity"></param>
-        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM02200Common.SAM02200DTO)
+        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO)
             ' No user state is passed, so handlers cannot use UserState to tell concurrent calls
             ' of this operation apart.
             Me.Svc_R_GetRecordAsync(poEntity, Nothing)
@@ -172,7 +172,7 @@ Namespace SAM01400ServiceRef
         '''</summary>
         '''<param name="poEntity"></param>
         '''<param name="userState">User-supplied state to be passed to the async callback.</param>
-        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal userState As Object)
+        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal userState As Object)
             ' Lazy creation keeps one delegate per operation for the life of the client instead of
             ' three new ones per call.
             If (Me.onBeginSvc_R_GetRecordDelegate Is Nothing) Then
@@ -194,22 +194,22 @@ Namespace SAM01400ServiceRef
         ''' The CRUD mode tells the service which kind of save to perform, and the returned DTO is
         ''' the service's copy of the record after the save.
         ''' </summary>
-        Public Function Svc_R_Save(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode) As SAM02200Common.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.Svc_R_Save
+        Public Function Svc_R_Save(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode) As SAM01400ServiceRef.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.Svc_R_Save
             Return MyBase.Channel.Svc_R_Save(poEntity, poCRUDMode)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_Save(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginSvc_R_Save
+        Public Function BeginSvc_R_Save(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginSvc_R_Save
             Return MyBase.Channel.BeginSvc_R_Save(poEntity, poCRUDMode, callback, asyncState)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As SAM02200Common.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.EndSvc_R_Save
+        Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As SAM01400ServiceRef.SAM02200DTO Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.EndSvc_R_Save
             Return MyBase.Channel.EndSvc_R_Save(result)
         End Function
         
         Private Function OnBeginSvc_R_Save(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As SAM02200Common.SAM02200DTO = CType(inValues(0),SAM02200Common.SAM02200DTO)
+            Dim poEntity As SAM01400ServiceRef.SAM02200DTO = CType(inValues(0),SAM01400ServiceRef.SAM02200DTO)
             ' The CRUD mode was boxed into the object array, and CType unboxes it here. Position 1
             ' must stay the mode, and position 0 the entity, matching the array built in
             ' Svc_R_SaveAsync.
@@ -218,7 +218,7 @@ Namespace SAM01400ServiceRef
         End Function
         
         Private Function OnEndSvc_R_Save(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As SAM02200Common.SAM02200DTO = Me.EndSvc_R_Save(result)
+            Dim retVal As SAM01400ServiceRef.SAM02200DTO = Me.EndSvc_R_Save(result)
             Return New Object() {retVal}
         End Function
         
@@ -234,7 +234,7 @@ Namespace SAM01400ServiceRef
         '''</summary>
         '''<param name="poEntity"></param>
         '''<param name="poCRUDMode"></param>
-        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode)
+        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode)
             Me.Svc_R_SaveAsync(poEntity, poCRUDMode, Nothing)
         End Sub
         
@@ -244,7 +244,7 @@ Namespace SAM01400ServiceRef
         '''<param name="poEntity"></param>
         '''<param name="poCRUDMode"></param>
         '''<param name="userState">User-supplied state to be passed to the async callback.</param>
-        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
+        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
             If (Me.onBeginSvc_R_SaveDelegate Is Nothing) Then
                 Me.onBeginSvc_R_SaveDelegate = AddressOf Me.OnBeginSvc_R_Save
             End If
@@ -259,12 +259,12 @@ Namespace SAM01400ServiceRef
             MyBase.InvokeAsync(Me.onBeginSvc_R_SaveDelegate, New Object() {poEntity, poCRUDMode}, Me.onEndSvc_R_SaveDelegate, Me.onSvc_R_SaveCompletedDelegate, userState)
         End Sub
         
-        Public Sub Svc_R_Delete(ByVal poEntity As SAM02200Common.SAM02200DTO) Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.Svc_R_Delete
+        Public Sub Svc_R_Delete(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO) Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.Svc_R_Delete
             MyBase.Channel.Svc_R_Delete(poEntity)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_Delete(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginSvc_R_Delete
+        Public Function BeginSvc_R_Delete(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginSvc_R_Delete
             Return MyBase.Channel.BeginSvc_R_Delete(poEntity, callback, asyncState)
         End Function
         
@@ -274,7 +274,7 @@ Namespace SAM01400ServiceRef
         End Sub
         
         Private Function OnBeginSvc_R_Delete(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As SAM02200Common.SAM02200DTO = CType(inValues(0),SAM02200Common.SAM02200DTO)
+            Dim poEntity As SAM01400ServiceRef.SAM02200DTO = CType(inValues(0),SAM01400ServiceRef.SAM02200DTO)
             Return Me.BeginSvc_R_Delete(poEntity, callback, asyncState)
         End Function
         
@@ -298,7 +298,7 @@ Namespace SAM01400ServiceRef
         '''Async Service Call
         '''</summary>
         '''<param name="poEntity"></param>
-        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM02200Common.SAM02200DTO)
+        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO)
             Me.Svc_R_DeleteAsync(poEntity, Nothing)
         End Sub
         
@@ -307,7 +307,7 @@ Namespace SAM01400ServiceRef
         '''</summary>
         '''<param name="poEntity"></param>
         '''<param name="userState">User-supplied state to be passed to the async callback.</param>
-        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM02200Common.SAM02200DTO, ByVal userState As Object)
+        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM01400ServiceRef.SAM02200DTO, ByVal userState As Object)
             If (Me.onBeginSvc_R_DeleteDelegate Is Nothing) Then
                 Me.onBeginSvc_R_DeleteDelegate = AddressOf Me.OnBeginSvc_R_Delete
             End If
@@ -324,12 +324,12 @@ Namespace SAM01400ServiceRef
         ''' This blocks until the service acknowledges, and no data comes back. A failure on the
         ''' service side arrives as an exception.
         ''' </summary>
-        Public Sub saveSplitData(ByVal poParam As SAM02200Common.SplitDTO) Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.saveSplitData
+        Public Sub saveSplitData(ByVal poParam As SAM01400ServiceRef.SplitDTO) Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.saveSplitData
             MyBase.Channel.saveSplitData(poParam)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginsaveSplitData(ByVal poParam As SAM02200Common.SplitDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginsaveSplitData
+        Public Function BeginsaveSplitData(ByVal poParam As SAM01400ServiceRef.SplitDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginsaveSplitData
             Return MyBase.Channel.BeginsaveSplitData(poParam, callback, asyncState)
         End Function
         
@@ -339,7 +339,7 @@ Namespace SAM01400ServiceRef
         End Sub
         
         Private Function OnBeginsaveSplitData(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poParam As SAM02200Common.SplitDTO = CType(inValues(0),SAM02200Common.SplitDTO)
+            Dim poParam As SAM01400ServiceRef.SplitDTO = CType(inValues(0),SAM01400ServiceRef.SplitDTO)
             Return Me.BeginsaveSplitData(poParam, callback, asyncState)
         End Function
         
@@ -363,7 +363,7 @@ Namespace SAM01400ServiceRef
         '''Async Service Call
         '''</summary>
         '''<param name="poParam"></param>
-        Public Overloads Sub saveSplitDataAsync(ByVal poParam As SAM02200Common.SplitDTO)
+        Public Overloads Sub saveSplitDataAsync(ByVal poParam As SAM01400ServiceRef.SplitDTO)
             Me.saveSplitDataAsync(poParam, Nothing)
         End Sub
         
@@ -372,7 +372,7 @@ Namespace SAM01400ServiceRef
         '''</summary>
         '''<param name="poParam"></param>
         '''<param name="userState">User-supplied state to be passed to the async callback.</param>
-        Public Overloads Sub saveSplitDataAsync(ByVal poParam As SAM02200Common.SplitDTO, ByVal userState As Object)
+        Public Overloads Sub saveSplitDataAsync(ByVal poParam As SAM01400ServiceRef.SplitDTO, ByVal userState As Object)
             If (Me.onBeginsaveSplitDataDelegate Is Nothing) Then
                 Me.onBeginsaveSplitDataDelegate = AddressOf Me.OnBeginsaveSplitData
             End If
@@ -391,12 +391,12 @@ Namespace SAM01400ServiceRef
         ''' This blocks until the service acknowledges the file data, and no data comes back. A
         ''' failure arrives as an exception.
         ''' </summary>
-        Public Sub saveData(ByVal poParam As SAM02200Common.SaveFileDTO) Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.saveData
+        Public Sub saveData(ByVal poParam As SAM01400ServiceRef.SaveFileDTO) Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.saveData
             MyBase.Channel.saveData(poParam)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginsaveData(ByVal poParam As SAM02200Common.SaveFileDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginsaveData
+        Public Function BeginsaveData(ByVal poParam As SAM01400ServiceRef.SaveFileDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM02200Front.SAM01400ServiceRef.ISAM02200Service.BeginsaveData
             Return MyBase.Channel.BeginsaveData(poParam, callback, asyncState)
         End Function
         
@@ -406,7 +406,7 @@ Namespace SAM01400ServiceRef
         End Sub
         
         Private Function OnBeginsaveData(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poParam As SAM02200Common.SaveFileDTO = CType(inValues(0),SAM02200Common.SaveFileDTO)
+            Dim poParam As SAM01400ServiceRef.SaveFileDTO = CType(inValues(0),SAM01400ServiceRef.SaveFileDTO)
             Return Me.BeginsaveData(poParam, callback, asyncState)
         End Function
         
@@ -430,7 +430,7 @@ Namespace SAM01400ServiceRef
         '''Async Service Call
         '''</summary>
         '''<param name="poParam"></param>
-        Public Overloads Sub saveDataAsync(ByVal poParam As SAM02200Common.SaveFileDTO)
+        Public Overloads Sub saveDataAsync(ByVal poParam As SAM01400ServiceRef.SaveFileDTO)
             Me.saveDataAsync(poParam, Nothing)
         End Sub
         
@@ -439,7 +439,7 @@ Namespace SAM01400ServiceRef
         '''</summary>
         '''<param name="poParam"></param>
         '''<param name="userState">User-supplied state to be passed to the async callback.</param>
-        Public Overloads Sub saveDataAsync(ByVal poParam As SAM02200Common.SaveFileDTO, ByVal userState As Object)
+        Public Overloads Sub saveDataAsync(ByVal poParam As SAM01400ServiceRef.SaveFileDTO, ByVal userState As Object)
             If (Me.onBeginsaveDataDelegate Is Nothing) Then
                 Me.onBeginsaveDataDelegate = AddressOf Me.OnBeginsaveData
             End If

@@ -1,0 +1,51 @@
+Imports System.ServiceModel
+
+Namespace SAM00110ServiceRef
+    ''' <summary>
+    ''' WCF client of SAM00110Service (the rate types of SAM00120).
+    ''' </summary>
+    Partial Public Class SAM00110ServiceClient
+        Inherits ClientBase(Of ISAM00110Service)
+        Implements ISAM00110Service
+
+        Public Sub New(ByVal binding As System.ServiceModel.Channels.Binding, ByVal remoteAddress As EndpointAddress)
+            MyBase.New(binding, remoteAddress)
+        End Sub
+
+        Public Function Svc_R_GetRecord(ByVal poEntity As SAM00110DTO) As SAM00110DTO Implements ISAM00110Service.Svc_R_GetRecord
+            Return Channel.Svc_R_GetRecord(poEntity)
+        End Function
+
+        Public Function BeginSvc_R_GetRecord(ByVal poEntity As SAM00110DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements ISAM00110Service.BeginSvc_R_GetRecord
+            Return Channel.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
+        End Function
+
+        Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As SAM00110DTO Implements ISAM00110Service.EndSvc_R_GetRecord
+            Return Channel.EndSvc_R_GetRecord(result)
+        End Function
+
+        Public Function Svc_R_Save(ByVal poEntity As SAM00110DTO, ByVal poCRUDMode As R_Common.eCRUDMode) As SAM00110DTO Implements ISAM00110Service.Svc_R_Save
+            Return Channel.Svc_R_Save(poEntity, poCRUDMode)
+        End Function
+
+        Public Function BeginSvc_R_Save(ByVal poEntity As SAM00110DTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements ISAM00110Service.BeginSvc_R_Save
+            Return Channel.BeginSvc_R_Save(poEntity, poCRUDMode, callback, asyncState)
+        End Function
+
+        Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As SAM00110DTO Implements ISAM00110Service.EndSvc_R_Save
+            Return Channel.EndSvc_R_Save(result)
+        End Function
+
+        Public Sub Svc_R_Delete(ByVal poEntity As SAM00110DTO) Implements ISAM00110Service.Svc_R_Delete
+            Channel.Svc_R_Delete(poEntity)
+        End Sub
+
+        Public Function BeginSvc_R_Delete(ByVal poEntity As SAM00110DTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements ISAM00110Service.BeginSvc_R_Delete
+            Return Channel.BeginSvc_R_Delete(poEntity, callback, asyncState)
+        End Function
+
+        Public Sub EndSvc_R_Delete(ByVal result As System.IAsyncResult) Implements ISAM00110Service.EndSvc_R_Delete
+            Channel.EndSvc_R_Delete(result)
+        End Sub
+    End Class
+End Namespace
