@@ -76,6 +76,15 @@ namespace ServiceHost
                     Console.Error.WriteLine("failed " + address + ": " + (ex.InnerException ?? ex).Message);
                 }
             }
+            // The first request waits until the pool has grown past the threads the open services hold; the
+            // host sends requests to itself until one is answered at once, then says it is ready.
+            var first = new Uri(baseAddress, (string)services[0].Attribute("relativeAddress"));
+            for (var watch = System.Diagnostics.Stopwatch.StartNew(); watch.Elapsed < TimeSpan.FromMinutes(5);)
+            {
+                var asked = watch.Elapsed;
+                try { using (var client = new System.Net.WebClient()) client.DownloadString(first); } catch (System.Net.WebException) { }
+                if (watch.Elapsed - asked < TimeSpan.FromSeconds(2)) break;
+            }
             Console.WriteLine(opened + " services at " + baseAddress);
             if (opened == 0) return 1;
             Thread.Sleep(Timeout.Infinite);
