@@ -1,0 +1,229 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Reflection
+Imports System.Xml.Linq
+Imports AccessButtonBack
+Imports R_Client
+Imports R_Common
+Imports R_FrontEnd
+Imports Xunit
+
+<CollectionDefinition("BPMFront")>
+Public Class BpmFrontCollection
+    Implements ICollectionFixture(Of HostFixture)
+End Class
+
+''' <summary>
+''' The BPM screens as the client opens them: admin logs on to company TBM (with its own licence
+''' row) and opens each program from the program list. Rows of the tests use ids starting with TBM.
+''' </summary>
+<Collection("BPMFront")>
+Public Class BpmFrontTests
+    Implements IDisposable
+
+    Private Const COMPANY As String = "TBM"
+    Private ReadOnly _Boxes As New List(Of String)
+    Private ReadOnly _Seen As New HashSet(Of Form)
+    Private WithEvents _Timer As New Timer With {.Interval = 50}
+    Private _Answer As DialogResult = DialogResult.OK
+    Private _PopUp As Action(Of Form)
+    Private ReadOnly _Main As MainForm
+
+    Public Sub New()
+        Cleanup()
+        HostFixture.Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('TBM', 'BPM test', 'SMTP01');" &
+                            "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('TBM', 'admin', 'ADMIN');" &
+                            "INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('TBM', 'CONCURRENT USER', 5, 30);" &
+                            "INSERT INTO SAM_MENU_PROGRAM (CCOMPANY_ID, CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS) VALUES " &
+                            "('TBM', 'ADMIN', 'BPM00100', 'A,U,D'), ('TBM', 'ADMIN', 'BPM00200', 'A,U,D'), ('TBM', 'ADMIN', 'BPM00300', 'U'), ('TBM', 'ADMIN', 'BPM00500', 'U');" &
+                            "INSERT INTO BPM_PROPERTY (CCOMPANY_ID, CPROPERTY_ID, CPROPERTY_NAME, CCITY, CSTATE_ID, CCOUNTRY_ID, CCONTACT_NAME, CCONTACT_EMAIL, CPROPERTY_STATUS, DCREATE_DATE, DUPDATE_DATE) VALUES " &
+                            "('TBM', 'TBM1', 'Test Tower', 'JKT', 'DKI', 'ID', 'Budi', 'budi@localhost', '08', NOW(), NOW()), ('TBM', 'TBM2', 'Test Court', 'BDG', 'JBR', 'ID', 'Sari', 'sari@localhost', '00', NOW(), NOW());" &
+                            "INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID, LTIME_LIMITATION, CSTART_DATE, CEND_DATE) VALUES ('TBM', 'TBM1', 'admin', 0, '', ''), ('TBM', 'TBM2', 'admin', 0, '', '');" &
+                            "INSERT INTO GSM_ACTIVITY_APPROVAL (CCOMPANY_ID, CAPPROVAL_CODE, CAPV_LOG_GRP, IAPPROVAL_OPTION) VALUES ('TBM', 'BP00100', 'BPM', 0), ('TBM', 'BP00300', 'BPM', 1);" &
+                            "INSERT INTO GSX_ACTAPPV_USER (CCOMPANY_ID, CAPPROVAL_CODE, CAPPROVAL_USER) VALUES ('TBM', 'BP00300', 'admin'), ('TBM', 'BP00100', 'admin');" &
+                            "INSERT INTO GSM_TRANSACTION_CODE (CPROPERTY_ID, CTRANSACTION_CODE, CTRANSACTION_NAME) VALUES ('TBM1', '110010', 'Working Permit'), ('TBM1', '110020', 'Goods Permit')")
+        ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        _Timer.Start()
+        Login.R_Logon(COMPANY, "admin", "admin123")
+        _Main = New MainForm
+        _Main.Show()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Cleanup()
+        HostFixture.Execute("DELETE FROM SAM_COMPANIES WHERE CCOMPANY_ID = 'TBM'; DELETE FROM SAM_USER_COMPANY WHERE CCOMPANY_ID = 'TBM';" &
+                            "DELETE FROM GST_LICENSE WHERE CCOMPANY_ID = 'TBM'; DELETE FROM SAT_LOCKING WHERE CCOMPANY_ID = 'TBM';" &
+                            "DELETE FROM SAM_MENU_PROGRAM WHERE CCOMPANY_ID = 'TBM'; DELETE FROM BPM_PROPERTY WHERE CCOMPANY_ID = 'TBM';" &
+                            "DELETE FROM BPM_PROPERTY_USER WHERE CCOMPANY_ID = 'TBM'; DELETE FROM GSM_ACTIVITY_APPROVAL WHERE CCOMPANY_ID = 'TBM';" &
+                            "DELETE FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM'; DELETE FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID LIKE 'TBM%';" &
+                            "DELETE FROM GST_ACTIVITY_APPROVAL_LOG WHERE CREFERENCE_NO LIKE 'TBM%'; DELETE FROM BPM_TENANT WHERE CPROPERTY_ID LIKE 'TBM%';" &
+                            "DELETE FROM BPM_TENANT_PROPERTY WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM BPM_TENANT_DOCUMENT WHERE CPROPERTY_ID LIKE 'TBM%';" &
+                            "DELETE FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM SAM_USER_LOCKING WHERE CTABLE_NAME LIKE 'BPM%' OR CTABLE_NAME LIKE 'GS%'")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Main.Close()
+        _Timer.Dispose()
+        Cleanup()
+    End Sub
+
+    Private Function Open(pcProgramId As String) As R_FormBase
+        Dim loForm As R_FormBase = Nothing
+        WithDialogs(DialogResult.OK, Sub()
+                                         loForm = _Main.R_OpenProgram(_Main.lvProgram.Items.Cast(Of ListViewItem).Single(Function(x) x.Text = pcProgramId).Tag)
+                                         Application.DoEvents()
+                                     End Sub)
+        If _Boxes.Any(Function(x) x <> "") Then Throw New InvalidOperationException(String.Join("|", _Boxes))
+        _Boxes.Clear()
+        Return loForm
+    End Function
+
+    Private Shared Function Field(Of T)(poForm As Object, pcName As String) As T
+        Return CType(poForm.GetType().GetField("_" & pcName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(poForm), T)
+    End Function
+
+    Private Shared Function Stored(pcQuery As String) As String
+        Return CStr(HostFixture.Scalar(pcQuery))
+    End Function
+
+    ''' <summary>
+    ''' Runs poAction while answering each message box with peAnswer (its text is kept) and each
+    ''' pop-up through poPopUp (the pop-up form is handed in); outside it boxes are answered OK.
+    ''' </summary>
+    Private Sub WithDialogs(peAnswer As DialogResult, poAction As Action, Optional poPopUp As Action(Of Form) = Nothing)
+        _Answer = peAnswer
+        _PopUp = poPopUp
+        Try
+            poAction()
+        Finally
+            _Answer = DialogResult.OK
+            _PopUp = Nothing
+        End Try
+    End Sub
+
+    Private Sub Answer(sender As Object, e As EventArgs) Handles _Timer.Tick
+        For Each loForm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso Not _Seen.Contains(f)).ToList()
+            _Seen.Add(loForm)
+            If loForm.GetType().Name = "MessageBoxForm" Then
+                _Boxes.Add(CStr(loForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loForm)))
+                loForm.DialogResult = _Answer
+            ElseIf _PopUp IsNot Nothing Then
+                _PopUp(loForm)
+            Else
+                loForm.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+    Private Shared Sub ClickOK(poPopUp As Form)
+        CType(poPopUp.Controls.OfType(Of R_ReturnPopUp).Single().Controls(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>Clicks a button as the user does, also one on a page that is not in front.</summary>
+    Private Shared Sub Click(poButton As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(poButton, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Hands the typed values to the record, as leaving each field does.</summary>
+    Private Shared Sub Written(ParamArray poControls() As Control)
+        For Each loBinding As Binding In poControls.SelectMany(Function(c) c.DataBindings.Cast(Of Binding))
+            loBinding.WriteValue()
+        Next
+    End Sub
+
+    Private Shared Sub LostFocus(poControl As Control)
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(poControl, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub BPM00100_lists_links_to_the_core_adds_and_deletes_properties()
+        Dim loForm = Open("BPM00100")
+        Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()
+        Dim loGv = CType(Ctl("gvBPM00100"), R_RadGridView)
+        Assert.Equal({"TBM1", "TBM2"}, loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CPROPERTY_ID").Value)))
+        CType(Ctl("cbNew"), R_RadCheckBox).Checked = False
+        Assert.Equal({"TBM1"}, loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CPROPERTY_ID").Value)))
+        Assert.Equal("Test Tower", Ctl("tbPropertyName").Text)
+
+        ' the link to the core system is checked through WS_BMSSoap before the save
+        Dim lcCore As String = XDocument.Load(Path.Combine(HostFixture_Bin(), "WsBmsStandIn.exe.config")).Descendants("add").
+            First(Function(x) CStr(x.Attribute("key")) = "WsBmsStandInAddress").Attribute("value").Value & "WS_BMS.asmx"
+        Using loCore = Process.Start(New ProcessStartInfo("mono", "WsBmsStandIn.exe") With {.WorkingDirectory = HostFixture_Bin(), .UseShellExecute = False, .RedirectStandardOutput = True})
+            loCore.StandardOutput.ReadLine()
+            Try
+                Click(Ctl("R_Edit1"))
+                Assert.Equal(1L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_PROPERTY'"))
+                Dim loPv = CType(Ctl("pvProperty"), R_RadPageView)
+                loPv.SelectedPage = CType(Ctl("pvPropertyURL"), Telerik.WinControls.UI.RadPageViewPage)
+                CType(Ctl("cbLinkToBimasaktiCore"), R_RadCheckBox).Checked = True
+                Ctl("txtPropertyInternalURL").Text = lcCore
+                Ctl("txtPropertyInternalId").Text = "NOPE"
+                WithDialogs(DialogResult.OK, Sub() LostFocus(Ctl("txtPropertyInternalId")))
+                Assert.Contains("The internal company id is not found in Bimasakti core.", _Boxes.Last())
+                Ctl("txtPropertyInternalId").Text = "CORE2"
+                LostFocus(Ctl("txtPropertyInternalId"))
+                Assert.Equal("CORE2", Ctl("txtPropertyInternalURL").Text)
+                Click(Ctl("R_Save1"))
+            Finally
+                loCore.Kill()
+            End Try
+        End Using
+        Assert.Equal("1 CORE2", Stored("SELECT CONCAT(LLINK_TO_BIMASAKTI_CORE, ' ', CINTERNAL_CO_ID) FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
+        Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_PROPERTY'"))
+
+        ' a new profile: a missing name gives the screen's message, then the property is added and deleted
+        CType(Ctl("pvProperty"), R_RadPageView).SelectedPage = CType(Ctl("pvPropertyProfile"), Telerik.WinControls.UI.RadPageViewPage)
+        Click(Ctl("R_Add1"))
+        Ctl("tbPropertyId").Text = "TBM3"
+        Ctl("tbPicName").Text = "Andi"
+        Ctl("tbPicEmail").Text = "andi@localhost"
+        CType(Ctl("cmbState"), R_RadDropDownList).SelectedValue = "JBR"
+        CType(Ctl("cmbCity"), R_RadDropDownList).SelectedValue = "BGR"
+        Written(Ctl("tbPropertyId"), Ctl("tbPicName"), Ctl("tbPicEmail"), Ctl("cmbState"), Ctl("cmbCity"))
+        WithDialogs(DialogResult.OK, Sub() Click(Ctl("R_Save1")))
+        Assert.Contains("Property name is required.", _Boxes.Last())
+        Ctl("tbPropertyName").Text = "Test Plaza"
+        Written(Ctl("tbPropertyName"))
+        Click(Ctl("R_Save1"))
+        Assert.Equal("Test Plaza BGR JBR ID", Stored("SELECT CONCAT(CPROPERTY_NAME, ' ', CCITY, ' ', CSTATE_ID, ' ', CCOUNTRY_ID) FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM3'"))
+        CType(Ctl("cbNew"), R_RadCheckBox).Checked = True
+        loGv.CurrentRow = loGv.Rows.Cast(Of Object).Single(Function(r) CStr(r.Cells("_CPROPERTY_ID").Value) = "TBM3")
+        WithDialogs(DialogResult.Yes, Sub() Click(Ctl("R_Delete1")))
+        Assert.Null(HostFixture.Scalar("SELECT CPROPERTY_NAME FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM3'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00100_opens_the_user_assignment_of_the_current_property_with_its_users()
+        Dim loForm = Open("BPM00100")
+        Dim lcUsers As String = Nothing
+        WithDialogs(DialogResult.OK, Sub() Click(loForm.Controls.Find("btnUserAssignment", True).Single()),
+                    Sub(poPopUp)
+                        lcUsers = poPopUp.Controls.Find("txtCompanyProp", True).Single().Text & ": " &
+                            String.Join(",", CType(poPopUp.Controls.Find("gv", True).Single(), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CUSER_ID").Value)))
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Equal("Test Tower: admin", lcUsers)
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00300_edits_the_terms_of_a_transaction_code_under_a_lock()
+        Dim loForm = Open("BPM00300")
+        Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()
+        Assert.Equal({"110010", "110020"}, CType(Ctl("gvBPM00300"), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value)))
+        Click(Ctl("R_Edit1"))
+        Assert.Equal(1L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_TERM_CONDITION'"))
+        Ctl("tbTermCondition").Text = "No work after 22:00."
+        Written(Ctl("tbTermCondition"))
+        Click(Ctl("R_Save1"))
+        Assert.Equal("No work after 22:00.", Stored("SELECT CTERM_CONDITION FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID = 'TBM1' AND CTRANSACTION_CODE = '110010'"))
+        Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_TERM_CONDITION'"))
+        loForm.Close()
+    End Sub
+
+    Private Shared Function HostFixture_Bin() As String
+        Return Path.GetDirectoryName(GetType(HostFixture).Assembly.Location)
+    End Function
+End Class
