@@ -6,7 +6,7 @@ Imports SAM01200Common
 Imports SAM01200Front.SAM01200ServiceRef
 
 Public Class MultipleUser
-    Dim C_ServiceName As String = "SAM00200Service/SAM00200Service.svc"
+    Dim C_ServiceName As String = "SAM01200Service/SAM01200Service.svc"
 
     Dim C_ServiceNameStream As String = "SAM00200Service/SAM00200StreamingService/SAM00200StreamingService.svc"
 

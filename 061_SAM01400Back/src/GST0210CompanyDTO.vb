@@ -6,7 +6,7 @@ Imports R_BackEnd
 ''' </summary>
 <Serializable()> _
 Public Class GST0210CompanyDTO
-    Inherits R_DTOBase
+    Inherits R_BackEnd.R_DTOBase
 
     Public Property CCOMPANY_ID As String
 

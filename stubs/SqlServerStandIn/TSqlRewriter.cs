@@ -63,8 +63,8 @@ namespace SqlServerStandIn
                         if (s[j] == '\'') { if (j + 1 < n && s[j + 1] == '\'') { b.Append('\''); j++; } else break; }
                         else b.Append(s[j]);
                     }
-                    string v = b.ToString();   // 'True'/'False' (a Boolean's ToString) is 1/0 for TINYINT(1) flags
-                    r.Add(string.Equals(v, "True", StringComparison.OrdinalIgnoreCase) || string.Equals(v, "False", StringComparison.OrdinalIgnoreCase)
+                    string v = b.ToString();   // 'True'/'False' (a Boolean's ToString) is 1/0 for TINYINT(1) flags; 'true'/'false' stay text
+                    r.Add(v == "True" || v == "False"
                         ? new T('n', v.Length == 4 ? "1" : "0") : new T('s', v)); i = j + 1; continue;
                 }
                 if (c == '[' || c == '"')

@@ -196,6 +196,14 @@ Public Class StandInTests
         End Using
     End Sub
 
+    ' SAM01400Cls.vb: the text parameter 'false' stays text (only a Boolean's 'True'/'False' is a flag).
+    <Fact>
+    Public Sub LowerCaseBooleanTextStaysText()
+        Using loConn = Open()
+            Assert.Equal({"false"}, Query(Of String)(loConn, String.Format("SELECT '{0}' AS V", "false")))
+        End Using
+    End Sub
+
     ' GSM00500Cls.vb: DELETE without FROM.
     <Fact>
     Public Sub DeleteWithoutFrom()

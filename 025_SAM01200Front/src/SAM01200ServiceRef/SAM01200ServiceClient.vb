@@ -174,7 +174,7 @@ Namespace SAM01200ServiceRef
         ''' This call blocks the calling thread until the service replies or the binding's timeout
         ''' expires. On the UI thread the form stops responding for that time.
         ''' </summary>
-        Public Function Svc_R_GetRecord(ByVal poEntity As SAM01200Common.SAM01200UserDTO) As SAM01200Common.SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.Svc_R_GetRecord
+        Public Function Svc_R_GetRecord(ByVal poEntity As SAM01200UserDTO) As SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.Svc_R_GetRecord
             Return MyBase.Channel.Svc_R_GetRecord(poEntity)
         End Function
         
@@ -183,7 +183,7 @@ Namespace SAM01200ServiceRef
         ''' EndSvc_R_GetRecord on the same IAsyncResult.
         ''' </summary>
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_GetRecord(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSvc_R_GetRecord
+        Public Function BeginSvc_R_GetRecord(ByVal poEntity As SAM01200UserDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSvc_R_GetRecord
             Return MyBase.Channel.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
         End Function
         
@@ -191,7 +191,7 @@ Namespace SAM01200ServiceRef
         ''' Any fault or communication error from the call is thrown here, not in the Begin method.
         ''' </summary>
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As SAM01200Common.SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndSvc_R_GetRecord
+        Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndSvc_R_GetRecord
             Return MyBase.Channel.EndSvc_R_GetRecord(result)
         End Function
         
@@ -201,8 +201,8 @@ Namespace SAM01200ServiceRef
         ''' InvalidCastException on the worker side, not at the call site.
         ''' </summary>
         Private Function OnBeginSvc_R_GetRecord(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As SAM01200Common.SAM01200UserDTO
-            poEntity = CType(inValues(0),SAM01200Common.SAM01200UserDTO)
+            Dim poEntity As SAM01200UserDTO
+            poEntity = CType(inValues(0),SAM01200UserDTO)
             Return Me.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
         End Function
         
@@ -211,7 +211,7 @@ Namespace SAM01200ServiceRef
         ''' reaches the Completed event args as e.Results.
         ''' </summary>
         Private Function OnEndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As SAM01200Common.SAM01200UserDTO
+            Dim retVal As SAM01200UserDTO
             retVal = Me.EndSvc_R_GetRecord(result)
             Return New Object() {retVal}
         End Function
@@ -234,7 +234,7 @@ Namespace SAM01200ServiceRef
         ''' This overload passes Nothing as userState, so overlapping calls cannot be told apart in
         ''' the handler.
         ''' </summary>
-        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM01200Common.SAM01200UserDTO)
+        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM01200UserDTO)
             Me.Svc_R_GetRecordAsync(poEntity, Nothing)
         End Sub
         
@@ -242,7 +242,7 @@ Namespace SAM01200ServiceRef
         ''' userState is handed back unchanged as e.UserState in the Completed event. Pass a
         ''' distinct value to tell overlapping calls to the same operation apart.
         ''' </summary>
-        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal userState As Object)
+        Public Overloads Sub Svc_R_GetRecordAsync(ByVal poEntity As SAM01200UserDTO, ByVal userState As Object)
             ' The check and assignment are not synchronized. Each Async method fills only its own
             ' three fields and always assigns the same method.
             If (Me.onBeginSvc_R_GetRecordDelegate Is Nothing) Then
@@ -265,23 +265,23 @@ Namespace SAM01200ServiceRef
         ''' The returned DTO is the one the service sends back, not the instance passed in. Callers
         ''' should use the return value to see values set by the service.
         ''' </summary>
-        Public Function Svc_R_Save(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode) As SAM01200Common.SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.Svc_R_Save
+        Public Function Svc_R_Save(ByVal poEntity As SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode) As SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.Svc_R_Save
             Return MyBase.Channel.Svc_R_Save(poEntity, poCRUDMode)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_Save(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSvc_R_Save
+        Public Function BeginSvc_R_Save(ByVal poEntity As SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSvc_R_Save
             Return MyBase.Channel.BeginSvc_R_Save(poEntity, poCRUDMode, callback, asyncState)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As SAM01200Common.SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndSvc_R_Save
+        Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As SAM01200UserDTO Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndSvc_R_Save
             Return MyBase.Channel.EndSvc_R_Save(result)
         End Function
         
         Private Function OnBeginSvc_R_Save(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As SAM01200Common.SAM01200UserDTO
-            poEntity = CType(inValues(0),SAM01200Common.SAM01200UserDTO)
+            Dim poEntity As SAM01200UserDTO
+            poEntity = CType(inValues(0),SAM01200UserDTO)
             Dim poCRUDMode As R_Common.eCRUDMode
             ' The CRUD mode travels boxed in the object array. It must be unboxed to exactly
             ' R_Common.eCRUDMode, the type packed in Svc_R_SaveAsync.
@@ -290,7 +290,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         Private Function OnEndSvc_R_Save(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As SAM01200Common.SAM01200UserDTO
+            Dim retVal As SAM01200UserDTO
             retVal = Me.EndSvc_R_Save(result)
             Return New Object() {retVal}
         End Function
@@ -302,11 +302,11 @@ Namespace SAM01200ServiceRef
             End If
         End Sub
         
-        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode)
+        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode)
             Me.Svc_R_SaveAsync(poEntity, poCRUDMode, Nothing)
         End Sub
         
-        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
+        Public Overloads Sub Svc_R_SaveAsync(ByVal poEntity As SAM01200UserDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
             If (Me.onBeginSvc_R_SaveDelegate Is Nothing) Then
                 Me.onBeginSvc_R_SaveDelegate = AddressOf Me.OnBeginSvc_R_Save
             End If
@@ -325,12 +325,12 @@ Namespace SAM01200ServiceRef
         ''' This is a one-way result from the client's view: there is no return value, and failure
         ''' surfaces only as an exception.
         ''' </summary>
-        Public Sub Svc_R_Delete(ByVal poEntity As SAM01200Common.SAM01200UserDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.Svc_R_Delete
+        Public Sub Svc_R_Delete(ByVal poEntity As SAM01200UserDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.Svc_R_Delete
             MyBase.Channel.Svc_R_Delete(poEntity)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_Delete(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSvc_R_Delete
+        Public Function BeginSvc_R_Delete(ByVal poEntity As SAM01200UserDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSvc_R_Delete
             Return MyBase.Channel.BeginSvc_R_Delete(poEntity, callback, asyncState)
         End Function
         
@@ -340,8 +340,8 @@ Namespace SAM01200ServiceRef
         End Sub
         
         Private Function OnBeginSvc_R_Delete(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As SAM01200Common.SAM01200UserDTO
-            poEntity = CType(inValues(0),SAM01200Common.SAM01200UserDTO)
+            Dim poEntity As SAM01200UserDTO
+            poEntity = CType(inValues(0),SAM01200UserDTO)
             Return Me.BeginSvc_R_Delete(poEntity, callback, asyncState)
         End Function
         
@@ -361,11 +361,11 @@ Namespace SAM01200ServiceRef
             End If
         End Sub
         
-        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM01200Common.SAM01200UserDTO)
+        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM01200UserDTO)
             Me.Svc_R_DeleteAsync(poEntity, Nothing)
         End Sub
         
-        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM01200Common.SAM01200UserDTO, ByVal userState As Object)
+        Public Overloads Sub Svc_R_DeleteAsync(ByVal poEntity As SAM01200UserDTO, ByVal userState As Object)
             If (Me.onBeginSvc_R_DeleteDelegate Is Nothing) Then
                 Me.onBeginSvc_R_DeleteDelegate = AddressOf Me.OnBeginSvc_R_Delete
             End If
@@ -381,7 +381,7 @@ Namespace SAM01200ServiceRef
         ''' <summary>
         ''' The company list comes back as List(Of cmbDTO). No input narrows it.
         ''' </summary>
-        Public Function getCmbCompany() As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbCompany
+        Public Function getCmbCompany() As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbCompany
             Return MyBase.Channel.getCmbCompany
         End Function
         
@@ -391,7 +391,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndgetCmbCompany(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbCompany
+        Public Function EndgetCmbCompany(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbCompany
             Return MyBase.Channel.EndgetCmbCompany(result)
         End Function
         
@@ -402,7 +402,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         Private Function OnEndgetCmbCompany(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As System.Collections.Generic.List(Of SAM01200Common.cmbDTO)
+            Dim retVal As System.Collections.Generic.List(Of cmbDTO)
             retVal = Me.EndgetCmbCompany(result)
             Return New Object() {retVal}
         End Function
@@ -438,7 +438,7 @@ Namespace SAM01200ServiceRef
         ''' <summary>
         ''' pcCompId selects the company whose menus are listed.
         ''' </summary>
-        Public Function getCmbMenu(ByVal pcCompId As String) As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbMenu
+        Public Function getCmbMenu(ByVal pcCompId As String) As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbMenu
             Return MyBase.Channel.getCmbMenu(pcCompId)
         End Function
         
@@ -448,7 +448,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndgetCmbMenu(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbMenu
+        Public Function EndgetCmbMenu(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbMenu
             Return MyBase.Channel.EndgetCmbMenu(result)
         End Function
         
@@ -459,7 +459,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         Private Function OnEndgetCmbMenu(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As System.Collections.Generic.List(Of SAM01200Common.cmbDTO)
+            Dim retVal As System.Collections.Generic.List(Of cmbDTO)
             retVal = Me.EndgetCmbMenu(result)
             Return New Object() {retVal}
         End Function
@@ -491,7 +491,7 @@ Namespace SAM01200ServiceRef
         ''' <summary>
         ''' The companies are listed per user through pcUserId.
         ''' </summary>
-        Public Function getCmbCompanyCopy(ByVal pcUserId As String) As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbCompanyCopy
+        Public Function getCmbCompanyCopy(ByVal pcUserId As String) As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbCompanyCopy
             Return MyBase.Channel.getCmbCompanyCopy(pcUserId)
         End Function
         
@@ -501,7 +501,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndgetCmbCompanyCopy(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbCompanyCopy
+        Public Function EndgetCmbCompanyCopy(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbCompanyCopy
             Return MyBase.Channel.EndgetCmbCompanyCopy(result)
         End Function
         
@@ -512,7 +512,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         Private Function OnEndgetCmbCompanyCopy(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As System.Collections.Generic.List(Of SAM01200Common.cmbDTO)
+            Dim retVal As System.Collections.Generic.List(Of cmbDTO)
             retVal = Me.EndgetCmbCompanyCopy(result)
             Return New Object() {retVal}
         End Function
@@ -544,7 +544,7 @@ Namespace SAM01200ServiceRef
         ''' <summary>
         ''' Unlike getCmbMenu, this lookup takes a user id as well as the company id.
         ''' </summary>
-        Public Function getCmbMenuCopy(ByVal pcCompId As String, ByVal pcUserId As String) As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbMenuCopy
+        Public Function getCmbMenuCopy(ByVal pcCompId As String, ByVal pcUserId As String) As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.getCmbMenuCopy
             Return MyBase.Channel.getCmbMenuCopy(pcCompId, pcUserId)
         End Function
         
@@ -554,7 +554,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndgetCmbMenuCopy(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of SAM01200Common.cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbMenuCopy
+        Public Function EndgetCmbMenuCopy(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of cmbDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndgetCmbMenuCopy
             Return MyBase.Channel.EndgetCmbMenuCopy(result)
         End Function
         
@@ -569,7 +569,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         Private Function OnEndgetCmbMenuCopy(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As System.Collections.Generic.List(Of SAM01200Common.cmbDTO)
+            Dim retVal As System.Collections.Generic.List(Of cmbDTO)
             retVal = Me.EndgetCmbMenuCopy(result)
             Return New Object() {retVal}
         End Function
@@ -605,12 +605,12 @@ Namespace SAM01200ServiceRef
         ''' The service returns a String for the reset. Its content is whatever the service
         ''' produces.
         ''' </summary>
-        Public Function resetPass(ByVal poParam As SAM01200Common.SAM01200UserDTO) As String Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.resetPass
+        Public Function resetPass(ByVal poParam As SAM01200UserDTO) As String Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.resetPass
             Return MyBase.Channel.resetPass(poParam)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginresetPass(ByVal poParam As SAM01200Common.SAM01200UserDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginresetPass
+        Public Function BeginresetPass(ByVal poParam As SAM01200UserDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginresetPass
             Return MyBase.Channel.BeginresetPass(poParam, callback, asyncState)
         End Function
         
@@ -620,8 +620,8 @@ Namespace SAM01200ServiceRef
         End Function
         
         Private Function OnBeginresetPass(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poParam As SAM01200Common.SAM01200UserDTO
-            poParam = CType(inValues(0),SAM01200Common.SAM01200UserDTO)
+            Dim poParam As SAM01200UserDTO
+            poParam = CType(inValues(0),SAM01200UserDTO)
             Return Me.BeginresetPass(poParam, callback, asyncState)
         End Function
         
@@ -638,11 +638,11 @@ Namespace SAM01200ServiceRef
             End If
         End Sub
         
-        Public Overloads Sub resetPassAsync(ByVal poParam As SAM01200Common.SAM01200UserDTO)
+        Public Overloads Sub resetPassAsync(ByVal poParam As SAM01200UserDTO)
             Me.resetPassAsync(poParam, Nothing)
         End Sub
         
-        Public Overloads Sub resetPassAsync(ByVal poParam As SAM01200Common.SAM01200UserDTO, ByVal userState As Object)
+        Public Overloads Sub resetPassAsync(ByVal poParam As SAM01200UserDTO, ByVal userState As Object)
             If (Me.onBeginresetPassDelegate Is Nothing) Then
                 Me.onBeginresetPassDelegate = AddressOf Me.OnBeginresetPass
             End If
@@ -659,12 +659,12 @@ Namespace SAM01200ServiceRef
         ''' There is no return value. The upload's outcome is known only by the absence of an
         ''' exception, or by e.Error in the async form.
         ''' </summary>
-        Public Sub SliceFiles(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.SliceFiles
+        Public Sub SliceFiles(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.SliceFiles
             MyBase.Channel.SliceFiles(pcUpdateBy, poSlice)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSliceFiles(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSliceFiles
+        Public Function BeginSliceFiles(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSliceFiles
             Return MyBase.Channel.BeginSliceFiles(pcUpdateBy, poSlice, callback, asyncState)
         End Function
         
@@ -676,8 +676,8 @@ Namespace SAM01200ServiceRef
         Private Function OnBeginSliceFiles(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
             Dim pcUpdateBy As String
             pcUpdateBy = CType(inValues(0),String)
-            Dim poSlice As SAM01200Common.SliceDTO
-            poSlice = CType(inValues(1),SAM01200Common.SliceDTO)
+            Dim poSlice As SliceDTO
+            poSlice = CType(inValues(1),SliceDTO)
             Return Me.BeginSliceFiles(pcUpdateBy, poSlice, callback, asyncState)
         End Function
         
@@ -697,11 +697,11 @@ Namespace SAM01200ServiceRef
             End If
         End Sub
         
-        Public Overloads Sub SliceFilesAsync(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO)
+        Public Overloads Sub SliceFilesAsync(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO)
             Me.SliceFilesAsync(pcUpdateBy, poSlice, Nothing)
         End Sub
         
-        Public Overloads Sub SliceFilesAsync(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO, ByVal userState As Object)
+        Public Overloads Sub SliceFilesAsync(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO, ByVal userState As Object)
             If (Me.onBeginSliceFilesDelegate Is Nothing) Then
                 Me.onBeginSliceFilesDelegate = AddressOf Me.OnBeginSliceFiles
             End If
@@ -718,12 +718,12 @@ Namespace SAM01200ServiceRef
         ''' This takes the same parameter shape as SliceFiles but reaches a separate service
         ''' operation.
         ''' </summary>
-        Public Sub SaveImage(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.SaveImage
+        Public Sub SaveImage(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.SaveImage
             MyBase.Channel.SaveImage(pcUpdateBy, poSlice)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSaveImage(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSaveImage
+        Public Function BeginSaveImage(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.BeginSaveImage
             Return MyBase.Channel.BeginSaveImage(pcUpdateBy, poSlice, callback, asyncState)
         End Function
         
@@ -735,8 +735,8 @@ Namespace SAM01200ServiceRef
         Private Function OnBeginSaveImage(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
             Dim pcUpdateBy As String
             pcUpdateBy = CType(inValues(0),String)
-            Dim poSlice As SAM01200Common.SliceDTO
-            poSlice = CType(inValues(1),SAM01200Common.SliceDTO)
+            Dim poSlice As SliceDTO
+            poSlice = CType(inValues(1),SliceDTO)
             Return Me.BeginSaveImage(pcUpdateBy, poSlice, callback, asyncState)
         End Function
         
@@ -755,11 +755,11 @@ Namespace SAM01200ServiceRef
             End If
         End Sub
         
-        Public Overloads Sub SaveImageAsync(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO)
+        Public Overloads Sub SaveImageAsync(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO)
             Me.SaveImageAsync(pcUpdateBy, poSlice, Nothing)
         End Sub
         
-        Public Overloads Sub SaveImageAsync(ByVal pcUpdateBy As String, ByVal poSlice As SAM01200Common.SliceDTO, ByVal userState As Object)
+        Public Overloads Sub SaveImageAsync(ByVal pcUpdateBy As String, ByVal poSlice As SliceDTO, ByVal userState As Object)
             If (Me.onBeginSaveImageDelegate Is Nothing) Then
                 Me.onBeginSaveImageDelegate = AddressOf Me.OnBeginSaveImage
             End If
@@ -775,7 +775,7 @@ Namespace SAM01200ServiceRef
         ''' <summary>
         ''' The image is returned as a list of SliceDTO for the given user, not as a single object.
         ''' </summary>
-        Public Function GetImage(ByVal pcUserId As String) As System.Collections.Generic.List(Of SAM01200Common.SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.GetImage
+        Public Function GetImage(ByVal pcUserId As String) As System.Collections.Generic.List(Of SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.GetImage
             Return MyBase.Channel.GetImage(pcUserId)
         End Function
         
@@ -785,7 +785,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndGetImage(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of SAM01200Common.SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndGetImage
+        Public Function EndGetImage(ByVal result As System.IAsyncResult) As System.Collections.Generic.List(Of SliceDTO) Implements SAM01200Front.SAM01200ServiceRef.ISAM01200Service.EndGetImage
             Return MyBase.Channel.EndGetImage(result)
         End Function
         
@@ -796,7 +796,7 @@ Namespace SAM01200ServiceRef
         End Function
         
         Private Function OnEndGetImage(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As System.Collections.Generic.List(Of SAM01200Common.SliceDTO)
+            Dim retVal As System.Collections.Generic.List(Of SliceDTO)
             retVal = Me.EndGetImage(result)
             Return New Object() {retVal}
         End Function
