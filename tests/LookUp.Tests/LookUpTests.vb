@@ -20,6 +20,8 @@ Public Class LookUpHost
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(LookUpHost).Assembly.Location)
+        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
+        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
         ' LookupForm.BPL00100 (first commit) leaves each streamed reply open, and Mono keeps two connections a host.
         Net.ServicePointManager.DefaultConnectionLimit = 16
         Cleanup()
