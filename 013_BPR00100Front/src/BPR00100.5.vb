@@ -10,7 +10,6 @@ Imports Telerik.WinControls.UI
 Partial Public Class BPR00100
     Inherits R_FrontEnd.R_FormBase
 
-    Private Property CLS As CrystalClass
 
 #Region "Initial Local Variable For Lookup"
 

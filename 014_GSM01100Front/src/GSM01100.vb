@@ -274,7 +274,7 @@ Public Class GSM01100
         ' Company, user and language are stamped on the record just before it is sent to
         ' Svc_R_Save.
         With loRec
-            ._CPROPERTY_ID = VAR_CCOMP_ID
+            ._CPROPERTY_ID = cmbProperty.SelectedValue
             ._CCOMPANY_ID = VAR_CCOMP_ID
             ._CUSER_ID = VAR_CUSER_ID
             ._CLANG_ID = VAR_CLANG_ID
@@ -294,7 +294,7 @@ Public Class GSM01100
         Try
             ' Only the transaction code is taken from the passed entity. Property and language
             ' come from this form's fields.
-            loRtn = loService.Svc_R_GetRecord(New GSM01100ServiceRef.GSM01100DTO With {._CPROPERTY_ID = VAR_CCOMP_ID, ._CTRANSACTION_CODE = loRecValid._CTRANSACTION_CODE, ._CLANG_ID = VAR_CLANG_ID})
+            loRtn = loService.Svc_R_GetRecord(New GSM01100ServiceRef.GSM01100DTO With {._CPROPERTY_ID = cmbProperty.SelectedValue, ._CTRANSACTION_CODE = loRecValid._CTRANSACTION_CODE, ._CLANG_ID = VAR_CLANG_ID})
             poEntityResult = loRtn
         Catch ex As FaultException(Of R_ServiceExceptions)
             loEx.ErrorList.AddRange(ex.Detail.Exceptions)

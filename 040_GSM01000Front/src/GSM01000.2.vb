@@ -50,7 +50,7 @@ Partial Public Class GSM01000
             loClient = R_ServiceClientWrapper.R_GetServiceClient(Of IGSM01000Service, GSM01000ServiceClient)(e_ServiceClientType.Normal, cServiceName)
             ' Generate is offered only while no transaction in this company has used numbering
             ' yet; once any has, the button stays hidden for the whole session.
-            btnGenerate.Visible = Not loClient.NumberingHasUsedInTransaction(lcCompId)
+            btnGenerate.Visible = Not loClient.NumberingHasUsedInTransaction(cmbProperty.SelectedValue)
 
         Catch ex As Exception
             loEx.Add(ex)

@@ -26,7 +26,7 @@ Public Class GSM01000DeptList
                 Me.txtTransactionName.Text = poParameter._cTransactionName
                 ' The restrict flag is read from the service per company and transaction code. It
                 ' is set only when a parameter was passed.
-                Me.chkRestrict.Checked = loServiceGSM01000.getRestrictFlag(R_FrontEnd.R_GlobalVar.CompId, Me.txtTransactionCode.Text)
+                Me.chkRestrict.Checked = loServiceGSM01000.getRestrictFlag(poParameter._CPROPERTY_ID, Me.txtTransactionCode.Text)
                 GCPROPERTY_ID = poParameter._CPROPERTY_ID
             End If
             ' Any failure loading the tree is collected and rethrown below, so the caller sees it.

@@ -118,7 +118,7 @@ Partial Class GSM01010
         GridViewDecimalColumn1.R_ThousandsSeparator = False
         GridViewDecimalColumn1.Width = 150
         GridViewComboBoxColumn1.DataSource = Me.bsCmbPeriodNo
-        GridViewComboBoxColumn1.DisplayMember = "cDescription"
+        GridViewComboBoxColumn1.DisplayMember = "CDESC"
         GridViewComboBoxColumn1.FieldName = "_cPeriodNo"
         GridViewComboBoxColumn1.HeaderText = "_cPeriodNo"
         GridViewComboBoxColumn1.MinWidth = 150

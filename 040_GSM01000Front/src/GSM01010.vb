@@ -314,7 +314,7 @@ Public Class GSM01010
             If CType(bsDetail.Current, GSM01010DTO)._lDeptMode Then
                 If String.IsNullOrEmpty(poGridCellCollection("_cDeptCode").Value) = True Then
                     loEx.Add(R_Utility.R_GetError(GetType(GSM01000FrontResources.Resources_Dummy_Class), "PS049"))
-                ElseIf loServiceClient.cekDeptMode(New GSM01010DTO With {._cCompanyId = lcCompId, ._cDeptCode = poGridCellCollection("_cDeptCode").Value}) = False And CType(bsDetail.Current, GSM01010DTO)._lDeptMode = True Then
+                ElseIf loServiceClient.cekDeptMode(New GSM01010DTO With {._cCompanyId = lcCompId, ._CPROPERTY_ID = GCPROPERTY_ID, ._cDeptCode = poGridCellCollection("_cDeptCode").Value}) = False And CType(bsDetail.Current, GSM01010DTO)._lDeptMode = True Then
                     loEx.Add(R_Utility.R_GetError(GetType(GSM01000FrontResources.Resources_Dummy_Class), "PS052"))
                 End If
             End If

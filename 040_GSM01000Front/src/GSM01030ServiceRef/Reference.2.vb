@@ -86,7 +86,7 @@ Namespace GSM01030ServiceRef
         
         Public Event dummy1Completed As System.EventHandler(Of System.ComponentModel.AsyncCompletedEventArgs)
         
-        Public Function Svc_R_GetRecord(ByVal poEntity As GSM01000Common.GSM01030ParamDTO) As GSM01000Common.GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Svc_R_GetRecord
+        Public Function Svc_R_GetRecord(ByVal poEntity As GSM01030ParamDTO) As GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Svc_R_GetRecord
             ' Blocks the calling thread until the reply arrives, and a server fault or lost
             ' connection is thrown here. After a communication failure the channel is faulted, so
             ' this client has to be aborted and replaced.
@@ -94,24 +94,24 @@ Namespace GSM01030ServiceRef
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_GetRecord(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.BeginSvc_R_GetRecord
+        Public Function BeginSvc_R_GetRecord(ByVal poEntity As GSM01030ParamDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.BeginSvc_R_GetRecord
             Return MyBase.Channel.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As GSM01000Common.GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.EndSvc_R_GetRecord
+        Public Function EndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.EndSvc_R_GetRecord
             Return MyBase.Channel.EndSvc_R_GetRecord(result)
         End Function
         
         Private Function OnBeginSvc_R_GetRecord(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
             ' Index 0 is the entity packed by Svc_R_GetRecordAsync; the order of that array and
             ' these reads must stay in step.
-            Dim poEntity As GSM01000Common.GSM01030ParamDTO = CType(inValues(0),GSM01000Common.GSM01030ParamDTO)
+            Dim poEntity As GSM01030ParamDTO = CType(inValues(0),GSM01030ParamDTO)
             Return Me.BeginSvc_R_GetRecord(poEntity, callback, asyncState)
         End Function
         
         Private Function OnEndSvc_R_GetRecord(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As GSM01000Common.GSM01030ParamDTO = Me.EndSvc_R_GetRecord(result)
+            Dim retVal As GSM01030ParamDTO = Me.EndSvc_R_GetRecord(result)
             ' A one-element array, so the completion event args can hand the reply back as their
             ' first result.
             Return New Object() {retVal}
@@ -130,11 +130,11 @@ Namespace GSM01030ServiceRef
         ''' <summary>
         ''' Same as the overload below with no user state.
         ''' </summary>
-        Public Sub Svc_R_GetRecordAsync(ByVal poEntity As GSM01000Common.GSM01030ParamDTO)
+        Public Sub Svc_R_GetRecordAsync(ByVal poEntity As GSM01030ParamDTO)
             Me.Svc_R_GetRecordAsync(poEntity, Nothing)
         End Sub
         
-        Public Sub Svc_R_GetRecordAsync(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal userState As Object)
+        Public Sub Svc_R_GetRecordAsync(ByVal poEntity As GSM01030ParamDTO, ByVal userState As Object)
             ' The delegates are built once per client and reused by later calls.
             If (Me.onBeginSvc_R_GetRecordDelegate Is Nothing) Then
                 Me.onBeginSvc_R_GetRecordDelegate = AddressOf Me.OnBeginSvc_R_GetRecord
@@ -150,22 +150,22 @@ Namespace GSM01030ServiceRef
             MyBase.InvokeAsync(Me.onBeginSvc_R_GetRecordDelegate, New Object() {poEntity}, Me.onEndSvc_R_GetRecordDelegate, Me.onSvc_R_GetRecordCompletedDelegate, userState)
         End Sub
         
-        Public Function Svc_R_Save(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode) As GSM01000Common.GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Svc_R_Save
+        Public Function Svc_R_Save(ByVal poEntity As GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode) As GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Svc_R_Save
             Return MyBase.Channel.Svc_R_Save(poEntity, poCRUDMode)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_Save(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.BeginSvc_R_Save
+        Public Function BeginSvc_R_Save(ByVal poEntity As GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.BeginSvc_R_Save
             Return MyBase.Channel.BeginSvc_R_Save(poEntity, poCRUDMode, callback, asyncState)
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As GSM01000Common.GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.EndSvc_R_Save
+        Public Function EndSvc_R_Save(ByVal result As System.IAsyncResult) As GSM01030ParamDTO Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.EndSvc_R_Save
             Return MyBase.Channel.EndSvc_R_Save(result)
         End Function
         
         Private Function OnBeginSvc_R_Save(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As GSM01000Common.GSM01030ParamDTO = CType(inValues(0),GSM01000Common.GSM01030ParamDTO)
+            Dim poEntity As GSM01030ParamDTO = CType(inValues(0),GSM01030ParamDTO)
             ' Index 1 must be the mode, as packed by Svc_R_SaveAsync. Swapping the two array
             ' entries makes these casts throw InvalidCastException at run time.
             Dim poCRUDMode As R_Common.eCRUDMode = CType(inValues(1),R_Common.eCRUDMode)
@@ -173,7 +173,7 @@ Namespace GSM01030ServiceRef
         End Function
         
         Private Function OnEndSvc_R_Save(ByVal result As System.IAsyncResult) As Object()
-            Dim retVal As GSM01000Common.GSM01030ParamDTO = Me.EndSvc_R_Save(result)
+            Dim retVal As GSM01030ParamDTO = Me.EndSvc_R_Save(result)
             Return New Object() {retVal}
         End Function
         
@@ -184,11 +184,11 @@ Namespace GSM01030ServiceRef
             End If
         End Sub
         
-        Public Sub Svc_R_SaveAsync(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode)
+        Public Sub Svc_R_SaveAsync(ByVal poEntity As GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode)
             Me.Svc_R_SaveAsync(poEntity, poCRUDMode, Nothing)
         End Sub
         
-        Public Sub Svc_R_SaveAsync(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
+        Public Sub Svc_R_SaveAsync(ByVal poEntity As GSM01030ParamDTO, ByVal poCRUDMode As R_Common.eCRUDMode, ByVal userState As Object)
             If (Me.onBeginSvc_R_SaveDelegate Is Nothing) Then
                 Me.onBeginSvc_R_SaveDelegate = AddressOf Me.OnBeginSvc_R_Save
             End If
@@ -205,12 +205,12 @@ Namespace GSM01030ServiceRef
         ''' <summary>
         ''' Returns nothing, so success is only the absence of an exception.
         ''' </summary>
-        Public Sub Svc_R_Delete(ByVal poEntity As GSM01000Common.GSM01030ParamDTO) Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Svc_R_Delete
+        Public Sub Svc_R_Delete(ByVal poEntity As GSM01030ParamDTO) Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Svc_R_Delete
             MyBase.Channel.Svc_R_Delete(poEntity)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function BeginSvc_R_Delete(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.BeginSvc_R_Delete
+        Public Function BeginSvc_R_Delete(ByVal poEntity As GSM01030ParamDTO, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.BeginSvc_R_Delete
             Return MyBase.Channel.BeginSvc_R_Delete(poEntity, callback, asyncState)
         End Function
         
@@ -220,7 +220,7 @@ Namespace GSM01030ServiceRef
         End Sub
         
         Private Function OnBeginSvc_R_Delete(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poEntity As GSM01000Common.GSM01030ParamDTO = CType(inValues(0),GSM01000Common.GSM01030ParamDTO)
+            Dim poEntity As GSM01030ParamDTO = CType(inValues(0),GSM01030ParamDTO)
             Return Me.BeginSvc_R_Delete(poEntity, callback, asyncState)
         End Function
         
@@ -240,11 +240,11 @@ Namespace GSM01030ServiceRef
             End If
         End Sub
         
-        Public Sub Svc_R_DeleteAsync(ByVal poEntity As GSM01000Common.GSM01030ParamDTO)
+        Public Sub Svc_R_DeleteAsync(ByVal poEntity As GSM01030ParamDTO)
             Me.Svc_R_DeleteAsync(poEntity, Nothing)
         End Sub
         
-        Public Sub Svc_R_DeleteAsync(ByVal poEntity As GSM01000Common.GSM01030ParamDTO, ByVal userState As Object)
+        Public Sub Svc_R_DeleteAsync(ByVal poEntity As GSM01030ParamDTO, ByVal userState As Object)
             If (Me.onBeginSvc_R_DeleteDelegate Is Nothing) Then
                 Me.onBeginSvc_R_DeleteDelegate = AddressOf Me.OnBeginSvc_R_Delete
             End If
@@ -261,12 +261,12 @@ Namespace GSM01030ServiceRef
         ''' Sends the whole list in one request. Nothing comes back, so failure shows only as an
         ''' exception.
         ''' </summary>
-        Public Sub dummy1(ByVal poPar As System.Collections.Generic.List(Of GSM01000Common.GSM01030CmbDTO)) Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.dummy1
+        Public Sub dummy1(ByVal poPar As System.Collections.Generic.List(Of GSM01030CmbDTO)) Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.dummy1
             MyBase.Channel.dummy1(poPar)
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function Begindummy1(ByVal poPar As System.Collections.Generic.List(Of GSM01000Common.GSM01030CmbDTO), ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Begindummy1
+        Public Function Begindummy1(ByVal poPar As System.Collections.Generic.List(Of GSM01030CmbDTO), ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult Implements GSM01000Front.GSM01030ServiceRef.IGSM01030Service.Begindummy1
             Return MyBase.Channel.Begindummy1(poPar, callback, asyncState)
         End Function
         
@@ -276,7 +276,7 @@ Namespace GSM01030ServiceRef
         End Sub
         
         Private Function OnBegindummy1(ByVal inValues() As Object, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-            Dim poPar As System.Collections.Generic.List(Of GSM01000Common.GSM01030CmbDTO) = CType(inValues(0),System.Collections.Generic.List(Of GSM01000Common.GSM01030CmbDTO))
+            Dim poPar As System.Collections.Generic.List(Of GSM01030CmbDTO) = CType(inValues(0),System.Collections.Generic.List(Of GSM01030CmbDTO))
             Return Me.Begindummy1(poPar, callback, asyncState)
         End Function
         
@@ -295,11 +295,11 @@ Namespace GSM01030ServiceRef
             End If
         End Sub
         
-        Public Sub dummy1Async(ByVal poPar As System.Collections.Generic.List(Of GSM01000Common.GSM01030CmbDTO))
+        Public Sub dummy1Async(ByVal poPar As System.Collections.Generic.List(Of GSM01030CmbDTO))
             Me.dummy1Async(poPar, Nothing)
         End Sub
         
-        Public Sub dummy1Async(ByVal poPar As System.Collections.Generic.List(Of GSM01000Common.GSM01030CmbDTO), ByVal userState As Object)
+        Public Sub dummy1Async(ByVal poPar As System.Collections.Generic.List(Of GSM01030CmbDTO), ByVal userState As Object)
             If (Me.onBegindummy1Delegate Is Nothing) Then
                 Me.onBegindummy1Delegate = AddressOf Me.OnBegindummy1
             End If
