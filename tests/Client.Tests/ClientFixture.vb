@@ -15,6 +15,8 @@ Public Class ClientFixture
     Private ReadOnly _Process As Process
 
     Public Sub New()
+        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
+        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('CLT', 'Client test', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('CLT', 'admin', 'ADMIN');" &
