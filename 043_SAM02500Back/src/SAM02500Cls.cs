@@ -1,6 +1,5 @@
 using R_BackEnd;
 using R_Common;
-using R_CommonFrontBackAPI;
 using SAM02500Common;
 using System;
 using System.Collections.Generic;
@@ -57,7 +56,7 @@ namespace SAM02500Back
 					lcQuery += "WHERE ";
 					lcQuery += "CCOMPANY_ID = N'{2}' AND CEMAIL_ID = N'{3}'";
 					lcQuery = string.Format(lcQuery, 
-						loData.LFLAG_ERROR,
+						loData.LFLAG_ERROR ? 1 : 0,
 						"",
 						EscapeSql(loData.CCOMPANY_ID), 
 						EscapeSql(loData.CEMAIL_ID)
