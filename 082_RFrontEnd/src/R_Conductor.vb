@@ -159,7 +159,8 @@ Public Class R_Conductor
                  Dim loResult As Object = Nothing
                  If R_BindingSource IsNot Nothing Then R_BindingSource.EndEdit()
                  RaiseEvent R_Validation(loEntity, leMode, llCancel)
-                 If llCancel Then Exit Sub
+                 ' A screen may only mark its fields on the error provider.
+                 If llCancel OrElse (_ErrorProvider IsNot Nothing AndAlso _Controls.Any(Function(c) _ErrorProvider.GetError(c) <> "")) Then Exit Sub
                  RaiseEvent R_Saving(loEntity, leMode)
                  RaiseEvent R_ServiceSave(loEntity, leMode, loResult)
                  If leMode = e_Mode.Edit Then _LockUnlock(R_eLockUnlock.Unlock, loEntity)

@@ -100,10 +100,11 @@ Public Class SAM02600Test
             Assert.Null(Stored("ZP1"))
             Assert.Equal({"MSG01", "PAY01"}, Column(loGrid, "_CPLATFORM_ID"))
 
-            ' an empty ID is marked with the screen's message
+            ' an empty ID is marked with the screen's message and not saved
             Click(loForm, "btnAdd")
             Click(loForm, "btnSave")
             Assert.Equal("Platform ID is required.", Member(Of ErrorProvider)(loForm, "errProvider").GetError(Member(Of Control)(loForm, "txtPlatformId")))
+            Assert.Equal(0L, CLng(SamaFixture.Scalar("SELECT COUNT(*) FROM SAB_PLATFORM WHERE CPLATFORM_ID = ''")))
         End Sub))
     End Sub
 End Class
