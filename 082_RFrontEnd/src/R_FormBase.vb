@@ -1,4 +1,5 @@
 Imports System.ServiceModel
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("R_Client")>
 
 ''' <summary>
 ''' Base of every screen: a program, pop-up, lookup, detail or docked form. It receives its

@@ -80,6 +80,7 @@ Public Class MainForm
         End Try
         If loForm Is Nothing Then Throw New InvalidOperationException(String.Format(_Msg("_NotAvailable"), poProgram.CPROGRAM_ID))
         loForm.Text = poProgram.CPROGRAM_ID & " - " & poProgram.CPROGRAM_NAME
+        loForm._Access = poProgram.CBUTTON_ACCESS
         loForm.StartPosition = FormStartPosition.WindowsDefaultLocation
         loForm.Show()
         Return loForm

@@ -152,12 +152,14 @@ Public Class SAM02400Test
     Implements IClassFixture(Of SamaFixture)
 
     <Fact>
-    Public Sub SAM02400_lists_and_checks_the_SMTP_id_on_leaving_the_box()
+    Public Sub SAM02400_lists_gives_the_menu_access_and_checks_the_SMTP_id_on_leaving_the_box()
         SamaFixture.Execute("INSERT INTO SAM_SMTP_TYPE (CCOMPANY_ID, CSMTP_TYPE_ID, CSMTP_ID, CSMTP_TYPE_DESCRIPTION) VALUES ('SMA', 'ZT1', 'SMTP01', 'First'), ('SMA', 'ZT2', 'SMTP02', 'Second')")
         WithBoxes(DialogResult.OK, Sub() InProgram("SAM02400", Sub(loForm)
             Dim loGrid = Member(Of R_RadGridView)(loForm, "gvType")
             Assert.Equal({"ZT1 SMTP01", "ZT2 SMTP02"}, Column(loGrid, "_CSMTP_TYPE_ID").Zip(Column(loGrid, "_CSMTP_ID"), Function(a, b) a & " " & b))
 
+            ' the menu gives this program the access "U" only
+            Assert.False(Member(Of Control)(loForm, "R_Add1").Enabled OrElse Member(Of Control)(loForm, "R_Delete1").Enabled)
             Click(loForm, "R_Edit1")
             Dim loBox = Member(Of Control)(loForm, "txtSMTPId")
             loBox.Text = "ZNONE"

@@ -27,7 +27,7 @@ Public Class SamaFixture
         Execute("INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SMA', 'admin', 'ADMIN')")
         Execute("INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('SMA', 'CONCURRENT USER', 5, 30)")
         For Each lcProgram In {"SAM02600", "SAM02400", "GSM00100", "SAM02500", "SAM02300", "SAM01700", "SAI00100"}
-            Execute("INSERT INTO SAM_MENU_PROGRAM (CCOMPANY_ID, CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS) VALUES ('SMA', 'ADMIN', '" & lcProgram & "', 'A,U,D')")
+            Execute("INSERT INTO SAM_MENU_PROGRAM (CCOMPANY_ID, CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS) VALUES ('SMA', 'ADMIN', '" & lcProgram & "', '" & If(lcProgram = "SAM02400", "U", "A,U,D") & "')")
         Next
         Dim lcBaseAddress As String = "127.0.0.1:" & (8660 + Threading.Interlocked.Increment(_Count) - 1) & "/"
         Dim lcBin As String = Path.GetDirectoryName(GetType(SamaFixture).Assembly.Location)
