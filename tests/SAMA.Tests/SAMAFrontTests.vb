@@ -68,9 +68,9 @@ Public MustInherit Class ScreenTest
 
 End Class
 
+<Collection("SAMA screens")>
 Public Class SAM02600Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub SAM02600_lists_adds_edits_with_lock_and_deletes_platforms()
@@ -109,9 +109,9 @@ Public Class SAM02600Test
     End Sub
 End Class
 
+<Collection("SAMA screens")>
 Public Class GSM00100Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub GSM00100_lists_sends_a_test_mail_and_refuses_to_delete_a_setting_in_use()
@@ -147,9 +147,9 @@ Public Class GSM00100Test
     End Sub
 End Class
 
+<Collection("SAMA screens")>
 Public Class SAM02400Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub SAM02400_lists_gives_the_menu_access_and_checks_the_SMTP_id_on_leaving_the_box()
@@ -175,9 +175,9 @@ Public Class SAM02400Test
     End Sub
 End Class
 
+<Collection("SAMA screens")>
 Public Class SAM02500Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub SAM02500_lists_failed_mails_and_reprocesses_one()
@@ -199,9 +199,9 @@ Public Class SAM02500Test
     End Sub
 End Class
 
+<Collection("SAMA screens")>
 Public Class SAM02300Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub SAM02300_lists_the_users_reports_and_fetches_one_file()
@@ -219,9 +219,9 @@ Public Class SAM02300Test
     End Sub
 End Class
 
+<Collection("SAMA screens")>
 Public Class SAM01700Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub SAM01700_lists_the_companys_access_history()
@@ -236,9 +236,9 @@ Public Class SAM01700Test
     End Sub
 End Class
 
+<Collection("SAMA screens")>
 Public Class SAI00100Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub SAI00100_searches_by_filters_and_clears_a_time_range()
@@ -269,9 +269,9 @@ Public Class SAI00100Test
     End Sub
 End Class
 
+<Collection("SAMA screens")>
 Public Class SAM02100Test
     Inherits ScreenTest
-    Implements IClassFixture(Of SamaFixture)
 
     <Fact>
     Public Sub SAM02100_ViewTemplate_loads_a_template_with_its_image_and_its_result_saves_through_saveData()

@@ -3,20 +3,22 @@ Imports System.IO
 Imports System.Text.RegularExpressions
 Imports R_BackEnd
 
-' Each screen's test class starts its own host (IClassFixture), one class after the other.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' The SAM-A screens' company SMA (licensed, admin with access to the screens) and a host of its
-''' own (SamaTestHost.exe on port 8660, 8661, ... one a test class), to which the client's service
-''' address is pointed: the connections that an earlier screen's unread streamed replies hold stay
-''' with the earlier address.
+''' own (SamaTestHost.exe on port 8660), to which the client's service address is pointed; the
+''' screen test classes share it.
 ''' </summary>
+<CollectionDefinition("SAMA screens")>
+Public Class SamaScreens
+    Implements ICollectionFixture(Of SamaFixture)
+End Class
+
 Public Class SamaFixture
     Implements IDisposable
 
     Public Const COMPANY As String = "SMA"
-    Private Shared _Count As Integer
     Private ReadOnly _Process As Process
 
     Public Sub New()
@@ -29,7 +31,7 @@ Public Class SamaFixture
         For Each lcProgram In {"SAM02600", "SAM02400", "GSM00100", "SAM02500", "SAM02300", "SAM01700", "SAI00100"}
             Execute("INSERT INTO SAM_MENU_PROGRAM (CCOMPANY_ID, CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS) VALUES ('SMA', 'ADMIN', '" & lcProgram & "', '" & If(lcProgram = "SAM02400", "U", "A,U,D") & "')")
         Next
-        Dim lcBaseAddress As String = "127.0.0.1:" & (8660 + Threading.Interlocked.Increment(_Count) - 1) & "/"
+        Dim lcBaseAddress As String = "127.0.0.1:8660/"
         Dim lcBin As String = Path.GetDirectoryName(GetType(SamaFixture).Assembly.Location)
         File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "SamaTestHost.exe"), True)
         File.WriteAllText(Path.Combine(lcBin, "SamaTestHost.exe.config"),
