@@ -152,7 +152,7 @@ Public Class SAM02400Test
     Inherits ScreenTest
 
     <Fact>
-    Public Sub SAM02400_lists_gives_the_menu_access_and_checks_the_SMTP_id_on_leaving_the_box()
+    Public Sub SAM02400_lists_gives_the_menu_access_checks_and_looks_up_the_SMTP_id()
         SamaFixture.Execute("INSERT INTO SAM_SMTP_TYPE (CCOMPANY_ID, CSMTP_TYPE_ID, CSMTP_ID, CSMTP_TYPE_DESCRIPTION) VALUES ('SMA', 'ZT1', 'SMTP01', 'First'), ('SMA', 'ZT2', 'SMTP02', 'Second')")
         WithBoxes(DialogResult.OK, Sub() InProgram("SAM02400", Sub(loForm)
             Dim loGrid = Member(Of R_RadGridView)(loForm, "gvType")
@@ -168,6 +168,20 @@ Public Class SAM02400Test
             loBox.Text = "SMTP02"
             loForm.GetType().GetMethod("txtSMTPId_LostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, {loBox, EventArgs.Empty})
             Assert.Equal("", Member(Of ErrorProvider)(loForm, "errProvider").GetError(loBox))
+            ' the SMTP lookup (GSM00100) gives back the row chosen there
+            Using loLookUp As New Timer With {.Interval = 50}
+                AddHandler loLookUp.Tick, Sub()
+                                              Dim loDialog = Application.OpenForms.OfType(Of GSM00100Front.GSM00100).FirstOrDefault(Function(f) f.Visible)
+                                              If loDialog Is Nothing Then Exit Sub
+                                              loLookUp.Stop()
+                                              Dim loRows = Member(Of BindingSource)(loDialog, "bsGrid")
+                                              loRows.Position = loRows.List.Cast(Of Object).ToList().FindIndex(Function(x) CStr(CallByName(x, "_CSMTP_ID", CallType.Get)) = "SMTP01")
+                                              Member(Of R_ReturnLookUpAndFind)(loDialog, "pnlLookup").R_OKButton.PerformClick()
+                                          End Sub
+                loLookUp.Start()
+                Click(loForm, "btnLookupSMTP")
+            End Using
+            Assert.Equal("SMTP01", loBox.Text)
             Click(loForm, "R_Cancel1")
             ' the screen shows its (empty) error list on each leaving; R_FrontEnd shows it as an empty box
             Assert.All(_Boxes, Sub(x) Assert.Equal("", x))
