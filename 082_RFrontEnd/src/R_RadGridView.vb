@@ -127,6 +127,8 @@ Public Class R_RadGridView
 
     Friend Overridable Sub _Fill(poList As Object)
         If _Source IsNot Nothing Then
+            ' Mono's grid keeps the old position into a shorter new list and fails on it
+            If _Source.Count > 0 Then _Source.Position = 0
             _Source.DataSource = poList
         Else
             MasterTemplate.DataSource = poList

@@ -44,6 +44,22 @@ Public MustInherit Class ScreenTest
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Runs the action while a timer hands the first form of type T that shows to poAnswer.
+    ''' </summary>
+    Protected Shared Sub WithDialog(Of T As Form)(poAnswer As Action(Of T), poAction As Action)
+        Using loTimer As New Timer With {.Interval = 50}
+            AddHandler loTimer.Tick, Sub()
+                                         Dim loDialog = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                                         If loDialog Is Nothing Then Exit Sub
+                                         loTimer.Stop()
+                                         poAnswer(loDialog)
+                                     End Sub
+            loTimer.Start()
+            poAction()
+        End Using
+    End Sub
+
     Protected Shared Function Member(Of T)(poForm As Form, pcName As String) As T
         Return CType(poForm.GetType().GetProperty(pcName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(poForm), T)
     End Function
@@ -169,18 +185,11 @@ Public Class SAM02400Test
             loForm.GetType().GetMethod("txtSMTPId_LostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, {loBox, EventArgs.Empty})
             Assert.Equal("", Member(Of ErrorProvider)(loForm, "errProvider").GetError(loBox))
             ' the SMTP lookup (GSM00100) gives back the row chosen there
-            Using loLookUp As New Timer With {.Interval = 50}
-                AddHandler loLookUp.Tick, Sub()
-                                              Dim loDialog = Application.OpenForms.OfType(Of GSM00100Front.GSM00100).FirstOrDefault(Function(f) f.Visible)
-                                              If loDialog Is Nothing Then Exit Sub
-                                              loLookUp.Stop()
-                                              Dim loRows = Member(Of BindingSource)(loDialog, "bsGrid")
-                                              loRows.Position = loRows.List.Cast(Of Object).ToList().FindIndex(Function(x) CStr(CallByName(x, "_CSMTP_ID", CallType.Get)) = "SMTP01")
-                                              Member(Of R_ReturnLookUpAndFind)(loDialog, "pnlLookup").R_OKButton.PerformClick()
-                                          End Sub
-                loLookUp.Start()
-                Click(loForm, "btnLookupSMTP")
-            End Using
+            WithDialog(Of GSM00100Front.GSM00100)(Sub(loDialog)
+                                                      Dim loRows = Member(Of BindingSource)(loDialog, "bsGrid")
+                                                      loRows.Position = loRows.List.Cast(Of Object).ToList().FindIndex(Function(x) CStr(CallByName(x, "_CSMTP_ID", CallType.Get)) = "SMTP01")
+                                                      Member(Of R_ReturnLookUpAndFind)(loDialog, "pnlLookup").R_OKButton.PerformClick()
+                                                  End Sub, Sub() Click(loForm, "btnLookupSMTP"))
             Assert.Equal("SMTP01", loBox.Text)
             Click(loForm, "R_Cancel1")
             ' the screen shows its (empty) error list on each leaving; R_FrontEnd shows it as an empty box
@@ -194,12 +203,12 @@ Public Class SAM02500Test
     Inherits ScreenTest
 
     <Fact>
-    Public Sub SAM02500_lists_failed_mails_and_reprocesses_one()
+    Public Sub SAM02500_lists_failed_mails_reprocesses_shows_and_deletes_one()
         For Each lcId In {"ZE1", "ZE2"}
             SamaFixture.Execute("INSERT INTO GST_EMAIL_OUTBOX (CEMAIL_ID, CEMAIL_TO, CEMAIL_SUBJECT, CEMAIL_BODY, CCOMPANY_ID, CUSER_ID, CPROGRAM_ID, LFLAG_PRIORITY, LFLAG_HTML, LFLAG_ACTIVE, " &
                                 "LFLAG_ERROR, CERROR_MESSAGE, CPROCESS_DATE, CVALID_UNTIL) VALUES ('" & lcId & "', 'a@localhost', 'Subject " & lcId & "', '<p>body</p>', 'SMA', 'admin', 'SAM02500', 0, 1, 1, 1, 'refused', '20240301', '20991231')")
         Next
-        WithBoxes(DialogResult.OK, Sub() InProgram("SAM02500", Sub(loForm)
+        WithBoxes(DialogResult.Yes, Sub() InProgram("SAM02500", Sub(loForm)
             Dim loGrid = Member(Of R_RadGridView)(loForm, "gvOutbox")
             Assert.Equal({"ZE1", "ZE2"}, Column(loGrid, "_CEMAIL_ID"))
             Assert.Equal("refused", CStr(loGrid.Rows(0).Cells("_CERROR_MESSAGE").Value))
@@ -209,6 +218,20 @@ Public Class SAM02500Test
             Click(loForm, "btnReprocess")
             Assert.False(CBool(SamaFixture.Scalar("SELECT LFLAG_ERROR FROM GST_EMAIL_OUTBOX WHERE CEMAIL_ID = 'ZE2'")))
             Assert.Equal({"ZE1"}, Column(loGrid, "_CEMAIL_ID"))
+
+            ' the chosen mail shows with its user's name and its body in ViewTemplate, and is deleted
+            loGrid.CurrentRow = loGrid.Rows(0)
+            Application.DoEvents()
+            Assert.Equal("ZE1", Member(Of Control)(loForm, "txtEmailId").Text)
+            Assert.NotEqual("", Member(Of Control)(loForm, "txtUsername").Text)
+            Dim lcBody As String = Nothing
+            WithDialog(Of SAM02500Front.ViewTemplate)(Sub(loView)
+                                                          lcBody = CStr(CallByName(loView.GetType().GetField("_Editor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loView), "Html", CallType.Get))
+                                                          loView.Close()
+                                                      End Sub, Sub() Click(loForm, "btnEmailBody"))
+            Assert.Contains("body", lcBody)
+            Click(loForm, "btnDelete")
+            Assert.Null(SamaFixture.Scalar("SELECT CEMAIL_ID FROM GST_EMAIL_OUTBOX WHERE CEMAIL_ID = 'ZE1'"))
         End Sub))
     End Sub
 End Class
