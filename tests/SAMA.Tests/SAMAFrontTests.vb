@@ -47,10 +47,10 @@ Public MustInherit Class ScreenTest
     ''' <summary>
     ''' Runs the action while a timer hands the first form of type T that shows to poAnswer.
     ''' </summary>
-    Protected Shared Sub WithDialog(Of T As Form)(poAnswer As Action(Of T), poAction As Action)
+    Protected Shared Sub WithDialog(Of T As Form)(poAnswer As Action(Of T), poAction As Action, Optional poWhich As Func(Of T, Boolean) = Nothing)
         Using loTimer As New Timer With {.Interval = 50}
             AddHandler loTimer.Tick, Sub()
-                                         Dim loDialog = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                                         Dim loDialog = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (poWhich Is Nothing OrElse poWhich(f)))
                                          If loDialog Is Nothing Then Exit Sub
                                          loTimer.Stop()
                                          poAnswer(loDialog)
@@ -241,9 +241,10 @@ Public Class SAM02300Test
     Inherits ScreenTest
 
     <Fact>
-    Public Sub SAM02300_lists_the_users_reports_and_fetches_one_file()
+    Public Sub SAM02300_lists_the_users_reports_fetches_views_and_deletes_one()
         SamaFixture.Execute("INSERT INTO SAM_REPORT (CREPORT_GUID, CCOMPANY_ID, CUSER_ID, CPROGRAM_ID, CREPORT_NAME, CREPORT_EXTENSION, IREPORT_STATUS, DREPORT_PROCESS_DATE, OREPORT_FILE) VALUES " &
-                            "('ZR1', 'SMA', 'admin', 'SAM02500', 'Zreport', 'pdf', 2, '2024-03-05 10:00:00', '%PDF-Z')")
+                            "('ZR1', 'SMA', 'admin', 'SAM02500', 'Zreport', 'pdf', 2, '2024-03-05 10:00:00', '%PDF-Z'), " &
+                            "('ZR2', 'SMA', 'admin', 'SAM02500', 'Zlayout', 'rpt', 2, '2024-03-06 10:00:00', '')")
         WithBoxes(DialogResult.OK, Sub() InProgram("SAM02300", Sub(loForm)
             Dim loGrid = Member(Of R_RadGridView)(loForm, "gvReport")
             Assert.Contains("Zreport", Column(loGrid, "_CREPORT_NAME"))
@@ -251,7 +252,19 @@ Public Class SAM02300Test
             Assert.Equal(New Date(2024, 3, 5), CDate(loRow.Cells("_DREPORT_PROCESS_DATE").Value))
             Dim laFile = CType(loForm.GetType().GetMethod("GetByteFile", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, {loRow.DataBoundItem}), Byte())
             Assert.Equal("%PDF-Z", Text.Encoding.ASCII.GetString(laFile))
-            Assert.Empty(_Boxes)
+
+            ' a report file (.rpt) shows in the report viewer; a deleted report leaves the list
+            loGrid.CurrentRow = loGrid.Rows.Cast(Of GridViewRowInfo).Single(Function(r) CStr(r.Cells("_CREPORT_NAME").Value) = "Zlayout")
+            Dim llShown As Boolean
+            WithDialog(Of Form)(Sub(loViewer)
+                                    llShown = True
+                                    loViewer.Close()
+                                End Sub, Sub() Click(loForm, "btnView"), Function(f) f.Controls.Cast(Of Control).Any(Function(c) c.GetType().Name = "CrystalReportViewer"))
+            Assert.True(llShown)
+            Click(loForm, "btnDelete")
+            Assert.Null(SamaFixture.Scalar("SELECT CREPORT_GUID FROM SAM_REPORT WHERE CREPORT_GUID = 'ZR2'"))
+            Assert.DoesNotContain("Zlayout", Column(loGrid, "_CREPORT_NAME"))
+            Assert.Equal({"Are you sure want to delete this record?"}, _Boxes)
         End Sub))
     End Sub
 End Class
