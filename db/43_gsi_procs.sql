@@ -1,0 +1,105 @@
+-- Tables, view and procedures of the GSI inquiries: GSI00100 audit history and GSI00200 changes log
+-- (GST_AUDIT_LOG: one row a changed field of a record change CRECID, with the record's key values
+-- joined by '|' in CKEY_VALUE and its reference values likewise in CREFERENCE; the audited tables,
+-- their groups and fields name them), and GSI01100 approval log (GST_ACTIVITY_APPROVAL_LOG of the BPM
+-- procedures). Dates come as yyyyMMdd text; an empty filter sets no bound.
+CREATE TABLE IF NOT EXISTS GST_AUDIT_GROUP (CGROUP_ID VARCHAR(20) NOT NULL PRIMARY KEY, CGROUP_NAME VARCHAR(100));
+CREATE TABLE IF NOT EXISTS GST_AUDIT_TABLE (
+  CTABLE_ID VARCHAR(50) NOT NULL PRIMARY KEY, CTABLE_NAME VARCHAR(100), CGROUP_ID VARCHAR(20));
+CREATE TABLE IF NOT EXISTS GST_AUDIT_FIELD (
+  CTABLE_ID VARCHAR(50) NOT NULL, CFIELD_ID VARCHAR(50) NOT NULL, CFIELD_NAME VARCHAR(100), PRIMARY KEY (CTABLE_ID, CFIELD_ID));
+CREATE TABLE IF NOT EXISTS GST_AUDIT_LOG (
+  CRECID VARCHAR(40) NOT NULL, CFIELD_ID VARCHAR(50) NOT NULL, CCOMPANY_ID VARCHAR(20), CTABLE_ID VARCHAR(50),
+  CPROGRAM_ID VARCHAR(20), CUSER_ID VARCHAR(20), CACTION_FLAG VARCHAR(1), CKEY_VALUE VARCHAR(255), CREFERENCE VARCHAR(255),
+  CINFO_VALUE VARCHAR(500), DAUDIT_DATE DATETIME, COLD_VALUE TEXT, CNEW_VALUE TEXT, PRIMARY KEY (CRECID, CFIELD_ID));
+
+-- The log with the names of its table, group, field and user.
+CREATE OR REPLACE VIEW GSV_AUDIT_LOG AS
+  SELECT A.CRECID, A.CCOMPANY_ID, A.CTABLE_ID, IFNULL(T.CTABLE_NAME, A.CTABLE_ID) AS CTABLE_NAME, T.CGROUP_ID, A.CPROGRAM_ID,
+    A.CUSER_ID, IFNULL(U.CUSER_NAME, A.CUSER_ID) AS CUSER_NAME, A.CACTION_FLAG, A.CKEY_VALUE, A.CREFERENCE, A.CINFO_VALUE,
+    A.DAUDIT_DATE, A.CFIELD_ID, IFNULL(F.CFIELD_NAME, A.CFIELD_ID) AS CFIELD_NAME, A.COLD_VALUE, A.CNEW_VALUE
+  FROM GST_AUDIT_LOG A LEFT JOIN GST_AUDIT_TABLE T ON T.CTABLE_ID = A.CTABLE_ID
+    LEFT JOIN GST_AUDIT_FIELD F ON F.CTABLE_ID = A.CTABLE_ID AND F.CFIELD_ID = A.CFIELD_ID
+    LEFT JOIN SAM_USER U ON U.CUSER_ID = A.CUSER_ID;
+
+DELIMITER //
+
+-- GSI00100: the company's log by comma lists of groups, fields, users, actions (I, U, D) and programs.
+CREATE PROCEDURE RSP_GS_GET_AUDIT_HISTORY(pcCompanyId VARCHAR(20), pcGroupList TEXT, pcFieldList TEXT, pcDateFrom VARCHAR(8),
+  pcDateTo VARCHAR(8), pcUserList TEXT, pcActionList TEXT, pcProgramList TEXT)
+BEGIN
+  SELECT CRECID, CCOMPANY_ID, CTABLE_ID, CTABLE_NAME, CPROGRAM_ID, CUSER_ID, CUSER_NAME, CACTION_FLAG, CINFO_VALUE, DAUDIT_DATE,
+    CFIELD_ID, CFIELD_NAME, COLD_VALUE, CNEW_VALUE
+  FROM GSV_AUDIT_LOG
+  WHERE CCOMPANY_ID = pcCompanyId
+    AND (pcGroupList = '' OR FIND_IN_SET(CGROUP_ID, pcGroupList) > 0)
+    AND (pcFieldList = '' OR FIND_IN_SET(CFIELD_ID, pcFieldList) > 0)
+    AND (pcUserList = '' OR FIND_IN_SET(CUSER_ID, pcUserList) > 0)
+    AND (pcActionList = '' OR FIND_IN_SET(CACTION_FLAG, pcActionList) > 0)
+    AND (pcProgramList = '' OR FIND_IN_SET(CPROGRAM_ID, pcProgramList) > 0)
+    AND (pcDateFrom = '' OR DAUDIT_DATE >= STR_TO_DATE(pcDateFrom, '%Y%m%d'))
+    AND (pcDateTo = '' OR DAUDIT_DATE < STR_TO_DATE(pcDateTo, '%Y%m%d') + INTERVAL 1 DAY)
+  ORDER BY DAUDIT_DATE, CRECID, CFIELD_ID;
+END //
+
+-- GSI00100 opened for one record: its key values equal to pcPkFilter, or matching it as a LIKE pattern in mode 'LIKE'.
+CREATE PROCEDURE RSP_GS_GET_AUDIT_HISTORY_BY_PK(pcCompanyId VARCHAR(20), pcTableId VARCHAR(50), pcFilterMode VARCHAR(10), pcPkFilter VARCHAR(255))
+BEGIN
+  SELECT CRECID, CCOMPANY_ID, CTABLE_ID, CTABLE_NAME, CPROGRAM_ID, CUSER_ID, CUSER_NAME, CACTION_FLAG, CINFO_VALUE, DAUDIT_DATE,
+    CFIELD_ID, CFIELD_NAME, COLD_VALUE, CNEW_VALUE
+  FROM GSV_AUDIT_LOG
+  WHERE CCOMPANY_ID = pcCompanyId AND CTABLE_ID = pcTableId
+    AND IF(pcFilterMode = 'LIKE', CKEY_VALUE LIKE pcPkFilter, CKEY_VALUE = pcPkFilter)
+  ORDER BY DAUDIT_DATE, CRECID, CFIELD_ID;
+END //
+
+-- GSI00200: the changes made by a program (and table) in a date range; the date as yyyyMMdd HH:mm:ss text.
+CREATE PROCEDURE RSP_GS_GET_CHANGES_LOG(pcCompanyId VARCHAR(20), pcLangId VARCHAR(10), pcProgramId VARCHAR(20), pcTableId VARCHAR(50),
+  pcFromDate VARCHAR(8), pcToDate VARCHAR(8))
+BEGIN
+  SELECT CRECID AS cRecid, CUSER_ID AS cUserId, CACTION_FLAG AS cActionFlag, DATE_FORMAT(DAUDIT_DATE, '%Y%m%d %H:%i:%s') AS cAuditDate,
+    CINFO_VALUE AS cInfoValue, CFIELD_ID AS cFieldId, CREFERENCE AS cReference, COLD_VALUE AS cOldValue, CNEW_VALUE AS cNewValue
+  FROM GST_AUDIT_LOG
+  WHERE CCOMPANY_ID = pcCompanyId
+    AND (pcProgramId = '' OR CPROGRAM_ID = pcProgramId)
+    AND (pcTableId = '' OR CTABLE_ID = pcTableId)
+    AND (pcFromDate = '' OR DAUDIT_DATE >= STR_TO_DATE(pcFromDate, '%Y%m%d'))
+    AND (pcToDate = '' OR DAUDIT_DATE < STR_TO_DATE(pcToDate, '%Y%m%d') + INTERVAL 1 DAY)
+  ORDER BY DAUDIT_DATE, CRECID, CFIELD_ID;
+END //
+
+-- GSI00200 as a pop-up: the changes of the records of a table group with these key and reference values ('v1|v2').
+CREATE PROCEDURE RSP_GET_CHGBYREF(pcCompanyId VARCHAR(20), pcGroupId VARCHAR(20), pcKeyValue VARCHAR(255), pcReference VARCHAR(255),
+  pcLangId VARCHAR(10))
+BEGIN
+  SELECT CRECID, CUSER_ID, CACTION_FLAG, DAUDIT_DATE, CINFO_VALUE, CFIELD_ID, CREFERENCE, COLD_VALUE, CNEW_VALUE
+  FROM GSV_AUDIT_LOG
+  WHERE CCOMPANY_ID = pcCompanyId
+    AND (pcGroupId = '' OR CGROUP_ID = pcGroupId)
+    AND (pcKeyValue = '' OR CKEY_VALUE = pcKeyValue)
+    AND (pcReference = '' OR CREFERENCE = pcReference)
+  ORDER BY DAUDIT_DATE, CRECID, CFIELD_ID;
+END //
+
+-- GSI01100: the approvals of a log group (GSM_ACTIVITY_APPROVAL.CAPV_LOG_GRP) by activity, approver, date of the
+-- log and reference, with the activity's name (_GS_ACTIVITYAPV) and the approval note as the reason.
+CREATE PROCEDURE RSP_GS_GET_APPROVAL_LOG(pcCompanyId VARCHAR(20), pcLangId VARCHAR(10), pcModule VARCHAR(20), pcApprovalCode VARCHAR(20),
+  pcUserId VARCHAR(20), pcFromDate VARCHAR(8), pcToDate VARCHAR(8), pcReferenceNo VARCHAR(30))
+BEGIN
+  SELECT L.DCREATE_DATE AS dApproval_Date, L.CAPPROVAL_USER_ID AS cApproval_User_Id, L.CREFERENCE_NO AS cReference_No,
+    L.CAPPROVAL_CODE AS cApproval_Code, IFNULL(C.CNAME, L.CAPPROVAL_CODE) AS cApproval_Desc, L.CREASON_CODE AS cReason_Code,
+    L.CAPPROVAL_NOTE AS cReason_Desc
+  FROM GST_ACTIVITY_APPROVAL_LOG L
+    LEFT JOIN GSM_ACTIVITY_APPROVAL A ON A.CCOMPANY_ID = L.CCOMPANY_ID AND A.CAPPROVAL_CODE = L.CAPPROVAL_CODE
+    LEFT JOIN GSB_CODE_INFO C ON C.CCLASS_ID = '_GS_ACTIVITYAPV' AND C.CLANG_ID = pcLangId AND C.CCODE = L.CAPPROVAL_CODE
+  WHERE L.CCOMPANY_ID = pcCompanyId
+    AND (pcModule = '' OR A.CAPV_LOG_GRP = pcModule)
+    AND (pcApprovalCode = '' OR L.CAPPROVAL_CODE = pcApprovalCode)
+    AND (pcUserId = '' OR L.CAPPROVAL_USER_ID = pcUserId)
+    AND (pcReferenceNo = '' OR L.CREFERENCE_NO = pcReferenceNo)
+    AND (pcFromDate = '' OR L.DCREATE_DATE >= STR_TO_DATE(pcFromDate, '%Y%m%d'))
+    AND (pcToDate = '' OR L.DCREATE_DATE < STR_TO_DATE(pcToDate, '%Y%m%d') + INTERVAL 1 DAY)
+  ORDER BY L.DCREATE_DATE, L.ILOG_ID;
+END //
+
+DELIMITER ;
