@@ -18,6 +18,7 @@ Public Class GSI01100StreamingService
     Public Function getLogByModule() As Message Implements IGSI01100StreamingService.getLogByModule
         Dim loParam As GSI01100DTO = Param()
         With loParam
+            .cReferenceNo = Context("cReferenceNo")
             .cModule = Context("cModule")
             .cApprovalCode = Context("cApprovalCode")
             .cUserId = Context("cUserId")
@@ -29,6 +30,7 @@ Public Class GSI01100StreamingService
 
     Public Function getLogByReference() As Message Implements IGSI01100StreamingService.getLogByReference
         Dim loParam As GSI01100DTO = Param()
+        loParam.cReferenceNo = Context("cReferenceNo")
         Return Reply(Function(loCls) loCls.getLogByReference(loParam), "getLogByReference")
     End Function
 
@@ -37,7 +39,7 @@ Public Class GSI01100StreamingService
     End Function
 
     Private Shared Function Param() As GSI01100DTO
-        Return New GSI01100DTO With {.cCompanyId = Context("cCompanyId"), .cLangId = Context("cLangId"), .cReferenceNo = Context("cReferenceNo")}
+        Return New GSI01100DTO With {.cCompanyId = Context("cCompanyId"), .cLangId = Context("cLangId")}
     End Function
 
     ''' <summary>

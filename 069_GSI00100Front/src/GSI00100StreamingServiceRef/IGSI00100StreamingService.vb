@@ -57,9 +57,10 @@ Namespace GSI00100StreamingServiceRef
 
     End Interface
 
-    ''' <summary>A combo item as the screen reads it from the stream (the same XML element as GSI00100Common's).</summary>
+    ''' <summary>A combo item as the screen reads it from the stream (the XML element CmbDTO that the service writes from GSI00100Common's).</summary>
     Public Class CmbDTO
-        Inherits GSI00100Common.CmbDTO
+        Public Property CCODE As String
+        Public Property CVALUE As String
     End Class
 
     ''' <summary>The filters as the screen hands them to its grid.</summary>
