@@ -136,6 +136,14 @@ Public Class GSIFrontTests
         Return Member(Of R_RadGridView)(poForm, pcGrid).Rows.Cast(Of Object).Select(Function(r) Convert.ToString(r.Cells(pcColumn).Value)).ToArray()
     End Function
 
+    ''' <summary>Types into a box and leaves it.</summary>
+    Private Shared Sub Leave(poForm As Form, pcBox As String, pcText As String)
+        Dim loBox = Member(Of Control)(poForm, pcBox)
+        loBox.Text = pcText
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loBox, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     Private Shared Sub Click(poForm As Form, pcButton As String)
         Member(Of Button)(poForm, pcButton).PerformClick()
         Application.DoEvents()
@@ -168,7 +176,12 @@ Public Class GSIFrontTests
     Public Sub GSI00200_ListsTheChangesOfAProgram_AndAsPopUpByProgramOrByKeyValues()
         InProgram("GSI00200", Sub(loForm)
             Assert.Contains("GS", Member(Of BindingSource)(loForm, "BsModule").Cast(Of GSI00200Common.GSI00200StreamingDTO).Select(Function(x) x.cCodeModule))
-            Member(Of Control)(loForm, "txtProgramId").Text = "GSM04300"
+            ' a program id that is not on the list is marked with the screen's message
+            Leave(loForm, "txtProgramId", "ZZZ")
+            Assert.Equal("Program not found.", Member(Of ErrorProvider)(loForm, "ErrorProvider").GetError(Member(Of Control)(loForm, "txtProgramdesc")))
+            Leave(loForm, "txtProgramId", "GSM04300")
+            Assert.Equal("", Member(Of ErrorProvider)(loForm, "ErrorProvider").GetError(Member(Of Control)(loForm, "txtProgramdesc")))
+            Assert.NotEmpty(Member(Of Control)(loForm, "txtProgramdesc").Text)
             Member(Of RadDateTimePicker)(loForm, "DtpForm").Value = #2026-03-01#
             Member(Of RadDateTimePicker)(loForm, "DtpTo").Value = #2026-03-31#
             Click(loForm, "BtnRefresh")
