@@ -461,12 +461,12 @@ Partial Public Class BPT00200
                     ' record.
                     gvDetail.ReadOnly = True
                     gvDetail.R_RefreshGrid(loDTO)
-                ElseIf peMode = R_Conductor.e_Mode.EDIT Then
-                    ' Entering edit clears the detail rows; they are reloaded from the record only
+                ElseIf peMode = R_Conductor.e_Mode.ADD Then
+                    ' Entering add clears the detail rows, as in BPT00100; a record's rows are loaded
                     ' in EndEdit.
                     bsGridDetail.Clear()
                     gvDetail.ReadOnly = False
-                ElseIf peMode = R_Conductor.e_Mode.ADD Then
+                ElseIf peMode = R_Conductor.e_Mode.EDIT Then
                     gvDetail.ReadOnly = False
                     If Not String.IsNullOrWhiteSpace(loDTO._CWORK_SCH_DATE_FROM) Then
                         ' A schedule starting today or later may only move to now or later. One

@@ -195,7 +195,8 @@ Public Class R_Conductor
 
     Private Function _ToGrid(poEntity As Object) As Object
         Dim loGridEntity As Object = poEntity
-        RaiseEvent R_ConvertToGridEntity(poEntity, loGridEntity)
+        ' The screen gets a copy to turn into the grid's row; the shown record keeps its own values.
+        RaiseEvent R_ConvertToGridEntity(R_Utility.Clone(poEntity), loGridEntity)
         Return loGridEntity
     End Function
 
@@ -213,7 +214,12 @@ Public Class R_Conductor
     End Property
 
     Private Sub _Bind(poEntity As Object)
-        If R_BindingSource IsNot Nothing Then R_BindingSource.DataSource = If(poEntity, CObj(_EntityType))
+        If R_BindingSource Is Nothing Then Exit Sub
+        ' An empty value reaches a field as Nothing, as under .NET (Mono's DBNull is refused by a String field).
+        For Each loBinding As Windows.Forms.Binding In R_BindingSource.CurrencyManager.Bindings
+            loBinding.DataSourceNullValue = Nothing
+        Next
+        R_BindingSource.DataSource = If(poEntity, CObj(_EntityType))
     End Sub
 
     ''' <summary>Enables the controls and buttons of this conductor and its relatives for peMode.</summary>

@@ -24,6 +24,8 @@ Public Class BPTFrontFixture
         Dim lcBin As String = Path.GetDirectoryName(GetType(BPTFrontFixture).Assembly.Location)
         ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
         WindowsFormsSynchronizationContext.AutoInstall = False
+        ' The unit lookup (BIMASAKTI_LookUp) leaves its streamed reply open, and Mono keeps two connections a host.
+        Net.ServicePointManager.DefaultConnectionLimit = 16
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('BPF', 'BPT screens', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('BPF', 'admin', 'ADMIN');" &
@@ -41,9 +43,13 @@ Public Class BPTFrontFixture
                 " CTRANSACTION_STATUS, CWORKING_STATUS, CWORK_SCH_DATE_FROM, CWORK_SCH_DATE_TO, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CVENDOR_NAME, CCREATE_BY)" &
                 " VALUES ('BPF01', '110030', 'RG-1', '20240201', 'T002', 'OFFICE', 'Budi', '0812', '01', '', '20240203', '20240203', '08:00', '10:00', 'PT Angkut', 'admin')," &
                 " ('BPF01', '110040', 'OT-1', '20240205', 'T001', 'KIOSK', 'Cici', '0813', '01', '', '20240206', '20240206', '18:00', '21:00', '', 'admin')," &
-                " ('BPF01', '110040', 'OT-2', '20240207', 'T001', 'KIOSK', 'Dedi', '0814', '01', '', '20240208', '20240208', '18:00', '21:00', '', 'admin');" &
+                " ('BPF01', '110040', 'OT-2', '20240207', 'T001', 'KIOSK', 'Dedi', '0814', '01', '', '20240208', '20240208', '18:00', '21:00', '', 'admin')," &
+                " ('BPF01', '110010', 'WP-E1', '20231201', 'T001', 'KIOSK', 'Eko', '0815', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
+                " ('BPF01', '110010', 'WP-S1', '20231201', 'T002', 'OFFICE', 'Fani', '0816', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Cat', 'admin')," &
+                " ('BPF01', '110020', 'FG-1', '20231201', 'T002', 'OFFICE', 'Gita', '0818', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin');" &
                 "INSERT INTO BPT_TRANSACTION_DT (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, ISEQ_NO, CREFERENCE_DATE, CWORK_ITEM_LIST, IQTY, CDESCRIPTION, CWORKING_STATUS)" &
-                " VALUES ('BPF01', '110030', 'RG-1', 1, '20240201', 'Desk', 3, 'Office desks', '')")
+                " VALUES ('BPF01', '110030', 'RG-1', 1, '20240201', 'Desk', 3, 'Office desks', ''), ('BPF01', '110010', 'WP-E1', 1, '20231201', 'Welding', 1, '', ''), ('BPF01', '110020', 'FG-1', 1, '20231201', 'Boxes', 5, '', '');" &
+                "UPDATE BPT_TRANSACTION_HD SET CVENDOR_PIC = 'Gani', CVENDOR_PHONE_NO = '0817', CTERMCONDITION = 'Keep clear.' WHERE CREFERENCE_NO LIKE 'WP-%'")
         File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "BPTFrontHost.exe"), True)
         File.WriteAllText(Path.Combine(lcBin, "BPTFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
         GetType(R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
@@ -89,20 +95,42 @@ End Class
 
 <Collection("BPTFront")>
 Public Class BPTFrontTests
+    Implements IDisposable
     Private ReadOnly _Boxes As New List(Of String)
 
-    ''' <summary>Answers each message box with peAnswer while poAction runs, keeping their texts.</summary>
-    Private Sub WithBoxes(peAnswer As DialogResult, poAction As Action)
-        Using loTimer As New Timer With {.Interval = 50}
-            AddHandler loTimer.Tick, Sub()
-                                         For Each loBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                                             _Boxes.Add(CStr(loBox.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loBox)))
-                                             loBox.DialogResult = peAnswer
-                                         Next
-                                     End Sub
-            loTimer.Start()
+    Private _Answer As DialogResult = DialogResult.OK
+    Private _PopUp As Action(Of Form)
+    Private ReadOnly _Seen As New HashSet(Of Form)
+    Private WithEvents _Timer As New Timer With {.Interval = 50, .Enabled = True}
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Timer.Dispose()
+    End Sub
+
+    ''' <summary>Answers each message box with the current answer, keeping its text; another modal form goes to the current pop-up action, or is cancelled.</summary>
+    Private Sub Answer(sender As Object, e As EventArgs) Handles _Timer.Tick
+        For Each loForm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) (f.Modal OrElse f.GetType().Name = "MessageBoxForm") AndAlso _Seen.Add(f)).ToList()
+            If loForm.GetType().Name = "MessageBoxForm" Then
+                _Boxes.Add(CStr(loForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loForm)))
+                loForm.DialogResult = _Answer
+            ElseIf _PopUp IsNot Nothing Then
+                _PopUp(loForm)
+            Else
+                loForm.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs poAction answering message boxes with peAnswer and pop-ups through poPopUp; outside it boxes are answered OK.</summary>
+    Private Sub WithBoxes(peAnswer As DialogResult, poAction As Action, Optional poPopUp As Action(Of Form) = Nothing)
+        _Answer = peAnswer
+        _PopUp = poPopUp
+        Try
             poAction()
-        End Using
+        Finally
+            _Answer = DialogResult.OK
+            _PopUp = Nothing
+        End Try
     End Sub
 
     ''' <summary>The program's form, created and shown as the client's program list does.</summary>
@@ -136,6 +164,146 @@ Public Class BPTFrontTests
             End Using
         End Sub)
         Assert.Empty(_Boxes)
+    End Sub
+
+    Private Shared Sub Click(poButton As Object)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(poButton, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Hands the typed values to the record, as leaving each field does.</summary>
+    Private Shared Sub Written(ParamArray poControls() As Control)
+        For Each loBinding As Binding In poControls.SelectMany(Function(c) c.DataBindings.Cast(Of Binding))
+            loBinding.WriteValue()
+        Next
+    End Sub
+
+    ''' <summary>In a lookup, puts the row whose pcField is pcCode in front and presses OK.</summary>
+    Private Shared Function Pick(pcField As String, pcCode As String) As Action(Of Form)
+        Return Sub(poPopUp)
+                   Dim loReturn = poPopUp.Controls.OfType(Of R_ReturnLookUpAndFind)().Single()
+                   loReturn.R_BindingSource.Position = loReturn.R_BindingSource.List.Cast(Of Object).ToList().FindIndex(Function(r) CStr(CallByName(r, pcField, CallType.Get)) = pcCode)
+                   loReturn.R_OKButton.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Adds a request on the screen as the user does: property, tenant (the screen's lookup) and unit (BIMASAKTI_LookUp),
+    ''' a first save without PIC refused with the screen's message, then the rest typed and one work item; returns the number.
+    ''' </summary>
+    Private Function AddRequest(poForm As R_FormBase, pcPicError As String) As String
+        Dim Ctl = Function(pcName As String) CObj(poForm.Controls.Find(pcName, True).Single())
+        Click(Ctl("btnAdd"))
+        Ctl("cmbPropertyDetail").SelectedIndex = -1
+        Ctl("cmbPropertyDetail").SelectedValue = "BPF01"
+        WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupTenant")), Pick("_CTENANT_ID", "T001"))
+        WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupUnit")), Pick("CUNIT_TYPE", "SHOP"))
+        Assert.Equal("PT Kopi Pagi Shop Tower A Floor 1", String.Join(" ", {"txtTenant", "txtUnit", "txtBuilding", "txtFloor"}.Select(Function(c) Ctl(c).Text)))
+        For Each lcName In {"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchDateTo"}
+            Ctl(lcName).Value = Today.AddDays(1)
+        Next
+        Ctl("dtpWorkSchTimeFrom").Value = Today.AddHours(8)
+        Ctl("dtpWorkSchTimeTo").Value = Today.AddHours(17)
+        Ctl("txtPhoneNo").Text = "0819"
+        Ctl("txtVendorName").Text = "PT Rapi"
+        Ctl("txtVendorPIC").Text = "Hadi"
+        Ctl("txtVendorPhoneNo").Text = "0820"
+        Written(poForm.Controls.Find("pvDetail", True).Single().Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).ToArray())
+        WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnSave")))
+        Assert.Contains(pcPicError, String.Join("|", _Boxes))
+        _Boxes.Clear()
+        Ctl("txtPICName").Text = "Indra"
+        Written(Ctl("txtPICName"))
+        Dim loDetail = CType(Ctl("gvDetail"), R_RadGridView)
+        loDetail.AddNewRow()
+        loDetail.Rows(0).Cells("_CWORK_ITEM_LIST").Value = "Partition"
+        Dim lcRefNo As String = Ctl("txtReferenceNo").Text
+        WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnSave")))
+        Return lcRefNo
+    End Function
+
+    <Fact>
+    Public Sub BPT00100_adds_a_numbered_request_with_default_terms_lookups_and_work_items_then_deletes_it()
+        Using loForm = Open("BPT00100")
+            Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
+            Assert.Empty(_Boxes)
+            Assert.Equal("WP" & Format(Today, "yyyyMM") & "0001", lcRefNo)
+            Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. 08:00 Partition",
+                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', D.CWORK_ITEM_LIST)" &
+                                                " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110010' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
+            WithBoxes(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDelete", True).Single()))
+            Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
+        End Using
+        Assert.Equal({"Are you sure you want to delete this record?"}, _Boxes)
+        Assert.Equal(0L, Locks())
+    End Sub
+
+    ''' <summary>Opens the program with request pcRefNo in front of its list.</summary>
+    Private Shared Function OpenAt(pcProgram As String, pcRefNo As String) As R_FormBase
+        Dim loForm = Open(pcProgram)
+        Dim loList = CType(Ctl(loForm, "gvList"), R_RadGridView)
+        loList.CurrentRow = loList.Rows.Single(Function(r) CStr(r.Cells("_CREFERENCE_NO").Value) = pcRefNo)
+        Assert.Equal(pcRefNo, CType(Ctl(loForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
+        Return loForm
+    End Function
+
+    Private Shared Function Locks() As Long
+        Return CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPT_TRANSACTION_HD'"))
+    End Function
+
+    <Fact>
+    Public Sub BPT00100_edits_a_request_under_its_lock_keeping_its_work_items()
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm = OpenAt("BPT00100", "WP-E1")
+                Click(Ctl(loForm, "btnEdit"))
+                Assert.Equal(1L, Locks())
+                Ctl(loForm, "txtPICName").Text = "Joko"
+                Written(Ctl(loForm, "txtPICName"))
+                Click(Ctl(loForm, "btnSave"))
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal(0L, Locks())
+        Assert.Equal("Joko Welding", BPTFrontFixture.Scalar("SELECT CONCAT(H.CPIC_NAME, ' ', D.CWORK_ITEM_LIST) FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CREFERENCE_NO = 'WP-E1'"))
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_submits_a_draft_and_redrafts_it()
+        WithBoxes(DialogResult.Yes, Sub()
+            Using loForm = OpenAt("BPT00100", "WP-S1")
+                Click(Ctl(loForm, "btnSubmit"))
+            End Using
+        End Sub)
+        Assert.Equal("01", Status("WP-S1"))
+        Assert.Equal({"Submit this request?", "Success", "Success"}, _Boxes)
+        WithBoxes(DialogResult.Yes, Sub()
+            Using loForm = OpenAt("BPT00100", "WP-S1")
+                Assert.False(CType(Ctl(loForm, "btnSubmit"), Control).Enabled)
+                Click(Ctl(loForm, "btnRedraft"))
+            End Using
+            ' a request that is a draft again is not redrafted twice: the back's message
+            Using loForm = OpenAt("BPT00100", "WP-S1")
+                Click(Ctl(loForm, "btnRedraft"))
+            End Using
+        End Sub)
+        Assert.Equal("00", Status("WP-S1"))
+        Assert.Contains("Only a submitted request can be redrafted.", _Boxes.Last())
+    End Sub
+
+    <Fact>
+    Public Sub BPT00200_adds_a_fit_out_goods_request_through_its_tenant_lookup_then_deletes_it()
+        Using loForm = Open("BPT00200")
+            Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
+            Assert.Empty(_Boxes)
+            Assert.Equal("FG" & Format(Today, "yyyyMM") & "0001", lcRefNo)
+            Assert.False(loForm.Controls.Find("txtTermCondition", True).Single().Enabled)
+            ' only the goods typed for it, none of the request shown before the add
+            Assert.Equal("00 T001 Goods move through the loading dock only. Partition",
+                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CTERMCONDITION, ' ', GROUP_CONCAT(D.CWORK_ITEM_LIST))" &
+                                                " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110020' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
+            WithBoxes(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDelete", True).Single()))
+            Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
+        End Using
     End Sub
 
     <Fact>
