@@ -127,6 +127,8 @@ Public Class R_RadGridView
 
     Friend Overridable Sub _Fill(poList As Object)
         If _Source IsNot Nothing Then
+            ' Mono keeps the position of the old list, also past the end of a shorter new one
+            If TypeOf poList Is IList AndAlso _Source.Position >= CType(poList, IList).Count Then _Source.Position = 0
             _Source.DataSource = poList
         Else
             MasterTemplate.DataSource = poList

@@ -26,6 +26,8 @@ namespace Telerik.WinControls.UI
         public RootRadElement RootElement { get; } = new RootRadElement();
         public ContentAlignment ImageAlignment { get => ImageAlign; set => ImageAlign = value; }
         public ContentAlignment TextAlignment { get => TextAlign; set => TextAlign = value; }
+        /// <summary>Clicks the button, a hidden one too (programs open pop-ups through hidden buttons).</summary>
+        public new void PerformClick() => OnClick(EventArgs.Empty);
         public virtual void BeginInit() { }
         public virtual void EndInit() { }
     }

@@ -39,8 +39,9 @@ Public Class BpmFrontTests
                             "INSERT INTO BPM_PROPERTY (CCOMPANY_ID, CPROPERTY_ID, CPROPERTY_NAME, CCITY, CSTATE_ID, CCOUNTRY_ID, CCONTACT_NAME, CCONTACT_EMAIL, CPROPERTY_STATUS, DCREATE_DATE, DUPDATE_DATE) VALUES " &
                             "('TBM', 'TBM1', 'Test Tower', 'JKT', 'DKI', 'ID', 'Budi', 'budi@localhost', '08', NOW(), NOW()), ('TBM', 'TBM2', 'Test Court', 'BDG', 'JBR', 'ID', 'Sari', 'sari@localhost', '00', NOW(), NOW());" &
                             "INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID, LTIME_LIMITATION, CSTART_DATE, CEND_DATE) VALUES ('TBM', 'TBM1', 'admin', 0, '', ''), ('TBM', 'TBM2', 'admin', 0, '', '');" &
-                            "INSERT INTO GSM_ACTIVITY_APPROVAL (CCOMPANY_ID, CAPPROVAL_CODE, CAPV_LOG_GRP, IAPPROVAL_OPTION) VALUES ('TBM', 'BP00100', 'BPM', 0), ('TBM', 'BP00300', 'BPM', 1);" &
-                            "INSERT INTO GSX_ACTAPPV_USER (CCOMPANY_ID, CAPPROVAL_CODE, CAPPROVAL_USER) VALUES ('TBM', 'BP00300', 'admin'), ('TBM', 'BP00100', 'admin');" &
+                            "INSERT INTO GSM_ACTIVITY_APPROVAL (CCOMPANY_ID, CAPPROVAL_CODE, CAPV_LOG_GRP, IAPPROVAL_OPTION, CUPDATE_BY, DUPDATE_DATE) VALUES ('TBM', 'BP00100', 'BPM', 0, 'admin', NOW()), ('TBM', 'BP00300', 'BPM', 1, 'admin', NOW());" &
+                            "INSERT INTO GSX_ACTAPPV_USER (CCOMPANY_ID, CAPPROVAL_CODE, CAPPROVAL_USER, CCREATE_BY, DCREATE_DATE) VALUES ('TBM', 'BP00300', 'admin', 'admin', NOW()), ('TBM', 'BP00100', 'admin', 'admin', NOW());" &
+                            "INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME) VALUES ('tbmuser', 'TBM User'); INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('TBM', 'tbmuser', 'ADMIN');" &
                             "INSERT INTO GSM_TRANSACTION_CODE (CPROPERTY_ID, CTRANSACTION_CODE, CTRANSACTION_NAME) VALUES ('TBM1', '110010', 'Working Permit'), ('TBM1', '110020', 'Goods Permit')")
         ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
         WindowsFormsSynchronizationContext.AutoInstall = False
@@ -59,7 +60,7 @@ Public Class BpmFrontTests
                             "DELETE FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM'; DELETE FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID LIKE 'TBM%';" &
                             "DELETE FROM GST_ACTIVITY_APPROVAL_LOG WHERE CREFERENCE_NO LIKE 'TBM%'; DELETE FROM BPM_TENANT WHERE CPROPERTY_ID LIKE 'TBM%';" &
                             "DELETE FROM BPM_TENANT_PROPERTY WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM BPM_TENANT_DOCUMENT WHERE CPROPERTY_ID LIKE 'TBM%';" &
-                            "DELETE FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM SAM_USER_LOCKING WHERE CTABLE_NAME LIKE 'BPM%' OR CTABLE_NAME LIKE 'GS%'")
+                            "DELETE FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM SAM_USER_LOCKING WHERE CTABLE_NAME LIKE 'BPM%' OR CTABLE_NAME LIKE 'GS%'; DELETE FROM SAM_USER WHERE CUSER_ID = 'tbmuser'")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -109,7 +110,9 @@ Public Class BpmFrontTests
                 _Boxes.Add(CStr(loForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loForm)))
                 loForm.DialogResult = _Answer
             ElseIf _PopUp IsNot Nothing Then
-                _PopUp(loForm)
+                ' after this tick, so that the pop-up's own message boxes are answered too
+                Dim loPopUp = _PopUp, loShown = loForm
+                loForm.BeginInvoke(New MethodInvoker(Sub() loPopUp(loShown)))
             Else
                 loForm.DialogResult = DialogResult.Cancel
             End If
@@ -220,6 +223,110 @@ Public Class BpmFrontTests
         Click(Ctl("R_Save1"))
         Assert.Equal("No work after 22:00.", Stored("SELECT CTERM_CONDITION FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID = 'TBM1' AND CTRANSACTION_CODE = '110010'"))
         Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_TERM_CONDITION'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00100_inactivates_a_property_through_the_reason_and_approval_pop_ups()
+        Dim loForm = Open("BPM00100")
+        Dim lcProposed As String = Nothing
+        WithDialogs(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnInactive", True).Single()),
+                    Sub(poPopUp)
+                        Dim Ctl = Function(pcName As String) poPopUp.Controls.Find(pcName, True).Single()
+                        If poPopUp.Name = "BPM00100Reason" Then
+                            ClickOK(poPopUp)
+                            Ctl("txtReason").Text = "Renovation"
+                        Else
+                            lcProposed = Ctl("txtApprover").Text
+                            Ctl("txtApprover").Text = "nobody"
+                            ClickOK(poPopUp)
+                            Ctl("txtApprover").Text = "admin"
+                        End If
+                        ClickOK(poPopUp)
+                    End Sub)
+        Assert.Contains("Reason is required.", _Boxes(0))
+        Assert.Equal("admin", lcProposed)
+        Assert.Contains("is not a user of company", _Boxes(1))
+        Assert.Equal("09", Stored("SELECT CPROPERTY_STATUS FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
+        Assert.Equal("admin TBM1|Renovation", Stored("SELECT CONCAT(CAPPROVAL_USER_ID, ' ', CREFERENCE_INFO) FROM GST_ACTIVITY_APPROVAL_LOG WHERE CREFERENCE_NO = 'TBM1'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00200_adds_a_tenant_with_its_units_and_uploads_its_document()
+        Dim loForm = Open("BPM00200")
+        Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()
+        Assert.Equal("TBM1", CStr(CType(Ctl("cmbProperty"), R_RadDropDownList).SelectedValue))
+        Click(Ctl("R_Add1"))
+        Ctl("txtTenantId2").Text = "TBMT1"
+        Written(Ctl("txtTenantId2"))
+        WithDialogs(DialogResult.OK, Sub() Click(Ctl("R_Save1")))
+        Assert.Contains("Tenant name is required.", _Boxes.Last())
+        For Each loField In {"txtTenantName2=Tenant One", "txtId2=3171", "txtnpwp2=0123", "txtaddress2=Jl. Satu", "txtphone12=021555", "txtemail2=one@localhost"}
+            Ctl(loField.Split("="c)(0)).Text = loField.Split("="c)(1)
+            Written(Ctl(loField.Split("="c)(0)))
+        Next
+        Dim loUnits = CType(Ctl("gvTenantDetails"), R_RadGridView)
+        For Each lcUnit In {"U1", "U2"}
+            Dim loRow = loUnits.AddNewRow()
+            loRow.Cells("_CBUILDING_NAME").Value = "A"
+            loRow.Cells("_CUNIT_ID").Value = lcUnit
+        Next
+        loUnits.EndEdit()
+        Click(Ctl("R_Save1"))
+        Assert.Equal("Tenant One", Stored("SELECT CTENANT_NAME FROM BPM_TENANT WHERE CPROPERTY_ID = 'TBM1' AND CTENANT_ID = 'TBMT1'"))
+        Assert.Equal("U1,U2", Stored("SELECT GROUP_CONCAT(CUNIT_ID ORDER BY CUNIT_ID) FROM BPM_TENANT_PROPERTY WHERE CTENANT_ID = 'TBMT1'"))
+
+        ' its document, through the upload pop-up
+        Dim lcFile As String = Path.Combine(Path.GetTempPath(), "TBMT1-ktp.pdf")
+        File.WriteAllBytes(lcFile, {1, 2, 3})
+        CType(Ctl("pvTenantProfile"), R_RadPageView).SelectedPage = CType(Ctl("pvTenantDocument"), Telerik.WinControls.UI.RadPageViewPage)
+        Assert.Equal("TBMT1", Ctl("txtTenantId3").Text)
+        WithDialogs(DialogResult.OK, Sub() Click(Ctl("btnPopUpUpload")),
+                    Sub(poPopUp)
+                        Dim loOfd = Field(Of OpenFileDialog)(poPopUp, "ofd")
+                        loOfd.FileName = lcFile
+                        GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loOfd, {New ComponentModel.CancelEventArgs()})
+                        poPopUp.Controls.Find("txtDocType", True).Single().Text = "KTP"
+                        Click(poPopUp.Controls.Find("btnSave", True).Single())
+                        poPopUp.Close()
+                    End Sub)
+        Assert.Equal("Upload Success", _Boxes.Last())
+        Assert.Equal({"KTP"}, CType(Ctl("gvTenantDoc"), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CDOCUMENT_TYPE").Value)))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00500_edits_an_approval_option_in_its_grid_and_BPM00110_lists_its_approvers()
+        Dim loForm = Open("BPM00500")
+        Dim loGv = CType(loForm.Controls.Find("gvBPM00500", True).Single(), R_RadGridView)
+        Assert.Equal({"BP00100", "BP00300"}, loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CAPPROVAL_CODE").Value)))
+        loGv.CurrentRow = loGv.Rows(0)
+        loGv.CurrentColumn = loGv.Columns("_CAPPROVAL_OPTION")
+        loGv.BeginEdit()
+        Assert.Equal(1L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSM_ACTIVITY_APPROVAL'"))
+        loGv.EndEdit()
+        loGv.Rows(0).Cells("_CAPPROVAL_OPTION").Value = "2"
+        loGv.CurrentRow = loGv.Rows(1)
+        Assert.Equal("2", Stored("SELECT IAPPROVAL_OPTION FROM GSM_ACTIVITY_APPROVAL WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00100'"))
+        Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSM_ACTIVITY_APPROVAL'"))
+
+        ' the approvers of BP00300 in BPM00110's grid: one already there is refused
+        Dim lcListed As String = Nothing
+        WithDialogs(DialogResult.OK, Sub() Click(loForm.Controls.Find("btnDetailUser", True).Single()),
+                    Sub(poPopUp)
+                        Dim loUsers = CType(poPopUp.Controls.Find("gvBPM00110", True).Single(), R_RadGridView)
+                        lcListed = poPopUp.Controls.Find("tbApprovalCd", True).Single().Text & ": " &
+                            String.Join(",", loUsers.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CAPPROVAL_USER").Value)))
+                        Dim loRow = loUsers.AddNewRow()
+                        loUsers.CurrentColumn = loUsers.Columns("_CAPPROVAL_USER")
+                        loRow.Cells("_CAPPROVAL_USER").Value = "admin"
+                        loUsers.CurrentRow = loUsers.Rows(0)
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Equal("BP00300: admin", lcListed)
+        Assert.Contains("This user is already an approver of the code.", _Boxes.Last())
+        Assert.Equal(1L, HostFixture.Scalar("SELECT COUNT(*) FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00300'"))
         loForm.Close()
     End Sub
 
