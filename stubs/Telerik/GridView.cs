@@ -344,7 +344,8 @@ namespace Telerik.WinControls.UI
         public event EventHandler<GridViewCellEventArgs> CellEndEdit;
         protected virtual void OnCellEndEdit(GridViewCellEventArgs e) => CellEndEdit?.Invoke(this, e);
         public event EventHandler<GridViewCellEventArgs> CellValueChanged;
-        protected virtual void OnCellValueChanged(GridViewCellEventArgs e) => CellValueChanged?.Invoke(this, e);
+        /// <summary>The sender is the cell whose value changed (programs read its ColumnInfo).</summary>
+        protected virtual void OnCellValueChanged(GridViewCellEventArgs e) => CellValueChanged?.Invoke((object)e.Row?.Cells[e.Column] ?? this, e);
         public event EventHandler<GridViewCellEventArgs> CellClick;
         protected virtual void OnCellClick(GridViewCellEventArgs e) => CellClick?.Invoke(this, e);
         public event EventHandler<GridViewCellEventArgs> CellDoubleClick;

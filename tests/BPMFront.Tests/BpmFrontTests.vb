@@ -65,6 +65,10 @@ Public Class BpmFrontTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _Main.Close()
+        ' dialogs closed are not disposed; left to the finalizer they may fail at the end of the run
+        For Each loForm In _Seen
+            loForm.Dispose()
+        Next
         _Timer.Dispose()
         Cleanup()
     End Sub
@@ -198,16 +202,40 @@ Public Class BpmFrontTests
     End Sub
 
     <Fact>
-    Public Sub BPM00100_opens_the_user_assignment_of_the_current_property_with_its_users()
+    Public Sub BPM00100_user_assignment_lists_adds_and_deletes_the_users_of_the_current_property()
         Dim loForm = Open("BPM00100")
         Dim lcUsers As String = Nothing
-        WithDialogs(DialogResult.OK, Sub() Click(loForm.Controls.Find("btnUserAssignment", True).Single()),
+        Dim lcStored As String = Nothing
+        WithDialogs(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnUserAssignment", True).Single()),
                     Sub(poPopUp)
+                        Dim loGv = CType(poPopUp.Controls.Find("gv", True).Single(), R_RadGridView)
                         lcUsers = poPopUp.Controls.Find("txtCompanyProp", True).Single().Text & ": " &
-                            String.Join(",", CType(poPopUp.Controls.Find("gv", True).Single(), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CUSER_ID").Value)))
+                            String.Join(",", loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CUSER_ID").Value)))
+                        Dim loCombo = Field(Of BindingSource)(poPopUp, "bsUserCombo")
+                        Dim AddUser = Sub(pdEnd As Date)
+                                          Dim loRow = loGv.AddNewRow()
+                                          loCombo.Position = loCombo.List.Cast(Of Object).ToList().FindIndex(Function(x) x.CCODE = "tbmuser")
+                                          loGv.CurrentColumn = loGv.Columns("_CUSER_ID")
+                                          loRow.Cells("_CUSER_ID").Value = "tbmuser"
+                                          loGv.CurrentColumn = loGv.Columns("_LTIME_LIMITATION")
+                                          loRow.Cells("_LTIME_LIMITATION").Value = True
+                                          loRow.Cells("_DSTART_DATE").Value = New Date(2027, 1, 31)
+                                          loRow.Cells("_DEND_DATE").Value = pdEnd
+                                          loGv.CurrentRow = loGv.Rows(0)
+                                      End Sub
+                        AddUser(New Date(2027, 12, 31))
+                        lcStored = Stored("SELECT CONCAT(LTIME_LIMITATION, ' ', CSTART_DATE, ' ', CEND_DATE) FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1' AND CUSER_ID = 'tbmuser'")
+                        loGv.CurrentRow = loGv.Rows.Cast(Of Object).Single(Function(r) CStr(r.Cells("_CUSER_ID").Value) = "tbmuser")
+                        loGv.DeleteCurrentRow()
+                        lcStored &= " " & Stored("SELECT COUNT(*) FROM BPM_PROPERTY_USER WHERE CUSER_ID = 'tbmuser'")
+                        ' an end before the start is refused
+                        AddUser(New Date(2027, 1, 1))
                         poPopUp.DialogResult = DialogResult.Cancel
                     End Sub)
         Assert.Equal("Test Tower: admin", lcUsers)
+        Assert.Equal("1 20270131 20271231 0", lcStored)
+        Assert.Contains("End date may not be before the start date.", _Boxes.Last())
+        Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM BPM_PROPERTY_USER WHERE CUSER_ID = 'tbmuser'"))
         loForm.Close()
     End Sub
 
