@@ -135,7 +135,8 @@ Public Class R_RadGridView
 
     Friend Overridable ReadOnly Property _BatchData As Object
         Get
-            Return _List
+            ' The list the grid was filled with: the screens cast it to their List(Of T).
+            Return If(_Source IsNot Nothing, _Source.DataSource, MasterTemplate.DataSource)
         End Get
     End Property
 

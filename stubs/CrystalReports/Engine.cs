@@ -56,6 +56,8 @@ namespace CrystalDecisions.CrystalReports.Engine
 
         public void Load(string filename)
         {
+            // The screens join the report folder and name with a Windows separator.
+            filename = filename.Replace('\\', Path.DirectorySeparatorChar);
             if (!File.Exists(filename)) throw new FileNotFoundException("Report file not found.", filename);
             _fileName = filename;
             Name = Path.GetFileNameWithoutExtension(filename);
