@@ -7,6 +7,9 @@ Imports R_Client
 Imports R_Common
 Imports R_FrontEnd
 
+' As in SAMC.Tests: beside the back tests in parallel, a screen's web request can wait for good.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts bin/ServiceHost.exe as BPIFrontHost.exe on its own port with the rows of the screen tests: company BPQ with its
 ''' own licence row, admin on property BPQ01 with two tenants and three e-forms (QW-1 approved and ongoing with two work
@@ -21,6 +24,8 @@ Public Class BPIFrontFixture
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(BPIFrontFixture).Assembly.Location)
+        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
+        WindowsFormsSynchronizationContext.AutoInstall = False
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('BPQ', 'BPI screens', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('BPQ', 'admin', 'ADMIN');" &
@@ -216,5 +221,27 @@ Public Class BPIFrontTests
         Dim loRows = CType(loData(0), IEnumerable).Cast(Of Object).ToList()
         Assert.Equal({"110010 1", "110020 0", "110040 0"}, loRows.Select(Function(x) x.CTRANSACTION_CODE & " " & x.IAPPROVED))
         Assert.Equal(1, loRows(2).IREJECTED)
+    End Sub
+
+    <Fact>
+    Public Sub BPR00100_prints_and_emails_the_selected_eform()
+        Dim laData As Object() = {Nothing}, laItems As Object() = {Nothing, "BPR00100FOWorkingPermitSubReport.rpt"}
+        WithDialogs(DialogResult.Yes, Sub()
+            Using loForm = Open("BPR00100")
+                Ctl(loForm, "rbSelectedeForm").IsChecked = True
+                Dim leFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+                ' What the e-form lookup returns.
+                loForm.GetType().GetMethod("btnlSelectedeForm_R_Return_LookUp", leFlags).Invoke(loForm, {New BPR00100Front.BPR00100ServiceRef.BPR00100DTO With {
+                    ._CREFERENCE_NO = "QW-1", ._CTRANSACTION_CODE = "110010", ._CTENANT_ID = "Q001"}})
+                loForm.GetType().GetMethod("btnPrint_R_GetData", leFlags).Invoke(loForm, laData)
+                loForm.GetType().GetMethod("btnPrint_R_GetSubReportData", leFlags).Invoke(loForm, laItems)
+                Click(loForm, "btnEmail")
+                loForm.Close()
+            End Using
+        End Sub)
+        Assert.Equal({"QW-1"}, CType(laData(0), IEnumerable).Cast(Of Object).Select(Function(x) CStr(x.CREFERENCE_NO)))
+        Assert.Equal({"Wiring", "Painting"}, CType(laItems(0), IEnumerable).Cast(Of Object).Select(Function(x) CStr(x.CWORK_ITEM_LIST)))
+        Assert.Equal({"Send the selected e-form by e-mail?", "Success"}, _Boxes)
+        Assert.Equal("satu@localhost 1", BPIFrontFixture.Scalar("SELECT CONCAT(o.CEMAIL_TO, ' ', COUNT(a.CEMAIL_ID)) FROM GST_EMAIL_OUTBOX o LEFT JOIN GST_EMAIL_ATTACHMENT a ON a.CEMAIL_ID = o.CEMAIL_ID WHERE o.CCOMPANY_ID = 'BPQ' GROUP BY o.CEMAIL_ID"))
     End Sub
 End Class

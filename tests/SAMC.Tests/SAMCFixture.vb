@@ -1,6 +1,9 @@
 Imports System.Diagnostics
 Imports System.IO
 
+' Beside the back tests in parallel, a screen's logon waited on its web request for good (xunit's own context on a pool thread).
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 <CollectionDefinition("SAMC")>
 Public Class SAMCCollection
     Implements ICollectionFixture(Of SAMCFixture)
@@ -19,6 +22,10 @@ Public Class SAMCFixture
     Private ReadOnly _Process As Process
 
     Public Sub New()
+        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
+        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+        ' CompanyPlatform and RapidAssignment (first commit) leave their streamed replies open at the first Nothing, and Mono keeps two connections a host.
+        Net.ServicePointManager.DefaultConnectionLimit = 16
         Cleanup()
         For Each lcQuery In {"INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('SCT', 'SAM-C screens', 'SMTP01')",
                              "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SCT', 'admin', 'ADMIN')",

@@ -1,3 +1,5 @@
+Imports System.IO
+Imports System.IO.Compression
 Imports System.Reflection
 Imports R_Client
 Imports R_FrontEnd
@@ -11,12 +13,11 @@ Imports R_FrontEnd
 Public Class ScreenTests
     Private ReadOnly _Boxes As New List(Of String)
 
-    Private Shared _LoggedOn As Boolean
-
+    ''' <summary>
+    ''' The session lives in the logical call context, which xunit does not carry from one test to the next.
+    ''' </summary>
     Public Sub New()
-        If _LoggedOn Then Exit Sub
         Login.R_Logon(SAMCFixture.COMPANY, "admin", "admin123")
-        _LoggedOn = True
     End Sub
 
     Private Sub WithBoxes(poAction As Action)
@@ -87,6 +88,19 @@ Public Class ScreenTests
             Return Tuple.Create(leResult, GetType(R_FormBase).GetField("_PopUpEntity", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loOwner))
         End Using
     End Function
+
+    ''' <summary>
+    ''' Clicks the dialog's batch save and waits for the message box that ends the batch (its process runs on a worker).
+    ''' </summary>
+    Private Sub SaveBatch(poForm As Control)
+        Dim lnBoxes = _Boxes.Count
+        Click(poForm, "btnSaveBatch")
+        Dim ldEnd = Now.AddSeconds(60)
+        Do While _Boxes.Count = lnBoxes AndAlso Now < ldEnd
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
 
     <Fact>
     Public Sub SAM01400_from_the_program_list_shows_and_edits_the_system_parameters()
@@ -216,6 +230,110 @@ Public Class ScreenTests
             Assert.Empty(_Boxes)
         Finally
             SAMCFixture.Execute("DELETE FROM SAX_COMPANY_PLATFORM WHERE CCOMPANY_ID = 'SCT'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GST0200_details_edit_company_and_user_exceptions_and_force_expiration()
+        SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LMINIMUM_PASSWORD_LENGTH, IMINIMUM_PASSWORD_LENGTH, LENFORCE_PASSWORD_HISTORY, IENFORCE_PASSWORD_HISTORY, CMAXIMUM_PASSWORD_AGE_OPTION) VALUES ('SCT', 1, 6, 1, 3, 'days')")
+        SAMCFixture.Execute("INSERT INTO GST_USER_SECURITY_POLICY (CUSER_ID, LMAXIMUM_PASSWORD_AGE, CMAXIMUM_PASSWORD_AGE_OPTION, IMAXIMUM_PASSWORD_AGE_DAYS) VALUES ('admin', 1, 'days', 30)")
+        Dim ldChanged = SAMCFixture.Scalar("SELECT DLAST_UPDATE_PSWD FROM SAM_USER WHERE CUSER_ID = 'admin'")
+        Try
+            WithBoxes(Sub()
+                          Using loForm = Open(New SAM01400Front.GST0210, Nothing)
+                              Assert.Contains("SCT", Find(Of R_RadDropDownList)(loForm, "rrddlCompany").Items.Cast(Of Object).Select(Function(x) CStr(x._CCOMPANY_ID)))
+                              Click(loForm, "R_Edit1")
+                              Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength").Value = 12
+                              Bind(Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength"))
+                              Click(loForm, "R_Save1")
+                          End Using
+                          Assert.Equal("12 3", SAMCFixture.Scalar("SELECT CONCAT(IMINIMUM_PASSWORD_LENGTH, ' ', IENFORCE_PASSWORD_HISTORY) FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'"))
+                          Using loForm = Open(New SAM01400Front.GST0220, Nothing)
+                              Assert.Equal({"admin"}, Find(Of R_RadGridView)(loForm, "R_RadGridView1").Rows.Select(Function(r) CStr(r.DataBoundItem._CUSER_ID)))
+                              Click(loForm, "R_Edit1")
+                              Find(Of R_RadSpinEditor)(loForm, "rrsePasswordExpirationAfter").Value = 45
+                              Bind(Find(Of R_RadSpinEditor)(loForm, "rrsePasswordExpirationAfter"))
+                              Click(loForm, "R_Save1")
+                          End Using
+                          Assert.Equal(45, CInt(SAMCFixture.Scalar("SELECT IMAXIMUM_PASSWORD_AGE_DAYS FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID = 'admin'")))
+                          Using loForm = Open(New SAM01400Front.GST0230, Nothing)
+                              Click(loForm, "rrbOk")
+                          End Using
+                          Assert.Equal(0, CInt(SAMCFixture.Scalar("SELECT COUNT(1) FROM SAM_USER WHERE DLAST_UPDATE_PSWD IS NOT NULL")))
+                      End Sub)
+            Assert.Empty(_Boxes)
+        Finally
+            SAMCFixture.Execute("DELETE FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'")
+            SAMCFixture.Execute("DELETE FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID = 'admin'")
+            If ldChanged IsNot Nothing AndAlso Not IsDBNull(ldChanged) Then SAMCFixture.Execute(String.Format("UPDATE SAM_USER SET DLAST_UPDATE_PSWD = '{0:yyyy-MM-dd HH:mm:ss}' WHERE CUSER_ID = 'admin'", ldChanged))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MultipleUser_previews_a_workbook_marking_existing_users_and_saves_the_new_ones_with_their_password_mail()
+        Dim lcFile = Path.Combine(Path.GetTempPath(), "samc_users.xls")
+        Using loTemplate = GetType(SAM01200Front.MultipleUser).Assembly.GetManifestResourceStream("SAM01200Front.Template_USER.xls"), loOut = File.Create(lcFile)
+            loTemplate.CopyTo(loOut)
+        End Using
+        Using loZip As New ZipArchive(File.Open(lcFile, FileMode.Open), ZipArchiveMode.Update)
+            Dim lcSheet As String
+            Using loReader As New StreamReader(loZip.GetEntry("xl/worksheets/sheet1.xml").Open())
+                lcSheet = loReader.ReadToEnd()
+            End Using
+            loZip.GetEntry("xl/worksheets/sheet1.xml").Delete()
+            Dim lcRows = String.Concat({"admin", "zmu1"}.Select(Function(u, i) "<row r=""" & (i + 2) & """>" & String.Concat({u, u & " name", "Staff", u & "@localhost", "en"}.Select(
+                Function(v, j) "<c r=""" & ChrW(65 + j) & (i + 2) & """ t=""inlineStr""><is><t>" & v & "</t></is></c>")) & "</row>"))
+            Using loWriter As New StreamWriter(loZip.CreateEntry("xl/worksheets/sheet1.xml").Open())
+                loWriter.Write(lcSheet.Replace("</sheetData>", lcRows & "</sheetData>"))
+            End Using
+        End Using
+        Try
+            WithBoxes(Sub()
+                          Using loForm = Open(New SAM01200Front.MultipleUser, New List(Of SAM01200Front.SAM01200ServiceRef.SAM01200UserDTO) From {New SAM01200Front.SAM01200ServiceRef.SAM01200UserDTO With {._CUSER_ID = "admin"}})
+                              SetText(loForm, "txtPath", lcFile)
+                              Click(loForm, "btnLoad")
+                              Assert.Equal({"admin True", "zmu1 False"}, Find(Of R_RadGridView)(loForm, "gvUser").Rows.Select(Function(r) r.Cells("CUSER_ID").Value & " " & r.Cells("LFLAG").Value))
+                              SaveBatch(loForm)
+                          End Using
+                      End Sub)
+            Assert.Equal("Process complete.", _Boxes.Single())
+            Assert.Equal("zmu1 name", SAMCFixture.Scalar("SELECT CUSER_NAME FROM SAM_USER WHERE CUSER_ID = 'zmu1'"))
+            Assert.Equal(0, CInt(SAMCFixture.Scalar("SELECT COUNT(1) FROM SAM_USER WHERE CUSER_ID = 'admin' AND CUSER_NAME = 'admin name'")))
+            Dim lcBody = CStr(SAMCFixture.Scalar("SELECT CEMAIL_BODY FROM GST_EMAIL_OUTBOX WHERE CEMAIL_TO = 'zmu1@localhost'"))
+            Assert.Contains("Username : zmu1", lcBody)
+            Assert.DoesNotContain("{2}", lcBody)
+        Finally
+            SAMCFixture.Execute("DELETE FROM SAM_USER WHERE CUSER_ID = 'zmu1'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID = 'zmu1'")
+            SAMCFixture.Execute("DELETE FROM GST_EMAIL_OUTBOX WHERE CEMAIL_TO = 'zmu1@localhost'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RapidAssignment_assigns_a_ticked_user_and_refuses_past_the_licensed_seats()
+        SAMCFixture.Execute("INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CEMAIL_ADDRESS) VALUES ('zra1', 'Rapid One', 'zra1@localhost'), ('zra2', 'Rapid Two', 'zra2@localhost')")
+        Dim Tick = Sub(poForm As Control, pcUser As String) Find(Of R_RadGridView)(poForm, "gvUser").Rows.Single(Function(r) r.DataBoundItem._CUSER_ID = pcUser).DataBoundItem._LSELECTED = True
+        Try
+            WithBoxes(Sub()
+                          Using loForm = Open(New SAM01200Front.RapidAssignment, Nothing)
+                              Tick(loForm, "zra1")
+                              SaveBatch(loForm)
+                          End Using
+                          ' A named-user licence of two seats, now both taken (the login does not fill these).
+                          R_GlobalVar.LicenseMode = "USERNAME"
+                          R_GlobalVar.LicenseNumber = 2
+                          Using loForm = Open(New SAM01200Front.RapidAssignment, Nothing)
+                              Tick(loForm, "zra2")
+                              SaveBatch(loForm)
+                          End Using
+                      End Sub)
+            Assert.Equal("Process complete.", _Boxes(0))
+            Assert.Contains("The licensed number of users is reached.", _Boxes(1))
+            Assert.Equal("zra1", SAMCFixture.Scalar("SELECT GROUP_CONCAT(CUSER_ID) FROM SAM_USER_COMPANY WHERE CCOMPANY_ID = 'SCT' AND CUSER_ID LIKE 'zra%'"))
+        Finally
+            R_GlobalVar.LicenseMode = ""
+            SAMCFixture.Execute("DELETE FROM SAM_USER WHERE CUSER_ID LIKE 'zra%'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID LIKE 'zra%'")
         End Try
     End Sub
 End Class
