@@ -185,8 +185,10 @@ Public Class BPIFrontTests
 
     <Fact>
     Public Sub BPI00200_lists_the_transactions_of_a_tenant_and_of_a_type()
+        Dim lcTenants As String = Nothing
         WithDialogs(DialogResult.OK, Sub()
             Using loForm = Open("BPI00200")
+                Click(loForm, "btnLookUpTenant")
                 Ctl(loForm, "txtTenantId").Text = "Q002"
                 Click(loForm, "btnFind")
                 Assert.Equal({"QG-1", "QO-1"}, Column(Ctl(loForm, "gv"), "_CREFERENCE_NO"))
@@ -198,8 +200,9 @@ Public Class BPIFrontTests
                 Assert.Equal({"PT Satu"}, Column(Ctl(loForm, "gv2"), "_CTENANT_NAME"))
                 loForm.Close()
             End Using
-        End Sub)
+        End Sub, Sub(loLookup) lcTenants = String.Join(" ", Column(Ctl(loLookup, "gv"), "_CTENANT_ID")))
         Assert.Empty(_Boxes)
+        Assert.Equal("Q001 Q002", lcTenants)
     End Sub
 
     <Fact>
@@ -243,5 +246,28 @@ Public Class BPIFrontTests
         Assert.Equal({"Wiring", "Painting"}, CType(laItems(0), IEnumerable).Cast(Of Object).Select(Function(x) CStr(x.CWORK_ITEM_LIST)))
         Assert.Equal({"Send the selected e-form by e-mail?", "Success"}, _Boxes)
         Assert.Equal("satu@localhost 1", BPIFrontFixture.Scalar("SELECT CONCAT(o.CEMAIL_TO, ' ', COUNT(a.CEMAIL_ID)) FROM GST_EMAIL_OUTBOX o LEFT JOIN GST_EMAIL_ATTACHMENT a ON a.CEMAIL_ID = o.CEMAIL_ID WHERE o.CCOMPANY_ID = 'BPQ' GROUP BY o.CEMAIL_ID"))
+    End Sub
+
+    <Fact>
+    Public Sub BPR00100_lookups_list_the_eforms_tenants_and_unit_types_of_the_property()
+        Dim loLists As New List(Of String)
+        WithDialogs(DialogResult.OK, Sub()
+            Using loForm = Open("BPR00100")
+                For Each lcButton As String In {"btnlSelectedeForm", "btnlSelectedTenant", "btnlSelectedUnit"}
+                    Click(loForm, lcButton)
+                Next
+                loForm.Close()
+            End Using
+        End Sub, Sub(loLookup)
+            If loLookup.GetType().Name = "BPR00100LookUp" Then
+                Ctl(loLookup, "cmbeFormType").SelectedValue = "110010"
+                Click(loLookup, "btnSearch")
+            End If
+            Dim lcField As String = If(loLookup.GetType().Name = "BPR00100LookUp", "_CREFERENCE_NO", If(loLookup.GetType().Name = "BPR00100LookUpT", "_CTENANT_ID", "_CUNIT_TYPE"))
+            loLists.Add(loLookup.GetType().Name & ": " & String.Join(" ", CType(Ctl(loLookup, "gv"), R_RadGridView).Rows.Select(
+                Function(r) CStr(r.DataBoundItem.GetType().GetProperty(lcField).GetValue(r.DataBoundItem, Nothing)))))
+        End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal({"BPR00100LookUp: QW-1", "BPR00100LookUpT: Q001 Q002", "BPR00100LookUpU: OFFICE SHOP"}, loLists)
     End Sub
 End Class
