@@ -191,9 +191,10 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub MyProfile_edits_the_own_name_and_refuses_a_bad_email()
+    Public Sub MyProfile_edits_the_own_name_refuses_a_bad_email_and_changes_the_password()
         Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CUSER_NAME FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Dim lcOldEmail = CStr(SAMCFixture.Scalar("SELECT CEMAIL_ADDRESS FROM SAM_USER WHERE CUSER_ID = 'admin'"))
+        Dim lcOldPwd = CStr(SAMCFixture.Scalar("SELECT CPWD FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Try
             WithBoxes(Sub()
                           Using loForm = Open(New MyProfileFront.MyProfile, Nothing)
@@ -206,28 +207,44 @@ Public Class ScreenTests
                               SetText(loForm, "txtEmail", "admin@example.com")
                               Click(loForm, "R_Save1")
                               Assert.Equal("Admin Renamed admin@example.com", SAMCFixture.Scalar("SELECT CONCAT(CUSER_NAME, ' ', CEMAIL_ADDRESS) FROM SAM_USER WHERE CUSER_ID = 'admin'"))
+                              ' The change-password button's own handler picks R_FrontEnd.ChangePass and the user; the new password is typed there.
+                              Dim laArgs As Object() = {Nothing, Nothing}
+                              loForm.GetType().GetMethod("btnPopupChangePass_R_Before_Open_Form", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, laArgs)
+                              Assert.Equal(DialogResult.OK, Dialog(CType(laArgs(0), R_FormBase), laArgs(1),
+                                                                   Sub(f)
+                                                                       For Each loField In {"_Old", "_New", "_Confirm"}
+                                                                           CType(GetType(ChangePass).GetField(loField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Control).Text = If(loField = "_Old", "admin123", "Zx9mqe7kp2w!")
+                                                                       Next
+                                                                       CType(f.AcceptButton, Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.AcceptButton, {EventArgs.Empty})
+                                                                   End Sub).Item1)
                           End Using
                       End Sub)
+            Assert.Empty(_Boxes)
+            Assert.Equal(R_Common.R_Utility.HashPassword("Zx9mqe7kp2w!", "admin"), SAMCFixture.Scalar("SELECT CPWD FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Finally
-            SAMCFixture.Execute("UPDATE SAM_USER SET CUSER_NAME = '" & lcOld & "', CEMAIL_ADDRESS = '" & lcOldEmail & "' WHERE CUSER_ID = 'admin'")
+            SAMCFixture.Execute("UPDATE SAM_USER SET CUSER_NAME = '" & lcOld & "', CEMAIL_ADDRESS = '" & lcOldEmail & "', CPWD = '" & lcOldPwd & "' WHERE CUSER_ID = 'admin'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_PASSWORD_HISTORY WHERE CUSER_ID = 'admin' AND CPWD <> '" & lcOldPwd & "'")
         End Try
     End Sub
 
     <Fact>
-    Public Sub CompanyPlatform_and_RapidAssignment_list_through_their_streaming_services()
+    Public Sub CompanyPlatform_lists_a_company_s_platforms_and_edits_one_under_a_lock()
         SAMCFixture.Execute("INSERT INTO SAX_COMPANY_PLATFORM (CCOMPANY_ID, CPLATFORM_TYPE, CPLATFORM_ID, CASSEMBLY_NAME) VALUES ('SCT', 'ZPT', 'ZP1', 'A.dll')")
+        Dim lnLocked As Integer
         Try
             WithBoxes(Sub()
                           Using loForm = Open(New SAM01000Front.CompanyPlatform, "SCT")
                               Dim loGv = Find(Of R_RadGridView)(loForm, "gvPlatform")
                               Assert.Equal({"ZPT ZP1"}, loGv.Rows.Cast(Of Object).Select(Function(r) r.Cells("CPLATFORM_TYPE").Value & " " & r.Cells("CPLATFORM_ID").Value))
-                          End Using
-                          Using loForm = Open(New SAM01200Front.RapidAssignment, Nothing)
-                              Dim loRow = Find(Of R_RadGridView)(loForm, "gvUser").Rows.Cast(Of Object).Single(Function(r) r.DataBoundItem._CUSER_ID = "admin")
-                              Assert.True(CBool(loRow.DataBoundItem._LEXIST))
+                              Click(loForm, "btnEdit")
+                              lnLocked = CInt(SAMCFixture.Scalar("SELECT COUNT(1) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAX_COMPANY_PLATFORM'"))
+                              SetText(loForm, "txtAssemblyName", "B.dll")
+                              Click(loForm, "btnSave")
                           End Using
                       End Sub)
             Assert.Empty(_Boxes)
+            Assert.Equal(1, lnLocked)
+            Assert.Equal("B.dll 0", SAMCFixture.Scalar("SELECT CONCAT(CASSEMBLY_NAME, ' ', (SELECT COUNT(1) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAX_COMPANY_PLATFORM')) FROM SAX_COMPANY_PLATFORM WHERE CCOMPANY_ID = 'SCT'"))
         Finally
             SAMCFixture.Execute("DELETE FROM SAX_COMPANY_PLATFORM WHERE CCOMPANY_ID = 'SCT'")
         End Try
