@@ -1,0 +1,157 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Reflection
+Imports AccessButtonBack
+Imports MySqlConnector
+Imports R_Client
+Imports R_Common
+Imports R_FrontEnd
+
+''' <summary>
+''' Starts bin/ServiceHost.exe as GSMBFrontHost.exe on its own port with the rows of the tests: company
+''' GBF with its own licence row, admin on property GBF01 (a copy of the seed's P001), one account,
+''' and chart of accounts centralised from company RCD.
+''' </summary>
+Public Class GSMBFrontFixture
+    Implements IDisposable
+
+    Public Const COMPANY As String = "GBF"
+    Private Const BASE_ADDRESS As String = "127.0.0.1:8142/"
+    Private ReadOnly _Process As Process
+    Private Shared ReadOnly _Tables As String() = {"BPM_PROPERTY", "BPM_PROPERTY_USER", "GSM_TRANSACTION_CODE", "GSM_DEPARTMENT", "GSM_DEPT_USER",
+                                                  "GSM_PERIOD", "GSM_PERIOD_DT", "GSM_TRANSACTION_NUMBER", "GSM_TRANSACTION_APPROVAL",
+                                                  "GSM_TRANSACTION_REPLACEMENT", "GSM_TRANSACTION_PARAM", "GSM_TRANSACTION_DEPARTMENT"}
+
+    Public Sub New()
+        Dim lcBin As String = Path.GetDirectoryName(GetType(GSMBFrontFixture).Assembly.Location)
+        ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        Cleanup()
+        Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('GBF', 'GSM-B screens', 'SMTP01');" &
+                "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('GBF', 'admin', 'ADMIN');" &
+                "INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('GBF', 'CONCURRENT USER', 5, 30);" &
+                "INSERT INTO GSB_CENTRALIZED_DATA (CCOMPANY_ID, CDATA_CODE, CSOURCE_COMPANY_ID) VALUES ('GBF', '0003', 'RCD')")
+        For Each lcTable As String In _Tables
+            Execute("CREATE TEMPORARY TABLE T AS SELECT * FROM " & lcTable & " WHERE CPROPERTY_ID = 'P001';" &
+                    "UPDATE T SET CPROPERTY_ID = 'GBF01'" & If(lcTable.StartsWith("BPM_PROPERTY"), ", CCOMPANY_ID = 'GBF'", "") & ";" &
+                    "INSERT INTO " & lcTable & " SELECT * FROM T; DROP TEMPORARY TABLE T")
+        Next
+        ' The numbering length of a configured code (the screen's length box starts at 2).
+        Execute("UPDATE GSM_TRANSACTION_CODE SET INUMBER_LENGTH = 6 WHERE CPROPERTY_ID = 'GBF01'")
+        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "GSMBFrontHost.exe"), True)
+        File.WriteAllText(Path.Combine(lcBin, "GSMBFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
+        GetType(R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
+        _Process = Process.Start(New ProcessStartInfo("mono", "GSMBFrontHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim lcLine As String
+        Do
+            lcLine = _Process.StandardOutput.ReadLine()
+        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
+        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+    End Sub
+
+    Public Shared Sub Cleanup()
+        Execute("DELETE FROM SAM_COMPANIES WHERE CCOMPANY_ID = 'GBF'; DELETE FROM SAM_USER_COMPANY WHERE CCOMPANY_ID = 'GBF';" &
+                "DELETE FROM GST_LICENSE WHERE CCOMPANY_ID = 'GBF'; DELETE FROM SAT_LOCKING WHERE CCOMPANY_ID = 'GBF';" &
+                "DELETE FROM GSB_CENTRALIZED_DATA WHERE CCOMPANY_ID = 'GBF'; DELETE FROM GSB_COA WHERE CCOMPANY_ID = 'GBF';" &
+                "DELETE FROM GSB_COA_PROPERTY WHERE CCOMPANY_ID = 'GBF';" &
+                "UPDATE SAM_USER SET IFAILED_LOGIN = 0, DLAST_FAILED_LOGIN = NULL, DLOCKOUT_DATE = NULL WHERE CUSER_ID = 'admin'")
+        For Each lcTable As String In _Tables
+            Execute("DELETE FROM " & lcTable & " WHERE CPROPERTY_ID = 'GBF01'")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not _Process.HasExited Then _Process.Kill()
+        Cleanup()
+    End Sub
+
+    Public Shared Function Scalar(pcQuery As String) As Object
+        Using loConn As New MySqlConnection("Server=127.0.0.1;Database=BIMASAKTI;User ID=bimasakti;Password=" &
+                                           If(Environment.GetEnvironmentVariable("DB_PASSWORD"), "bimasakti_local"))
+            loConn.Open()
+            Return New MySqlCommand(pcQuery, loConn).ExecuteScalar()
+        End Using
+    End Function
+
+    Public Shared Sub Execute(pcQuery As String)
+        Scalar(pcQuery)
+    End Sub
+End Class
+
+<CollectionDefinition("GSMBFront")>
+Public Class GSMBFrontCollection
+    Implements ICollectionFixture(Of GSMBFrontFixture)
+End Class
+
+<Collection("GSMBFront")>
+Public Class GSMBFrontTests
+    Private ReadOnly _Boxes As New List(Of String)
+
+    ''' <summary>Answers each message box with peAnswer while poAction runs, keeping their texts.</summary>
+    Private Sub WithBoxes(peAnswer As DialogResult, poAction As Action)
+        Using loTimer As New Timer With {.Interval = 50}
+            AddHandler loTimer.Tick, Sub()
+                                         For Each loBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                             _Boxes.Add(CStr(loBox.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loBox)))
+                                             loBox.DialogResult = peAnswer
+                                         Next
+                                     End Sub
+            loTimer.Start()
+            poAction()
+        End Using
+    End Sub
+
+    ''' <summary>The program's form, created and shown as the client's program list does.</summary>
+    Private Shared Function Open(pcProgram As String) As R_FormBase
+        Login.R_Logon(GSMBFrontFixture.COMPANY, "admin", "admin123")
+        Dim loForm As R_FormBase = New MainForm().R_OpenProgram(New ProgramDTO With {.CPROGRAM_ID = pcProgram, .CPROGRAM_NAME = pcProgram})
+        Application.DoEvents()
+        Return loForm
+    End Function
+
+    Private Shared Function Ctl(poForm As Object, pcName As String) As Object
+        Dim leFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Dim loProp As PropertyInfo = poForm.GetType().GetProperty(pcName, leFlags)
+        Return If(loProp IsNot Nothing, loProp.GetValue(poForm, Nothing), poForm.GetType().GetField(pcName, leFlags).GetValue(poForm))
+    End Function
+
+    Private Shared Sub Click(poForm As Object, pcName As String)
+        Dim loButton As Object = Ctl(poForm, pcName)
+        loButton.GetType().GetMethod("PerformClick").Invoke(loButton, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub GSM01100_lists_the_codes_of_the_chosen_property_and_saves_an_edited_name()
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm = Open("GSM01100")
+                Assert.Equal("GBF01", CStr(Ctl(loForm, "cmbProperty").SelectedValue))
+                Dim loGrid = CType(Ctl(loForm, "gvTransactionCode"), R_RadGridView)
+                Assert.Contains("110020", loGrid.Rows.Select(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value)))
+                loGrid.CurrentRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value) = "110020")
+                Application.DoEvents()
+                Click(loForm, "R_Edit1")
+                CType(Ctl(loForm, "tbTransactionNm"), Control).Text = "Goods Permit GBF"
+                Click(loForm, "R_Save1")
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("Goods Permit GBF", GSMBFrontFixture.Scalar("SELECT CTRANSACTION_NAME FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110020'"))
+        Assert.Equal("Goods Permit", GSMBFrontFixture.Scalar("SELECT CTRANSACTION_NAME FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'P001' AND CTRANSACTION_CODE = '110020'"))
+    End Sub
+
+    <Fact>
+    Public Sub GSB01010_synchronises_the_chosen_data_code_to_the_current_company_after_confirmation()
+        WithBoxes(DialogResult.Yes, Sub()
+            Dim loForm = Open("GSB01010")
+            Dim loCombo = Ctl(loForm, "cmbDataCode")
+            Assert.Equal("GBF", CType(Ctl(loForm, "txtDestination"), Control).Text)
+            loCombo.SelectedIndex = 0
+            Application.DoEvents()
+            Assert.Equal("Chart of accounts", CType(Ctl(loForm, "txtDataDesc"), Control).Text)
+            Click(loForm, "btnProcess")
+        End Sub)
+        Assert.Equal({"Synchronise the chosen data to the current property?", "Synchronisation is complete."}, _Boxes)
+        Assert.Equal(GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM GSB_COA WHERE CCOMPANY_ID = 'RCD'"), GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM GSB_COA WHERE CCOMPANY_ID = 'GBF'"))
+    End Sub
+End Class
