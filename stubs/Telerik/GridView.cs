@@ -213,7 +213,8 @@ namespace Telerik.WinControls.UI
         public IEnumerator<GridViewRowInfo> GetEnumerator()
         {
             var grid = Grid;
-            var rows = grid == null ? new List<GridViewRowInfo>() : grid.Rows.Cast<DataGridViewRow>().Select(owner.Owner.Wrap).Where(r => r != null).ToList();
+            // By index: the collection's enumerator hands out shared rows, whose Index is -1.
+            var rows = grid == null ? new List<GridViewRowInfo>() : Enumerable.Range(0, grid.Rows.Count).Select(i => owner.Owner.Wrap(grid.Rows[i])).Where(r => r != null).ToList();
             return rows.GetEnumerator();
         }
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
@@ -388,11 +389,13 @@ namespace Telerik.WinControls.UI
             if (row == null) return null;
             addedRow = row;
             OnDefaultValuesNeeded(new GridViewRowEventArgs(row));
+            // Added before it becomes current, so the blank row is never shown as a record.
+            OnUserAddedRow(new GridViewRowEventArgs(row));
+            if (row.Index < 0) return null;
             var first = Columns.FirstOrDefault(c => c.IsVisible && !c.ReadOnly && !row.Cells[c].ReadOnly);
             SetCurrent(row, first);
             lastRow = row;
             addedRow = row;
-            OnUserAddedRow(new GridViewRowEventArgs(row));
             Grid.Focus();
             return row;
         }
