@@ -49,6 +49,10 @@ Public Class GSM01300Cls
                          "@CGLACCOUNT_NAME", .cGlAccountName, "@CBSIS", .cBsIs, "@CDBCR", .cDbCr, "@CUSER_ID", .cUpdateBy,
                          "@CCOMPANY_ID", .cCompanyId, "@CGLACCOUNT_NO", .cGlAccountNo)
             End If
+            ' The stored stamps go back with the entity: the screen reads their texts as dates.
+            Dim loStored As GSM01300DTO = R_Display(poNewEntity)
+            .cCreateDate = loStored.cCreateDate
+            .cUpdateDate = loStored.cUpdateDate
         End With
     End Sub
 

@@ -33,6 +33,8 @@ Public Class GSB01010Cls
             Throw New Exception("Data code " & poParam.CDATA_CODE & " cannot be synchronised to " & poParam.CCOMPANY_ID & ".")
         End If
         Dim lcSource As String = loSource.Rows(0)(0).ToString()
+        ' The screen sends no user: the stamps take the caller's.
+        poParam.CUSER_ID = If(poParam.CUSER_ID, R_BackGlobalVar.USER_ID)
         _Execute("DELETE FROM GSB_COA_PROPERTY WHERE CCOMPANY_ID = @CDEST", "@CDEST", poParam.CCOMPANY_ID)
         _Execute("DELETE FROM GSB_COA WHERE CCOMPANY_ID = @CDEST", "@CDEST", poParam.CCOMPANY_ID)
         _Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_TP, CGLACCOUNT_NAME, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) " &

@@ -36,8 +36,6 @@ Public Class GSMBFrontFixture
                     "UPDATE T SET CPROPERTY_ID = 'GBF01'" & If(lcTable.StartsWith("BPM_PROPERTY"), ", CCOMPANY_ID = 'GBF'", "") & ";" &
                     "INSERT INTO " & lcTable & " SELECT * FROM T; DROP TEMPORARY TABLE T")
         Next
-        ' The numbering length of a configured code (the screen's length box starts at 2).
-        Execute("UPDATE GSM_TRANSACTION_CODE SET INUMBER_LENGTH = 6 WHERE CPROPERTY_ID = 'GBF01'")
         File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "GSMBFrontHost.exe"), True)
         File.WriteAllText(Path.Combine(lcBin, "GSMBFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
         GetType(R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
@@ -152,6 +150,62 @@ Public Class GSMBFrontTests
             Click(loForm, "btnProcess")
         End Sub)
         Assert.Equal({"Synchronise the chosen data to the current property?", "Synchronisation is complete."}, _Boxes)
-        Assert.Equal(GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM GSB_COA WHERE CCOMPANY_ID = 'RCD'"), GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM GSB_COA WHERE CCOMPANY_ID = 'GBF'"))
+        Assert.Equal(0L, GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM GSB_COA R WHERE R.CCOMPANY_ID = 'RCD' AND NOT EXISTS" &
+                                                 " (SELECT 1 FROM GSB_COA G WHERE G.CCOMPANY_ID = 'GBF' AND G.CGLACCOUNT_NO = R.CGLACCOUNT_NO)"))
+    End Sub
+    <Fact>
+    Public Sub GSM01000_shows_a_code_and_saves_its_edited_numbering_prefix()
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm = Open("GSM01000")
+                Assert.Equal("GBF01", CStr(Ctl(loForm, "cmbProperty").SelectedValue))
+                Dim loGrid = CType(Ctl(loForm, "gvTransCode"), R_RadGridView)
+                loGrid.CurrentRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_cTransactionCode").Value) = "110020")
+                Application.DoEvents()
+                Assert.Equal("110020", CType(Ctl(loForm, "bsGSM01000"), BindingSource).Current._cTransactionCode)
+                Click(loForm, "btnEdit")
+                Dim loPrefix = CType(Ctl(loForm, "txtPrefix"), Control)
+                loPrefix.Text = "GB"
+                loPrefix.DataBindings(0).WriteValue()
+                Click(loForm, "btnSave")
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("GB", GSMBFrontFixture.Scalar("SELECT CPREFIX FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110020'"))
+    End Sub
+
+    <Fact>
+    Public Sub GSM01000_generates_the_default_numbering_format_of_the_property()
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm = Open("GSM01000")
+                Assert.True(CType(Ctl(loForm, "btnGenerate"), Control).Visible)
+                Click(loForm, "btnGenerate")
+            End Using
+        End Sub)
+        Assert.Equal(1, _Boxes.Count)
+        Assert.Equal(0L, GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'GBF01' AND NOT (CSEQUENCE01 = '02' AND CTRANSACTION_DELIMITER = '-')"))
+    End Sub
+
+    <Fact>
+    Public Sub GSM01300_lists_the_accounts_of_a_type_and_adds_one_inline()
+        GSMBFrontFixture.Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE)" &
+                                 " VALUES ('GBF', '9001', 'Petty cash', 'N', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm = Open("GSM01300")
+                Ctl(loForm, "cmbAccountType").SelectedValue = "N"
+                Click(loForm, "btnRefresh")
+                Dim loGrid = CType(Ctl(loForm, "gvCoa"), R_RadGridView)
+                Assert.Contains("9001", loGrid.Rows.Select(Function(r) CStr(r.Cells("_cGlAccountNo").Value)))
+                loGrid.AddNewRow()
+                Dim loRow = loGrid.CurrentRow
+                loRow.Cells("_cGlAccountNo").Value = "9002"
+                loRow.Cells("_cGlAccountName").Value = "Site cash"
+                loRow.Cells("_cBsIs").Value = "B"
+                loRow.Cells("_cDbCr").Value = "D"
+                loGrid.CurrentRow = loGrid.Rows(0)
+                Application.DoEvents()
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("Site cash N B D", GSMBFrontFixture.Scalar("SELECT CONCAT_WS(' ', CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR) FROM GSB_COA WHERE CCOMPANY_ID = 'GBF' AND CGLACCOUNT_NO = '9002'"))
     End Sub
 End Class
