@@ -48,3 +48,11 @@ Public Class GSM04300CommonDTO
     Public Property CCATEGORY_CODE As String
     Public Property CSCATEGORY_CODE As String
 End Class
+
+''' <summary>
+''' A product row of the print (GSM043004), streamed by GetDataReport.
+''' </summary>
+<Serializable()>
+Public Class GSM04300ReportDTO
+    Inherits GSM04300StreamDTO
+End Class

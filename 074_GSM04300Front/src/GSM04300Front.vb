@@ -468,6 +468,7 @@ Partial Public Class GSM04300
                 ._cProgramId = "GSM04300"
                 ._iMode = 1
             End With
+            poParameter = loGSI00200DTO
 
             btnPopupChanges.R_Title = R_Utility.R_GetMessage(GetType(GSM04300FrontResources.Resources_Dummy_Class), _
                                                                           "_PuChanges", Nothing, "")
