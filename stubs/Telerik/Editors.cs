@@ -229,6 +229,15 @@ namespace Telerik.WinControls.UI
     public class RadDropDownList : ComboBox, ISupportInitialize
     {
         public RadDropDownList() { DropDownStyle = ComboBoxStyle.DropDownList; }
+        /// <summary>
+        /// An emptied selection that the bound member can't hold (a Byte) leaves the member as it was,
+        /// as a formatting binding does, instead of raising the binding's error.
+        /// </summary>
+        protected override void OnSelectedValueChanged(EventArgs e)
+        {
+            try { base.OnSelectedValueChanged(e); }
+            catch (ArgumentException) when (SelectedValue == null) { }
+        }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public string AutoCompleteDisplayMember { get; set; }
         public string AutoCompleteValueMember { get; set; }

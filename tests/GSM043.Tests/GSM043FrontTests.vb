@@ -1,0 +1,128 @@
+Imports System.Reflection
+Imports AccessButtonBack
+Imports R_Client
+Imports R_FrontEnd
+
+''' <summary>
+''' GSM04300 opened from the client's program list as admin of company G43, its handlers driven
+''' through its own buttons, boxes and grid against the host and the loaded database.
+''' </summary>
+Public MustInherit Class GSM043ScreenTest
+    Implements IClassFixture(Of GSM043Fixture)
+
+    Protected ReadOnly _Boxes As New List(Of String)
+
+    Public Sub New(poFixture As GSM043Fixture)
+        poFixture.StartHost()
+        GSM043Fixture.AddProducts()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the program while a timer answers each message box with peAnswer and keeps its text.
+    ''' </summary>
+    Protected Sub InProgram(peAnswer As DialogResult, poAction As Action(Of R_FormBase))
+        Using loTimer As New Timer With {.Interval = 50}
+            AddHandler loTimer.Tick, Sub()
+                                         For Each loBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                             _Boxes.Add(CStr(loBox.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loBox)))
+                                             loBox.DialogResult = peAnswer
+                                         Next
+                                     End Sub
+            loTimer.Start()
+            Login.R_Logon(GSM043Fixture.COMPANY, "admin", "admin123")
+            Using loMain As New MainForm
+                loMain.Show()
+                Application.DoEvents()
+                Dim loItem = loMain.lvProgram.Items.Cast(Of ListViewItem).Single(Function(x) x.Text = "GSM04300")
+                Dim loForm = loMain.R_OpenProgram(CType(loItem.Tag, ProgramDTO))
+                Application.DoEvents()
+                poAction(loForm)
+                loForm.Close()
+            End Using
+        End Using
+    End Sub
+
+    Protected Shared Function Member(Of T)(poForm As Object, pcName As String) As T
+        Dim loType As Type = poForm.GetType()
+        Dim loProperty = loType.GetProperty(pcName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        Return CType(If(loProperty IsNot Nothing, loProperty.GetValue(poForm), loType.GetField(pcName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(poForm)), T)
+    End Function
+
+    ''' <summary>
+    ''' Types into a box and leaves it: the binding takes the text and the box's LostFocus handler runs.
+    ''' </summary>
+    Protected Shared Sub Type(poForm As Form, pcBox As String, pcText As String)
+        Dim loBox = Member(Of Control)(poForm, pcBox)
+        loBox.Text = pcText
+        If loBox.DataBindings.Count > 0 Then loBox.DataBindings(0).WriteValue()
+        Dim loHandler = poForm.GetType().GetMethod(pcBox & "_LostFocus", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If loHandler IsNot Nothing Then loHandler.Invoke(poForm, {loBox, EventArgs.Empty})
+    End Sub
+
+    Protected Shared Sub Click(poForm As Form, pcButton As String)
+        Member(Of Button)(poForm, pcButton).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Protected Shared Function Ids(poForm As Form) As String()
+        Return Member(Of R_RadGridView)(poForm, "gvHeader").Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("cProductId").Value)).ToArray()
+    End Function
+
+    Protected Shared Sub SelectRow(poForm As Form, piRow As Integer)
+        Dim loGrid = Member(Of R_RadGridView)(poForm, "gvHeader")
+        loGrid.CurrentRow = loGrid.Rows(piRow)
+        Application.DoEvents()
+    End Sub
+
+    Protected Shared Function Stored(pcColumn As String, pcProductId As String) As Object
+        Return GSM043Fixture.Scalar("SELECT " & pcColumn & " FROM GSM_PRODUCT WHERE CCOMPANY_ID = 'G43' AND CPRODUCT_ID = '" & pcProductId & "'")
+    End Function
+End Class
+
+Public Class GSM04300RecordTest
+    Inherits GSM043ScreenTest
+
+    Public Sub New(poFixture As GSM043Fixture)
+        MyBase.New(poFixture)
+    End Sub
+
+    <Fact>
+    Public Sub GSM04300_lists_views_adds_edits_and_deletes_products()
+        InProgram(DialogResult.Yes, Sub(loForm)
+            Assert.Equal({"ZP1", "ZP2"}, Ids(loForm))
+            SelectRow(loForm, 1)
+            Assert.Equal("Wrench", Member(Of Control)(loForm, "txtPrdctName").Text)
+
+            Click(loForm, "btnAdd")
+            Type(loForm, "txtPrdctId", "ZP5")
+            Type(loForm, "txtPrdctName", "Chisel")
+            Type(loForm, "txtPrdctNameAlias", "Chisel")
+            Type(loForm, "txtJrnGrpCode", "ZJ1")
+            Type(loForm, "txtCatCode", "ZC1")
+            Type(loForm, "txtUnit1", "PCS")
+            Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 0
+            Click(loForm, "btnSave")
+            Assert.True(_Boxes.Count = 0, String.Join(" | ", _Boxes))
+            Assert.Equal("Chisel G43 1", String.Join(" ", Stored("CPRODUCT_NAME", "ZP5"), Stored("CCREATED_COMPANY_ID", "ZP5"), Stored("IPURCHASE_UNIT", "ZP5")))
+            Assert.Equal({"ZP1", "ZP2", "ZP5"}, Ids(loForm).OrderBy(Function(x) x))
+
+            Click(loForm, "btnEdit")
+            Type(loForm, "txtPrdctNameAlias", "Cold chisel")
+            Type(loForm, "txtUnit1", "PCS")
+            Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 0
+            Click(loForm, "btnSave")
+            Assert.Equal("Cold chisel", Stored("CPRODUCT_NAME_ALIAS", "ZP5"))
+
+            Click(loForm, "btnDelete")
+            Assert.Null(Stored("CPRODUCT_ID", "ZP5"))
+            Assert.Equal({"ZP1", "ZP2"}, Ids(loForm).OrderBy(Function(x) x))
+
+            ' an empty product ID is refused with the screen's own message
+            _Boxes.Clear()
+            Click(loForm, "btnAdd")
+            Click(loForm, "btnSave")
+            Assert.Contains(_Boxes, Function(x) x.Contains("Product ID is required"))
+            Click(loForm, "btnCancel")
+        End Sub)
+    End Sub
+End Class
