@@ -11,6 +11,10 @@ Public MustInherit Class GSM043ScreenTest
     Implements IClassFixture(Of GSM043Fixture)
 
     Protected ReadOnly _Boxes As New List(Of String)
+    ''' <summary>What to do in a dialog of a type when it opens; it is closed afterwards.</summary>
+    Protected ReadOnly _Dialogs As New Dictionary(Of Type, Action(Of Form))
+    Private ReadOnly _Handled As New HashSet(Of Form)
+    Private _DialogError As Exception
 
     Public Sub New(poFixture As GSM043Fixture)
         poFixture.StartHost()
@@ -27,6 +31,17 @@ Public MustInherit Class GSM043ScreenTest
                                              _Boxes.Add(CStr(loBox.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loBox)))
                                              loBox.DialogResult = peAnswer
                                          Next
+                                         For Each loDialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso _Dialogs.ContainsKey(f.GetType())).ToList()
+                                             Dim loOpen = loDialog
+                                             If _Handled.Add(loOpen) Then loOpen.BeginInvoke(New MethodInvoker(Sub()
+                                                                                                                 Try
+                                                                                                                     _Dialogs(loOpen.GetType())(loOpen)
+                                                                                                                 Catch ex As Exception
+                                                                                                                     _DialogError = ex
+                                                                                                                 End Try
+                                                                                                                 loOpen.Close()
+                                                                                                             End Sub))
+                                         Next
                                      End Sub
             loTimer.Start()
             Login.R_Logon(GSM043Fixture.COMPANY, "admin", "admin123")
@@ -39,6 +54,7 @@ Public MustInherit Class GSM043ScreenTest
                 poAction(loForm)
                 loForm.Close()
             End Using
+            If _DialogError IsNot Nothing Then Throw New Exception("in a dialog", _DialogError)
         End Using
     End Sub
 
@@ -123,6 +139,71 @@ Public Class GSM04300RecordTest
             Click(loForm, "btnSave")
             Assert.Contains(_Boxes, Function(x) x.Contains("Product ID is required"))
             Click(loForm, "btnCancel")
+        End Sub)
+    End Sub
+End Class
+
+Public Class GSM04300ActionsTest
+    Inherits GSM043ScreenTest
+
+    Public Sub New(poFixture As GSM043Fixture)
+        MyBase.New(poFixture)
+    End Sub
+
+    <Fact>
+    Public Sub GSM04300_deactivates_copies_and_takes_the_units_of_another_companys_product()
+        InProgram(DialogResult.Yes, Sub(loForm)
+            SelectRow(loForm, 1)
+            Click(loForm, "btnDeactivate")
+            Assert.Equal({"Deactivate this product?"}, _Boxes)
+            Assert.False(CBool(Stored("LACTIVE_FLAG", "ZP2")))
+
+            SelectRow(loForm, 0)
+            Click(loForm, "btnCopy")
+            Type(loForm, "txtPrdctId", "ZP6")
+            Assert.True(Member(Of Control)(loForm, "txtPrdctName").Enabled)
+            Type(loForm, "txtPrdctName", "Claw hammer")
+            Type(loForm, "txtUnit1", "PCS")
+            Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 0
+            Click(loForm, "btnSave")
+            Assert.Equal("Claw hammer Hammer ZC1 BOX 10", String.Join(" ", Stored("CPRODUCT_NAME", "ZP6"), Stored("CPRODUCT_NAME_ALIAS", "ZP6"), Stored("CCATEGORY_CODE", "ZP6"),
+                                                                   Stored("CUNIT2", "ZP6"), CInt(Stored("NCONV_FACTOR1", "ZP6"))))
+
+            ' a product ID that company RCD created brings its UPC and units, and its name stays RCD's
+            Click(loForm, "btnAdd")
+            Type(loForm, "txtPrdctId", "PRD001")
+            Dim loEntity = Member(Of BindingSource)(loForm, "bsconHeader").Current
+            Assert.Equal("8990001 PCS BOX False", String.Join(" ", loEntity.cUpc, loEntity.cUnit1, loEntity.cUnit2, Member(Of Control)(loForm, "txtPrdctName").Enabled))
+            Click(loForm, "btnCancel")
+        End Sub)
+    End Sub
+End Class
+
+Public Class GSM04300RequestMasterTest
+    Inherits GSM043ScreenTest
+
+    Public Sub New(poFixture As GSM043Fixture)
+        MyBase.New(poFixture)
+    End Sub
+
+    <Fact>
+    Public Sub GSM043002_and_GSM043003_add_the_product_to_an_SR_and_a_PR_request_master()
+        For Each loPair In {("GSM043002", "ZR1"), ("GSM043003", "ZQ1")}
+            _Dialogs(GetType(GSM04300Front.GSM04300).Assembly.GetType("GSM04300Front." & loPair.Item1)) =
+                Sub(loDialog)
+                    Assert.Equal("ZP2", Member(Of Control)(loDialog, "txtPrdctId").Text)
+                    Type(loDialog, "txtDeptCode", "ZD1")
+                    Type(loDialog, "txtReqMasterCode", loPair.Item2)
+                    Click(loDialog, "btnProcess")
+                End Sub
+        Next
+        InProgram(DialogResult.OK, Sub(loForm)
+            SelectRow(loForm, 1)
+            Click(loForm, "btnPopupSRMaster")
+            Click(loForm, "btnPopupPRMaster")
+            Assert.Equal({"Process complete", "Process complete"}, _Boxes)
+            Assert.Equal("ZR1 ZQ1", String.Join(" ", GSM043Fixture.Scalar("SELECT CREQUEST_CODE FROM ICM_REQUEST_MASTER_DT WHERE CCOMPANY_ID = 'G43' AND CPRODUCT_ID = 'ZP2'"),
+                                                    GSM043Fixture.Scalar("SELECT CREQUEST_CODE FROM PJM_REQUEST_MASTER_DT WHERE CCOMPANY_ID = 'G43' AND CPRODUCT_ID = 'ZP2'")))
         End Sub)
     End Sub
 End Class
