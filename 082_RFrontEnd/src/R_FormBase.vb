@@ -20,6 +20,13 @@ Public Class R_FormBase
     Public Property R_DockParent As R_FormBase
     Public Property R_DockCollection As New Dictionary(Of Integer, R_DocumentWindow)
     Public Property R_PopupOwner As R_FormBase
+
+    ''' <summary>A popup's owner is the form that opened it, also when that form sits docked in a window.</summary>
+    Public Shadows ReadOnly Property Owner As Form
+        Get
+            Return If(R_PopupOwner, MyBase.Owner)
+        End Get
+    End Property
     Public Property R_FindWithLock As Boolean
 
     ''' <summary>The caption of the form's window.</summary>

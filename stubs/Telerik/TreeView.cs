@@ -165,8 +165,10 @@ namespace Telerik.WinControls.UI
 
         void OnCurrentChanged(object sender, EventArgs e)
         {
-            if (syncing) return;
-            var current = ((BindingSource)sender).Current;
+            var source = (BindingSource)sender;
+            // while the source is being reset, its position may lie outside the new list
+            if (syncing || source.Position < 0 || source.Position >= source.Count) return;
+            var current = source.Current;
             var node = current == null ? null : All(Nodes).FirstOrDefault(n => n.DataBoundItem == current);
             if (node != null && node != SelectedNode) { syncing = true; SelectedNode = node; syncing = false; }
         }
