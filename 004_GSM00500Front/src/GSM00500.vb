@@ -32,6 +32,7 @@ Public Class GSM00500
                 Call lo_ServiceClient.InitializeDepartment(cmbProperty.SelectedValue, R_FrontEnd.R_GlobalVar.UserId)
                 VAR_LOAD = lo_ServiceClient.CheckLoad(cmbProperty.SelectedValue)
                 getTree()
+                cmbCenterCode()
             End If
 
         Catch ex As Exception
@@ -1064,6 +1065,7 @@ Public Class GSM00500
                 lo_ServiceClient.InitializeDepartment(cmbProperty.SelectedValue, R_FrontEnd.R_GlobalVar.UserId)
                 VAR_LOAD = lo_ServiceClient.CheckLoad(cmbProperty.SelectedValue)
                 getTree()
+                cmbCenterCode()
             End If
 
         Catch ex As Exception

@@ -55,11 +55,10 @@ Public Class GSM05005StreamingService
         Dim loEx As New R_Exception
         Dim loMsg As Message = Nothing
         Try
-            Dim loCtx = R_Utility.R_GetStreamingContext()
             Dim loPar As New GSM05005DTO
             For Each lcKey In {"cKeyField1", "cKeyField2", "cKeyField3", "cKeyField4", "cKeyField5", "cKeyValue1", "cKeyValue2", "cKeyValue3",
                                "cKeyValue4", "cKeyValue5", "cCodeFields", "cDescField", "cTableName", "cForeignLanguage"}
-                If loCtx.ContainsKey(lcKey) Then GetType(GSM05005DTO).GetProperty(lcKey).SetValue(loPar, CType(loCtx(lcKey), String))
+                GetType(GSM05005DTO).GetProperty(lcKey).SetValue(loPar, CType(R_Utility.R_GetStreamingContext(lcKey), String))
             Next
             Dim loList = New GSM05005Cls().getRefreshData(loPar)
             loMsg = R_StreamUtility(Of Byte()).WriteToMessage(R_Utility.R_GetChunkData(Of GSM05005StreamDTO)(loList, R_BackGlobalVar.CHUNK_SIZE).AsEnumerable(), "getRefreshData")
