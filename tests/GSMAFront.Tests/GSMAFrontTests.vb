@@ -192,6 +192,15 @@ Public Class GSMAFrontTests
                 Application.DoEvents()
                 Click(loForm, "btnActivate")
                 Assert.Equal("Archive GSF01 1 1", CStr(GSMAFrontFixture.Scalar("SELECT CONCAT(CDEPT_NAME, ' ', CPARENT_DEPT, ' ', IDEPT_LEVEL, ' ', LACTIVE_FLAG) FROM GSM_DEPARTMENT WHERE CPROPERTY_ID = 'GSF01' AND CDEPT_CODE = 'OLD'")))
+
+                ' OLD dragged onto FIN moves under it
+                Dim loTarget = loTree.Find("[1] FIN - Finance")
+                Dim loData As New DataObject()
+                loData.SetData(GetType(Telerik.WinControls.UI.RadTreeNode), loTree.Find("[1] OLD - Archive"))
+                Dim loAt = loTree.PointToScreen(New Drawing.Point(loTarget.Bounds.X + 2, loTarget.Bounds.Y + 2))
+                GetType(TreeView).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loTree, {New DragEventArgs(loData, 0, loAt.X, loAt.Y, DragDropEffects.Move, DragDropEffects.Move)})
+                Assert.Equal("Archive FIN 2", Dept("OLD"))
+                Assert.Contains("[2] OLD - Archive", Nodes(loTree))
             End Using
         End Sub)
     End Sub
