@@ -353,4 +353,30 @@ Public Class ScreenTests
             SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID LIKE 'zra%'")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Login_locks_an_account_at_the_policy_threshold_unless_SAM01400_sets_no_policy()
+        Dim lnOld = CInt(SAMCFixture.Scalar("SELECT IACCOUNT_LOCKOUT_THRESHOLD FROM GST_GENERAL_SECURITY_POLICY"))
+        Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CPARAMETER_VALUE FROM GST_PARAMETER WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'"))
+        SAMCFixture.Execute("UPDATE GST_GENERAL_SECURITY_POLICY SET IACCOUNT_LOCKOUT_THRESHOLD = 2")
+        For Each lcUser In {"zlg1", "zlg2"}
+            SAMCFixture.Execute("INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CPWD) VALUES ('" & lcUser & "', 'Login test', '" & R_Common.R_Utility.HashPassword("pw1", lcUser) & "')")
+            SAMCFixture.Execute("INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SCT', '" & lcUser & "', 'ADMIN')")
+        Next
+        Try
+            For Each lcUser In {"zlg1", "zlg2"}
+                If lcUser = "zlg2" Then SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'none' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+                For lnTry = 1 To 2
+                    Assert.Throws(Of R_Common.R_Exception)(Sub() Login.R_Logon(SAMCFixture.COMPANY, lcUser, "wrong"))
+                Next
+            Next
+            Assert.Contains("The account of zlg1 is locked", Assert.Throws(Of R_Common.R_Exception)(Sub() Login.R_Logon(SAMCFixture.COMPANY, "zlg1", "pw1")).ErrorList.Single().ErrDescp)
+            Login.R_Logon(SAMCFixture.COMPANY, "zlg2", "pw1")
+        Finally
+            SAMCFixture.Execute("UPDATE GST_GENERAL_SECURITY_POLICY SET IACCOUNT_LOCKOUT_THRESHOLD = " & lnOld)
+            SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & lcOld & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER WHERE CUSER_ID LIKE 'zlg%'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID LIKE 'zlg%'")
+        End Try
+    End Sub
 End Class
