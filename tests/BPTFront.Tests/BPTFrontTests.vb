@@ -307,6 +307,35 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPT00200_submits_a_draft_fit_out_goods_request()
+        WithBoxes(DialogResult.Yes, Sub()
+            Using loForm = OpenAt("BPT00200", "FG-1")
+                Click(Ctl(loForm, "btnSubmit"))
+            End Using
+        End Sub)
+        Assert.Equal("01", Status("FG-1"))
+        Assert.Equal({"Submit this request?", "Success", "Success"}, _Boxes)
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_opens_a_request_from_the_inquiry_on_its_detail_page_without_approve_and_reject()
+        Login.R_Logon(BPTFrontFixture.COMPANY, "admin", "admin123")
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm As New BPT00100Front.BPT00100
+                GetType(R_FormBase).GetField("_Parameter", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(loForm,
+                    New BPT00100Front.BPT00100ServiceRef.BPT00100DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "WP-E1"})
+                loForm.Show()
+                Application.DoEvents()
+                Assert.Equal("WP-E1", CType(Ctl(loForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
+                Assert.Equal({"Welding"}, CType(Ctl(loForm, "gvDetail"), R_RadGridView).Rows.Select(Function(r) CStr(r.Cells("_CWORK_ITEM_LIST").Value)))
+                Assert.False(Ctl(loForm, "btnApprove").Enabled OrElse Ctl(loForm, "btnReject").Enabled)
+                Assert.Equal(Telerik.WinControls.ElementVisibility.Collapsed, Ctl(loForm, "pv").Pages(0).Item.Visibility)
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+    End Sub
+
+    <Fact>
     Public Sub BPT00100_refuses_to_edit_a_request_whose_work_is_over_and_takes_no_lock()
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("BPT00100")
