@@ -821,7 +821,7 @@ Partial Class BPT00400
         Me.R_RadTextBox10.TabIndex = 48
         Me.R_RadTextBox10.Visible = False
         'txtTransactionStatus
-        Me.txtTransactionStatus.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsForm, "_COVT_ZONE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.txtTransactionStatus.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsForm, "_CTRANSACTION_STATUS_NAME", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtTransactionStatus.Enabled = False
         Me.txtTransactionStatus.Location = New System.Drawing.Point(805, 66)
         Me.txtTransactionStatus.Name = "txtTransactionStatus"

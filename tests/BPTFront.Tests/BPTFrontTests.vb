@@ -336,6 +336,39 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPT00400_adds_a_numbered_overtime_request_with_its_purpose_then_deletes_it()
+        Using loForm = Open("BPT00400")
+            Dim Ctl = Function(pcName As String) CObj(loForm.Controls.Find(pcName, True).Single())
+            ' the request shown first (OT-2) with its status, not its (empty) zone
+            Assert.NotEmpty(CStr(Ctl("txtTransactionStatus").Text))
+            Click(Ctl("btnAdd"))
+            Ctl("cmbPropertyDetail").SelectedIndex = -1
+            Ctl("cmbPropertyDetail").SelectedValue = "BPF01"
+            WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupTenant")), Pick("_CTENANT_ID", "T001"))
+            WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupUnit")), Pick("CUNIT_TYPE", "KIOSK"))
+            Ctl("dtpReferenceDate").Value = Today.AddDays(1)
+            Ctl("dtpWorkSchDateFrom").Value = Today.AddDays(1)
+            Ctl("dtpWorkSchTimeFrom").Value = Today.AddHours(18)
+            Ctl("dtpWorkSchTimeTo").Value = Today.AddHours(21)
+            Ctl("cmbOvertime").SelectedValue = "AC"
+            Ctl("txtZone").Text = "Zone A"
+            Ctl("txtOvertimeDesc").Text = "Stock taking"
+            Written({"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchTimeFrom", "dtpWorkSchTimeTo", "cmbOvertime", "txtZone", "txtOvertimeDesc"}.Select(Function(c) CType(Ctl(c), Control)).ToArray())
+            Dim lcRefNo As String = Ctl("txtReferenceNo").Text
+            Click(Ctl("btnSave"))
+            Assert.Empty(_Boxes)
+            Assert.Equal("OT" & Format(Today, "yyyyMM") & "0001", lcRefNo)
+            Assert.Equal("00 T001 KIOSK AC Zone A Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.",
+                         BPTFrontFixture.Scalar("SELECT CONCAT_WS(' ', CTRANSACTION_STATUS, CTENANT_ID, CUNIT_TYPE, COVT_FOR, COVT_ZONE, COVT_DESC, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CTERMCONDITION)" &
+                                                " FROM BPT_TRANSACTION_HD WHERE CTRANSACTION_CODE = '110040' AND CREFERENCE_NO = '" & lcRefNo & "'"))
+            WithBoxes(DialogResult.Yes, Sub() Click(Ctl("btnDelete")))
+            Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
+        End Using
+        Assert.Equal({"Are you sure you want to delete this record?"}, _Boxes)
+        Assert.Equal(0L, Locks())
+    End Sub
+
+    <Fact>
     Public Sub BPT00100_refuses_to_edit_a_request_whose_work_is_over_and_takes_no_lock()
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("BPT00100")
