@@ -307,6 +307,68 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPT00200_submits_a_draft_fit_out_goods_request()
+        WithBoxes(DialogResult.Yes, Sub()
+            Using loForm = OpenAt("BPT00200", "FG-1")
+                Click(Ctl(loForm, "btnSubmit"))
+            End Using
+        End Sub)
+        Assert.Equal("01", Status("FG-1"))
+        Assert.Equal({"Submit this request?", "Success", "Success"}, _Boxes)
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_opens_a_request_from_the_inquiry_on_its_detail_page_without_approve_and_reject()
+        Login.R_Logon(BPTFrontFixture.COMPANY, "admin", "admin123")
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm As New BPT00100Front.BPT00100
+                GetType(R_FormBase).GetField("_Parameter", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(loForm,
+                    New BPT00100Front.BPT00100ServiceRef.BPT00100DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "WP-E1"})
+                loForm.Show()
+                Application.DoEvents()
+                Assert.Equal("WP-E1", CType(Ctl(loForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
+                Assert.Equal({"Welding"}, CType(Ctl(loForm, "gvDetail"), R_RadGridView).Rows.Select(Function(r) CStr(r.Cells("_CWORK_ITEM_LIST").Value)))
+                Assert.False(Ctl(loForm, "btnApprove").Enabled OrElse Ctl(loForm, "btnReject").Enabled)
+                Assert.Equal(Telerik.WinControls.ElementVisibility.Collapsed, Ctl(loForm, "pv").Pages(0).Item.Visibility)
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+    End Sub
+
+    <Fact>
+    Public Sub BPT00400_adds_a_numbered_overtime_request_with_its_purpose_then_deletes_it()
+        Using loForm = Open("BPT00400")
+            Dim Ctl = Function(pcName As String) CObj(loForm.Controls.Find(pcName, True).Single())
+            ' the request shown first (OT-2) with its status, not its (empty) zone
+            Assert.NotEmpty(CStr(Ctl("txtTransactionStatus").Text))
+            Click(Ctl("btnAdd"))
+            Ctl("cmbPropertyDetail").SelectedIndex = -1
+            Ctl("cmbPropertyDetail").SelectedValue = "BPF01"
+            WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupTenant")), Pick("_CTENANT_ID", "T001"))
+            WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupUnit")), Pick("CUNIT_TYPE", "KIOSK"))
+            Ctl("dtpReferenceDate").Value = Today.AddDays(1)
+            Ctl("dtpWorkSchDateFrom").Value = Today.AddDays(1)
+            Ctl("dtpWorkSchTimeFrom").Value = Today.AddHours(18)
+            Ctl("dtpWorkSchTimeTo").Value = Today.AddHours(21)
+            Ctl("cmbOvertime").SelectedValue = "AC"
+            Ctl("txtZone").Text = "Zone A"
+            Ctl("txtOvertimeDesc").Text = "Stock taking"
+            Written({"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchTimeFrom", "dtpWorkSchTimeTo", "cmbOvertime", "txtZone", "txtOvertimeDesc"}.Select(Function(c) CType(Ctl(c), Control)).ToArray())
+            Dim lcRefNo As String = Ctl("txtReferenceNo").Text
+            Click(Ctl("btnSave"))
+            Assert.Empty(_Boxes)
+            Assert.Equal("OT" & Format(Today, "yyyyMM") & "0001", lcRefNo)
+            Assert.Equal("00 T001 KIOSK AC Zone A Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.",
+                         BPTFrontFixture.Scalar("SELECT CONCAT_WS(' ', CTRANSACTION_STATUS, CTENANT_ID, CUNIT_TYPE, COVT_FOR, COVT_ZONE, COVT_DESC, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CTERMCONDITION)" &
+                                                " FROM BPT_TRANSACTION_HD WHERE CTRANSACTION_CODE = '110040' AND CREFERENCE_NO = '" & lcRefNo & "'"))
+            WithBoxes(DialogResult.Yes, Sub() Click(Ctl("btnDelete")))
+            Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
+        End Using
+        Assert.Equal({"Are you sure you want to delete this record?"}, _Boxes)
+        Assert.Equal(0L, Locks())
+    End Sub
+
+    <Fact>
     Public Sub BPT00100_refuses_to_edit_a_request_whose_work_is_over_and_takes_no_lock()
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("BPT00100")
