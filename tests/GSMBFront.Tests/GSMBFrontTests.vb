@@ -9,7 +9,7 @@ Imports R_FrontEnd
 
 ''' <summary>
 ''' Starts bin/ServiceHost.exe as GSMBFrontHost.exe on its own port with the rows of the tests: company
-''' GBF with its own licence row, admin on property GBF01 (a copy of the seed's P001), one account,
+''' GBF with its own licence row, admin on property GBF01 (a copy of the seed's P001)
 ''' and chart of accounts centralised from company RCD.
 ''' </summary>
 Public Class GSMBFrontFixture
