@@ -56,6 +56,7 @@ namespace CrystalDecisions.CrystalReports.Engine
 
         public void Load(string filename)
         {
+            filename = filename.Replace('\\', Path.DirectorySeparatorChar); // the screens join report paths with "\"
             if (!File.Exists(filename)) throw new FileNotFoundException("Report file not found.", filename);
             _fileName = filename;
             Name = Path.GetFileNameWithoutExtension(filename);

@@ -207,3 +207,115 @@ Public Class GSM04300RequestMasterTest
         End Sub)
     End Sub
 End Class
+
+Public Class GSM04300LookUpTest
+    Inherits GSM043ScreenTest
+
+    Public Sub New(poFixture As GSM043Fixture)
+        MyBase.New(poFixture)
+    End Sub
+
+    ''' <summary>
+    ''' The journal group and category lookups of a new product list the company's rows and fill the
+    ''' code and name of the chosen one.
+    ''' </summary>
+    <Fact>
+    Public Sub GSM04300_lookups_fill_journal_group_and_category()
+        Dim lcField As String = "", lcCode As String = ""
+        _Dialogs(GetType(RHAPSODY_LookUp.LookUpForm)) = Sub(loDialog)
+                                                            Dim loReturn As R_ReturnLookUpAndFind = loDialog.Controls.OfType(Of R_ReturnLookUpAndFind)().Single()
+                                                            Dim loList = loReturn.R_BindingSource.List.Cast(Of Object)().ToList()
+                                                            loReturn.R_BindingSource.Position = loList.FindIndex(Function(r) CStr(CallByName(r, lcField, CallType.Get)) = lcCode)
+                                                            loReturn.R_OKButton.PerformClick()
+                                                        End Sub
+        InProgram(DialogResult.OK, Sub(loForm)
+            Click(loForm, "btnAdd")
+            Type(loForm, "txtPrdctId", "ZP7")
+            lcField = "cJrngrpCode" : lcCode = "ZJ2"
+            Click(loForm, "btnLookupJrnGrp")
+            lcField = "cCategoryCode" : lcCode = "ZC1"
+            Click(loForm, "btnLookupCategory")
+            Assert.Equal("ZJ2 Spares ZC1 Tools", String.Join(" ", {"txtJrnGrpCode", "txtJrnGrpDesc", "txtCatCode", "txtCatDesc"}.Select(Function(x) Member(Of Control)(loForm, x).Text)))
+            Click(loForm, "btnCancel")
+        End Sub)
+    End Sub
+End Class
+
+Public Class GSM043001ImportTest
+    Inherits GSM043ScreenTest
+
+    Public Sub New(poFixture As GSM043Fixture)
+        MyBase.New(poFixture)
+    End Sub
+
+    ''' <summary>
+    ''' A one-sheet .xlsx (Sheet1) with the header row and the given rows, cells as inline strings.
+    ''' </summary>
+    Private Shared Function Workbook(ParamArray paRows As String()()) As String
+        Dim lcFile As String = IO.Path.GetTempFileName() & ".xlsx"
+        Dim lcMain As String = "http://schemas.openxmlformats.org/spreadsheetml/2006/main"
+        Dim lcRel As String = "http://schemas.openxmlformats.org/officeDocument/2006/relationships"
+        Dim lcRows As String = String.Concat({New String() {"ProductID", "ProductName", "JournalGrpCd", "Unit1", "CategoryID", "SubCategoryID"}}.Concat(paRows).Select(
+            Function(r, i) "<row r=""" & (i + 1) & """>" & String.Concat(r.Select(Function(c, j) "<c r=""" & ChrW(65 + j) & (i + 1) & """ t=""inlineStr""><is><t>" & c & "</t></is></c>")) & "</row>"))
+        Dim loParts As New Dictionary(Of String, String) From {
+            {"[Content_Types].xml", "<Types xmlns=""http://schemas.openxmlformats.org/package/2006/content-types""><Default Extension=""rels"" ContentType=""application/vnd.openxmlformats-package.relationships+xml""/><Default Extension=""xml"" ContentType=""application/xml""/><Override PartName=""/xl/workbook.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.sheet.main+xml""/><Override PartName=""/xl/worksheets/sheet1.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.worksheet+xml""/></Types>"},
+            {"_rels/.rels", "<Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""" & lcRel & "/officeDocument"" Target=""xl/workbook.xml""/></Relationships>"},
+            {"xl/workbook.xml", "<workbook xmlns=""" & lcMain & """ xmlns:r=""" & lcRel & """><sheets><sheet name=""Sheet1"" sheetId=""1"" r:id=""rId1""/></sheets></workbook>"},
+            {"xl/_rels/workbook.xml.rels", "<Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""" & lcRel & "/worksheet"" Target=""worksheets/sheet1.xml""/></Relationships>"},
+            {"xl/worksheets/sheet1.xml", "<worksheet xmlns=""" & lcMain & """><sheetData>" & lcRows & "</sheetData></worksheet>"}}
+        Using loZip As IO.Compression.ZipArchive = IO.Compression.ZipFile.Open(lcFile, IO.Compression.ZipArchiveMode.Create)
+            For Each loPart In loParts
+                Using loWriter As New IO.StreamWriter(loZip.CreateEntry(loPart.Key).Open())
+                    loWriter.Write(loPart.Value)
+                End Using
+            Next
+        End Using
+        Return lcFile
+    End Function
+
+    <Fact>
+    Public Sub GSM043001_previews_and_imports_products_from_Excel()
+        Dim lcFile As String = Workbook({"ZP3", "Pliers", "ZJ1", "PCS", "ZC1", "ZS1"}, {"ZP4", "Vise", "ZJ2", "PCS", "ZC1", ""})
+        _Dialogs(GetType(GSM04300Front.GSM043001)) = Sub(loDialog)
+                                                         Member(Of Control)(loDialog, "txtFileName").Text = lcFile
+                                                         Click(loDialog, "btnImport")
+                                                         Assert.Equal("Stock Tools Hand tools", String.Join(" ", {"txtJrnGrpDesc", "txtCatDesc", "txtSubCatDesc"}.Select(Function(x) Member(Of Control)(loDialog, x).Text)))
+                                                         Click(loDialog, "btnProcess")
+                                                         Dim ldUntil As Date = Date.Now.AddSeconds(30)
+                                                         Do While Stored("CPRODUCT_NAME", "ZP4") Is Nothing AndAlso Date.Now < ldUntil
+                                                             Application.DoEvents()
+                                                             Threading.Thread.Sleep(100)
+                                                         Loop
+                                                     End Sub
+        InProgram(DialogResult.OK, Sub(loForm)
+            Click(loForm, "btnPopupImport")
+            Assert.Equal("Pliers ZS1 Vise", String.Join(" ", Stored("CPRODUCT_NAME", "ZP3"), Stored("CSCATEGORY_CODE", "ZP3"), Stored("CPRODUCT_NAME", "ZP4")))
+            Assert.Equal({"ZP1", "ZP2", "ZP3", "ZP4"}, Ids(loForm))
+        End Sub)
+    End Sub
+End Class
+
+Public Class GSM043004PrintTest
+    Inherits GSM043ScreenTest
+
+    Public Sub New(poFixture As GSM043Fixture)
+        MyBase.New(poFixture)
+    End Sub
+
+    <Fact>
+    Public Sub GSM043004_prints_the_product_list_and_the_translate_popup_opens_on_GSM_PRODUCT()
+        Dim lcViewer As String = Nothing
+        Dim lcTable As String = Nothing
+        _Dialogs(GetType(GSM04300Front.GSM043004)) = Sub(loDialog) Click(loDialog, "btnPrint")
+        _Dialogs(GetType(Form)) = Sub(loViewer) lcViewer = loViewer.Text
+        _Dialogs(GetType(GSM05005Front.GSM05005)) = Sub(loDialog) lcTable = Member(Of String)(loDialog, "pcTableName")
+        InProgram(DialogResult.OK, Sub(loForm)
+            Click(loForm, "btnPopupPrint")
+            Assert.Empty(_Boxes)
+            Assert.Equal("Product List", lcViewer)
+            SelectRow(loForm, 0)
+            Click(loForm, "btnPopupTranslate")
+            Assert.Equal("GSM_PRODUCT", lcTable)
+        End Sub)
+    End Sub
+End Class
