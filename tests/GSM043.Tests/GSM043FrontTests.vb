@@ -104,8 +104,14 @@ Public Class GSM04300RecordTest
 
     <Fact>
     Public Sub GSM04300_lists_views_adds_edits_and_deletes_products()
+        Using loImage As New Drawing.Bitmap(3, 2), loStream As New IO.MemoryStream
+            loImage.Save(loStream, Drawing.Imaging.ImageFormat.Png)
+            GSM043Fixture.Execute("UPDATE GSM_PRODUCT SET OPHOTO = 0x" & BitConverter.ToString(loStream.ToArray()).Replace("-", "") & " WHERE CCOMPANY_ID = 'G43' AND CPRODUCT_ID = 'ZP1'")
+        End Using
         InProgram(DialogResult.Yes, Sub(loForm)
             Assert.Equal({"ZP1", "ZP2"}, Ids(loForm))
+            SelectRow(loForm, 0)
+            Assert.Equal(New Drawing.Size(3, 2), Member(Of PictureBox)(loForm, "PictureBox1").Image.Size)
             SelectRow(loForm, 1)
             Assert.Equal("Wrench", Member(Of Control)(loForm, "txtPrdctName").Text)
 
