@@ -175,6 +175,14 @@ Public Class GSM04300ActionsTest
             Assert.Equal("Claw hammer Hammer ZC1 BOX 10", String.Join(" ", Stored("CPRODUCT_NAME", "ZP6"), Stored("CPRODUCT_NAME_ALIAS", "ZP6"), Stored("CCATEGORY_CODE", "ZP6"),
                                                                    Stored("CUNIT2", "ZP6"), CInt(Stored("NCONV_FACTOR1", "ZP6"))))
 
+            ' ZP1 has had a stock movement: its journal group stays when it is edited, ZP6's does not
+            For Each loRow In {(0, False), (2, True)}
+                SelectRow(loForm, loRow.Item1)
+                Click(loForm, "btnEdit")
+                Assert.Equal(loRow.Item2, Member(Of Control)(loForm, "txtJrnGrpCode").Enabled)
+                Click(loForm, "btnCancel")
+            Next
+
             ' a product ID that company RCD created brings its UPC and units, and its name stays RCD's
             Click(loForm, "btnAdd")
             Type(loForm, "txtPrdctId", "PRD001")
