@@ -116,6 +116,12 @@ Public Class R_FormBase
                 For Each loCon As R_Conductor In _Conductors
                     loCon._OpenDocks(Me)
                 Next
+                ' A predefined dock joined to no conductor opens with the form that hands in its components.
+                If R_Components IsNot Nothing Then
+                    For Each loDock In R_Components.Components.OfType(Of R_PredefinedDock)().Where(Function(x) x.R_ConductorSource Is Nothing)
+                        loDock._Open(Me)
+                    Next
+                End If
             End If
         Catch ex As Exception
             loEx.Add(ex)

@@ -127,6 +127,8 @@ Public Class R_RadGridView
 
     Friend Overridable Sub _Fill(poList As Object)
         If _Source IsNot Nothing Then
+            ' a shorter list must not meet the old position (Mono's grid moves its caret to it)
+            _Source.Position = 0
             _Source.DataSource = poList
         Else
             MasterTemplate.DataSource = poList
@@ -135,7 +137,7 @@ Public Class R_RadGridView
 
     Friend Overridable ReadOnly Property _BatchData As Object
         Get
-            Return _List
+            Return If(_Source IsNot Nothing, _Source.DataSource, MasterTemplate.DataSource)
         End Get
     End Property
 
