@@ -54,6 +54,10 @@ Public MustInherit Class GSM043ScreenTest
                 poAction(loForm)
                 loForm.Close()
             End Using
+            ' a closed dialog stays undisposed; Mono's finalizer would lay out its owner at the end of the run
+            For Each loDialog In _Handled
+                loDialog.Dispose()
+            Next
             If _DialogError IsNot Nothing Then Throw New Exception("in a dialog", _DialogError)
         End Using
     End Sub
