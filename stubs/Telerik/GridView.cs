@@ -386,6 +386,8 @@ namespace Telerik.WinControls.UI
             var adding = new GridViewRowCancelEventArgs();
             OnUserAddingRow(adding);
             if (adding.Cancel) return null;
+            // Leaving the current row first, as the add-row strip takes the caret: an edit on it is committed.
+            if (CurrentRow != null) SetCurrent(null, null);
             var row = Rows.AddNew();
             if (row == null) return null;
             addedRow = row;
