@@ -386,8 +386,8 @@ namespace Telerik.WinControls.UI
             var adding = new GridViewRowCancelEventArgs();
             OnUserAddingRow(adding);
             if (adding.Cancel) return null;
-            // Leaving the current row first, as the add-row strip takes the caret: an edit on it is committed.
-            if (CurrentRow != null) SetCurrent(null, null);
+            // A row added before and still current is left first, so that it is committed.
+            if (addedRow != null && CurrentRow == addedRow) SetCurrent(null, null);
             var row = Rows.AddNew();
             if (row == null) return null;
             addedRow = row;
