@@ -294,15 +294,20 @@ Public Class GSM043001ImportTest
                                                          Member(Of Control)(loDialog, "txtFileName").Text = lcFile
                                                          Click(loDialog, "btnImport")
                                                          Assert.Equal("Stock Tools Hand tools", String.Join(" ", {"txtJrnGrpDesc", "txtCatDesc", "txtSubCatDesc"}.Select(Function(x) Member(Of Control)(loDialog, x).Text)))
+                                                         ' the batch reports back on the screen's thread, as in the program, which has a WinForms context
+                                                         Dim loContext = Threading.SynchronizationContext.Current
+                                                         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                                          Click(loDialog, "btnProcess")
+                                                         Threading.SynchronizationContext.SetSynchronizationContext(loContext)
                                                          Dim ldUntil As Date = Date.Now.AddSeconds(30)
-                                                         Do While Stored("CPRODUCT_NAME", "ZP4") Is Nothing AndAlso Date.Now < ldUntil
+                                                         Do While Not _Boxes.Contains("Process complete") AndAlso Date.Now < ldUntil
                                                              Application.DoEvents()
                                                              Threading.Thread.Sleep(100)
                                                          Loop
                                                      End Sub
         InProgram(DialogResult.OK, Sub(loForm)
             Click(loForm, "btnPopupImport")
+            Assert.Equal("Process complete", _Boxes.First())
             Assert.Equal("Pliers ZS1 Vise", String.Join(" ", Stored("CPRODUCT_NAME", "ZP3"), Stored("CSCATEGORY_CODE", "ZP3"), Stored("CPRODUCT_NAME", "ZP4")))
             Assert.Equal({"ZP1", "ZP2", "ZP3", "ZP4"}, Ids(loForm))
         End Sub)
