@@ -54,6 +54,10 @@ Public MustInherit Class GSM043ScreenTest
                 poAction(loForm)
                 loForm.Close()
             End Using
+            ' disposed here, not by the finalizer thread, where a form's Dispose fails
+            For Each loDialog In _Handled
+                loDialog.Dispose()
+            Next
             If _DialogError IsNot Nothing Then Throw New Exception("in a dialog", _DialogError)
         End Using
     End Sub
