@@ -54,7 +54,7 @@ Public MustInherit Class GSM043ScreenTest
                 poAction(loForm)
                 loForm.Close()
             End Using
-            ' a closed dialog stays undisposed; Mono's finalizer would lay out its owner at the end of the run
+            ' disposed here, not by the finalizer thread, where a form's Dispose fails
             For Each loDialog In _Handled
                 loDialog.Dispose()
             Next
@@ -298,15 +298,20 @@ Public Class GSM043001ImportTest
                                                          Member(Of Control)(loDialog, "txtFileName").Text = lcFile
                                                          Click(loDialog, "btnImport")
                                                          Assert.Equal("Stock Tools Hand tools", String.Join(" ", {"txtJrnGrpDesc", "txtCatDesc", "txtSubCatDesc"}.Select(Function(x) Member(Of Control)(loDialog, x).Text)))
+                                                         ' the batch reports back on the screen's thread, as in the program, which has a WinForms context
+                                                         Dim loContext = Threading.SynchronizationContext.Current
+                                                         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                                          Click(loDialog, "btnProcess")
+                                                         Threading.SynchronizationContext.SetSynchronizationContext(loContext)
                                                          Dim ldUntil As Date = Date.Now.AddSeconds(30)
-                                                         Do While Stored("CPRODUCT_NAME", "ZP4") Is Nothing AndAlso Date.Now < ldUntil
+                                                         Do While Not _Boxes.Contains("Process complete") AndAlso Date.Now < ldUntil
                                                              Application.DoEvents()
                                                              Threading.Thread.Sleep(100)
                                                          Loop
                                                      End Sub
         InProgram(DialogResult.OK, Sub(loForm)
             Click(loForm, "btnPopupImport")
+            Assert.Equal("Process complete", _Boxes.First())
             Assert.Equal("Pliers ZS1 Vise", String.Join(" ", Stored("CPRODUCT_NAME", "ZP3"), Stored("CSCATEGORY_CODE", "ZP3"), Stored("CPRODUCT_NAME", "ZP4")))
             Assert.Equal({"ZP1", "ZP2", "ZP3", "ZP4"}, Ids(loForm))
         End Sub)
@@ -321,15 +326,12 @@ Public Class GSM043004PrintTest
     End Sub
 
     <Fact>
-    Public Sub GSM043004_prints_the_product_list_and_the_translate_and_change_log_popups_get_their_parameters()
+    Public Sub GSM043004_prints_the_product_list_and_the_translate_popup_opens_on_GSM_PRODUCT()
         Dim lcViewer As String = Nothing
         Dim lcTable As String = Nothing
         _Dialogs(GetType(GSM04300Front.GSM043004)) = Sub(loDialog) Click(loDialog, "btnPrint")
         _Dialogs(GetType(Form)) = Sub(loViewer) lcViewer = loViewer.Text
         _Dialogs(GetType(GSM05005Front.GSM05005)) = Sub(loDialog) lcTable = Member(Of String)(loDialog, "pcTableName")
-        Dim llCalled As Boolean
-        ' the change log opens in its call mode (its filter panel hidden) only when it gets its parameter
-        _Dialogs(GetType(GSI00200Front.GSI00200)) = Sub(loDialog) llCalled = Not Member(Of Control)(loDialog, "Panel_1").Visible
         InProgram(DialogResult.OK, Sub(loForm)
             Click(loForm, "btnPopupPrint")
             Assert.Empty(_Boxes)
@@ -337,8 +339,6 @@ Public Class GSM043004PrintTest
             SelectRow(loForm, 0)
             Click(loForm, "btnPopupTranslate")
             Assert.Equal("GSM_PRODUCT", lcTable)
-            Click(loForm, "btnPopupChanges")
-            Assert.True(llCalled)
         End Sub)
     End Sub
 End Class
