@@ -326,12 +326,15 @@ Public Class GSM043004PrintTest
     End Sub
 
     <Fact>
-    Public Sub GSM043004_prints_the_product_list_and_the_translate_popup_opens_on_GSM_PRODUCT()
+    Public Sub GSM043004_prints_the_product_list_and_the_translate_and_change_log_popups_get_their_parameters()
         Dim lcViewer As String = Nothing
         Dim lcTable As String = Nothing
         _Dialogs(GetType(GSM04300Front.GSM043004)) = Sub(loDialog) Click(loDialog, "btnPrint")
         _Dialogs(GetType(Form)) = Sub(loViewer) lcViewer = loViewer.Text
         _Dialogs(GetType(GSM05005Front.GSM05005)) = Sub(loDialog) lcTable = Member(Of String)(loDialog, "pcTableName")
+        Dim llCalled As Boolean
+        ' the change log opens in its call mode (its filter panel hidden) only when it gets its parameter
+        _Dialogs(GetType(GSI00200Front.GSI00200)) = Sub(loDialog) llCalled = Not Member(Of Control)(loDialog, "Panel_1").Visible
         InProgram(DialogResult.OK, Sub(loForm)
             Click(loForm, "btnPopupPrint")
             Assert.Empty(_Boxes)
@@ -339,6 +342,8 @@ Public Class GSM043004PrintTest
             SelectRow(loForm, 0)
             Click(loForm, "btnPopupTranslate")
             Assert.Equal("GSM_PRODUCT", lcTable)
+            Click(loForm, "btnPopupChanges")
+            Assert.True(llCalled)
         End Sub)
     End Sub
 End Class
