@@ -161,6 +161,11 @@ Public Class LoginSecurityPolicyCls
         _Execute("UPDATE SAM_USER SET IFAILED_LOGIN = 0, DLAST_FAILED_LOGIN = NULL WHERE CUSER_ID = @CUSER_ID", "@CUSER_ID", poParameter.cUserId)
         R_Context._SetServerContext(ACCESS_TOKEN, R_TokenHelper.GenerateTokenAccess(New R_AuthenticationData With {
             .TokenType = R_TokenHelper.TOKEN_TYPE_INTERNAL, .UserID = poParameter.cUserId, .Password = pcHashPassword, .ExpiredDays = 1}))
+        ' The company's licence, for the client's seat checks (R_GlobalVar.LicenseMode, LicenseNumber).
+        For Each loLicense As DataRow In _Query("SELECT CLICENSE_MODE, NLICENSEE FROM GST_LICENSE WHERE CCOMPANY_ID = @CCOMPANY_ID", "@CCOMPANY_ID", poParameter.cCompanyId).Rows
+            R_Context._SetServerContext("LICENSE_MODE", _Text(loLicense, "CLICENSE_MODE"))
+            R_Context._SetServerContext("LICENSE_NUMBER", _Number(loLicense, "NLICENSEE").ToString())
+        Next
         Return True
     End Function
 

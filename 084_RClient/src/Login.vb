@@ -67,6 +67,8 @@ Public Class Login
             If loSvc.R_Channel.Svc_R_SecurityPolicyLogon(New R_SecurityPolicyDTO With {.cCompanyId = R_GlobalVar.CompId, .cUserId = R_GlobalVar.UserId},
                                                          R_Utility.HashPassword(pcPassword, R_GlobalVar.UserId.ToLower())) Then
                 R_Context._AccessToken = CStr(R_Context._GetServerContext("ACCESS_TOKEN"))
+                R_GlobalVar.LicenseMode = CStr(If(R_Context._GetServerContext("LICENSE_MODE"), ""))
+                R_GlobalVar.LicenseNumber = CInt(If(R_Context._GetServerContext("LICENSE_NUMBER"), "0"))
                 U_GlobalVar.CompanyName = R_GlobalVar.CompId
             Else
                 loEx.Add("PS002", _Msg("PS002"))

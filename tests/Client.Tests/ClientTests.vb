@@ -42,6 +42,8 @@ Public Class ClientTests
         Login.R_Logon(ClientFixture.COMPANY, "admin", "admin123")
         Assert.NotEmpty(R_Context._AccessToken)
         Assert.Equal("CLT admin CLT", R_GlobalVar.CompId & " " & R_GlobalVar.UserId & " " & U_GlobalVar.CompanyName)
+        ' the company's licence, for the seat checks
+        Assert.Equal("CONCURRENT USER 5", R_GlobalVar.LicenseMode & " " & R_GlobalVar.LicenseNumber)
 
         Using loMain As New MainForm
             WithBoxes(DialogResult.OK, Sub()

@@ -336,7 +336,7 @@ Public Class ScreenTests
                               Tick(loForm, "zra1")
                               SaveBatch(loForm)
                           End Using
-                          ' A named-user licence of two seats, now both taken (the login does not fill these).
+                          ' A named-user licence of two seats, now both taken (in place of the licence row the login reads).
                           R_GlobalVar.LicenseMode = "USERNAME"
                           R_GlobalVar.LicenseNumber = 2
                           Using loForm = Open(New SAM01200Front.RapidAssignment, Nothing)
