@@ -130,15 +130,20 @@ Public Class R_MoverUpDown
 
     Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
         MyBase.OnControlAdded(e)
-        Dim lcName As String = e.Control.Name.ToLower()
+        ' The designer names the buttons after adding them: the name is read at the click.
+        AddHandler e.Control.Click, AddressOf _Clicked
+    End Sub
+
+    Private Sub _Clicked(sender As Object, e As EventArgs)
+        Dim lcName As String = CType(sender, Control).Name.ToLower()
         If lcName.EndsWith("addall") Then
-            AddHandler e.Control.Click, Sub() _Move(R_SourceGrid, R_TargetGrid, True)
+            _Move(R_SourceGrid, R_TargetGrid, True)
         ElseIf lcName.EndsWith("add") Then
-            AddHandler e.Control.Click, Sub() _Move(R_SourceGrid, R_TargetGrid, False)
+            _Move(R_SourceGrid, R_TargetGrid, False)
         ElseIf lcName.EndsWith("removeall") Then
-            AddHandler e.Control.Click, Sub() _Move(R_TargetGrid, R_SourceGrid, True)
+            _Move(R_TargetGrid, R_SourceGrid, True)
         ElseIf lcName.EndsWith("remove") Then
-            AddHandler e.Control.Click, Sub() _Move(R_TargetGrid, R_SourceGrid, False)
+            _Move(R_TargetGrid, R_SourceGrid, False)
         End If
     End Sub
 

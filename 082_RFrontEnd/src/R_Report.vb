@@ -39,10 +39,15 @@ Public Class CrystalClass
             R_RadMessageBox.Show(If(String.IsNullOrEmpty(_NoDataMessage), R_FrontEndRes._GetMessage("NoData"), _NoDataMessage))
             Exit Sub
         End If
-        RaiseEvent R_SetLanguageData(loData)
         RaiseEvent R_InstantiateReport(loReport)
         If loReport Is Nothing Then Exit Sub
         If loData IsNot Nothing Then loReport.SetDataSource(loData)
+        ' A report's second table holds the captions in the user's language.
+        If loReport.Database.Tables.Count > 1 Then
+            Dim loLanguage As Object = Nothing
+            RaiseEvent R_SetLanguageData(loLanguage)
+            If loLanguage IsNot Nothing Then loReport.Database.Tables(1).SetDataSource(loLanguage)
+        End If
         For Each loSub As ReportDocument In loReport.Subreports
             Dim loSubData As Object = Nothing
             RaiseEvent R_GetSubReportData(loSubData, loSub.Name)
