@@ -205,17 +205,17 @@ Public Class GSM01030Tests
     End Sub
 
     <Fact>
-    Public Sub GSM01303_prints_the_accounts_of_the_range_chosen_by_number_and_lookup()
+    Public Sub GSM01303_prints_the_account_range_chosen_by_code_and_lookup_sorted_by_number_or_name()
         GSMBFrontFixture.Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES " &
                                  "('GBF', '9301', 'Range start', 'N', 'B', 'D', 'admin', NOW(), 'admin', NOW()), ('GBF', '9302', 'Range end', 'N', 'I', 'C', 'admin', NOW(), 'admin', NOW()), " &
                                  "('GBF', '9303', 'Beyond range', 'N', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
-        Dim lcReport As String = Nothing
+        Dim loReports As New List(Of String)
         _Dialogs(GetType(RHAPSODY_LookUp.LookUpForm)) = Sub(loLookUp)
                                                             Dim loReturn = loLookUp.Controls.OfType(Of R_ReturnLookUpAndFind)().Single()
                                                             loReturn.R_BindingSource.Position = loReturn.R_BindingSource.List.Cast(Of Object).ToList().FindIndex(Function(r) r.cGlaccountNo = "9302")
                                                             loReturn.R_OKButton.PerformClick()
                                                         End Sub
-        _Dialogs(GetType(Form)) = Sub(loViewer) lcReport = loViewer.Controls(0).Controls(0).Text
+        _Dialogs(GetType(Form)) = Sub(loViewer) loReports.Add(loViewer.Controls(0).Controls(0).Text)
         InAccounts("btnPrint", GetType(GSM01300Front.GSM01303),
                    Sub(loDialog)
                        Dim loLostFocus = GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -230,9 +230,10 @@ Public Class GSM01030Tests
                        Click(Ctl(Of Control)(loDialog, "lookEndingAccount"))
                        Assert.Equal("9302 Range end", Ctl(Of Control)(loDialog, "txtEndingAccountCode").Text & " " & Ctl(Of Control)(loDialog, "txtEndingAccountDesc").Text)
                        Click(Ctl(Of Control)(loDialog, "R_CrystalOptionButton1"))
+                       Ctl(Of Object)(loDialog, "rdAccountName").IsChecked = True
+                       Click(Ctl(Of Control)(loDialog, "R_CrystalOptionButton1"))
                    End Sub)
-        Assert.Contains("Range start", lcReport)
-        Assert.Contains("Range end", lcReport)
-        Assert.DoesNotContain("Beyond range", lcReport)
+        ' the accounts of the range, by number, then by name
+        Assert.Equal({"9301 9302", "9302 9301"}, loReports.Select(Function(r) String.Join(" ", r.Split(ChrW(10)).Where(Function(l) l.StartsWith("93")).Select(Function(l) l.Substring(0, 4)))))
     End Sub
 End Class
