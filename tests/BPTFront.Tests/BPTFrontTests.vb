@@ -44,6 +44,10 @@ Public Class BPTFrontFixture
                 " VALUES ('BPF01', '110030', 'RG-1', '20240201', 'T002', 'OFFICE', 'Budi', '0812', '01', '', '20240203', '20240203', '08:00', '10:00', 'PT Angkut', 'admin')," &
                 " ('BPF01', '110040', 'OT-1', '20240205', 'T001', 'KIOSK', 'Cici', '0813', '01', '', '20240206', '20240206', '18:00', '21:00', '', 'admin')," &
                 " ('BPF01', '110040', 'OT-2', '20240207', 'T001', 'KIOSK', 'Dedi', '0814', '01', '', '20240208', '20240208', '18:00', '21:00', '', 'admin')," &
+                " ('BPF01', '110040', 'OT-3', '20240201', 'T001', 'KIOSK', 'Eka', '0821', '00', '', '20240202', '20240202', '18:00', '21:00', '', 'admin')," &
+                " ('BPF01', '110010', 'WP-A1', '20231201', 'T002', 'OFFICE', 'Lina', '0822', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
+                " ('BPF01', '110010', 'WP-T1', '20231201', 'T001', 'KIOSK', 'Nina', '0824', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'T001')," &
+                " ('BPF01', '110020', 'FG-2', '20231201', 'T002', 'OFFICE', 'Mira', '0823', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
                 " ('BPF01', '110010', 'WP-E1', '20231201', 'T001', 'KIOSK', 'Eko', '0815', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
                 " ('BPF01', '110010', 'WP-S1', '20231201', 'T002', 'OFFICE', 'Fani', '0816', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Cat', 'admin')," &
                 " ('BPF01', '110020', 'FG-1', '20231201', 'T002', 'OFFICE', 'Gita', '0818', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin');" &
@@ -251,6 +255,14 @@ Public Class BPTFrontTests
         Return CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPT_TRANSACTION_HD'"))
     End Function
 
+    ''' <summary>Edits the request shown: Edit, the text of box pcBox typed, Save.</summary>
+    Private Shared Sub Edit(poForm As R_FormBase, pcBox As String, pcText As String)
+        Click(Ctl(poForm, "btnEdit"))
+        Ctl(poForm, pcBox).Text = pcText
+        Written(Ctl(poForm, pcBox))
+        Click(Ctl(poForm, "btnSave"))
+    End Sub
+
     <Fact>
     Public Sub BPT00100_edits_a_request_under_its_lock_keeping_its_work_items()
         WithBoxes(DialogResult.OK, Sub()
@@ -291,52 +303,64 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
-    Public Sub BPT00200_adds_a_fit_out_goods_request_through_its_tenant_lookup_then_deletes_it()
+    Public Sub BPT00200_adds_a_fit_out_goods_request_through_its_tenant_lookup_edits_then_deletes_it()
         Using loForm = Open("BPT00200")
             Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
             Assert.Empty(_Boxes)
             Assert.Equal("FG" & Format(Today, "yyyyMM") & "0001", lcRefNo)
             Assert.False(loForm.Controls.Find("txtTermCondition", True).Single().Enabled)
             ' only the goods typed for it, none of the request shown before the add
-            Assert.Equal("00 T001 Goods move through the loading dock only. Partition",
-                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CTERMCONDITION, ' ', GROUP_CONCAT(D.CWORK_ITEM_LIST))" &
-                                                " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110020' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
+            Dim lcStored = "SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', GROUP_CONCAT(D.CWORK_ITEM_LIST))" &
+                           " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110020' AND H.CREFERENCE_NO = '" & lcRefNo & "'"
+            Assert.Equal("00 T001 Indra Goods move through the loading dock only. Partition", BPTFrontFixture.Scalar(lcStored))
+            Edit(loForm, "txtPICName", "Joko")
+            Assert.Equal("00 T001 Joko Goods move through the loading dock only. Partition", BPTFrontFixture.Scalar(lcStored))
+            Assert.Equal(0L, Locks())
             WithBoxes(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDelete", True).Single()))
             Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
         End Using
     End Sub
 
     <Fact>
-    Public Sub BPT00200_submits_a_draft_fit_out_goods_request()
-        WithBoxes(DialogResult.Yes, Sub()
-            Using loForm = OpenAt("BPT00200", "FG-1")
-                Click(Ctl(loForm, "btnSubmit"))
-            End Using
-        End Sub)
+    Public Sub BPT00200_submits_a_draft_fit_out_goods_request_and_redrafts_it()
+        Decide("BPT00200", "FG-1", "btnSubmit")
         Assert.Equal("01", Status("FG-1"))
         Assert.Equal({"Submit this request?", "Success", "Success"}, _Boxes)
+        Decide("BPT00200", "FG-1", "btnRedraft")
+        Assert.Equal("00", Status("FG-1"))
     End Sub
 
+    ''' <summary>The form as BPI00100's detail button opens it: with the request as parameter.</summary>
+    Private Shared Function Drill(poForm As R_FormBase, poParameter As Object) As R_FormBase
+        GetType(R_FormBase).GetField("_Parameter", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(poForm, poParameter)
+        poForm.Show()
+        Application.DoEvents()
+        Assert.Equal(poParameter._CREFERENCE_NO, CType(Ctl(poForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
+        Assert.False(Ctl(poForm, "btnApprove").Enabled OrElse Ctl(poForm, "btnReject").Enabled)
+        Assert.Equal(Telerik.WinControls.ElementVisibility.Collapsed, Ctl(poForm, "pv").Pages(0).Item.Visibility)
+        Return poForm
+    End Function
+
     <Fact>
-    Public Sub BPT00100_opens_a_request_from_the_inquiry_on_its_detail_page_without_approve_and_reject()
+    Public Sub BPT00100_BPT00200_and_BPT00400_open_a_request_from_the_inquiry_on_their_detail_page_without_approve_and_reject()
         Login.R_Logon(BPTFrontFixture.COMPANY, "admin", "admin123")
         WithBoxes(DialogResult.OK, Sub()
-            Using loForm As New BPT00100Front.BPT00100
-                GetType(R_FormBase).GetField("_Parameter", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(loForm,
-                    New BPT00100Front.BPT00100ServiceRef.BPT00100DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "WP-E1"})
-                loForm.Show()
-                Application.DoEvents()
-                Assert.Equal("WP-E1", CType(Ctl(loForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
+            Using loForm = Drill(New BPT00100Front.BPT00100, New BPT00100Front.BPT00100ServiceRef.BPT00100DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "WP-E1"})
                 Assert.Equal({"Welding"}, CType(Ctl(loForm, "gvDetail"), R_RadGridView).Rows.Select(Function(r) CStr(r.Cells("_CWORK_ITEM_LIST").Value)))
-                Assert.False(Ctl(loForm, "btnApprove").Enabled OrElse Ctl(loForm, "btnReject").Enabled)
-                Assert.Equal(Telerik.WinControls.ElementVisibility.Collapsed, Ctl(loForm, "pv").Pages(0).Item.Visibility)
+                Assert.Equal("Draft", Ctl(loForm, "txtTransactionStatus").Text)
+            End Using
+            Using loForm = Drill(New BPT00200Front.BPT00200, New BPT00200Front.BPT00200ServiceRef.BPT00200DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "FG-2"})
+                Assert.Equal("Mira", Ctl(loForm, "txtPICName").Text)
+            End Using
+            Using loForm = Drill(New BPT00400Front.BPT00400, New BPT00400Front.BPT00400ServiceRef.BPT00400DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "OT-1"})
+                Assert.Equal("PT Kopi Pagi", Ctl(loForm, "txtTenant").Text)
             End Using
         End Sub)
         Assert.Empty(_Boxes)
     End Sub
 
     <Fact>
-    Public Sub BPT00400_adds_a_numbered_overtime_request_with_its_purpose_then_deletes_it()
+    Public Sub BPT00400_adds_a_numbered_overtime_request_with_its_purpose_edits_then_deletes_it()
         Using loForm = Open("BPT00400")
             Dim Ctl = Function(pcName As String) CObj(loForm.Controls.Find(pcName, True).Single())
             ' the request shown first (OT-2) with its status, not its (empty) zone
@@ -358,9 +382,11 @@ Public Class BPTFrontTests
             Click(Ctl("btnSave"))
             Assert.Empty(_Boxes)
             Assert.Equal("OT" & Format(Today, "yyyyMM") & "0001", lcRefNo)
-            Assert.Equal("00 T001 KIOSK AC Zone A Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.",
-                         BPTFrontFixture.Scalar("SELECT CONCAT_WS(' ', CTRANSACTION_STATUS, CTENANT_ID, CUNIT_TYPE, COVT_FOR, COVT_ZONE, COVT_DESC, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CTERMCONDITION)" &
-                                                " FROM BPT_TRANSACTION_HD WHERE CTRANSACTION_CODE = '110040' AND CREFERENCE_NO = '" & lcRefNo & "'"))
+            Dim lcStored = "SELECT CONCAT_WS(' ', CTRANSACTION_STATUS, CTENANT_ID, CUNIT_TYPE, COVT_FOR, COVT_ZONE, COVT_DESC, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CTERMCONDITION)" &
+                           " FROM BPT_TRANSACTION_HD WHERE CTRANSACTION_CODE = '110040' AND CREFERENCE_NO = '" & lcRefNo & "'"
+            Assert.Equal("00 T001 KIOSK AC Zone A Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.", BPTFrontFixture.Scalar(lcStored))
+            Edit(loForm, "txtZone", "Zone B")
+            Assert.Equal("00 T001 KIOSK AC Zone B Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.", BPTFrontFixture.Scalar(lcStored))
             WithBoxes(DialogResult.Yes, Sub() Click(Ctl("btnDelete")))
             Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
         End Using
@@ -369,15 +395,20 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
-    Public Sub BPT00100_refuses_to_edit_a_request_whose_work_is_over_and_takes_no_lock()
+    Public Sub BPT00100_refuses_to_edit_a_request_whose_work_is_over_or_that_a_tenant_made_and_takes_no_lock()
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("BPT00100")
                 Assert.Equal("20240112", CType(Ctl(loForm, "bsForm"), BindingSource).Current._CWORK_SCH_DATE_TO)
                 GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(loForm, "btnEdit"), {EventArgs.Empty})
                 Application.DoEvents()
             End Using
+            ' the edit check against the tenant apps: a request the tenant made there
+            Using loForm = OpenAt("BPT00100", "WP-T1")
+                Click(Ctl(loForm, "btnEdit"))
+            End Using
         End Sub)
         Assert.Contains("This record cannot be edited.", String.Join("|", _Boxes))
+        Assert.Contains("already approved in the tenant application", _Boxes.Last())
         Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPT_TRANSACTION_HD'")))
     End Sub
 
@@ -399,28 +430,59 @@ Public Class BPTFrontTests
         Assert.Empty(_Boxes)
     End Sub
 
-    ''' <summary>Opens BPT00400, puts request pcRefNo in front and answers Yes to the button's question.</summary>
-    Private Sub Decide(pcRefNo As String, pcButton As String)
+    ''' <summary>
+    ''' Opens the program with request pcRefNo in front, clicks the button (only when enabled) and answers Yes to its
+    ''' question; returns the status name that the list shows for the request before.
+    ''' </summary>
+    Private Function Decide(pcProgram As String, pcRefNo As String, pcButton As String) As String
+        Dim lcStatus As String = Nothing
         WithBoxes(DialogResult.Yes, Sub()
-            Using loForm = Open("BPT00400")
-                Dim loList = CType(Ctl(loForm, "gvList"), R_RadGridView)
-                loList.CurrentRow = loList.Rows.Single(Function(r) CStr(r.Cells("_CREFERENCE_NO").Value) = pcRefNo)
-                Assert.Equal(pcRefNo, CType(Ctl(loForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
-                Ctl(loForm, pcButton).GetType().GetMethod("PerformClick").Invoke(Ctl(loForm, pcButton), Nothing)
+            Using loForm = OpenAt(pcProgram, pcRefNo)
+                lcStatus = CStr(CType(Ctl(loForm, "gvList"), R_RadGridView).CurrentRow.Cells("_CTRANSACTION_STATUS_NAME").Value)
+                Ctl(loForm, pcButton).PerformClick()
                 Application.DoEvents()
             End Using
         End Sub)
-    End Sub
+        Return lcStatus
+    End Function
 
     <Fact>
     Public Sub BPT00400_approves_a_submitted_overtime_request_of_the_list()
-        Decide("OT-1", "btnApprove")
+        Decide("BPT00400", "OT-1", "btnApprove")
         Assert.Equal("03", Status("OT-1"))
     End Sub
 
     <Fact>
     Public Sub BPT00400_rejects_a_submitted_overtime_request_of_the_list()
-        Decide("OT-2", "btnReject")
+        Decide("BPT00400", "OT-2", "btnReject")
         Assert.Equal("09", Status("OT-2"))
+    End Sub
+
+    <Fact>
+    Public Sub BPT00400_submits_a_draft_and_redrafts_it_the_list_showing_status_names()
+        Assert.Equal("Draft", Decide("BPT00400", "OT-3", "btnSubmit"))
+        Assert.Equal("01", Status("OT-3"))
+        Assert.Equal("Submitted", Decide("BPT00400", "OT-3", "btnRedraft"))
+        Assert.Equal("00", Status("OT-3"))
+        Assert.Equal({"Submit this request?", "Success", "Success", "Redraft this request?", "Success", "Success"}, _Boxes)
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_approves_and_BPT00200_rejects_a_submitted_request()
+        Decide("BPT00100", "WP-A1", "btnApprove")
+        Decide("BPT00200", "FG-2", "btnReject")
+        Assert.Equal("03 09", Status("WP-A1") & " " & Status("FG-2"))
+    End Sub
+
+    <Fact>
+    Public Sub BPT00400_disables_approve_and_reject_on_a_property_that_approves_through_its_flow()
+        BPTFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_FLAG = 1 WHERE CPROPERTY_ID = 'BPF01' AND CTRANSACTION_CODE = '110040'")
+        Try
+            Using loForm = OpenAt("BPT00400", "OT-3")
+                Assert.False(Ctl(loForm, "btnApprove").Enabled OrElse Ctl(loForm, "btnReject").Enabled)
+            End Using
+        Finally
+            BPTFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_FLAG = 0 WHERE CPROPERTY_ID = 'BPF01' AND CTRANSACTION_CODE = '110040'")
+        End Try
     End Sub
 End Class
