@@ -376,8 +376,13 @@ Public Class BPTFrontTests
             Ctl("dtpWorkSchTimeTo").Value = Today.AddHours(21)
             Ctl("cmbOvertime").SelectedValue = "AC"
             Ctl("txtZone").Text = "Zone A"
+            Written({"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchTimeFrom", "dtpWorkSchTimeTo", "cmbOvertime", "txtZone"}.Select(Function(c) CType(Ctl(c), Control)).ToArray())
+            ' no purpose typed: the screen's own message, nothing saved
+            Click(Ctl("btnSave"))
+            Assert.Equal({"PS017 - Please fill in this field."}, _Boxes)
+            _Boxes.Clear()
             Ctl("txtOvertimeDesc").Text = "Stock taking"
-            Written({"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchTimeFrom", "dtpWorkSchTimeTo", "cmbOvertime", "txtZone", "txtOvertimeDesc"}.Select(Function(c) CType(Ctl(c), Control)).ToArray())
+            Written(Ctl("txtOvertimeDesc"))
             Dim lcRefNo As String = Ctl("txtReferenceNo").Text
             Click(Ctl("btnSave"))
             Assert.Empty(_Boxes)
