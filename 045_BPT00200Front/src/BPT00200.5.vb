@@ -102,7 +102,7 @@ Partial Public Class BPT00200
                 For Each loList In loGridList
 
                     If loList IsNot Nothing Then
-                        loRtn.Add(New BPT00200CommonDTO With {._IQTY = liCount})
+                        loList._ISEQ_NO = liCount : loRtn.Add(loList)
                         liCount = liCount + 1
                     Else
                         Exit For

@@ -88,7 +88,7 @@ Partial Public Class BPT00100
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the detail list after a delete, numbering _IQTY from 1 in the current row order. It
+    ''' Rebuilds the detail list after a delete, numbering _ISEQ_NO from 1 in the current row order. It
     ''' stops at the first Nothing row and always replaces the binding source, even when no rows
     ''' remain.
     ''' </summary>
@@ -104,7 +104,7 @@ Partial Public Class BPT00100
             If bsGridDetail.Count > 0 Then
                 For Each lastestOrder In loEnum
                     If lastestOrder IsNot Nothing Then
-                        loTempFilter.Add(New BPT00100ServiceRef.BPT00100CommonDTO With {._IQTY = lnCount})
+                        lastestOrder._ISEQ_NO = lnCount : loTempFilter.Add(lastestOrder)
                         lnCount += 1
                     Else
                         Exit For

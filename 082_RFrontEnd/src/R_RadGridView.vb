@@ -329,9 +329,11 @@ Public Class R_RadGridView
         _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
     End Sub
 
+    ''' <summary>Rows changed while the parent conductor adds or edits its record belong to that record, under its lock.</summary>
     Private Function _LockUnlock(peLock As R_eLockUnlock, poEntity As Object) As Boolean
         Dim loForm As R_FormBase = TryCast(FindForm(), R_FormBase)
-        Return loForm Is Nothing OrElse loForm._LockUnlock(peLock, poEntity)
+        Dim loParent As R_Conductor = R_ConductorGridSource?.R_ConductorParent
+        Return loForm Is Nothing OrElse (loParent IsNot Nothing AndAlso loParent._Busy) OrElse loForm._LockUnlock(peLock, poEntity)
     End Function
 
     Private Sub _Try(poAction As Action, Optional poOnError As Action = Nothing)

@@ -227,7 +227,7 @@ Public Class BPTFrontTests
     End Function
 
     <Fact>
-    Public Sub BPT00100_adds_a_numbered_request_with_default_terms_lookups_and_work_items_then_deletes_it()
+    Public Sub BPT00100_adds_a_numbered_request_with_default_terms_lookups_and_work_items_edits_then_deletes_it()
         Using loForm = Open("BPT00100")
             Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
             Assert.Empty(_Boxes)
@@ -235,10 +235,14 @@ Public Class BPTFrontTests
             Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. 08:00 Partition",
                          BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', D.CWORK_ITEM_LIST)" &
                                                 " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110010' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
+            ' a work item added and the first one deleted: the one left keeps its text and is numbered 1
+            Edit(loForm, "txtPICName", "Kiki", "Drilling")
+            Assert.Equal("Kiki 1 Drilling", BPTFrontFixture.Scalar("SELECT CONCAT(H.CPIC_NAME, ' ', GROUP_CONCAT(D.ISEQ_NO, ' ', D.CWORK_ITEM_LIST)) FROM BPT_TRANSACTION_HD H" &
+                                                                 " JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110010' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
             WithBoxes(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDelete", True).Single()))
             Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
         End Using
-        Assert.Equal({"Are you sure you want to delete this record?"}, _Boxes)
+        Assert.Equal({"Are you sure you want to delete this record?", "Are you sure you want to delete this record?"}, _Boxes)
         Assert.Equal(0L, Locks())
     End Sub
 
@@ -255,11 +259,18 @@ Public Class BPTFrontTests
         Return CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPT_TRANSACTION_HD'"))
     End Function
 
-    ''' <summary>Edits the request shown: Edit, the text of box pcBox typed, Save.</summary>
-    Private Shared Sub Edit(poForm As R_FormBase, pcBox As String, pcText As String)
+    ''' <summary>Edits the request shown: Edit, the text of box pcBox typed, work item pcItem added before the first one is deleted, Save.</summary>
+    Private Sub Edit(poForm As R_FormBase, pcBox As String, pcText As String, Optional pcItem As String = Nothing)
         Click(Ctl(poForm, "btnEdit"))
         Ctl(poForm, pcBox).Text = pcText
         Written(Ctl(poForm, pcBox))
+        If pcItem IsNot Nothing Then
+            Dim loDetail = CType(Ctl(poForm, "gvDetail"), R_RadGridView)
+            loDetail.AddNewRow()
+            loDetail.Rows.Last().Cells("_CWORK_ITEM_LIST").Value = pcItem
+            loDetail.CurrentRow = loDetail.Rows(0)
+            WithBoxes(DialogResult.Yes, Sub() Assert.True(loDetail.DeleteCurrentRow()))
+        End If
         Click(Ctl(poForm, "btnSave"))
     End Sub
 
@@ -313,8 +324,8 @@ Public Class BPTFrontTests
             Dim lcStored = "SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', GROUP_CONCAT(D.CWORK_ITEM_LIST))" &
                            " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110020' AND H.CREFERENCE_NO = '" & lcRefNo & "'"
             Assert.Equal("00 T001 Indra Goods move through the loading dock only. Partition", BPTFrontFixture.Scalar(lcStored))
-            Edit(loForm, "txtPICName", "Joko")
-            Assert.Equal("00 T001 Joko Goods move through the loading dock only. Partition", BPTFrontFixture.Scalar(lcStored))
+            Edit(loForm, "txtPICName", "Joko", "Crates")
+            Assert.Equal("00 T001 Joko Goods move through the loading dock only. Crates", BPTFrontFixture.Scalar(lcStored))
             Assert.Equal(0L, Locks())
             WithBoxes(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDelete", True).Single()))
             Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
