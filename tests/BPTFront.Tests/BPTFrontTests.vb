@@ -47,6 +47,10 @@ Public Class BPTFrontFixture
                 " ('BPF01', '110040', 'OT-3', '20240201', 'T001', 'KIOSK', 'Eka', '0821', '00', '', '20240202', '20240202', '18:00', '21:00', '', 'admin')," &
                 " ('BPF01', '110010', 'WP-A1', '20231201', 'T002', 'OFFICE', 'Lina', '0822', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
                 " ('BPF01', '110010', 'WP-T1', '20231201', 'T001', 'KIOSK', 'Nina', '0824', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'T001')," &
+                " ('BPF01', '110020', 'FG-T1', '20231201', 'T002', 'OFFICE', 'Oki', '0825', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'T002')," &
+                " ('BPF01', '110040', 'OT-T1', '20240101', 'T001', 'KIOSK', 'Putri', '0826', '00', '', '20991230', '20991230', '18:00', '21:00', '', 'T001')," &
+                " ('BPF01', '110010', 'WP-R1', '20231201', 'T002', 'OFFICE', 'Rudi', '0827', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
+                " ('BPF01', '110020', 'FG-3', '20231201', 'T002', 'OFFICE', 'Sari', '0828', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
                 " ('BPF01', '110020', 'FG-2', '20231201', 'T002', 'OFFICE', 'Mira', '0823', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
                 " ('BPF01', '110010', 'WP-E1', '20231201', 'T001', 'KIOSK', 'Eko', '0815', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
                 " ('BPF01', '110010', 'WP-S1', '20231201', 'T002', 'OFFICE', 'Fani', '0816', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Cat', 'admin')," &
@@ -411,7 +415,7 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
-    Public Sub BPT00100_refuses_to_edit_a_request_whose_work_is_over_or_that_a_tenant_made_and_takes_no_lock()
+    Public Sub BPT_screens_refuse_to_edit_a_request_whose_work_is_over_or_that_a_tenant_made_and_take_no_lock()
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("BPT00100")
                 Assert.Equal("20240112", CType(Ctl(loForm, "bsForm"), BindingSource).Current._CWORK_SCH_DATE_TO)
@@ -419,12 +423,14 @@ Public Class BPTFrontTests
                 Application.DoEvents()
             End Using
             ' the edit check against the tenant apps: a request the tenant made there
-            Using loForm = OpenAt("BPT00100", "WP-T1")
-                Click(Ctl(loForm, "btnEdit"))
-            End Using
+            For Each lcCase In {"BPT00100 WP-T1", "BPT00200 FG-T1", "BPT00400 OT-T1"}
+                Using loForm = OpenAt(lcCase.Split(" "c)(0), lcCase.Split(" "c)(1))
+                    Click(Ctl(loForm, "btnEdit"))
+                End Using
+            Next
         End Sub)
         Assert.Contains("This record cannot be edited.", String.Join("|", _Boxes))
-        Assert.Contains("already approved in the tenant application", _Boxes.Last())
+        Assert.Equal(3, _Boxes.Where(Function(b) b.Contains("already approved in the tenant application")).Count())
         Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPT_TRANSACTION_HD'")))
     End Sub
 
@@ -484,10 +490,12 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
-    Public Sub BPT00100_approves_and_BPT00200_rejects_a_submitted_request()
+    Public Sub BPT00100_and_BPT00200_approve_and_reject_submitted_requests()
         Decide("BPT00100", "WP-A1", "btnApprove")
+        Decide("BPT00100", "WP-R1", "btnReject")
+        Decide("BPT00200", "FG-3", "btnApprove")
         Decide("BPT00200", "FG-2", "btnReject")
-        Assert.Equal("03 09", Status("WP-A1") & " " & Status("FG-2"))
+        Assert.Equal("03 09 03 09", String.Join(" ", {"WP-A1", "WP-R1", "FG-3", "FG-2"}.Select(AddressOf Status)))
     End Sub
 
     <Fact>
