@@ -51,6 +51,8 @@ Public Class BPTFrontFixture
                 " ('BPF01', '110040', 'OT-T1', '20240101', 'T001', 'KIOSK', 'Putri', '0826', '00', '', '20991230', '20991230', '18:00', '21:00', '', 'T001')," &
                 " ('BPF01', '110010', 'WP-R1', '20231201', 'T002', 'OFFICE', 'Rudi', '0827', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
                 " ('BPF01', '110020', 'FG-3', '20231201', 'T002', 'OFFICE', 'Sari', '0828', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
+                " ('BPF01', '110020', 'FG-O1', '20231201', 'T002', 'OFFICE', 'Umar', '0829', '00', '', '20231202', '20231203', '08:00', '17:00', 'PT Box', 'admin')," &
+                " ('BPF01', '110040', 'OT-O1', '20231201', 'T001', 'KIOSK', 'Vina', '0830', '00', '', '20231202', '20231202', '18:00', '21:00', '', 'admin')," &
                 " ('BPF01', '110020', 'FG-2', '20231201', 'T002', 'OFFICE', 'Mira', '0823', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
                 " ('BPF01', '110010', 'WP-E1', '20231201', 'T001', 'KIOSK', 'Eko', '0815', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
                 " ('BPF01', '110010', 'WP-S1', '20231201', 'T002', 'OFFICE', 'Fani', '0816', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Cat', 'admin')," &
@@ -416,22 +418,17 @@ Public Class BPTFrontTests
 
     <Fact>
     Public Sub BPT_screens_refuse_to_edit_a_request_whose_work_is_over_or_that_a_tenant_made_and_take_no_lock()
+        ' work over (the seed's WP2024010001 ended 20240112), then the edit check against the tenant apps: a request the tenant made there
         WithBoxes(DialogResult.OK, Sub()
-            Using loForm = Open("BPT00100")
-                Assert.Equal("20240112", CType(Ctl(loForm, "bsForm"), BindingSource).Current._CWORK_SCH_DATE_TO)
-                GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(loForm, "btnEdit"), {EventArgs.Empty})
-                Application.DoEvents()
-            End Using
-            ' the edit check against the tenant apps: a request the tenant made there
-            For Each lcCase In {"BPT00100 WP-T1", "BPT00200 FG-T1", "BPT00400 OT-T1"}
+            For Each lcCase In {"BPT00100 WP2024010001", "BPT00200 FG-O1", "BPT00400 OT-O1", "BPT00100 WP-T1", "BPT00200 FG-T1", "BPT00400 OT-T1"}
                 Using loForm = OpenAt(lcCase.Split(" "c)(0), lcCase.Split(" "c)(1))
                     Click(Ctl(loForm, "btnEdit"))
                 End Using
             Next
         End Sub)
-        Assert.Contains("This record cannot be edited.", String.Join("|", _Boxes))
-        Assert.Equal(3, _Boxes.Where(Function(b) b.Contains("already approved in the tenant application")).Count())
-        Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPT_TRANSACTION_HD'")))
+        Assert.Equal(Enumerable.Repeat("EditNotAllowed - This record cannot be edited.", 3).Concat(
+                     Enumerable.Repeat("PS018 - This request was already approved in the tenant application and cannot be edited.", 3)), _Boxes)
+        Assert.Equal(0L, Locks())
     End Sub
 
     <Fact>
