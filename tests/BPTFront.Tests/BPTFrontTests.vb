@@ -53,12 +53,12 @@ Public Class BPTFrontFixture
                 " ('BPF01', '110020', 'FG-3', '20231201', 'T002', 'OFFICE', 'Sari', '0828', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
                 " ('BPF01', '110020', 'FG-O1', '20231201', 'T002', 'OFFICE', 'Umar', '0829', '00', '', '20231202', '20231203', '08:00', '17:00', 'PT Box', 'admin')," &
                 " ('BPF01', '110040', 'OT-O1', '20231201', 'T001', 'KIOSK', 'Vina', '0830', '00', '', '20231202', '20231202', '18:00', '21:00', '', 'admin')," &
-                " ('BPF01', '110020', 'FG-2', '20231201', 'T002', 'OFFICE', 'Mira', '0823', '01', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
+                " ('BPF01', '110020', 'FG-2', '20231201', 'T002', 'OFFICE', 'Mira', '0823', '01', '01', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin')," &
                 " ('BPF01', '110010', 'WP-E1', '20231201', 'T001', 'KIOSK', 'Eko', '0815', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Las', 'admin')," &
                 " ('BPF01', '110010', 'WP-S1', '20231201', 'T002', 'OFFICE', 'Fani', '0816', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Cat', 'admin')," &
                 " ('BPF01', '110020', 'FG-1', '20231201', 'T002', 'OFFICE', 'Gita', '0818', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin');" &
                 "INSERT INTO BPT_TRANSACTION_DT (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, ISEQ_NO, CREFERENCE_DATE, CWORK_ITEM_LIST, IQTY, CDESCRIPTION, CWORKING_STATUS)" &
-                " VALUES ('BPF01', '110030', 'RG-1', 1, '20240201', 'Desk', 3, 'Office desks', ''), ('BPF01', '110010', 'WP-E1', 1, '20231201', 'Welding', 1, '', ''), ('BPF01', '110020', 'FG-1', 1, '20231201', 'Boxes', 5, '', '');" &
+                " VALUES ('BPF01', '110030', 'RG-1', 1, '20240201', 'Desk', 3, 'Office desks', ''), ('BPF01', '110010', 'WP-E1', 1, '20231201', 'Welding', 1, '', ''), ('BPF01', '110020', 'FG-1', 1, '20231201', 'Boxes', 5, '', ''), ('BPF01', '110020', 'FG-2', 1, '20231201', 'Crates', 2, '', '02');" &
                 "UPDATE BPT_TRANSACTION_HD SET CVENDOR_PIC = 'Gani', CVENDOR_PHONE_NO = '0817', CTERMCONDITION = 'Keep clear.' WHERE CREFERENCE_NO LIKE 'WP-%'")
         File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "BPTFrontHost.exe"), True)
         File.WriteAllText(Path.Combine(lcBin, "BPTFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
@@ -367,7 +367,8 @@ Public Class BPTFrontTests
                 Assert.Equal("Draft", Ctl(loForm, "txtTransactionStatus").Text)
             End Using
             Using loForm = Drill(New BPT00200Front.BPT00200, New BPT00200Front.BPT00200ServiceRef.BPT00200DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "FG-2"})
-                Assert.Equal("Mira", Ctl(loForm, "txtPICName").Text)
+                Assert.Equal("Mira In Progress Crates Done", Ctl(loForm, "txtPICName").Text & " " & Ctl(loForm, "txtRealizationStatus").Text & " " &
+                             String.Join(" ", CType(Ctl(loForm, "gvDetail"), R_RadGridView).Rows.Select(Function(r) r.Cells("_CWORK_ITEM_LIST").Value & " " & r.Cells("_CWORKING_STATUS_NAME").Value)))
             End Using
             Using loForm = Drill(New BPT00400Front.BPT00400, New BPT00400Front.BPT00400ServiceRef.BPT00400DTO With {._CPROPERTY_ID = "BPF01", ._CREFERENCE_NO = "OT-1"})
                 Assert.Equal("PT Kopi Pagi", Ctl(loForm, "txtTenant").Text)
