@@ -9,7 +9,7 @@ Imports R_FrontEnd
 
 ''' <summary>
 ''' Starts bin/ServiceHost.exe as BPTFrontHost.exe on its own port with the rows of the tests: company
-''' BPF with its own licence row, admin on property BPF01 (a copy of the seed's TWR01), one regular goods request.
+''' BPF with its own licence row, admin on property BPF01 (a copy of the seed's TWR01) and the requests of the tests.
 ''' </summary>
 Public Class BPTFrontFixture
     Implements IDisposable
