@@ -42,6 +42,7 @@ Public Class R_RadGridView
     Private _EditRow As Integer = -1
     Private _Saved As Object
     Private _Loading As Boolean
+    Private _Hidden As Object
 
     Public Sub New()
     End Sub
@@ -144,6 +145,8 @@ Public Class R_RadGridView
 
     ''' <summary>Puts the caret in the cell, e.g. the one a validation found wrong.</summary>
     Public Sub R_SetCellFocus(poCell As GridViewCellInfo)
+        ' while a new row's validation has it out of the list, the grid is left alone until it is back
+        If _Hidden IsNot Nothing Then BeginInvoke(New MethodInvoker(Sub() R_SetCellFocus(poCell))) : Exit Sub
         CurrentRow = poCell.RowInfo
         CurrentColumn = poCell.ColumnInfo
         BeginEdit()
@@ -251,7 +254,15 @@ Public Class R_RadGridView
         _Try(Sub()
                  Dim llCancel As Boolean
                  Dim lcError As String = ""
-                 RaiseEvent R_Validation(loCells, leMode, llCancel, lcError)
+                 ' A new row joins the bound list only once it is saved: its validation sees the list without it.
+                 _Hidden = If(leMode = R_eGridMode.Add AndAlso _Source IsNot Nothing, _Item(lnRow), Nothing)
+                 If _Hidden IsNot Nothing Then _Source.RaiseListChangedEvents = False : _Source.List.Remove(_Hidden)
+                 Try
+                     RaiseEvent R_Validation(loCells, leMode, llCancel, lcError)
+                 Finally
+                     If _Hidden IsNot Nothing Then _Source.List.Insert(lnRow, _Hidden) : _Source.RaiseListChangedEvents = True
+                     _Hidden = Nothing
+                 End Try
                  If llCancel Then
                      If Not String.IsNullOrEmpty(lcError) Then R_RadMessageBox.Show(lcError)
                      Exit Sub
