@@ -41,7 +41,8 @@ Public Class BpmFrontTests
                             "INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID, LTIME_LIMITATION, CSTART_DATE, CEND_DATE) VALUES ('TBM', 'TBM1', 'admin', 0, '', ''), ('TBM', 'TBM2', 'admin', 0, '', '');" &
                             "INSERT INTO GSM_ACTIVITY_APPROVAL (CCOMPANY_ID, CAPPROVAL_CODE, CAPV_LOG_GRP, IAPPROVAL_OPTION, CUPDATE_BY, DUPDATE_DATE) VALUES ('TBM', 'BP00100', 'BPM', 0, 'admin', NOW()), ('TBM', 'BP00300', 'BPM', 1, 'admin', NOW());" &
                             "INSERT INTO GSX_ACTAPPV_USER (CCOMPANY_ID, CAPPROVAL_CODE, CAPPROVAL_USER, CCREATE_BY, DCREATE_DATE) VALUES ('TBM', 'BP00300', 'admin', 'admin', NOW()), ('TBM', 'BP00100', 'admin', 'admin', NOW());" &
-                            "INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME) VALUES ('tbmuser', 'TBM User'); INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('TBM', 'tbmuser', 'ADMIN');" &
+                            "INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME) VALUES ('tbmuser', 'TBM User'), ('tbmuser2', 'TBM User 2');" &
+                            "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('TBM', 'tbmuser', 'ADMIN'), ('TBM', 'tbmuser2', 'ADMIN');" &
                             "INSERT INTO GSM_TRANSACTION_CODE (CPROPERTY_ID, CTRANSACTION_CODE, CTRANSACTION_NAME) VALUES ('TBM1', '110010', 'Working Permit'), ('TBM1', '110020', 'Goods Permit')")
         ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
         WindowsFormsSynchronizationContext.AutoInstall = False
@@ -60,7 +61,7 @@ Public Class BpmFrontTests
                             "DELETE FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM'; DELETE FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID LIKE 'TBM%';" &
                             "DELETE FROM GST_ACTIVITY_APPROVAL_LOG WHERE CREFERENCE_NO LIKE 'TBM%'; DELETE FROM BPM_TENANT WHERE CPROPERTY_ID LIKE 'TBM%';" &
                             "DELETE FROM BPM_TENANT_PROPERTY WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM BPM_TENANT_DOCUMENT WHERE CPROPERTY_ID LIKE 'TBM%';" &
-                            "DELETE FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM SAM_USER_LOCKING WHERE CTABLE_NAME LIKE 'BPM%' OR CTABLE_NAME LIKE 'GS%'; DELETE FROM SAM_USER WHERE CUSER_ID = 'tbmuser'")
+                            "DELETE FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID LIKE 'TBM%'; DELETE FROM SAM_USER_LOCKING WHERE CTABLE_NAME LIKE 'BPM%' OR CTABLE_NAME LIKE 'GS%'; DELETE FROM SAM_USER WHERE CUSER_ID LIKE 'tbmuser%'")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -355,6 +356,67 @@ Public Class BpmFrontTests
         Assert.Equal("BP00300: admin", lcListed)
         Assert.Contains("This user is already an approver of the code.", _Boxes.Last())
         Assert.Equal(1L, HostFixture.Scalar("SELECT COUNT(*) FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00300'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00110_adds_an_approver_of_the_code()
+        Dim loForm = Open("BPM00500")
+        Dim loGv = CType(loForm.Controls.Find("gvBPM00500", True).Single(), R_RadGridView)
+        loGv.CurrentRow = loGv.Rows(1)
+        Dim lcListed As String = Nothing
+        WithDialogs(DialogResult.OK, Sub() Click(loForm.Controls.Find("btnDetailUser", True).Single()),
+                    Sub(poPopUp)
+                        Dim loUsers = CType(poPopUp.Controls.Find("gvBPM00110", True).Single(), R_RadGridView)
+                        Dim loCombo = Field(Of BindingSource)(poPopUp, "bsCmbUser")
+                        Dim loRow = loUsers.AddNewRow()
+                        loCombo.Position = loCombo.List.Cast(Of Object).ToList().FindIndex(Function(x) x.CCODE = "tbmuser")
+                        loUsers.CurrentColumn = loUsers.Columns("_CAPPROVAL_USER")
+                        loRow.Cells("_CAPPROVAL_USER").Value = "tbmuser"
+                        loUsers.CurrentRow = loUsers.Rows(0)
+                        lcListed = String.Join(",", loUsers.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CAPPROVAL_USER").Value) & " " & CStr(r.Cells("_CUSER_NAME").Value)))
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("admin Administrator,tbmuser TBM User", lcListed)
+        Assert.Equal("admin tbmuser", Stored("SELECT GROUP_CONCAT(CONCAT(CCREATE_BY, ' ', CAPPROVAL_USER)) FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00300' AND CAPPROVAL_USER <> 'admin'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00111_assigns_the_ticked_users_as_approvers_in_one_batch()
+        Dim loForm = Open("BPM00500")
+        Dim lcCandidates As String = Nothing
+        Dim lcListed As String = Nothing
+        WithDialogs(DialogResult.OK, Sub() Click(loForm.Controls.Find("btnDetailUser", True).Single()),
+                    Sub(poPopUp)
+                        If poPopUp.Name = "BPM00111" Then
+                            Dim loGv = CType(poPopUp.Controls.Find("gvBPM00111", True).Single(), R_RadGridView)
+                            lcCandidates = String.Join(",", loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("CAPPROVAL_USER").Value)).OrderBy(Function(x) x))
+                            For Each loRow In loGv.Rows
+                                loRow.Cells("LSELECTED").Value = 1
+                            Next
+                            ' the batch reports back on the screen's thread, as in the program, which has a WinForms context
+                            Dim loContext = Threading.SynchronizationContext.Current
+                            Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                            Click(poPopUp.Controls.Find("btnProcess", True).Single())
+                            Threading.SynchronizationContext.SetSynchronizationContext(loContext)
+                            Dim ldUntil As Date = Date.Now.AddSeconds(30)
+                            Do While Not _Boxes.Contains("Process complete.") AndAlso Date.Now < ldUntil
+                                Application.DoEvents()
+                                Threading.Thread.Sleep(100)
+                            Loop
+                        Else
+                            ' BPM00111 refreshes this list when it closes
+                            Click(poPopUp.Controls.Find("btnMultipleAssignment", True).Single())
+                            lcListed = String.Join(",", CType(poPopUp.Controls.Find("gvBPM00110", True).Single(), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CAPPROVAL_USER").Value)).OrderBy(Function(x) x))
+                            poPopUp.DialogResult = DialogResult.Cancel
+                        End If
+                    End Sub)
+        Assert.Equal({"Process complete."}, _Boxes)
+        Assert.Equal("tbmuser,tbmuser2", lcCandidates)
+        Assert.Equal("admin,tbmuser,tbmuser2", lcListed)
+        Assert.Equal("admin,tbmuser,tbmuser2", Stored("SELECT GROUP_CONCAT(CAPPROVAL_USER ORDER BY CAPPROVAL_USER) FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00100'"))
         loForm.Close()
     End Sub
 
