@@ -27,19 +27,21 @@ Public MustInherit Class R_BusinessObject(Of T)
     End Function
 
     ''' <summary>
-    ''' Returns the entity as R_Saving left it.
+    ''' Returns the stored record: R_Display of the entity as R_Saving left it.
     ''' </summary>
     Public Function R_Save(ByVal poNewEntity As T, ByVal poCRUDMode As eCRUDMode) As T
         Dim loEx As New R_Exception()
+        Dim loResult As T = Nothing
 
         Try
             R_Saving(poNewEntity, poCRUDMode)
+            loResult = R_Display(poNewEntity)
         Catch ex As Exception
             loEx.Add(ex)
         End Try
 
         loEx.ThrowExceptionIfErrors()
-        Return poNewEntity
+        Return loResult
     End Function
 
     Public Sub R_Delete(ByVal poEntity As T)

@@ -46,10 +46,10 @@ Public Class BackEndTests
         Dim loCls As New TestCls()
 
         Assert.Equal("Stored", loCls.R_GetRecord(New TestDTO With {.CID = "A"}).CNAME)
-        Assert.Equal("New", loCls.R_Save(New TestDTO With {.CID = "A", .CNAME = " New "}, eCRUDMode.AddMode).CNAME)
+        Assert.Equal("Stored", loCls.R_Save(New TestDTO With {.CID = "A", .CNAME = " New "}, eCRUDMode.AddMode).CNAME)
         loCls.R_Delete(New TestDTO With {.CID = "A"})
 
-        Assert.Equal({"Display A", "Saving AddMode", "Deleting A"}, loCls.Calls)
+        Assert.Equal({"Display A", "Saving AddMode", "Display A", "Deleting A"}, loCls.Calls)
     End Sub
 
     <Fact>
