@@ -199,13 +199,18 @@ End Class
 Public Class GSM01020StreamingService
     Implements IGSM01020StreamingService
 
+    ''' <summary>The property and transaction that the approver list and its departments are read for.</summary>
+    Private Shared Function _Transaction() As GSM01020DTO
+        Return New GSM01020DTO With {.CPROPERTY_ID = R_Ctx("cPropertyId"), .cTransactionCode = R_Ctx("cTransactionCode")}
+    End Function
+
     Private Shared Function _Param() As GSM01020DTO
         Return New GSM01020DTO With {.CPROPERTY_ID = R_Ctx("cPropertyId"), .cTransactionCode = R_Ctx("cTransactionCode"),
                                      .cDeptCode = R_Ctx("cDeptCode"), .cUserId = R_Ctx("cUserId")}
     End Function
 
     Public Function getListAppUser() As Message Implements IGSM01020StreamingService.getListAppUser
-        Return R_Stream(Function() New GSM01020Cls().getListAppUser(_Param()), "getListAppUser")
+        Return R_Stream(Function() New GSM01020Cls().getListAppUser(_Transaction()), "getListAppUser")
     End Function
 
     Public Function getReplacementList() As Message Implements IGSM01020StreamingService.getReplacementList
@@ -214,14 +219,13 @@ Public Class GSM01020StreamingService
 
     Public Function getListUser() As Message Implements IGSM01020StreamingService.getListUser
         Return R_Stream(Function()
-                            Dim loParam = _Param()
-                            loParam.lDeptMode = CBool(R_Utility.R_GetStreamingContext("lDeptMode"))
-                            Return New GSM01020Cls().getListUser(loParam)
+                            Return New GSM01020Cls().getListUser(New GSM01020DTO With {.CPROPERTY_ID = R_Ctx("cPropertyId"), .cDeptCode = R_Ctx("cDeptCode"), .cUserId = R_Ctx("cUserId"),
+                                                                                      .lDeptMode = CBool(R_Utility.R_GetStreamingContext("lDeptMode"))})
                         End Function, "getListUser")
     End Function
 
     Public Function getDepartment() As Message Implements IGSM01020StreamingService.getDepartment
-        Return R_Stream(Function() New GSM01020Cls().getDepartment(_Param()), "getDepartment")
+        Return R_Stream(Function() New GSM01020Cls().getDepartment(_Transaction()), "getDepartment")
     End Function
 End Class
 

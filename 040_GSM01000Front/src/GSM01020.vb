@@ -371,8 +371,8 @@ Public Class GSM01020
                     ._cDeptCode = cmbDeptCode.SelectedValue
                     ._lDeptMode = _Approval
                 End With
-                If Not bsTransApproval.Current Is Nothing Then
-                    With DirectCast(bsTransApproval.Current, GSM01020DTO)
+                If Not poEntity Is Nothing Then
+                    With DirectCast(poEntity, GSM01020DTO)
                         ._iSequence = lcClient.getMaxSeq(loParam)
 
                     End With

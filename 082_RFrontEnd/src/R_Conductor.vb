@@ -285,7 +285,8 @@ Public Class R_Conductor
         Next
         RaiseEvent R_SetAdd(_Mode = e_Mode.Add)
         RaiseEvent R_SetEdit(_Mode = e_Mode.Edit)
-        RaiseEvent R_SetOther(llNormal)
+        ' Other controls follow this conductor's own rows: a child's stay usable while its parent adds or edits
+        RaiseEvent R_SetOther(Not _Busy AndAlso Not _Children.Any(Function(c) c._Busy))
         RaiseEvent R_SetHasData(llNormal AndAlso _HasData)
     End Sub
 

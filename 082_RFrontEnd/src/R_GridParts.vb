@@ -77,9 +77,15 @@ Public Class R_RadGridUnbound
     Inherits R_RadGridView
 
     Friend Overrides Sub _Fill(poList As Object)
-        Rows.Clear()
+        ' The new rows come before the old ones go, so the grid keeps a current row while it is refilled
+        Dim lnOld As Integer = Rows.Count
         For Each loItem As Object In CType(poList, IEnumerable)
+            ' A grid the designer gave no columns shows the item's properties in their order
+            If Columns.Count = 0 Then Columns.AddRange(loItem.GetType().GetProperties().Select(Function(p) New GridViewTextBoxColumn With {.Name = p.Name, .FieldName = p.Name}).ToArray())
             Rows.Add(Columns.Select(Function(c) R_FormBase._Prop(loItem, c.FieldName)).ToArray())
+        Next
+        For lnRow As Integer = 1 To lnOld
+            Rows.RemoveAt(0)
         Next
     End Sub
 

@@ -52,6 +52,8 @@ namespace Telerik.WinControls.UI
         public RootRadElement RootElement { get; } = new RootRadElement();
         public ToggleState ToggleState { get => Toggle.From(CheckState); set => CheckState = Toggle.To(value); }
         public bool IsChecked { get => Checked; set => Checked = value; }
+        /// <summary>Set through CheckState, so CheckStateChanged follows as well (Mono raises only CheckedChanged).</summary>
+        public new bool Checked { get => base.Checked; set => CheckState = value ? CheckState.Checked : CheckState.Unchecked; }
         ToggleState last;
         public event EventHandler IsCheckedChanged;
         public event EventHandler<StateChangedEventArgs> ToggleStateChanged;
@@ -240,6 +242,8 @@ namespace Telerik.WinControls.UI
             try { base.OnSelectedValueChanged(e); }
             catch (ArgumentException) when (SelectedValue == null) { }
         }
+        /// <summary>Null empties the selection (a ComboBox would refuse it while it has a list).</summary>
+        public new object SelectedValue { get => base.SelectedValue; set { if (value == null) SelectedIndex = -1; else base.SelectedValue = value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public string AutoCompleteDisplayMember { get; set; }
         public string AutoCompleteValueMember { get; set; }

@@ -189,7 +189,7 @@ namespace Telerik.WinControls.UI
             {
                 var text = Convert.ToString(display == null ? item : Get(item, display));
                 var node = new RadTreeNode(text) { DataBoundItem = item, Value = value == null ? item : Get(item, value) };
-                if (checkedMember != null && Get(item, checkedMember) is bool check) node.Checked = check;
+                if (checkedMember != null) node.Checked = Get(item, checkedMember) is bool check ? check : Equals(Get(item, checkedMember), Enumerations.ToggleState.On);
                 var key = child == null ? null : Get(item, child);
                 if (key != null && !byKey.ContainsKey(key)) byKey[key] = node;
                 made.Add(node);
@@ -250,7 +250,7 @@ namespace Telerik.WinControls.UI
             if (filling) return;
             var node = (RadTreeNode)e.Node;
             var prop = Prop(node.DataBoundItem, checkedMember);
-            if (prop != null && !prop.IsReadOnly) prop.SetValue(node.DataBoundItem, node.Checked);
+            if (prop != null && !prop.IsReadOnly) prop.SetValue(node.DataBoundItem, prop.PropertyType == typeof(Enumerations.ToggleState) ? (object)(node.Checked ? Enumerations.ToggleState.On : Enumerations.ToggleState.Off) : node.Checked);
             if (TriStateMode) foreach (TreeNode sub in node.Nodes) if (sub.Checked != node.Checked && ((RadTreeNode)sub).CheckType != CheckType.None) sub.Checked = node.Checked;
             NodeCheckedChanged?.Invoke(this, new RadTreeViewEventArgs(node));
         }
