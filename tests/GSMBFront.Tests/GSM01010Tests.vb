@@ -137,7 +137,7 @@ Public Class GSM01010Tests
     End Sub
 
     <Fact>
-    Public Sub GSM01020_adds_an_approver_edits_its_limit_and_renumbers_the_rest_after_a_delete()
+    Public Sub GSM01020_adds_an_approver_edits_its_limit_and_replacement_user_and_renumbers_the_rest_after_a_delete()
         SeedApprovers()
         Run(Sub()
                 Using loForm = OpenSetup()
@@ -160,10 +160,21 @@ Public Class GSM01010Tests
                             Click(f, "btnCancel")
                             Assert.StartsWith("PS036", _Boxes.Single())
 
+                            ' the edit also gives appr2 a temporary replacement user, saved with it
                             Click(f, "btnEdit")
                             Assert.Equal(1L, GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSM_TRANSACTION_APPROVAL'"))
                             SetLimit(f, 750)
+                            CType(Ctl(f, "chkReplace"), Telerik.WinControls.UI.RadCheckBox).Checked = True
+                            Dim loReplacement = CType(Ctl(f, "gvReplacement"), R_RadGridView)
+                            Dim loRow = loReplacement.AddNewRow()
+                            loRow.Cells("_cUserReplacement").Value = "admin"
+                            loRow.Cells("_lTemporary").Value = True
+                            loRow.Cells("_dStartDate").Value = New Date(2025, 1, 1)
+                            loRow.Cells("_dEndDate").Value = New Date(2025, 1, 31)
+                            loReplacement.CurrentRow = Nothing
                             Click(f, "btnSave")
+                            Assert.Equal("appr2 admin 1 20250101 20250131", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CUSER_ID, CUSER_REPLACEMENT, LTEMPORARY, CSTART_DATE, CEND_DATE))" &
+                                                                                                " FROM GSM_TRANSACTION_REPLACEMENT WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'"))
                             Assert.Equal(0L, GSMBFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSM_TRANSACTION_APPROVAL'"))
                             loList.CurrentRow = loList.Rows(0)
                             Application.DoEvents()
