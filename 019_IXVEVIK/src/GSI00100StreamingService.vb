@@ -17,7 +17,7 @@ Public Class GSI00100StreamingService
     End Function
 
     Public Function GetCmbByField() As Message Implements IGSI00100StreamingService.GetCmbByField
-        Dim lcCompanyId As String = CStr(R_Utility.R_GetStreamingContext("CCOMPANY_ID"))
+        Dim lcCompanyId As String = R_Ctx("CCOMPANY_ID")
         Return Combo(Function(loCls) loCls.GetCmbByField(lcCompanyId), "GetCmbByField")
     End Function
 
@@ -32,61 +32,34 @@ Public Class GSI00100StreamingService
     Public Function GetAuditHistory() As Message Implements IGSI00100StreamingService.GetAuditHistory
         Dim loParam As New ParameterDTO
         With loParam
-            .CCOMPANY_ID = Context("CCOMPANY_ID")
-            .CGROUP_LIST = Context("CGROUP_LIST")
-            .CFIELD_LIST = Context("CFIELD_LIST")
-            .CDATE_FROM = Context("CDATE_FROM")
-            .CDATE_TO = Context("CDATE_TO")
-            .CUSER_LIST = Context("CUSER_LIST")
-            .CACTION_LIST = Context("CACTION_LIST")
-            .CPROGRAM_LIST = Context("CPROGRAM_LIST")
+            .CCOMPANY_ID = R_Ctx("CCOMPANY_ID")
+            .CGROUP_LIST = R_Ctx("CGROUP_LIST")
+            .CFIELD_LIST = R_Ctx("CFIELD_LIST")
+            .CDATE_FROM = R_Ctx("CDATE_FROM")
+            .CDATE_TO = R_Ctx("CDATE_TO")
+            .CUSER_LIST = R_Ctx("CUSER_LIST")
+            .CACTION_LIST = R_Ctx("CACTION_LIST")
+            .CPROGRAM_LIST = R_Ctx("CPROGRAM_LIST")
         End With
-        Return Chunks(Function(loCls) loCls.GetAuditHistory(loParam), "GetAuditHistory")
+        Return R_Stream(Function() New GSI00100Cls().GetAuditHistory(loParam), "GetAuditHistory")
     End Function
 
     Public Function GetAuditHistoryByPK() As Message Implements IGSI00100StreamingService.GetAuditHistoryByPK
         Dim loParam As New ParameterDTO
         With loParam
-            .CCOMPANY_ID = Context("CCOMPANY_ID")
-            .CTABLE_ID = Context("CTABLE_ID")
-            .CFILTER_MODE = Context("CFILTER_MODE")
-            .CPK_FILTER = Context("CPK_FILTER")
+            .CCOMPANY_ID = R_Ctx("CCOMPANY_ID")
+            .CTABLE_ID = R_Ctx("CTABLE_ID")
+            .CFILTER_MODE = R_Ctx("CFILTER_MODE")
+            .CPK_FILTER = R_Ctx("CPK_FILTER")
         End With
-        Return Chunks(Function(loCls) loCls.GetAuditHistoryByPK(loParam), "GetAuditHistoryByPK")
+        Return R_Stream(Function() New GSI00100Cls().GetAuditHistoryByPK(loParam), "GetAuditHistoryByPK")
     End Function
 
     Public Sub Dummy(ByVal poPar As List(Of CmbDTO), ByVal poPar2 As List(Of ParameterDTO)) Implements IGSI00100StreamingService.Dummy
     End Sub
 
-    Private Shared Function Context(ByVal pcKey As String) As String
-        Return CStr(R_Utility.R_GetStreamingContext(pcKey))
-    End Function
-
     Private Function Combo(ByVal poCall As Func(Of GSI00100Cls, List(Of CmbDTO)), ByVal pcName As String) As Message
-        Dim loEx As New R_Exception
-        Dim loMsg As Message = Nothing
-        Try
-            loMsg = R_StreamUtility(Of CmbDTO).WriteToMessage(poCall(New GSI00100Cls()), pcName)
-        Catch ex As Exception
-            loEx.Add(ex)
-        End Try
-        loEx.ConvertAndThrowToServiceExceptionIfErrors()
-        Return loMsg
-    End Function
-
-    ''' <summary>
-    ''' Runs the back call; its error goes to the client as the service fault.
-    ''' </summary>
-    Private Function Chunks(ByVal poCall As Func(Of GSI00100Cls, List(Of GSI00100DTOnon)), ByVal pcName As String) As Message
-        Dim loEx As New R_Exception
-        Dim loMsg As Message = Nothing
-        Try
-            loMsg = R_StreamUtility(Of Byte()).WriteToMessage(R_Utility.R_GetChunkData(poCall(New GSI00100Cls()), R_BackGlobalVar.CHUNK_SIZE).AsEnumerable(), pcName)
-        Catch ex As Exception
-            loEx.Add(ex)
-        End Try
-        loEx.ConvertAndThrowToServiceExceptionIfErrors()
-        Return loMsg
+        Return R_Call(Function() R_StreamUtility(Of CmbDTO).WriteToMessage(poCall(New GSI00100Cls()), pcName))
     End Function
 
 End Class

@@ -13,51 +13,32 @@ Public Class GSI00200StreamingService
 
     Public Function getListCombo() As Message Implements IGSI00200StreamingService.getListCombo
         Dim loParam As GSI00200DTO = Param()
-        Return Reply(Function(loCls) loCls.getListCombo(loParam), "getListCombo")
+        Return R_Stream(Function() New GSI00200Cls().getListCombo(loParam), "getListCombo")
     End Function
 
     Public Function getGridList() As Message Implements IGSI00200StreamingService.getGridList
         Dim loParam As GSI00200DTO = Param()
         With loParam
-            .cProgramId = Context("cProgramId")
-            .cTableId = Context("cTableId")
-            .cFromDate = Context("cFromDate")
-            .cToDate = Context("cToDate")
+            .cProgramId = R_Ctx("cProgramId")
+            .cTableId = R_Ctx("cTableId")
+            .cFromDate = R_Ctx("cFromDate")
+            .cToDate = R_Ctx("cToDate")
         End With
-        Return Reply(Function(loCls) loCls.getGridList(loParam), "getGridList")
+        Return R_Stream(Function() New GSI00200Cls().getGridList(loParam), "getGridList")
     End Function
 
     Public Function getGridByReference() As Message Implements IGSI00200StreamingService.getGridByReference
         Dim loParam As GSI00200DTO = Param()
-        loParam.cGroupId = Context("cGroupId")
+        loParam.cGroupId = R_Ctx("cGroupId")
         For liIndex As Integer = 1 To 10
-            loParam.cKeyValues.Add(Context("cKeyValue" & liIndex))
-            loParam.cReferenceValues.Add(Context("cReferenceValue" & liIndex))
+            loParam.cKeyValues.Add(R_Ctx("cKeyValue" & liIndex))
+            loParam.cReferenceValues.Add(R_Ctx("cReferenceValue" & liIndex))
         Next
-        Return Reply(Function(loCls) loCls.getGridByReference(loParam), "getGridByReference")
-    End Function
-
-    Private Shared Function Context(ByVal pcKey As String) As String
-        Return CStr(R_Utility.R_GetStreamingContext(pcKey))
+        Return R_Stream(Function() New GSI00200Cls().getGridByReference(loParam), "getGridByReference")
     End Function
 
     Private Shared Function Param() As GSI00200DTO
-        Return New GSI00200DTO With {.cCompanyId = Context("cCompanyId"), .cLangId = Context("cLangId")}
-    End Function
-
-    ''' <summary>
-    ''' Runs the back call; its error goes to the client as the service fault.
-    ''' </summary>
-    Private Function Reply(Of T)(ByVal poCall As Func(Of GSI00200Cls, List(Of T)), ByVal pcName As String) As Message
-        Dim loEx As New R_Exception
-        Dim loMsg As Message = Nothing
-        Try
-            loMsg = R_StreamUtility(Of Byte()).WriteToMessage(R_Utility.R_GetChunkData(poCall(New GSI00200Cls()), R_BackGlobalVar.CHUNK_SIZE).AsEnumerable(), pcName)
-        Catch ex As Exception
-            loEx.Add(ex)
-        End Try
-        loEx.ConvertAndThrowToServiceExceptionIfErrors()
-        Return loMsg
+        Return New GSI00200DTO With {.cCompanyId = R_Ctx("cCompanyId"), .cLangId = R_Ctx("cLangId")}
     End Function
 
 End Class

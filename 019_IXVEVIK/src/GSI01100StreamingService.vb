@@ -12,49 +12,30 @@ Public Class GSI01100StreamingService
 
     Public Function getComboList() As Message Implements IGSI01100StreamingService.getComboList
         Dim loParam As GSI01100DTO = Param()
-        Return Reply(Function(loCls) loCls.getComboList(loParam), "getComboList")
+        Return R_Stream(Function() New GSI01100Cls().getComboList(loParam), "getComboList")
     End Function
 
     Public Function getLogByModule() As Message Implements IGSI01100StreamingService.getLogByModule
         Dim loParam As GSI01100DTO = Param()
         With loParam
-            .cReferenceNo = Context("cReferenceNo")
-            .cModule = Context("cModule")
-            .cApprovalCode = Context("cApprovalCode")
-            .cUserId = Context("cUserId")
-            .cFromDate = Context("cFromDate")
-            .cToDate = Context("cToDate")
+            .cReferenceNo = R_Ctx("cReferenceNo")
+            .cModule = R_Ctx("cModule")
+            .cApprovalCode = R_Ctx("cApprovalCode")
+            .cUserId = R_Ctx("cUserId")
+            .cFromDate = R_Ctx("cFromDate")
+            .cToDate = R_Ctx("cToDate")
         End With
-        Return Reply(Function(loCls) loCls.getLogByModule(loParam), "getLogByModule")
+        Return R_Stream(Function() New GSI01100Cls().getLogByModule(loParam), "getLogByModule")
     End Function
 
     Public Function getLogByReference() As Message Implements IGSI01100StreamingService.getLogByReference
         Dim loParam As GSI01100DTO = Param()
-        loParam.cReferenceNo = Context("cReferenceNo")
-        Return Reply(Function(loCls) loCls.getLogByReference(loParam), "getLogByReference")
-    End Function
-
-    Private Shared Function Context(ByVal pcKey As String) As String
-        Return CStr(R_Utility.R_GetStreamingContext(pcKey))
+        loParam.cReferenceNo = R_Ctx("cReferenceNo")
+        Return R_Stream(Function() New GSI01100Cls().getLogByReference(loParam), "getLogByReference")
     End Function
 
     Private Shared Function Param() As GSI01100DTO
-        Return New GSI01100DTO With {.cCompanyId = Context("cCompanyId"), .cLangId = Context("cLangId")}
-    End Function
-
-    ''' <summary>
-    ''' Runs the back call; its error goes to the client as the service fault.
-    ''' </summary>
-    Private Function Reply(Of T)(ByVal poCall As Func(Of GSI01100Cls, List(Of T)), ByVal pcName As String) As Message
-        Dim loEx As New R_Exception
-        Dim loMsg As Message = Nothing
-        Try
-            loMsg = R_StreamUtility(Of Byte()).WriteToMessage(R_Utility.R_GetChunkData(poCall(New GSI01100Cls()), R_BackGlobalVar.CHUNK_SIZE).AsEnumerable(), pcName)
-        Catch ex As Exception
-            loEx.Add(ex)
-        End Try
-        loEx.ConvertAndThrowToServiceExceptionIfErrors()
-        Return loMsg
+        Return New GSI01100DTO With {.cCompanyId = R_Ctx("cCompanyId"), .cLangId = R_Ctx("cLangId")}
     End Function
 
 End Class

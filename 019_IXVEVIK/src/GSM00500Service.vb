@@ -8,54 +8,36 @@ Imports GSM00500Back
 Public Class GSM00500Service
     Implements IGSM00500Service
 
-    Private Shared Function Run(Of T)(ByVal poCall As Func(Of GSM00500Cls, T)) As T
-        Dim loEx As New R_Exception
-        Dim loRtn As T = Nothing
-        Try
-            loRtn = poCall(New GSM00500Cls())
-        Catch ex As Exception
-            loEx.Add(ex)
-        End Try
-        loEx.ConvertAndThrowToServiceExceptionIfErrors()
-        Return loRtn
-    End Function
-
     Public Function Svc_R_GetRecord(ByVal poEntity As GSM00500DTO) As GSM00500DTO Implements IGSM00500Service.Svc_R_GetRecord
-        Return Run(Function(x) x.R_GetRecord(poEntity))
+        Return R_Call(Function() New GSM00500Cls().R_GetRecord(poEntity))
     End Function
 
     Public Function Svc_R_Save(ByVal poEntity As GSM00500DTO, ByVal poCRUDMode As eCRUDMode) As GSM00500DTO Implements IGSM00500Service.Svc_R_Save
-        Return Run(Function(x) x.R_Save(poEntity, poCRUDMode))
+        Return R_Call(Function() New GSM00500Cls().R_Save(poEntity, poCRUDMode))
     End Function
 
     Public Sub Svc_R_Delete(ByVal poEntity As GSM00500DTO) Implements IGSM00500Service.Svc_R_Delete
-        Run(Function(x)
-                x.R_Delete(poEntity)
-                Return True
-            End Function)
+        R_Call(Sub() Call New GSM00500Cls().R_Delete(poEntity))
     End Sub
 
     Public Function CheckLevelChild(ByVal poParam As GSM00500DTO) As Integer Implements IGSM00500Service.CheckLevelChild
-        Return Run(Function(x) x.CheckLevelChild(poParam))
+        Return R_Call(Function() New GSM00500Cls().CheckLevelChild(poParam))
     End Function
 
     Public Function ActivateProcess(ByVal poParam As GSM00500DTO) As GSM00500DTO Implements IGSM00500Service.ActivateProcess
-        Return Run(Function(x) x.ActivateProcess(poParam))
+        Return R_Call(Function() New GSM00500Cls().ActivateProcess(poParam))
     End Function
 
     Public Sub InitializeDepartment(ByVal pcCompId As String, ByVal pcUserId As String) Implements IGSM00500Service.InitializeDepartment
-        Run(Function(x)
-                x.InitializeDepartment(pcCompId, pcUserId)
-                Return True
-            End Function)
+        R_Call(Sub() Call New GSM00500Cls().InitializeDepartment(pcCompId, pcUserId))
     End Sub
 
     Public Function CheckLoad(ByVal pcCompId As String) As Boolean Implements IGSM00500Service.CheckLoad
-        Return Run(Function(x) x.CheckLoad(pcCompId))
+        Return R_Call(Function() New GSM00500Cls().CheckLoad(pcCompId))
     End Function
 
     Public Function RSP_GSM_DEPARTMENT_MOVE_DEPARTMENT(ByVal poParam As GSM00500DTO) As GSM00500DTO Implements IGSM00500Service.RSP_GSM_DEPARTMENT_MOVE_DEPARTMENT
-        Return Run(Function(x) x.RSP_GSM_DEPARTMENT_MOVE_DEPARTMENT(poParam))
+        Return R_Call(Function() New GSM00500Cls().RSP_GSM_DEPARTMENT_MOVE_DEPARTMENT(poParam))
     End Function
 End Class
 

@@ -5,9 +5,10 @@ Imports GSM01000Back
 Imports GSM01000Common
 
 ''' <summary>
-''' Runs one back call and turns its exceptions into the service fault the fronts read.
+''' Runs one back call and turns its exceptions into the service fault the fronts read (the services of
+''' this host share it).
 ''' </summary>
-Friend Module GSM01000ServiceCall
+Friend Module ServiceCall
     Friend Function R_Call(Of T)(poCall As Func(Of T)) As T
         Dim loEx As New R_Exception()
         Dim loRtn As T = Nothing
