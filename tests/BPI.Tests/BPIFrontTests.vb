@@ -40,15 +40,7 @@ Public Class BPIFrontFixture
                 "('BPQ01', '110040', 'QO-1', '20240112', 'Q002', 'OFFICE', 'Cici', '09', '', 'admin');" &
                 "INSERT INTO BPT_TRANSACTION_DT (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, ISEQ_NO, CREFERENCE_DATE, CWORK_ITEM_LIST, IQTY) VALUES " &
                 "('BPQ01', '110010', 'QW-1', 1, '20240105', 'Wiring', 1), ('BPQ01', '110010', 'QW-1', 2, '20240105', 'Painting', 1)")
-        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "BPIFrontHost.exe"), True)
-        File.WriteAllText(Path.Combine(lcBin, "BPIFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
-        GetType(R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
-        _Process = Process.Start(New ProcessStartInfo("mono", "BPIFrontHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(lcBin, "BPIFrontHost", BASE_ADDRESS)
     End Sub
 
     Public Shared Sub Cleanup()

@@ -60,15 +60,7 @@ Public Class BPTFrontFixture
                 "INSERT INTO BPT_TRANSACTION_DT (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, ISEQ_NO, CREFERENCE_DATE, CWORK_ITEM_LIST, IQTY, CDESCRIPTION, CWORKING_STATUS)" &
                 " VALUES ('BPF01', '110030', 'RG-1', 1, '20240201', 'Desk', 3, 'Office desks', ''), ('BPF01', '110010', 'WP-E1', 1, '20231201', 'Welding', 1, '', ''), ('BPF01', '110020', 'FG-1', 1, '20231201', 'Boxes', 5, '', ''), ('BPF01', '110020', 'FG-2', 1, '20231201', 'Crates', 2, '', '02');" &
                 "UPDATE BPT_TRANSACTION_HD SET CVENDOR_PIC = 'Gani', CVENDOR_PHONE_NO = '0817', CTERMCONDITION = 'Keep clear.' WHERE CREFERENCE_NO LIKE 'WP-%'")
-        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "BPTFrontHost.exe"), True)
-        File.WriteAllText(Path.Combine(lcBin, "BPTFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
-        GetType(R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
-        _Process = Process.Start(New ProcessStartInfo("mono", "BPTFrontHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(lcBin, "BPTFrontHost", BASE_ADDRESS)
     End Sub
 
     Public Shared Sub Cleanup()

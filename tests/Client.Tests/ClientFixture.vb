@@ -25,16 +25,7 @@ Public Class ClientFixture
                 "INSERT INTO SAB_PLATFORM_TYPE VALUES ('CLT1', 'First', 'admin', NOW(), 'admin', NOW())")
         ' The host runs as ClientTestHost.exe on its own port, so that it meets no other test's host;
         ' the client's service address is pointed at it.
-        File.Copy(Path.Combine(Bin, "ServiceHost.exe"), Path.Combine(Bin, "ClientTestHost.exe"), True)
-        File.WriteAllText(Path.Combine(Bin, "ClientTestHost.exe.config"), File.ReadAllText(Path.Combine(Bin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
-        GetType(R_Common.R_WCFUtility).GetField("_DefaultServiceUrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
-        _Process = Process.Start(New ProcessStartInfo("mono", "ClientTestHost.exe") With {
-            .WorkingDirectory = Bin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(Bin, "ClientTestHost", BASE_ADDRESS)
     End Sub
 
     Public Shared Sub Cleanup()

@@ -35,13 +35,7 @@ Public Class HostFixture
 
         BaseAddress = New Uri(XDocument.Load(Path.Combine(_Bin, "ServiceHost.exe.config")).Descendants("add").
                               First(Function(x) CStr(x.Attribute("key")) = "R_ServiceHostBaseAddress").Attribute("value").Value)
-        _Process = Process.Start(New ProcessStartInfo("mono", "ServiceHost.exe") With {
-            .WorkingDirectory = _Bin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(_Bin)
     End Sub
 
     Private Shared Sub Cleanup()

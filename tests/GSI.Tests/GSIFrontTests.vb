@@ -36,15 +36,7 @@ Public Class GSIFrontFixture
                 "INSERT INTO GSM_ACTIVITY_APPROVAL (CCOMPANY_ID, CAPPROVAL_CODE, CAPV_LOG_GRP, IAPPROVAL_OPTION) VALUES ('GSQ', 'BP00100', 'BPM', 1);" &
                 "INSERT INTO GST_ACTIVITY_APPROVAL_LOG (CCOMPANY_ID, CAPPROVAL_CODE, CREFERENCE_NO, CAPPROVAL_USER_ID, CAPPROVAL_NOTE, DCREATE_DATE) VALUES " &
                 "('GSQ', 'BP00100', 'QP1', 'admin', 'ok', '2026-03-02 08:00:00'), ('GSQ', 'BP00100', 'QP2', 'admin', 'fine', '2026-03-03 08:00:00')")
-        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "GSIFrontHost.exe"), True)
-        File.WriteAllText(Path.Combine(lcBin, "GSIFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
-        GetType(R_Common.R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
-        _Process = Process.Start(New ProcessStartInfo("mono", "GSIFrontHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(lcBin, "GSIFrontHost", BASE_ADDRESS)
     End Sub
 
     Public Shared Sub Cleanup()

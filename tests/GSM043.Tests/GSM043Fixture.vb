@@ -1,6 +1,5 @@
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Text.RegularExpressions
 Imports R_BackEnd
 
 ' The screen test classes start their own host (IClassFixture), one class after the other.
@@ -51,16 +50,7 @@ Public Class GSM043Fixture
         If _Process IsNot Nothing Then Return
         Dim lcBaseAddress As String = "127.0.0.1:" & (8740 + Threading.Interlocked.Increment(_Count) - 1) & "/"
         Dim lcBin As String = Path.GetDirectoryName(GetType(GSM043Fixture).Assembly.Location)
-        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "G43TestHost.exe"), True)
-        File.WriteAllText(Path.Combine(lcBin, "G43TestHost.exe.config"),
-                          Regex.Replace(File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")), "127\.0\.0\.1:\d+/", lcBaseAddress))
-        GetType(R_Common.R_WCFUtility).GetField("_DefaultServiceUrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, "http://" & lcBaseAddress)
-        _Process = Process.Start(New ProcessStartInfo("mono", "G43TestHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = TestHost.StartHost(lcBin, "G43TestHost", lcBaseAddress)
     End Sub
 
     Public Shared Sub Cleanup()

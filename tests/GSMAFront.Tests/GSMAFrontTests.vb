@@ -40,15 +40,7 @@ Public Class GSMAFrontFixture
                 "INSERT INTO GSM_DEPT_USER (CPROPERTY_ID, CDEPT_CODE, CUSER_ID, CCREATE_BY, DCREATE_DATE) VALUES ('GSF01', 'FIN', 'admin', 'admin', NOW())," &
                 " ('GSF01', 'HRD', 'gsu1', 'admin', NOW()), ('GSF01', 'HRD', 'gsu2', 'admin', NOW());" &
                 "INSERT INTO GSM_CENTER (CPROPERTY_ID, CCENTER_CODE, CCENTER_NAME, LACTIVE_FLAG) VALUES ('GSF01', 'GC1', 'Main', 1), ('GSF01', 'GC2', 'Closed', 0)")
-        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "GSMAFrontHost.exe"), True)
-        File.WriteAllText(Path.Combine(lcBin, "GSMAFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
-        GetType(R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
-        _Process = Process.Start(New ProcessStartInfo("mono", "GSMAFrontHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(lcBin, "GSMAFrontHost", BASE_ADDRESS)
     End Sub
 
     Public Shared Sub Cleanup()

@@ -36,15 +36,7 @@ Public Class GSMBFrontFixture
                     "UPDATE T SET CPROPERTY_ID = 'GBF01'" & If(lcTable.StartsWith("BPM_PROPERTY"), ", CCOMPANY_ID = 'GBF'", "") & ";" &
                     "INSERT INTO " & lcTable & " SELECT * FROM T; DROP TEMPORARY TABLE T")
         Next
-        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "GSMBFrontHost.exe"), True)
-        File.WriteAllText(Path.Combine(lcBin, "GSMBFrontHost.exe.config"), File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
-        GetType(R_WCFUtility).GetField("_DefaultServiceUrl", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
-        _Process = Process.Start(New ProcessStartInfo("mono", "GSMBFrontHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(lcBin, "GSMBFrontHost", BASE_ADDRESS)
     End Sub
 
     Public Shared Sub Cleanup()

@@ -28,12 +28,7 @@ Public Class LookUpHost
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME) VALUES ('LKT', 'Lookup test');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('LKT', 'admin', 'ADMIN');" &
                 "INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('LKT', 'CONCURRENT USER', 5, 30)")
-        _Process = Process.Start(New ProcessStartInfo("mono", "ServiceHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(lcBin)
 
         SetSession()
         Dim loFactory As New ServiceModel.ChannelFactory(Of IR_SecurityPolicyService)(New ServiceModel.BasicHttpBinding("RegularBinding"),

@@ -1,6 +1,5 @@
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Text.RegularExpressions
 Imports R_BackEnd
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -33,16 +32,7 @@ Public Class SamaFixture
         Next
         Dim lcBaseAddress As String = "127.0.0.1:8660/"
         Dim lcBin As String = Path.GetDirectoryName(GetType(SamaFixture).Assembly.Location)
-        File.Copy(Path.Combine(lcBin, "ServiceHost.exe"), Path.Combine(lcBin, "SamaTestHost.exe"), True)
-        File.WriteAllText(Path.Combine(lcBin, "SamaTestHost.exe.config"),
-                          Regex.Replace(File.ReadAllText(Path.Combine(lcBin, "ServiceHost.exe.config")), "127\.0\.0\.1:\d+/", lcBaseAddress))
-        GetType(R_Common.R_WCFUtility).GetField("_DefaultServiceUrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, "http://" & lcBaseAddress)
-        _Process = Process.Start(New ProcessStartInfo("mono", "SamaTestHost.exe") With {.WorkingDirectory = lcBin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(lcBin, "SamaTestHost", lcBaseAddress)
     End Sub
 
     Public Shared Sub Cleanup()

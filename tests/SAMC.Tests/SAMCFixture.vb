@@ -33,16 +33,7 @@ Public Class SAMCFixture
                              "INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('SCT', 'CONCURRENT USER', 5, 30)"}
             Execute(lcQuery)
         Next
-        File.Copy(Path.Combine(Bin, "ServiceHost.exe"), Path.Combine(Bin, "SAMCTestHost.exe"), True)
-        File.WriteAllText(Path.Combine(Bin, "SAMCTestHost.exe.config"), File.ReadAllText(Path.Combine(Bin, "ServiceHost.exe.config")).Replace("127.0.0.1:8090/", BASE_ADDRESS))
-        GetType(R_Common.R_WCFUtility).GetField("_DefaultServiceUrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, "http://" & BASE_ADDRESS)
-        _Process = Process.Start(New ProcessStartInfo("mono", "SAMCTestHost.exe") With {
-            .WorkingDirectory = Bin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim lcLine As String
-        Do
-            lcLine = _Process.StandardOutput.ReadLine()
-        Loop Until lcLine Is Nothing OrElse lcLine.Contains(" services at ")
-        If lcLine Is Nothing Then Throw New InvalidOperationException("ServiceHost stopped before opening its services")
+        _Process = StartHost(Bin, "SAMCTestHost", BASE_ADDRESS)
     End Sub
 
     Public Shared Sub Cleanup()
