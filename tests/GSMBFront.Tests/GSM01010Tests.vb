@@ -32,23 +32,12 @@ Public Class GSM01010Tests
 
     ''' <summary>GSM01000 from the program list with transaction 110040 current.</summary>
     Private Shared Function OpenSetup() As R_FormBase
-        Login.R_Logon(GSMBFrontFixture.COMPANY, "admin", "admin123")
-        Dim loForm As R_FormBase = New MainForm().R_OpenProgram(New ProgramDTO With {.CPROGRAM_ID = "GSM01000", .CPROGRAM_NAME = "GSM01000"})
-        Application.DoEvents()
+        Dim loForm As R_FormBase = Open("GSM01000")
         Dim loGrid = CType(Ctl(loForm, "gvTransCode"), R_RadGridView)
         loGrid.CurrentRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_cTransactionCode").Value) = "110040")
         Application.DoEvents()
         Return loForm
     End Function
-
-    Private Shared Function Ctl(poForm As Object, pcName As String) As Object
-        Return poForm.GetType().GetProperty(pcName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(poForm, Nothing)
-    End Function
-
-    Private Shared Sub Click(poForm As Object, pcName As String)
-        CType(Ctl(poForm, pcName), Button).PerformClick()
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>Runs poOpen, which shows a dialog of type T, and poDrive on it; the dialog is closed and disposed after.</summary>
     Private Shared Sub Dialog(Of T As Form)(poOpen As Action, poDrive As Action(Of T))

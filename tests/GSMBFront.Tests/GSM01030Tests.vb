@@ -58,9 +58,7 @@ Public Class GSM01030Tests
     End Sub
 
     Private Shared Function Ctl(Of T)(poForm As Object, pcName As String) As T
-        Dim leFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
-        Dim loProp As PropertyInfo = poForm.GetType().GetProperty(pcName, leFlags)
-        Return CType(If(loProp IsNot Nothing, loProp.GetValue(poForm, Nothing), poForm.GetType().GetField(pcName, leFlags).GetValue(poForm)), T)
+        Return CType(GSMBScreens.Ctl(poForm, pcName), T)
     End Function
 
     ''' <summary>Clicks as the user does.</summary>

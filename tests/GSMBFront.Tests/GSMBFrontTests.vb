@@ -73,6 +73,29 @@ Public Class GSMBFrontCollection
     Implements ICollectionFixture(Of GSMBFrontFixture)
 End Class
 
+''' <summary>Opening a program and reaching its controls, for the screen tests of this project.</summary>
+Friend Module GSMBScreens
+    ''' <summary>The program's form, created and shown as the client's program list does.</summary>
+    Friend Function Open(pcProgram As String) As R_FormBase
+        Login.R_Logon(GSMBFrontFixture.COMPANY, "admin", "admin123")
+        Dim loForm As R_FormBase = New MainForm().R_OpenProgram(New ProgramDTO With {.CPROGRAM_ID = pcProgram, .CPROGRAM_NAME = pcProgram})
+        Application.DoEvents()
+        Return loForm
+    End Function
+
+    Friend Function Ctl(poForm As Object, pcName As String) As Object
+        Dim leFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Dim loProp As PropertyInfo = poForm.GetType().GetProperty(pcName, leFlags)
+        Return If(loProp IsNot Nothing, loProp.GetValue(poForm, Nothing), poForm.GetType().GetField(pcName, leFlags).GetValue(poForm))
+    End Function
+
+    Friend Sub Click(poForm As Object, pcName As String)
+        Dim loButton As Object = Ctl(poForm, pcName)
+        loButton.GetType().GetMethod("PerformClick").Invoke(loButton, Nothing)
+        Application.DoEvents()
+    End Sub
+End Module
+
 <Collection("GSMBFront")>
 Public Class GSMBFrontTests
     Private ReadOnly _Boxes As New List(Of String)
@@ -89,26 +112,6 @@ Public Class GSMBFrontTests
             loTimer.Start()
             poAction()
         End Using
-    End Sub
-
-    ''' <summary>The program's form, created and shown as the client's program list does.</summary>
-    Private Shared Function Open(pcProgram As String) As R_FormBase
-        Login.R_Logon(GSMBFrontFixture.COMPANY, "admin", "admin123")
-        Dim loForm As R_FormBase = New MainForm().R_OpenProgram(New ProgramDTO With {.CPROGRAM_ID = pcProgram, .CPROGRAM_NAME = pcProgram})
-        Application.DoEvents()
-        Return loForm
-    End Function
-
-    Private Shared Function Ctl(poForm As Object, pcName As String) As Object
-        Dim leFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
-        Dim loProp As PropertyInfo = poForm.GetType().GetProperty(pcName, leFlags)
-        Return If(loProp IsNot Nothing, loProp.GetValue(poForm, Nothing), poForm.GetType().GetField(pcName, leFlags).GetValue(poForm))
-    End Function
-
-    Private Shared Sub Click(poForm As Object, pcName As String)
-        Dim loButton As Object = Ctl(poForm, pcName)
-        loButton.GetType().GetMethod("PerformClick").Invoke(loButton, Nothing)
-        Application.DoEvents()
     End Sub
 
     <Fact>
