@@ -832,7 +832,7 @@ Partial Class GST0210
         '
         'rrcbEnforcePasswordHistoryFor
         '
-        Me.rrcbEnforcePasswordHistoryFor.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsCompanyExceptionSecurityPolicy, "_IENFORCE_PASSWORD_HISTORY", True))
+        Me.rrcbEnforcePasswordHistoryFor.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsCompanyExceptionSecurityPolicy, "_LENFORCE_PASSWORD_HISTORY", True))
         Me.rrcbEnforcePasswordHistoryFor.Font = New System.Drawing.Font("Calibri", 9.0!)
         Me.rrcbEnforcePasswordHistoryFor.Location = New System.Drawing.Point(5, 165)
         Me.rrcbEnforcePasswordHistoryFor.Name = "rrcbEnforcePasswordHistoryFor"

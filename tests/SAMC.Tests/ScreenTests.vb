@@ -251,8 +251,8 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub GST0200_details_edit_company_and_user_exceptions_and_force_expiration()
-        SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LMINIMUM_PASSWORD_LENGTH, IMINIMUM_PASSWORD_LENGTH, LENFORCE_PASSWORD_HISTORY, IENFORCE_PASSWORD_HISTORY, CMAXIMUM_PASSWORD_AGE_OPTION) VALUES ('SCT', 1, 6, 1, 3, 'days')")
+    Public Sub GST0200_details_edit_company_and_user_exceptions_with_the_history_tick_and_force_expiration()
+        SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LMINIMUM_PASSWORD_LENGTH, IMINIMUM_PASSWORD_LENGTH, CMAXIMUM_PASSWORD_AGE_OPTION) VALUES ('SCT', 1, 6, 'days')")
         SAMCFixture.Execute("INSERT INTO GST_USER_SECURITY_POLICY (CUSER_ID, LMAXIMUM_PASSWORD_AGE, CMAXIMUM_PASSWORD_AGE_OPTION, IMAXIMUM_PASSWORD_AGE_DAYS) VALUES ('admin', 1, 'days', 30)")
         Dim ldChanged = SAMCFixture.Scalar("SELECT DLAST_UPDATE_PSWD FROM SAM_USER WHERE CUSER_ID = 'admin'")
         Try
@@ -262,9 +262,13 @@ Public Class ScreenTests
                               Click(loForm, "R_Edit1")
                               Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength").Value = 12
                               Bind(Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength"))
+                              Find(Of R_RadCheckBox)(loForm, "rrcbEnforcePasswordHistoryFor").Checked = True
+                              Bind(Find(Of R_RadCheckBox)(loForm, "rrcbEnforcePasswordHistoryFor"))
+                              Find(Of R_RadSpinEditor)(loForm, "rrseEnforcePasswordHistoryFor").Value = 3
+                              Bind(Find(Of R_RadSpinEditor)(loForm, "rrseEnforcePasswordHistoryFor"))
                               Click(loForm, "R_Save1")
                           End Using
-                          Assert.Equal("12 3", SAMCFixture.Scalar("SELECT CONCAT(IMINIMUM_PASSWORD_LENGTH, ' ', IENFORCE_PASSWORD_HISTORY) FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'"))
+                          Assert.Equal("12 1 3", SAMCFixture.Scalar("SELECT CONCAT(IMINIMUM_PASSWORD_LENGTH, ' ', LENFORCE_PASSWORD_HISTORY, ' ', IENFORCE_PASSWORD_HISTORY) FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'"))
                           Using loForm = Open(New SAM01400Front.GST0220, Nothing)
                               Assert.Equal({"admin"}, Find(Of R_RadGridView)(loForm, "R_RadGridView1").Rows.Select(Function(r) CStr(r.DataBoundItem._CUSER_ID)))
                               Click(loForm, "R_Edit1")
