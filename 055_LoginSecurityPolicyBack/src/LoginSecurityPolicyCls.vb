@@ -4,9 +4,12 @@ Imports R_BackEnd
 
 ''' <summary>
 ''' Login and the security and account policy behind IR_SecurityPolicyService. Passwords are stored
-''' as R_Utility.HashPassword(password, lower-case user id) in SAM_USER.CPWD. The policy is the one
-''' row of GST_GENERAL_SECURITY_POLICY, in force unless GST_PARAMETER SecurityAndAccountPolicy is
-''' "none" or empty; it is always read here, never taken from the caller.
+''' as R_Utility.HashPassword(password, lower-case user id) in SAM_USER.CPWD. The policy is in force
+''' unless GST_PARAMETER SecurityAndAccountPolicy (SAM01400) is "none" or empty: under "bycompany" the
+''' company's exception (GST0210, GST_COMPANY_SECURITY_POLICY) where it has one, under "byuser" the
+''' general policy with the user's exception to the password expiration (GST0220,
+''' GST_USER_SECURITY_POLICY) where it has one, else the general policy (GST0200,
+''' GST_GENERAL_SECURITY_POLICY). It is always read here, never taken from the caller.
 ''' </summary>
 Public Class LoginSecurityPolicyCls
     Public Const ACCESS_TOKEN As String = "ACCESS_TOKEN"
@@ -29,10 +32,13 @@ Public Class LoginSecurityPolicyCls
         Dim loRtn As New R_SecurityPolicyDTO With {.cCompanyId = poParameter.cCompanyId, .cUserId = poParameter.cUserId,
                                                    .lChooseCompanyAtLoginPage = loParam.lChooseCompanyAtLoginPage,
                                                    .cSecurityAndAccountPolicy = loParam.cSecurityAndAccountPolicy}
-        Dim loTable As DataTable
+        Dim loTable As DataTable = Nothing
 
         If loRtn.cSecurityAndAccountPolicy = "" OrElse loRtn.cSecurityAndAccountPolicy = "none" Then Return loRtn
-        loTable = _Query("SELECT * FROM GST_GENERAL_SECURITY_POLICY")
+        If loRtn.cSecurityAndAccountPolicy = "bycompany" Then
+            loTable = _Query("SELECT * FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = @CCOMPANY_ID", "@CCOMPANY_ID", If(poParameter.cCompanyId, "").Trim)
+        End If
+        If loTable Is Nothing OrElse loTable.Rows.Count = 0 Then loTable = _Query("SELECT * FROM GST_GENERAL_SECURITY_POLICY")
         If loTable.Rows.Count = 0 Then Return loRtn
 
         Dim loRow As DataRow = loTable.Rows(0)
@@ -41,12 +47,7 @@ Public Class LoginSecurityPolicyCls
             .nMinimumPasswordLength = _Number(loRow, "IMINIMUM_PASSWORD_LENGTH")
             .lMinimumPasswordAge = _Flag(loRow, "LMINIMUM_PASSWORD_AGE")
             .nMinimumPasswordAge = _Number(loRow, "IMINIMUM_PASSWORD_AGE")
-            .lMaximumPasswordAge = _Flag(loRow, "LMAXIMUM_PASSWORD_AGE")
-            .cMaximumPasswordAgeOption = _Text(loRow, "CMAXIMUM_PASSWORD_AGE_OPTION")
-            .nMaximumPasswordAgeDays = _Number(loRow, "IMAXIMUM_PASSWORD_AGE_DAYS")
-            .nMaximumPasswordAgeCertainDayOfMonth = _Number(loRow, "IMAXIMUM_PASSWORD_AGE_CERTAIN_DAY_OF_MONTH")
-            .nMaximumPasswordAgeMonth = _Number(loRow, "IMAXIMUM_PASSWORD_AGE_MONTH")
-            .cMaximumPasswordAgeMonthEffectiveDate = _Text(loRow, "CMAXIMUM_PASSWORD_AGE_MONTH_EFFECTIVE_DATE")
+            _SetExpiration(loRtn, loRow)
             .lEnforcePasswordHistory = _Flag(loRow, "LENFORCE_PASSWORD_HISTORY")
             .nEnforcePasswordHistory = _Number(loRow, "IENFORCE_PASSWORD_HISTORY")
             .lComplexity = _Flag(loRow, "LCOMPLEXITY")
@@ -63,7 +64,44 @@ Public Class LoginSecurityPolicyCls
             .lResetAccountLockoutThreshold = _Flag(loRow, "LRESET_ACCOUNT_LOCKOUT_THRESHOLD")
             .nResetAccountLockoutThreshold = _Number(loRow, "IRESET_ACCOUNT_LOCKOUT_THRESHOLD")
         End With
+        If loRtn.cSecurityAndAccountPolicy = "byuser" Then
+            For Each loUserRow As DataRow In _Query("SELECT * FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID = @CUSER_ID", "@CUSER_ID", If(poParameter.cUserId, "").Trim).Rows
+                _SetExpiration(loRtn, loUserRow)
+            Next
+        End If
         Return loRtn
+    End Function
+
+    Private Shared Sub _SetExpiration(poPolicy As R_SecurityPolicyDTO, poRow As DataRow)
+        With poPolicy
+            .lMaximumPasswordAge = _Flag(poRow, "LMAXIMUM_PASSWORD_AGE")
+            .cMaximumPasswordAgeOption = _Text(poRow, "CMAXIMUM_PASSWORD_AGE_OPTION")
+            .nMaximumPasswordAgeDays = _Number(poRow, "IMAXIMUM_PASSWORD_AGE_DAYS")
+            .nMaximumPasswordAgeCertainDayOfMonth = _Number(poRow, "IMAXIMUM_PASSWORD_AGE_CERTAIN_DAY_OF_MONTH")
+            .nMaximumPasswordAgeMonth = _Number(poRow, "IMAXIMUM_PASSWORD_AGE_MONTH")
+            .cMaximumPasswordAgeMonthEffectiveDate = _Text(poRow, "CMAXIMUM_PASSWORD_AGE_MONTH_EFFECTIVE_DATE")
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' True when the policy's password expiration has come: "days" after the last change, or, for
+    ''' "daysofmonth", a next-change date (the effective date, then every n months) that no change
+    ''' has followed. Without a last change date (GST0230's forced expiration) it has come.
+    ''' </summary>
+    Private Shared Function _Expired(poPolicy As R_SecurityPolicyDTO, poUser As DataRow) As Boolean
+        Dim ldDue As Date
+
+        If Not poPolicy.lMaximumPasswordAge Then Return False
+        If IsDBNull(poUser("DLAST_UPDATE_PSWD")) Then Return True
+        If poPolicy.cMaximumPasswordAgeOption = "days" Then
+            Return poPolicy.nMaximumPasswordAgeDays > 0 AndAlso CDate(poUser("DLAST_UPDATE_PSWD")).AddDays(poPolicy.nMaximumPasswordAgeDays) <= Now
+        End If
+        If poPolicy.cMaximumPasswordAgeOption <> "daysofmonth" OrElse Not Date.TryParseExact(poPolicy.cMaximumPasswordAgeMonthEffectiveDate, "yyyyMMdd",
+            Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, ldDue) OrElse ldDue > Today Then Return False
+        Do While poPolicy.nMaximumPasswordAgeMonth > 0 AndAlso ldDue.AddMonths(poPolicy.nMaximumPasswordAgeMonth) <= Today
+            ldDue = ldDue.AddMonths(poPolicy.nMaximumPasswordAgeMonth)
+        Loop
+        Return CDate(poUser("DLAST_UPDATE_PSWD")) < ldDue
     End Function
 
     ''' <summary>
@@ -132,8 +170,9 @@ Public Class LoginSecurityPolicyCls
 
     ''' <summary>
     ''' Logs the user on to the company. A wrong password counts a failed attempt and locks the
-    ''' account at the threshold; success clears the count and hands the access token to the client
-    ''' in the server context under ACCESS_TOKEN.
+    ''' account at the threshold; an expired one is refused (PS008) until it is changed; success
+    ''' clears the count and hands the access token to the client in the server context under
+    ''' ACCESS_TOKEN.
     ''' </summary>
     Public Function SecurityPolicyLogon(poParameter As R_SecurityPolicyDTO, pcHashPassword As String) As Boolean
         Dim loEx As New R_Exception
@@ -159,6 +198,10 @@ Public Class LoginSecurityPolicyCls
         End If
 
         _Execute("UPDATE SAM_USER SET IFAILED_LOGIN = 0, DLAST_FAILED_LOGIN = NULL WHERE CUSER_ID = @CUSER_ID", "@CUSER_ID", poParameter.cUserId)
+        If _Expired(loPolicy, loUser) Then
+            loEx.Add("PS008", "The password of " & poParameter.cUserId & " has expired; change it to log on")
+            loEx.ThrowExceptionIfErrors()
+        End If
         R_Context._SetServerContext(ACCESS_TOKEN, R_TokenHelper.GenerateTokenAccess(New R_AuthenticationData With {
             .TokenType = R_TokenHelper.TOKEN_TYPE_INTERNAL, .UserID = poParameter.cUserId, .Password = pcHashPassword, .ExpiredDays = 1}))
         ' The company's licence, for the client's seat checks (R_GlobalVar.LicenseMode, LicenseNumber).

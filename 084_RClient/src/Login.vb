@@ -39,6 +39,12 @@ Public Class Login
         Catch ex As R_Exception
             txtPassword.Text = ""
             R_RadMessageBox.Show(_ErrorText(ex), Text)
+            ' An expired password (PS008) is changed here; the user then logs on with the new one.
+            If ex.ErrorList.Any(Function(x) x.ErrNo = "PS008") Then
+                Using loChange As New ChangePass With {._Parameter = New With {.CompId = txtCompanyId.Text.Trim(), .UserId = txtUserId.Text.Trim()}}
+                    loChange.ShowDialog(Me)
+                End Using
+            End If
         End Try
     End Sub
 

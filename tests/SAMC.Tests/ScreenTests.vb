@@ -359,28 +359,83 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub Login_locks_an_account_at_the_policy_threshold_unless_SAM01400_sets_no_policy()
+    Public Sub Login_locks_an_account_at_the_threshold_of_the_policy_SAM01400_selects_or_never_under_none()
         Dim lnOld = CInt(SAMCFixture.Scalar("SELECT IACCOUNT_LOCKOUT_THRESHOLD FROM GST_GENERAL_SECURITY_POLICY"))
         Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CPARAMETER_VALUE FROM GST_PARAMETER WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'"))
         SAMCFixture.Execute("UPDATE GST_GENERAL_SECURITY_POLICY SET IACCOUNT_LOCKOUT_THRESHOLD = 2")
-        For Each lcUser In {"zlg1", "zlg2"}
+        ' SCT's own exception (GST0210) locks at 3.
+        SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LACCOUNT_LOCKOUT_THRESHOLD, IACCOUNT_LOCKOUT_THRESHOLD) VALUES ('SCT', 1, 3)")
+        For Each lcUser In {"zlg1", "zlg2", "zlg3"}
             SAMCFixture.Execute("INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CPWD) VALUES ('" & lcUser & "', 'Login test', '" & R_Common.R_Utility.HashPassword("pw1", lcUser) & "')")
             SAMCFixture.Execute("INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SCT', '" & lcUser & "', 'ADMIN')")
         Next
+        Dim Locked = Function(pcUser As String) Not IsDBNull(SAMCFixture.Scalar("SELECT DLOCKOUT_DATE FROM SAM_USER WHERE CUSER_ID = '" & pcUser & "'"))
         Try
-            For Each lcUser In {"zlg1", "zlg2"}
-                If lcUser = "zlg2" Then SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'none' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            For Each loCase In {("zlg1", "byuser"), ("zlg2", "none"), ("zlg3", "bycompany")}
+                SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & loCase.Item2 & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
                 For lnTry = 1 To 2
-                    Assert.Throws(Of R_Common.R_Exception)(Sub() Login.R_Logon(SAMCFixture.COMPANY, lcUser, "wrong"))
+                    Assert.Throws(Of R_Common.R_Exception)(Sub() Login.R_Logon(SAMCFixture.COMPANY, loCase.Item1, "wrong"))
                 Next
             Next
+            Assert.Equal({True, False, False}, {Locked("zlg1"), Locked("zlg2"), Locked("zlg3")})
+            Assert.Throws(Of R_Common.R_Exception)(Sub() Login.R_Logon(SAMCFixture.COMPANY, "zlg3", "wrong"))
+            Assert.True(Locked("zlg3"))
             Assert.Contains("The account of zlg1 is locked", Assert.Throws(Of R_Common.R_Exception)(Sub() Login.R_Logon(SAMCFixture.COMPANY, "zlg1", "pw1")).ErrorList.Single().ErrDescp)
+            SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'none' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
             Login.R_Logon(SAMCFixture.COMPANY, "zlg2", "pw1")
         Finally
             SAMCFixture.Execute("UPDATE GST_GENERAL_SECURITY_POLICY SET IACCOUNT_LOCKOUT_THRESHOLD = " & lnOld)
             SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & lcOld & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            SAMCFixture.Execute("DELETE FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'")
             SAMCFixture.Execute("DELETE FROM SAM_USER WHERE CUSER_ID LIKE 'zlg%'")
             SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID LIKE 'zlg%'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Login_window_has_a_password_expired_by_the_user_exception_over_the_company_s_changed_under_byuser()
+        Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CPARAMETER_VALUE FROM GST_PARAMETER WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'"))
+        SAMCFixture.Execute("INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CPWD, DLAST_UPDATE_PSWD) VALUES ('zlx1', 'Login test', '" & R_Common.R_Utility.HashPassword("pw1", "zlx1") &
+                            "', '" & Now.AddDays(-10).ToString("yyyy-MM-dd HH:mm:ss") & "')")
+        SAMCFixture.Execute("INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SCT', 'zlx1', 'ADMIN')")
+        ' SCT's exception sets no expiration; zlx1's own (GST0220) expires a password after 7 days.
+        SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID) VALUES ('SCT')")
+        SAMCFixture.Execute("INSERT INTO GST_USER_SECURITY_POLICY (CUSER_ID, LMAXIMUM_PASSWORD_AGE, CMAXIMUM_PASSWORD_AGE_OPTION, IMAXIMUM_PASSWORD_AGE_DAYS) VALUES ('zlx1', 1, 'days', 7)")
+        Dim Accept = Sub(poForm As Form) CType(poForm.AcceptButton, Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(poForm.AcceptButton, {EventArgs.Empty})
+        Try
+            SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'bycompany' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            Login.R_Logon(SAMCFixture.COMPANY, "zlx1", "pw1")
+            SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'byuser' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            WithBoxes(Sub()
+                          Using loLogin As New Login, loTimer As New Timer With {.Interval = 100}
+                              ' The change the login window opens for the expired password.
+                              AddHandler loTimer.Tick, Sub()
+                                                           Dim loChange = Application.OpenForms.OfType(Of ChangePass)().FirstOrDefault()
+                                                           If loChange Is Nothing OrElse Not loChange.Visible Then Exit Sub
+                                                           loTimer.Stop()
+                                                           For Each loField In {"_Old", "_New", "_Confirm"}
+                                                               CType(GetType(ChangePass).GetField(loField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loChange), Control).Text = If(loField = "_Old", "pw1", "pw2new")
+                                                           Next
+                                                           Accept(loChange)
+                                                       End Sub
+                              loTimer.Start()
+                              loLogin.Show()
+                              For Each loField In {("txtCompanyId", SAMCFixture.COMPANY), ("txtUserId", "zlx1"), ("txtPassword", "pw1")}
+                                  CType(GetType(Login).GetField(loField.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loLogin), Control).Text = loField.Item2
+                              Next
+                              Accept(loLogin)
+                              Assert.NotEqual(DialogResult.OK, loLogin.DialogResult)
+                          End Using
+                      End Sub)
+            Assert.Contains("The password of zlx1 has expired", _Boxes.Single())
+            Login.R_Logon(SAMCFixture.COMPANY, "zlx1", "pw2new")
+        Finally
+            SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & lcOld & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            SAMCFixture.Execute("DELETE FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'")
+            SAMCFixture.Execute("DELETE FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID = 'zlx1'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER WHERE CUSER_ID = 'zlx1'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID = 'zlx1'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_PASSWORD_HISTORY WHERE CUSER_ID = 'zlx1'")
         End Try
     End Sub
 End Class
