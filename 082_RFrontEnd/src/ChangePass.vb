@@ -2,7 +2,8 @@ Imports Telerik.WinControls.UI
 
 ''' <summary>
 ''' Changes the password of the user passed in (CompId, UserId) through the security policy
-''' service; the service checks the current password and the company's policy.
+''' service; the service checks the current password, the minimum age and the history, this form
+''' the policy's rules on the new password's text (the service sees only its hash).
 ''' </summary>
 Public Class ChangePass
     Inherits R_FormBase
@@ -43,6 +44,8 @@ Public Class ChangePass
                 Exit Try
             End If
             loSvc = R_ServiceClientWrapper._CreateChannel(Of IR_SecurityPolicyService)(C_ServiceName)
+            _CheckRules(loEx, loSvc.Svc_R_GetSecurityPolicy(New R_SecurityPolicyDTO With {.cCompanyId = _CompId, .cUserId = _UserId}))
+            If loEx.Haserror Then Exit Try
             loSvc.Svc_R_UpdatePassword(New R_SecurityPolicyDTO With {.cCompanyId = _CompId, .cUserId = _UserId},
                                        R_Utility.HashPassword(_New.Text, _UserId.ToLower()),
                                        R_Utility.HashPassword(_Old.Text, _UserId.ToLower()))
@@ -57,5 +60,26 @@ Public Class ChangePass
         End If
         TryCast(Owner, R_FormBase)?.R_SetPopUpResult(DialogResult.OK)
         DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' The minimum length and, under the complexity requirement, the characters the new password
+    ''' must hold (upper and lower case as parts of the letter rule, as GST0200 sets them).
+    ''' </summary>
+    Private Sub _CheckRules(poEx As R_Exception, poPolicy As R_SecurityPolicyDTO)
+        Dim lcNew As String = _New.Text
+
+        If poPolicy.lMinimumPasswordLength AndAlso lcNew.Length < poPolicy.nMinimumPasswordLength Then
+            poEx.Add("PasswordLength", String.Format(R_FrontEndRes._GetMessage("PasswordLength"), poPolicy.nMinimumPasswordLength))
+        End If
+        If Not poPolicy.lComplexity Then Exit Sub
+        For Each loRule In {(poPolicy.lIncludeLetter, lcNew.Any(AddressOf Char.IsLetter), "PasswordLetter"),
+                            (poPolicy.lIncludeLetter AndAlso poPolicy.lIncludeUppercase, lcNew.Any(AddressOf Char.IsUpper), "PasswordUppercase"),
+                            (poPolicy.lIncludeLetter AndAlso poPolicy.lIncludeLowercase, lcNew.Any(AddressOf Char.IsLower), "PasswordLowercase"),
+                            (poPolicy.lIncludeNumber, lcNew.Any(AddressOf Char.IsDigit), "PasswordNumber"),
+                            (poPolicy.lIncludeSpecialCharacter, lcNew.Any(Function(c) Not Char.IsLetterOrDigit(c)), "PasswordSpecialCharacter"),
+                            (poPolicy.lCannotContainUserId, lcNew.IndexOf(_UserId, StringComparison.OrdinalIgnoreCase) < 0, "PasswordUserId")}
+            If loRule.Item1 AndAlso Not loRule.Item2 Then poEx.Add(loRule.Item3, R_FrontEndRes._GetMessage(loRule.Item3))
+        Next
     End Sub
 End Class

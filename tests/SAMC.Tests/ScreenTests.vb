@@ -191,10 +191,14 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub MyProfile_edits_the_own_name_refuses_a_bad_email_and_changes_the_password()
+    Public Sub MyProfile_edits_the_own_name_refuses_a_bad_email_and_a_password_against_the_company_s_policy_and_changes_it()
         Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CUSER_NAME FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Dim lcOldEmail = CStr(SAMCFixture.Scalar("SELECT CEMAIL_ADDRESS FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Dim lcOldPwd = CStr(SAMCFixture.Scalar("SELECT CPWD FROM SAM_USER WHERE CUSER_ID = 'admin'"))
+        Dim lcOldPolicy = CStr(SAMCFixture.Scalar("SELECT CPARAMETER_VALUE FROM GST_PARAMETER WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'"))
+        ' SCT's exception (GST0210): at least 8 characters with an uppercase letter, a number and a special character.
+        SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LMINIMUM_PASSWORD_LENGTH, IMINIMUM_PASSWORD_LENGTH, LCOMPLEXITY, LINCLUDE_LETTER, LINCLUDE_UPPERCASE, LINCLUDE_NUMBER, LINCLUDE_SPECIAL_CHARACTER) VALUES ('SCT', 1, 8, 1, 1, 1, 1, 1)")
+        SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'bycompany' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
         Try
             WithBoxes(Sub()
                           Using loForm = Open(New MyProfileFront.MyProfile, Nothing)
@@ -212,16 +216,22 @@ Public Class ScreenTests
                               loForm.GetType().GetMethod("btnPopupChangePass_R_Before_Open_Form", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, laArgs)
                               Assert.Equal(DialogResult.OK, Dialog(CType(laArgs(0), R_FormBase), laArgs(1),
                                                                    Sub(f)
-                                                                       For Each loField In {"_Old", "_New", "_Confirm"}
-                                                                           CType(GetType(ChangePass).GetField(loField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Control).Text = If(loField = "_Old", "admin123", "Zx9mqe7kp2w!")
+                                                                       For Each lcNew In {"ab1", "Zx9mqe7kp2w!"}
+                                                                           For Each loField In {"_Old", "_New", "_Confirm"}
+                                                                               CType(GetType(ChangePass).GetField(loField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Control).Text = If(loField = "_Old", "admin123", lcNew)
+                                                                           Next
+                                                                           CType(f.AcceptButton, Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.AcceptButton, {EventArgs.Empty})
+                                                                           If lcNew = "ab1" Then Assert.Equal(lcOldPwd, SAMCFixture.Scalar("SELECT CPWD FROM SAM_USER WHERE CUSER_ID = 'admin'"))
                                                                        Next
-                                                                       CType(f.AcceptButton, Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.AcceptButton, {EventArgs.Empty})
                                                                    End Sub).Item1)
                           End Using
                       End Sub)
-            Assert.Empty(_Boxes)
+            Assert.Equal({"The new password must be at least 8 characters long.", "The new password must contain an uppercase letter.", "The new password must contain a special character."},
+                         _Boxes.Single().Split({Environment.NewLine}, StringSplitOptions.None).Select(Function(x) x.Substring(x.IndexOf(" - ") + 3)))
             Assert.Equal(R_Common.R_Utility.HashPassword("Zx9mqe7kp2w!", "admin"), SAMCFixture.Scalar("SELECT CPWD FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Finally
+            SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & lcOldPolicy & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            SAMCFixture.Execute("DELETE FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'")
             SAMCFixture.Execute("UPDATE SAM_USER SET CUSER_NAME = '" & lcOld & "', CEMAIL_ADDRESS = '" & lcOldEmail & "', CPWD = '" & lcOldPwd & "' WHERE CUSER_ID = 'admin'")
             SAMCFixture.Execute("DELETE FROM SAM_USER_PASSWORD_HISTORY WHERE CUSER_ID = 'admin' AND CPWD <> '" & lcOldPwd & "'")
         End Try
