@@ -8,6 +8,7 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Globalization;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
 using Telerik.WinControls.Enumerations;
 using Telerik.WinControls.UI.Data;
@@ -34,6 +35,15 @@ namespace Telerik.WinControls.UI
 
     public class RadLabel : Label, ISupportInitialize
     {
+        /// <summary>
+        /// Mono's Label draws its text with StringFormatFlags.LineLimit, which leaves out a line taller than the label
+        /// (a large font in a label of fixed height shows nothing); the label shows what fits, as the real control does.
+        /// </summary>
+        public RadLabel()
+        {
+            if (typeof(Label).GetField("string_format", BindingFlags.NonPublic | BindingFlags.Instance)?.GetValue(this) is StringFormat format)
+                format.FormatFlags &= ~StringFormatFlags.LineLimit;
+        }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public bool BorderVisible { get => BorderStyle != BorderStyle.None; set => BorderStyle = value ? BorderStyle.FixedSingle : BorderStyle.None; }
         public ContentAlignment TextAlignment { get => TextAlign; set => TextAlign = value; }
@@ -139,32 +149,45 @@ namespace Telerik.WinControls.UI
     }
 
     /// <summary>
-    /// A DateTimePicker in a host that can also hold no date: a value outside the picker's range
-    /// (such as DateTime.MinValue) or null empties it and NullText shows instead.
+    /// A date box that can also hold no date: the value shows in a text box in the picker's format (NullText while
+    /// none is held); a date typed there is taken on Enter or on leaving the box (an empty box holds none), and the
+    /// arrow (or F4) drops down a calendar (a time picker: a list of times) whose pick is taken at once. A value
+    /// outside the calendar's range (such as DateTime.MinValue) or null empties the picker.
     /// </summary>
     public class RadDateTimePickerBase : UserControl, ISupportInitialize
     {
-        protected readonly DateTimePicker Picker = new DateTimePicker { Dock = DockStyle.Fill };
-        bool isNull, updating;
+        readonly TextBox box = new TextBox { Dock = DockStyle.Fill };
+        readonly ToolStripDropDown popup = new ToolStripDropDown { Padding = Padding.Empty };
+        DateTime value = DateTime.Today, minDate = DateTimePicker.MinimumDateTime, maxDate = DateTimePicker.MaximumDateTime;
+        bool isNull = true;
         DateTimePickerFormat format = DateTimePickerFormat.Short;
         string customFormat, nullText = "";
 
         public RadDateTimePickerBase()
         {
-            Controls.Add(Picker);
-            Height = Picker.PreferredHeight;
-            Picker.ValueChanged += (s, e) => { if (!updating) { ShowNull(false); RaiseChanged(); } };
-            Picker.CloseUp += (s, e) => { if (isNull) { ShowNull(false); RaiseChanged(); } };
-            Picker.KeyDown += (s, e) => { if (e.KeyCode == Keys.Delete) SetToNullValue(); OnKeyDown(e); };
+            var arrow = new Button { Text = "v", Dock = DockStyle.Right, Width = 18, TabStop = false };
+            Controls.Add(box);
+            Controls.Add(arrow);
+            Height = box.PreferredHeight;
+            arrow.Click += (s, e) => ShowPopup();
+            box.KeyDown += (s, e) =>
+            {
+                if (e.KeyCode == Keys.Enter) Commit();
+                else if (e.KeyCode == Keys.F4 || e.Alt && e.KeyCode == Keys.Down) ShowPopup();
+                OnKeyDown(e);
+            };
+            box.Enter += (s, e) => { if (isNull) { box.Text = ""; box.ForeColor = SystemColors.WindowText; } else box.SelectAll(); };
+            box.Leave += (s, e) => { Commit(); ShowValue(); };
+            ShowValue();
         }
 
         public RootRadElement RootElement { get; } = new RootRadElement();
         public event EventHandler ValueChanged;
         public event EventHandler NullableValueChanged;
-        public DateTime? NullableValue { get => isNull ? (DateTime?)null : Picker.Value; set => SetValue(value); }
+        public DateTime? NullableValue { get => isNull ? (DateTime?)null : value; set => SetValue(value); }
         public void SetToNullValue() => SetValue(null);
-        public string NullText { get => nullText; set { nullText = value ?? ""; if (isNull) ShowNull(true); } }
-        public DateTimePickerFormat Format { get => format; set { format = value; if (!isNull) Picker.Format = value; } }
+        public string NullText { get => nullText; set { nullText = value ?? ""; ShowValue(); } }
+        public DateTimePickerFormat Format { get => format; set { format = value; ShowValue(); } }
         /// <summary>A .NET date format; a "{0:...}" wrapper is taken off.</summary>
         public string CustomFormat
         {
@@ -172,19 +195,37 @@ namespace Telerik.WinControls.UI
             set
             {
                 customFormat = value != null && value.StartsWith("{0:") && value.EndsWith("}") ? value.Substring(3, value.Length - 4).Trim() : value;
-                if (!isNull) Picker.CustomFormat = customFormat;
+                ShowValue();
             }
         }
-        public DateTime MinDate { get => Picker.MinDate; set => Quiet(() => Picker.MinDate = Clamp(value)); }
-        public DateTime MaxDate { get => Picker.MaxDate; set => Quiet(() => Picker.MaxDate = Clamp(value)); }
+        public DateTime MinDate { get => minDate; set { minDate = Clamp(value); if (maxDate < minDate) maxDate = minDate; } }
+        public DateTime MaxDate { get => maxDate; set { maxDate = Clamp(value); if (minDate > maxDate) minDate = maxDate; } }
         public CultureInfo Culture { get; set; } = CultureInfo.CurrentCulture;
-        public override string Text { get => isNull ? "" : Picker.Text; set { if (DateTime.TryParse(value, out var d)) SetValue(d); } }
-        public new bool Focus() => Picker.Focus();
+        public override string Text { get => isNull ? "" : value.ToString(Pattern, Culture); set { if (DateTime.TryParse(value, out var d)) SetValue(d); } }
+        public new bool Focus() => box.Focus();
         public virtual void BeginInit() { }
         public virtual void EndInit() { }
 
+        protected virtual bool IsTime => format == DateTimePickerFormat.Time;
+        string Pattern => format == DateTimePickerFormat.Custom && !string.IsNullOrEmpty(customFormat) ? customFormat
+                        : format == DateTimePickerFormat.Long ? Culture.DateTimeFormat.LongDatePattern
+                        : format == DateTimePickerFormat.Time ? Culture.DateTimeFormat.ShortTimePattern : Culture.DateTimeFormat.ShortDatePattern;
+
         static DateTime Clamp(DateTime d) => d < DateTimePicker.MinimumDateTime ? DateTimePicker.MinimumDateTime : d > DateTimePicker.MaximumDateTime ? DateTimePicker.MaximumDateTime : d;
-        void Quiet(Action a) { updating = true; try { a(); } finally { updating = false; } }
+
+        /// <summary>The binding writes the value on validation: the typed text is taken first.</summary>
+        protected override void OnValidating(CancelEventArgs e) { Commit(); base.OnValidating(e); }
+
+        /// <summary>Takes the typed text: empty holds no date, a date (a time in a time picker) is held, anything else is undone.</summary>
+        void Commit()
+        {
+            string text = box.Text.Trim();
+            if (isNull ? text.Length == 0 || text == nullText : text == value.ToString(Pattern, Culture)) return;
+            if (text.Length == 0) { SetValue(null); return; }
+            if (!DateTime.TryParseExact(text, Pattern, Culture, DateTimeStyles.AllowWhiteSpaces, out var typed) &&
+                !DateTime.TryParse(text, Culture, DateTimeStyles.AllowWhiteSpaces, out typed)) { ShowValue(); return; }
+            SetValue(IsTime ? (isNull ? DateTime.Today : value.Date) + typed.TimeOfDay : typed);
+        }
 
         protected void SetValue(DateTime? value)
         {
@@ -192,19 +233,19 @@ namespace Telerik.WinControls.UI
             bool changed = empty != isNull;
             if (!empty)
             {
-                var d = value.Value < Picker.MinDate ? Picker.MinDate : value.Value > Picker.MaxDate ? Picker.MaxDate : value.Value;
-                changed |= Picker.Value != d;
-                Quiet(() => Picker.Value = d);
+                var d = value.Value < minDate ? minDate : value.Value > maxDate ? maxDate : value.Value;
+                changed |= this.value != d;
+                this.value = d;
             }
-            ShowNull(empty);
+            isNull = empty;
+            ShowValue();
             if (changed) RaiseChanged();
         }
 
-        void ShowNull(bool empty)
+        void ShowValue()
         {
-            isNull = empty;
-            Picker.Format = empty ? DateTimePickerFormat.Custom : format;
-            Picker.CustomFormat = empty ? (nullText.Length == 0 ? " " : "'" + nullText.Replace("'", "") + "'") : customFormat;
+            box.Text = isNull ? nullText : value.ToString(Pattern, Culture);
+            box.ForeColor = isNull ? SystemColors.GrayText : SystemColors.WindowText;
         }
 
         void RaiseChanged()
@@ -212,6 +253,61 @@ namespace Telerik.WinControls.UI
             ValueChanged?.Invoke(this, EventArgs.Empty);
             NullableValueChanged?.Invoke(this, EventArgs.Empty);
             OnTextChanged(EventArgs.Empty);
+        }
+
+        void ShowPopup()
+        {
+            if (!Enabled) return;
+            Commit();
+            Control list = IsTime ? TimeList() : Calendar();
+            popup.Items.Clear();
+            popup.Items.Add(new ToolStripControlHost(list) { Padding = Padding.Empty, AutoSize = false, Size = list.Size });
+            popup.Show(this, new Point(0, Height));
+        }
+
+        /// <summary>
+        /// A month calendar on the value (or today); a day clicked is taken with the time the picker holds. Its font is the
+        /// picker's, grown to a size whose line fits the font's height, the only size in which Mono's calendar draws its days.
+        /// </summary>
+        MonthCalendar Calendar()
+        {
+            var calendar = new MonthCalendar { MaxSelectionCount = 1, Font = CalendarFont(Font), MinDate = minDate.Date, MaxDate = maxDate.Date };
+            var shown = isNull ? DateTime.Today : value;
+            calendar.SetDate(shown < calendar.MinDate ? calendar.MinDate : shown > calendar.MaxDate ? calendar.MaxDate : shown.Date);
+            calendar.DateSelected += (s, e) => { popup.Close(); SetValue(e.Start.Date + (isNull ? TimeSpan.Zero : value.TimeOfDay)); box.Focus(); };
+            return calendar;
+        }
+
+        static Font CalendarFont(Font font)
+        {
+            using (var image = new Bitmap(1, 1))
+            using (var graphics = Graphics.FromImage(image))
+                for (float size = font.Size; size < font.Size + 4; size += 0.25f)
+                {
+                    var candidate = new Font(font.FontFamily, size, font.Style);
+                    if (graphics.MeasureString("30", candidate, 100, StringFormat.GenericTypographic).Height <= candidate.Height) return candidate;
+                    candidate.Dispose();
+                }
+            return font;
+        }
+
+        /// <summary>The times of the day by half hours, from the one held (else from 8:00); one clicked is taken on the date the picker holds (or today).</summary>
+        ListBox TimeList()
+        {
+            var list = new ListBox { BorderStyle = BorderStyle.None, IntegralHeight = false, Width = Math.Max(Width, 80), Font = Font };
+            var day = isNull ? DateTime.Today : value.Date;
+            for (int i = 0; i < 48; i++) list.Items.Add(day.AddMinutes(30 * i).ToString(Pattern, Culture));
+            list.Height = 12 * list.ItemHeight + 4;
+            if (!isNull) list.SelectedIndex = Math.Min(47, (int)(value.TimeOfDay.TotalMinutes / 30));
+            list.TopIndex = isNull ? 16 : Math.Max(0, list.SelectedIndex - 4);
+            list.Click += (s, e) =>
+            {
+                if (list.SelectedIndex < 0) return;
+                popup.Close();
+                SetValue(day.AddMinutes(30 * list.SelectedIndex));
+                box.Focus();
+            };
+            return list;
         }
     }
 
@@ -223,7 +319,8 @@ namespace Telerik.WinControls.UI
 
     public class RadTimePicker : RadDateTimePickerBase
     {
-        public RadTimePicker() { Format = DateTimePickerFormat.Time; Picker.ShowUpDown = true; }
+        public RadTimePicker() { Format = DateTimePickerFormat.Time; }
+        protected override bool IsTime => true;
         public DateTime? Value { get => NullableValue; set => SetValue(value); }
         public DateTime MinValue { get => MinDate; set => MinDate = value; }
         public DateTime MaxValue { get => MaxDate; set => MaxDate = value; }

@@ -162,6 +162,8 @@ Public Class BPTFrontTests
                 Assert.Contains("WP2024010001", loList.Rows.Select(Function(r) CStr(r.Cells("_CREFERENCE_NO").Value)))
                 Dim loEntity = CType(Ctl(loForm, "bsForm"), BindingSource).Current
                 Assert.Equal("WP2024010001 Andi", loEntity._CREFERENCE_NO & " " & loEntity._CPIC_NAME)
+                ' the record buttons that the designer gives no resource id show the framework's captions
+                Assert.Equal({"Add", "Edit", "Delete", "Save", "Cancel"}, {"btnAdd", "btnEdit", "btnDelete", "btnSave", "R_Cancel1"}.Select(Function(c) CStr(Ctl(loForm, c).Text)))
                 Assert.Equal({"Ceiling repair", "Painting"}, CType(Ctl(loForm, "gvDetail"), R_RadGridView).Rows.Select(Function(r) CStr(r.Cells("_CWORK_ITEM_LIST").Value)))
             End Using
         End Sub)
@@ -201,11 +203,12 @@ Public Class BPTFrontTests
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupTenant")), Pick("_CTENANT_ID", "T001"))
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupUnit")), Pick("CUNIT_TYPE", "SHOP"))
         Assert.Equal("PT Kopi Pagi Shop Tower A Floor 1", String.Join(" ", {"txtTenant", "txtUnit", "txtBuilding", "txtFloor"}.Select(Function(c) Ctl(c).Text)))
+        ' dates and times typed into their pickers, each taken on Enter
         For Each lcName In {"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchDateTo"}
-            Ctl(lcName).Value = Today.AddDays(1)
+            TypeKeys(Ctl(lcName), Today.AddDays(1).ToShortDateString() & vbCr)
         Next
-        Ctl("dtpWorkSchTimeFrom").Value = Today.AddHours(8)
-        Ctl("dtpWorkSchTimeTo").Value = Today.AddHours(17)
+        TypeKeys(Ctl("dtpWorkSchTimeFrom"), "08:00" & vbCr)
+        TypeKeys(Ctl("dtpWorkSchTimeTo"), "17:00" & vbCr)
         Ctl("txtPhoneNo").Text = "0819"
         Ctl("txtVendorName").Text = "PT Rapi"
         Ctl("txtVendorPIC").Text = "Hadi"
@@ -380,10 +383,10 @@ Public Class BPTFrontTests
             Ctl("cmbPropertyDetail").SelectedValue = "BPF01"
             WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupTenant")), Pick("_CTENANT_ID", "T001"))
             WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupUnit")), Pick("CUNIT_TYPE", "KIOSK"))
-            Ctl("dtpReferenceDate").Value = Today.AddDays(1)
-            Ctl("dtpWorkSchDateFrom").Value = Today.AddDays(1)
-            Ctl("dtpWorkSchTimeFrom").Value = Today.AddHours(18)
-            Ctl("dtpWorkSchTimeTo").Value = Today.AddHours(21)
+            TypeKeys(Ctl("dtpReferenceDate"), Today.AddDays(1).ToShortDateString() & vbCr)
+            TypeKeys(Ctl("dtpWorkSchDateFrom"), Today.AddDays(1).ToShortDateString() & vbCr)
+            TypeKeys(Ctl("dtpWorkSchTimeFrom"), "18:00" & vbCr)
+            TypeKeys(Ctl("dtpWorkSchTimeTo"), "21:00" & vbCr)
             Ctl("cmbOvertime").SelectedValue = "AC"
             Ctl("txtZone").Text = "Zone A"
             Written({"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchTimeFrom", "dtpWorkSchTimeTo", "cmbOvertime", "txtZone"}.Select(Function(c) CType(Ctl(c), Control)).ToArray())

@@ -174,12 +174,13 @@ Public Class GSIFrontTests
             Leave(loForm, "txtProgramId", "GSM04300")
             Assert.Equal("", Member(Of ErrorProvider)(loForm, "ErrorProvider").GetError(Member(Of Control)(loForm, "txtProgramdesc")))
             Assert.NotEmpty(Member(Of Control)(loForm, "txtProgramdesc").Text)
-            Member(Of RadDateTimePicker)(loForm, "DtpForm").Value = #2026-03-01#
-            Member(Of RadDateTimePicker)(loForm, "DtpTo").Value = #2026-03-31#
+            ' the date range typed into its empty pickers, each taken on Enter
+            TypeKeys(Member(Of Control)(loForm, "DtpForm"), #2026-03-01#.ToShortDateString() & vbCr)
+            TypeKeys(Member(Of Control)(loForm, "DtpTo"), #2026-03-31#.ToShortDateString() & vbCr)
             Click(loForm, "BtnRefresh")
             Assert.Equal({"CPRODUCT_NAME Sand Fine sand"}, Column(loForm, "GvGridGSI00200", "cField_Name").Zip(Column(loForm, "GvGridGSI00200", "cOldValue"), Function(a, b) a & " " & b) _
                                                              .Zip(Column(loForm, "GvGridGSI00200", "cNewValue"), Function(a, b) a & " " & b))
-            Member(Of RadDateTimePicker)(loForm, "DtpTo").Value = #2026-03-01#
+            TypeKeys(Member(Of Control)(loForm, "DtpTo"), #2026-03-01#.ToShortDateString() & vbCr)
             Click(loForm, "BtnRefresh")
             Assert.Empty(Column(loForm, "GvGridGSI00200", "cField_Name"))
         End Sub)
@@ -198,10 +199,11 @@ Public Class GSIFrontTests
     Public Sub GSI01100_ListsTheApprovalsOfAModule_AndGSI0110002ThoseOfOneReference()
         InProgram("GSI01100", Sub(loForm)
             Assert.Equal({"BPM"}, Member(Of BindingSource)(loForm, "bsModuleCombobox").Cast(Of GSI01100Common.GSI01100ComboboxDTO).Select(Function(x) x.cCode))
-            Member(Of RadDateTimePicker)(loForm, "dtpFromModule").Value = #2026-03-01#
-            Member(Of RadDateTimePicker)(loForm, "dtpToModule").Value = #2026-03-31#
+            ' the date range typed into its empty pickers: from the day of the second approval
+            TypeKeys(Member(Of Control)(loForm, "dtpFromModule"), #2026-03-03#.ToShortDateString() & vbCr)
+            TypeKeys(Member(Of Control)(loForm, "dtpToModule"), #2026-03-31#.ToShortDateString() & vbCr)
             Click(loForm, "btnRefresh")
-            Assert.Equal({"QP1", "QP2"}, Column(loForm, "gvLogModule", "cReference_No"))
+            Assert.Equal({"QP2"}, Column(loForm, "gvLogModule", "cReference_No"))
             Member(Of Control)(loForm, "txtUserCode").Text = "nobody"
             Click(loForm, "btnRefresh")
             Assert.Empty(Column(loForm, "gvLogModule", "cReference_No"))

@@ -119,6 +119,7 @@ Public Class GSMBFrontTests
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("GSM01100")
                 Assert.Equal("GBF01", CStr(Ctl(loForm, "cmbProperty").SelectedValue))
+                Assert.Equal({"Edit", "Save", "Cancel"}, {"R_Edit1", "R_Save1", "R_Cancel1"}.Select(Function(c) CStr(Ctl(loForm, c).Text)))
                 Dim loGrid = CType(Ctl(loForm, "gvTransactionCode"), R_RadGridView)
                 Assert.Contains("110020", loGrid.Rows.Select(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value)))
                 loGrid.CurrentRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value) = "110020")
@@ -166,6 +167,32 @@ Public Class GSMBFrontTests
         End Sub)
         Assert.Empty(_Boxes)
         Assert.Equal("GB", GSMBFrontFixture.Scalar("SELECT CPREFIX FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110020'"))
+    End Sub
+
+    <Fact>
+    Public Sub GSM01000_draws_the_example_number_for_a_length_typed_into_its_spin_editor()
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm = Open("GSM01000")
+                Dim loGrid = CType(Ctl(loForm, "gvTransCode"), R_RadGridView)
+                loGrid.CurrentRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_cTransactionCode").Value) = "110040")
+                Application.DoEvents()
+                Assert.Equal("Enable Incremental Document (Numbering)", CStr(Ctl(loForm, "cbIncremental").Text))
+                Click(loForm, "btnEdit")
+                Ctl(loForm, "cbIncremental").Checked = True
+                ' the number in slot 1, its length typed: each taken on Enter
+                TypeKeys(Ctl(loForm, "spinSeq4"), "1" & vbCr)
+                TypeKeys(Ctl(loForm, "spinLength"), "5" & vbCr)
+                Dim loLabel = CType(Ctl(loForm, "lblExampleFormat"), Control)
+                Assert.Contains("99999", loLabel.Text)
+                Assert.DoesNotContain("999999", loLabel.Text)
+                ' and drawn: the label's picture holds more than its background
+                Using loPicture As New Drawing.Bitmap(loLabel.Width, loLabel.Height)
+                    loLabel.DrawToBitmap(loPicture, New Drawing.Rectangle(Drawing.Point.Empty, loLabel.Size))
+                    Assert.True(Enumerable.Range(0, loPicture.Width * loPicture.Height).Select(Function(i) loPicture.GetPixel(i Mod loPicture.Width, i \ loPicture.Width).ToArgb()).Distinct().Count() > 1)
+                End Using
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
     End Sub
 
     <Fact>
