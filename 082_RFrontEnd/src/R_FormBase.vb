@@ -149,7 +149,7 @@ Public Class R_FormBase
                 If Not _Conductors.Contains(loCon) Then _Conductors.Add(loCon)
                 If TypeOf loCtl Is R_RadGridView AndAlso TypeOf loCon Is R_ConductorGridBase Then CType(loCon, R_ConductorGridBase)._Gridview = CType(loCtl, R_RadGridView)
             Next
-            Dim lcText As String = R_FrontEndRes._GetText(loRes, TryCast(_Prop(loCtl, "R_ResourceId"), String))
+            Dim lcText As String = If(R_FrontEndRes._GetText(loRes, TryCast(_Prop(loCtl, "R_ResourceId"), String)), R_FrontEndRes._ButtonCaption(loCtl))
             If lcText IsNot Nothing Then loCtl.Text = lcText
             If TypeOf loCtl Is R_RadGridView Then CType(loCtl, R_RadGridView)._SetHeaders(loRes)
             _Register(loCtl)

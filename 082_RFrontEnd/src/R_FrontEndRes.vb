@@ -34,6 +34,17 @@ Friend Class R_FrontEndRes
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' The standard caption of a record button (R_Add, R_Edit, R_Delete, R_Save, R_Cancel) that its screen's resources
+    ''' give no text: one that shows nothing or its design name (its type and a number); otherwise Nothing.
+    ''' </summary>
+    Friend Shared Function _ButtonCaption(poControl As Control) As String
+        Dim lcType As String = poControl.GetType().Name
+        If Not {GetType(R_Add), GetType(R_Edit), GetType(R_Delete), GetType(R_Save), GetType(R_Cancel)}.Contains(poControl.GetType()) Then Return Nothing
+        If poControl.Text <> "" AndAlso Not poControl.Text.StartsWith(lcType) Then Return Nothing
+        Return _GetMessage(lcType)
+    End Function
+
     ''' <summary>The text of pcId in the screen's resources, or Nothing when there is none.</summary>
     Friend Shared Function _GetText(poResType As Type, pcId As String) As String
         If poResType Is Nothing OrElse String.IsNullOrWhiteSpace(pcId) Then Return Nothing

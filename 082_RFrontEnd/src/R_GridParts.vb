@@ -140,17 +140,31 @@ Public Class R_MoverUpDown
         AddHandler e.Control.Click, AddressOf _Clicked
     End Sub
 
+    ''' <summary>What a button moves, by the end of its name: addall, add, removeall or remove (or Nothing).</summary>
+    Private Shared Function _Action(poButton As Control) As String
+        Return {"addall", "add", "removeall", "remove"}.FirstOrDefault(Function(x) poButton.Name.ToLower().EndsWith(x))
+    End Function
+
+    ''' <summary>A button that the screen gives neither text nor image is captioned with its move: &gt;&gt;, &gt;, &lt;&lt; or &lt;.</summary>
+    Protected Overrides Sub OnCreateControl()
+        MyBase.OnCreateControl()
+        For Each loButton As ButtonBase In Controls.OfType(Of ButtonBase)().Where(Function(b) b.Text = "" AndAlso b.Image Is Nothing)
+            Select Case _Action(loButton)
+                Case "addall" : loButton.Text = ">>"
+                Case "add" : loButton.Text = ">"
+                Case "removeall" : loButton.Text = "<<"
+                Case "remove" : loButton.Text = "<"
+            End Select
+        Next
+    End Sub
+
     Private Sub _Clicked(sender As Object, e As EventArgs)
-        Dim lcName As String = CType(sender, Control).Name.ToLower()
-        If lcName.EndsWith("addall") Then
-            _Move(R_SourceGrid, R_TargetGrid, True)
-        ElseIf lcName.EndsWith("add") Then
-            _Move(R_SourceGrid, R_TargetGrid, False)
-        ElseIf lcName.EndsWith("removeall") Then
-            _Move(R_TargetGrid, R_SourceGrid, True)
-        ElseIf lcName.EndsWith("remove") Then
-            _Move(R_TargetGrid, R_SourceGrid, False)
-        End If
+        Select Case _Action(CType(sender, Control))
+            Case "addall" : _Move(R_SourceGrid, R_TargetGrid, True)
+            Case "add" : _Move(R_SourceGrid, R_TargetGrid, False)
+            Case "removeall" : _Move(R_TargetGrid, R_SourceGrid, True)
+            Case "remove" : _Move(R_TargetGrid, R_SourceGrid, False)
+        End Select
     End Sub
 
     Private Shared Sub _Move(poFrom As R_RadGridView, poTo As R_RadGridView, plAll As Boolean)

@@ -133,15 +133,20 @@ Public Class R_ProcessAndUploadClient
         RemoveHandler _Worker.DoWork, AddressOf _DoWork
         RemoveHandler _Worker.ProgressChanged, AddressOf _ProgressChanged
         RemoveHandler _Worker.RunWorkerCompleted, AddressOf _Completed
-        If e.Error IsNot Nothing Then
-            Dim loEx As New R_Exception
-            R_ServiceClientWrapper._AddFault(loEx, e.Error)
-            _ShowProgress(0, "")
-            RaiseEvent ProcessError(_Command.Key.KEY_GUID, loEx)
-        Else
-            _ShowProgress(100, R_FrontEndRes._GetMessage("Done"))
-            RaiseEvent ProcessComplete(_Command.Key.KEY_GUID, CType(e.Result, eProcessResultMode))
-        End If
+        ' What the screen's handler throws (the rows' errors) is shown with the framework's error display.
+        Try
+            If e.Error IsNot Nothing Then
+                Dim loEx As New R_Exception
+                R_ServiceClientWrapper._AddFault(loEx, e.Error)
+                _ShowProgress(0, "")
+                RaiseEvent ProcessError(_Command.Key.KEY_GUID, loEx)
+            Else
+                _ShowProgress(100, R_FrontEndRes._GetMessage("Done"))
+                RaiseEvent ProcessComplete(_Command.Key.KEY_GUID, CType(e.Result, eProcessResultMode))
+            End If
+        Catch ex As Exception
+            R_FormBase._Display(TryCast(If(CType(_ProgressBar, Control), _Label)?.FindForm(), R_FormBase), ex)
+        End Try
     End Sub
 
     Private Sub _ShowProgress(pnPercent As Integer, pcText As String)

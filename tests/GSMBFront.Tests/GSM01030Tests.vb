@@ -189,6 +189,7 @@ Public Class GSM01030Tests
                        Assert.Equal("9201 Deposits", Ctl(Of Control)(loDialog, "txtAccountNo").Text & " " & Ctl(Of Control)(loDialog, "txtAccountName").Text)
                        Dim loAvailable = Ctl(Of R_RadGridView)(loDialog, "gvAvailable")
                        Assert.Equal({"GBF01"}, loAvailable.Rows.Select(Function(r) CStr(r.Cells("_cPropertyId").Value)))
+                       Assert.Equal({">>", ">", "<", "<<"}, {"rrbAddAll", "rrbAdd", "rrbRemove", "rrbRemoveAll"}.Select(Function(c) Ctl(Of Control)(loDialog, c).Text))
                        Click(Ctl(Of Control)(loDialog, "rrbAdd"))
                        Assert.Equal(0, loAvailable.Rows.Count)
                        Batch(Ctl(Of Control)(loDialog, "btnProcess"), "Process Complete")

@@ -94,6 +94,7 @@ Public Class SAM02600Test
         WithBoxes(DialogResult.Yes, Sub() InProgram("SAM02600", Sub(loForm)
             Dim loGrid = Member(Of R_RadGridView)(loForm, "gvPlatform")
             Assert.Equal({"MSG01", "PAY01"}, Column(loGrid, "_CPLATFORM_ID"))
+            Assert.Equal({"Add", "Edit", "Delete", "Save", "Cancel"}, {"btnAdd", "btnEdit", "btnDelete", "btnSave", "btnCancel"}.Select(Function(c) Member(Of Control)(loForm, c).Text))
 
             Click(loForm, "btnAdd")
             For Each loPair In {("txtPlatformId", "ZP1"), ("txtPlatformName", "Test"), ("txtPlatformCustId", "C1"), ("txtPlatformAppId", "A1"),
@@ -137,6 +138,7 @@ Public Class GSM00100Test
         WithBoxes(DialogResult.OK, Sub() InProgram("GSM00100", Sub(loForm)
             Dim loGrid = Member(Of R_RadGridView)(loForm, "gvSMTP")
             Assert.Equal({"SMTP01", "SMTP02", "ZS9"}, Column(loGrid, "_CSMTP_ID"))
+            Assert.Equal({"Add", "Edit", "Delete", "Save", "Cancel"}, {"btnAdd", "btnEdit", "btnDelete", "btnSave", "btnCancel"}.Select(Function(c) Member(Of Control)(loForm, c).Text))
 
             loGrid.CurrentRow = loGrid.Rows(2)
             Application.DoEvents()
@@ -212,6 +214,7 @@ Public Class SAM02500Test
             Dim loGrid = Member(Of R_RadGridView)(loForm, "gvOutbox")
             Assert.Equal({"ZE1", "ZE2"}, Column(loGrid, "_CEMAIL_ID"))
             Assert.Equal("refused", CStr(loGrid.Rows(0).Cells("_CERROR_MESSAGE").Value))
+            Assert.Equal("View View", Member(Of Control)(loForm, "btnEmailBody").Text & " " & Member(Of Control)(loForm, "btnViewSMTP").Text)
 
             loGrid.CurrentRow = loGrid.Rows(1)
             Application.DoEvents()

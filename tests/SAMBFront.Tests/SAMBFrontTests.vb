@@ -220,6 +220,13 @@ Public Class SAMBFrontTests
                 loLoaded = Find(Of R_RadGridView)(loForm, "gvCurr").Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("CCURRENCY_CODE").Value & " " & r.Cells("LFLAG").Value)).ToArray()
                 Find(Of IButtonControl)(loForm, "btnProcess").PerformClick()
                 Until(Function() _Boxes.Count > 0)
+                ' all rows again, the second one's name emptied: the back refuses that row, and the error the screen
+                ' throws for it on completion shows in the framework's error box
+                Find(Of IButtonControl)(loForm, "btnLoad").PerformClick()
+                Find(Of CheckBox)(loForm, "cbOverwrite").Checked = True
+                Find(Of R_RadGridView)(loForm, "gvCurr").Rows(1).Cells("CCURRENCY_NAME").Value = ""
+                Find(Of IButtonControl)(loForm, "btnProcess").PerformClick()
+                Until(Function() _Boxes.Count > 1)
                 ' no file chosen: the code's own message
                 Find(Of Control)(loForm, "txtPath").Text = ""
                 Find(Of IButtonControl)(loForm, "btnLoad").PerformClick()
@@ -227,6 +234,7 @@ Public Class SAMBFrontTests
             End Sub))
             Assert.Equal({"XA1 False", "USD True"}, loLoaded)
             Assert.Equal("Process Complete", _Boxes(0))
+            Assert.Equal("2 - Currency code and name are required", _Boxes(1))
             Assert.Equal("Test Currency", HostFixture.Scalar("SELECT CCURRENCY_NAME FROM SAM_CURRENCY WHERE CCURRENCY_CODE = 'XA1'"))
             Assert.Equal("US Dollar", HostFixture.Scalar("SELECT CCURRENCY_NAME FROM SAM_CURRENCY WHERE CCURRENCY_CODE = 'USD'"))
             Assert.Contains("PS001 - Required value is empty", _Boxes.Last())

@@ -236,6 +236,7 @@ Public Class ScreenTests
                           Using loForm = Open(New SAM01000Front.CompanyPlatform, "SCT")
                               Dim loGv = Find(Of R_RadGridView)(loForm, "gvPlatform")
                               Assert.Equal({"ZPT ZP1"}, loGv.Rows.Cast(Of Object).Select(Function(r) r.Cells("CPLATFORM_TYPE").Value & " " & r.Cells("CPLATFORM_ID").Value))
+                              Assert.Equal({"Add", "Edit", "Delete", "Save", "Cancel"}, {"btnAdd", "btnEdit", "btnDelete", "btnSave", "btnCancel"}.Select(Function(c) Find(Of Control)(loForm, c).Text))
                               Click(loForm, "btnEdit")
                               lnLocked = CInt(SAMCFixture.Scalar("SELECT COUNT(1) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAX_COMPANY_PLATFORM'"))
                               SetText(loForm, "txtAssemblyName", "B.dll")
