@@ -86,62 +86,136 @@ namespace CrystalDecisions.CrystalReports.Engine
             return loText.ToString();
         }
 
+        /// <summary>
+        /// Draws the report on A4 pages (landscape when a table has more than six columns). A table whose columns fit
+        /// the page side by side at the width of their longest value is drawn so, widened to the page, its header
+        /// repeated on each page; one that does not is drawn row by row as "column: value" lines of its non-empty
+        /// values. Every line is wrapped at the page width.
+        /// </summary>
         public static void WritePdf(ReportDocument poReport, Stream poStream)
         {
             UseFontFiles();
             var laBlocks = Layout(poReport);
-            const double Margin = 36;
             var loDocument = new PdfDocument();
             loDocument.Info.Title = poReport.Name;
-            bool llWide = laBlocks.Any(b => b.Kind == 2 && b.Cells.Length > 6);
-            XGraphics loGfx = null;
-            PdfPage loPage = null;
-            double lnY = 0;
-            Block loHeader = null;
-            foreach (var loBlock in laBlocks)
+            var loPages = new Pages(loDocument, laBlocks.Any(b => b.Kind == 2 && b.Cells.Length > 6));
+            for (int i = 0; i < laBlocks.Count; i++)
             {
-                if (loBlock.Kind == 2) loHeader = loBlock;
-                var loFont = new XFont("Report", loBlock.Size, loBlock.Kind == 0 || loBlock.Kind == 2 ? XFontStyleEx.Bold : XFontStyleEx.Regular);
-                double lnHeight = loFont.GetHeight() + 3;
-                if (loGfx == null || lnY + lnHeight > loPage.Height.Point - Margin)
+                var loBlock = laBlocks[i];
+                if (loBlock.Kind == 2)
                 {
-                    if (loGfx != null) loGfx.Dispose();
-                    loPage = loDocument.AddPage();
-                    loPage.Size = PageSize.A4;
-                    loPage.Orientation = llWide ? PageOrientation.Landscape : PageOrientation.Portrait;
-                    loGfx = XGraphics.FromPdfPage(loPage);
-                    lnY = Margin;
-                    if (loBlock.Kind == 3 && loHeader != null) lnY = DrawRow(loGfx, loHeader, new XFont("Report", 9, XFontStyleEx.Bold), Margin, lnY, loPage.Width.Point - 2 * Margin);
+                    var laRows = laBlocks.Skip(i + 1).TakeWhile(b => b.Kind == 3).ToList();
+                    DrawTable(loPages, loBlock, laRows);
+                    i += laRows.Count;
+                    continue;
                 }
-                double lnWidth = loPage.Width.Point - 2 * Margin;
-                if (loBlock.Kind < 2)
-                {
-                    loGfx.DrawString(Fit(loGfx, loBlock.Cells[0], loFont, lnWidth), loFont, XBrushes.Black, Margin, lnY, XStringFormats.TopLeft);
-                    lnY += lnHeight;
-                }
-                else lnY = DrawRow(loGfx, loBlock, loFont, Margin, lnY, lnWidth);
+                var loFont = new XFont("Report", loBlock.Size, loBlock.Kind == 0 ? XFontStyleEx.Bold : XFontStyleEx.Regular);
+                foreach (var lcLine in Wrap(loBlock.Cells[0], loFont, loPages.Width)) loPages.Row(new[] { lcLine }, new[] { loPages.Width }, loFont, false);
             }
-            if (loGfx != null) loGfx.Dispose();
+            loPages.Close();
             loDocument.Save(poStream, false);
         }
 
-        private static double DrawRow(XGraphics poGfx, Block poRow, XFont poFont, double pnX, double pnY, double pnWidth)
+        private static void DrawTable(Pages poPages, Block poHeader, List<Block> paRows)
         {
-            double lnCell = pnWidth / poRow.Cells.Length;
-            for (int i = 0; i < poRow.Cells.Length; i++)
-                poGfx.DrawString(Fit(poGfx, poRow.Cells[i], poFont, lnCell - 4), poFont, XBrushes.Black, pnX + i * lnCell, pnY, XStringFormats.TopLeft);
-            pnY += poFont.GetHeight() + 3;
-            if (poRow.Kind == 2) poGfx.DrawLine(XPens.Black, pnX, pnY - 1, pnX + pnWidth, pnY - 1);
-            return pnY;
+            var loBold = new XFont("Report", 9, XFontStyleEx.Bold);
+            var loFont = new XFont("Report", 9, XFontStyleEx.Regular);
+            var laWidths = poHeader.Cells.Select((c, k) => paRows.Select(r => Width(r.Cells[k], loFont)).Concat(new[] { Width(c, loBold) }).Max() + 6).ToArray();
+            if (laWidths.Sum() <= poPages.Width)
+            {
+                double lnScale = poPages.Width / laWidths.Sum();
+                laWidths = laWidths.Select(w => w * lnScale).ToArray();
+                poPages.Header = () => poPages.Row(poHeader.Cells, laWidths, loBold, true);
+                poPages.Header();
+                foreach (var loRow in paRows) poPages.Row(loRow.Cells, laWidths, loFont, false);
+                poPages.Header = null;
+                return;
+            }
+            foreach (var loRow in paRows)
+            {
+                for (int k = 0; k < poHeader.Cells.Length; k++)
+                    if (loRow.Cells[k].Trim().Length > 0)
+                        foreach (var lcLine in Wrap(poHeader.Cells[k] + ": " + loRow.Cells[k], loFont, poPages.Width))
+                            poPages.Row(new[] { lcLine }, new[] { poPages.Width }, loFont, false);
+                poPages.Row(new string[0], new double[0], loFont, true);
+            }
         }
 
-        /// <summary>Cuts the text to the width it is given.</summary>
-        private static string Fit(XGraphics poGfx, string pcText, XFont poFont, double pnWidth)
+        private static readonly XGraphics _measure = XGraphics.CreateMeasureContext(new XSize(2000, 2000), XGraphicsUnit.Point, XPageDirection.Downwards);
+
+        private static double Width(string pcText, XFont poFont) { lock (_measure) return _measure.MeasureString(pcText, poFont).Width; }
+
+        /// <summary>The text in lines no wider than pnWidth, broken between words (inside a word longer than a line).</summary>
+        private static IEnumerable<string> Wrap(string pcText, XFont poFont, double pnWidth)
         {
-            pcText = (pcText ?? "").Replace("\r", " ").Replace("\n", " ");
-            while (pcText.Length > 0 && poGfx.MeasureString(pcText, poFont).Width > pnWidth)
-                pcText = pcText.Substring(0, Math.Max(0, Math.Min(pcText.Length - 1, (int)(pcText.Length * pnWidth / poGfx.MeasureString(pcText, poFont).Width))));
-            return pcText;
+            var loLine = new StringBuilder();
+            foreach (var lcWord in (pcText ?? "").Replace("\r", " ").Replace("\n", " ").Split(' '))
+            {
+                string lcWord2 = lcWord;
+                while (Width(loLine.Length == 0 ? lcWord2 : loLine + " " + lcWord2, poFont) > pnWidth)
+                {
+                    if (loLine.Length > 0) { yield return loLine.ToString(); loLine.Clear(); continue; }
+                    int liFit = 1;
+                    while (liFit < lcWord2.Length && Width(lcWord2.Substring(0, liFit + 1), poFont) <= pnWidth) liFit++;
+                    yield return lcWord2.Substring(0, liFit);
+                    lcWord2 = lcWord2.Substring(liFit);
+                }
+                if (loLine.Length > 0) loLine.Append(' ');
+                loLine.Append(lcWord2);
+            }
+            yield return loLine.ToString();
+        }
+
+        /// <summary>The pages being drawn: rows go down the page; a row that does not fit starts a new page (with Header).</summary>
+        private sealed class Pages
+        {
+            private const double Margin = 36;
+            private readonly PdfDocument _document;
+            private readonly bool _landscape;
+            private PdfPage _page;
+            private XGraphics _gfx;
+            private double _y;
+            public Action Header;
+
+            public Pages(PdfDocument poDocument, bool plLandscape)
+            {
+                _document = poDocument;
+                _landscape = plLandscape;
+                NewPage();
+            }
+
+            public double Width { get { return _page.Width.Point - 2 * Margin; } }
+
+            private void NewPage()
+            {
+                if (_gfx != null) _gfx.Dispose();
+                _page = _document.AddPage();
+                _page.Size = PageSize.A4;
+                _page.Orientation = _landscape ? PageOrientation.Landscape : PageOrientation.Portrait;
+                _gfx = XGraphics.FromPdfPage(_page);
+                _y = Margin;
+            }
+
+            /// <summary>Draws the cells side by side in columns of the widths given; a rule under a header row.</summary>
+            public void Row(string[] paCells, double[] paWidths, XFont poFont, bool plRule)
+            {
+                double lnHeight = poFont.GetHeight() + 3;
+                if (_y + lnHeight > _page.Height.Point - Margin)
+                {
+                    NewPage();
+                    if (Header != null) Header();
+                }
+                double lnX = Margin;
+                for (int i = 0; i < paCells.Length; i++)
+                {
+                    _gfx.DrawString(paCells[i], poFont, XBrushes.Black, lnX, _y, XStringFormats.TopLeft);
+                    lnX += paWidths[i];
+                }
+                _y += lnHeight;
+                if (plRule) _gfx.DrawLine(XPens.Black, Margin, _y - 1, Margin + Width, _y - 1);
+            }
+
+            public void Close() { _gfx.Dispose(); }
         }
 
         private static readonly object _lock = new object();

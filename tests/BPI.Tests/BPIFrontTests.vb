@@ -238,6 +238,14 @@ Public Class BPIFrontTests
         Assert.Equal({"Wiring", "Painting"}, CType(laItems(0), IEnumerable).Cast(Of Object).Select(Function(x) CStr(x.CWORK_ITEM_LIST)))
         Assert.Equal({"Send the selected e-form by e-mail?", "Success"}, _Boxes)
         Assert.Equal("satu@localhost 1", BPIFrontFixture.Scalar("SELECT CONCAT(o.CEMAIL_TO, ' ', COUNT(a.CEMAIL_ID)) FROM GST_EMAIL_OUTBOX o LEFT JOIN GST_EMAIL_ATTACHMENT a ON a.CEMAIL_ID = o.CEMAIL_ID WHERE o.CCOMPANY_ID = 'BPQ' GROUP BY o.CEMAIL_ID"))
+        ' the attached PDF draws each value whole, the e-form's and its work items'
+        Dim laPdf = CType(BPIFrontFixture.Scalar("SELECT a.OFILE FROM GST_EMAIL_OUTBOX o JOIN GST_EMAIL_ATTACHMENT a ON a.CEMAIL_ID = o.CEMAIL_ID WHERE o.CCOMPANY_ID = 'BPQ'"), Byte())
+        Using loPdf = PdfSharp.Pdf.IO.PdfReader.Open(New MemoryStream(laPdf), PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
+            Dim laTexts = loPdf.Pages.Cast(Of PdfSharp.Pdf.PdfPage).SelectMany(Function(p) PdfSharp.Pdf.Content.ContentReader.ReadContent(p).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)) _
+                               .Where(Function(o) o.OpCode.Name = "Tj").Select(Function(o) CType(o.Operands(0), PdfSharp.Pdf.Content.Objects.CString).Value).ToList()
+            Assert.Contains("CREFERENCE_NO: QW-1", laTexts)
+            Assert.Contains("CWORK_ITEM_LIST: Painting", laTexts)
+        End Using
     End Sub
 
     <Fact>
