@@ -24,8 +24,8 @@ Public Class BPIFrontFixture
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(BPIFrontFixture).Assembly.Location)
-        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
-        WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('BPQ', 'BPI screens', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('BPQ', 'admin', 'ADMIN');" &

@@ -44,8 +44,8 @@ Public Class BpmFrontTests
                             "INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME) VALUES ('tbmuser', 'TBM User'), ('tbmuser2', 'TBM User 2');" &
                             "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('TBM', 'tbmuser', 'ADMIN'), ('TBM', 'tbmuser2', 'ADMIN');" &
                             "INSERT INTO GSM_TRANSACTION_CODE (CPROPERTY_ID, CTRANSACTION_CODE, CTRANSACTION_NAME) VALUES ('TBM1', '110010', 'Working Permit'), ('TBM1', '110020', 'Goods Permit')")
-        ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
-        WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         _Timer.Start()
         Login.R_Logon(COMPANY, "admin", "admin123")
         _Main = New MainForm

@@ -22,10 +22,8 @@ Public Class BPTFrontFixture
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(BPTFrontFixture).Assembly.Location)
-        ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        ' The unit lookup (BIMASAKTI_LookUp) leaves its streamed reply open, and Mono keeps two connections a host.
-        Net.ServicePointManager.DefaultConnectionLimit = 16
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('BPF', 'BPT screens', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('BPF', 'admin', 'ADMIN');" &

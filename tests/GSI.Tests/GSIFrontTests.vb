@@ -22,8 +22,8 @@ Public Class GSIFrontFixture
     Private ReadOnly _Process As Process
 
     Public Sub New()
-        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
-        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Dim lcBin As String = Path.GetDirectoryName(GetType(GSIFrontFixture).Assembly.Location)
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('GSQ', 'GSI screens', 'SMTP01');" &

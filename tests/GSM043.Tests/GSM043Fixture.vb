@@ -19,8 +19,8 @@ Public Class GSM043Fixture
     Private _Process As Process
 
     Public Sub New()
-        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
-        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID, CLOCAL_CURRENCY) VALUES ('G43', 'Products test', 'SMTP01', 'IDR')")
         Execute("INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('G43', 'admin', 'ADMIN')")

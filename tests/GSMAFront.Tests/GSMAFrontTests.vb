@@ -21,8 +21,8 @@ Public Class GSMAFrontFixture
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(GSMAFrontFixture).Assembly.Location)
-        ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
-        WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('GSF', 'GSM screens', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('GSF', 'admin', 'ADMIN');" &

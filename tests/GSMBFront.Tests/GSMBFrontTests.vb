@@ -24,8 +24,8 @@ Public Class GSMBFrontFixture
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(GSMBFrontFixture).Assembly.Location)
-        ' Mono's web requests resume on the current context: a WinForms one would wait for the blocked form thread.
-        WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('GBF', 'GSM-B screens', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('GBF', 'admin', 'ADMIN');" &

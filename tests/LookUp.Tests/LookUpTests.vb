@@ -20,10 +20,8 @@ Public Class LookUpHost
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(LookUpHost).Assembly.Location)
-        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
-        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
-        ' LookupForm.BPL00100 (first commit) leaves each streamed reply open, and Mono keeps two connections a host.
-        Net.ServicePointManager.DefaultConnectionLimit = 16
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME) VALUES ('LKT', 'Lookup test');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('LKT', 'admin', 'ADMIN');" &

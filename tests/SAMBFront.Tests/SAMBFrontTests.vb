@@ -17,8 +17,8 @@ Public Class SambFrontFixture
 
     Public Sub New()
         MyBase.New()
-        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
-        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('SBF', 'SAM-B test', 'SMTP01');" &
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SBF', 'admin', 'ADMIN'), ('SBF', 'tstlock', 'ADMIN');" &

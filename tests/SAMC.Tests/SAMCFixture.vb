@@ -22,10 +22,8 @@ Public Class SAMCFixture
     Private ReadOnly _Process As Process
 
     Public Sub New()
-        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
-        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
-        ' CompanyPlatform and RapidAssignment (first commit) leave their streamed replies open at the first Nothing, and Mono keeps two connections a host.
-        Net.ServicePointManager.DefaultConnectionLimit = 16
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
         For Each lcQuery In {"INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('SCT', 'SAM-C screens', 'SMTP01')",
                              "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SCT', 'admin', 'ADMIN')",
