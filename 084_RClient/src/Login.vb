@@ -67,8 +67,10 @@ Public Class Login
             If loSvc.R_Channel.Svc_R_SecurityPolicyLogon(New R_SecurityPolicyDTO With {.cCompanyId = R_GlobalVar.CompId, .cUserId = R_GlobalVar.UserId},
                                                          R_Utility.HashPassword(pcPassword, R_GlobalVar.UserId.ToLower())) Then
                 R_Context._AccessToken = CStr(R_Context._GetServerContext("ACCESS_TOKEN"))
-                R_GlobalVar.LicenseMode = CStr(If(R_Context._GetServerContext("LICENSE_MODE"), ""))
-                R_GlobalVar.LicenseNumber = CInt(If(R_Context._GetServerContext("LICENSE_NUMBER"), "0"))
+                ' A company without a licence row gets none; its licensed calls are refused by the server.
+                Dim loServer As Dictionary(Of String, Object) = R_Context._GetServerContext()
+                R_GlobalVar.LicenseMode = If(loServer.ContainsKey("LICENSE_MODE"), CStr(loServer("LICENSE_MODE")), "")
+                R_GlobalVar.LicenseNumber = If(loServer.ContainsKey("LICENSE_NUMBER"), CInt(loServer("LICENSE_NUMBER")), 0)
                 U_GlobalVar.CompanyName = R_GlobalVar.CompId
             Else
                 loEx.Add("PS002", _Msg("PS002"))

@@ -5,18 +5,44 @@
 // R_StreamingServiceHostFactory) under the base address of the setting R_ServiceHostBaseAddress.
 // As .NET's host would, it names the operations of an inherited generic contract (R_IServicebase(Of T))
 // after R_IServicebaseOf_<T>, where Mono says R_IServicebase`1, so the fronts' actions dispatch.
+// Each request starts with an empty call context, as under IIS.
 // Runs until the process is stopped.
 using System;
 using System.Configuration;
 using System.Linq;
 using System.Reflection;
+using System.Runtime.Remoting.Messaging;
+using System.ServiceModel;
 using System.ServiceModel.Activation;
+using System.ServiceModel.Channels;
 using System.ServiceModel.Description;
+using System.ServiceModel.Dispatcher;
 using System.Threading;
 using System.Xml.Linq;
 
 namespace ServiceHost
 {
+    // Mono's dispatcher hands the logical call context a request filled (R_Context's slots: the session,
+    // and the server context a back class set, e.g. a login's licence) on to later requests; IIS starts
+    // each request without them. Runs before the endpoint's own inspectors.
+    sealed class FreshCallContext : IEndpointBehavior, IDispatchMessageInspector
+    {
+        static readonly string[] Slots = { "R_InternalContext", "R_CustomContext", "R_StreamingContext", "R_ServerContext" };
+
+        public object AfterReceiveRequest(ref Message request, IClientChannel channel, InstanceContext instanceContext)
+        {
+            foreach (var slot in Slots) CallContext.FreeNamedDataSlot(slot);
+            return null;
+        }
+
+        public void BeforeSendReply(ref Message reply, object correlationState) { }
+        public void ApplyDispatchBehavior(ServiceEndpoint endpoint, EndpointDispatcher dispatcher) =>
+            dispatcher.DispatchRuntime.MessageInspectors.Insert(0, this);
+        public void AddBindingParameters(ServiceEndpoint endpoint, BindingParameterCollection parameters) { }
+        public void ApplyClientBehavior(ServiceEndpoint endpoint, ClientRuntime runtime) { }
+        public void Validate(ServiceEndpoint endpoint) { }
+    }
+
     static class Program
     {
         static readonly Assembly[] Parts = { Assembly.Load("IXVEVIK"), Assembly.Load("R_BackEnd") };
@@ -67,6 +93,7 @@ namespace ServiceHost
                     var host = (System.ServiceModel.ServiceHost)create.Invoke(factory,
                         new object[] { Find((string)service.Attribute("service")), new[] { address } });
                     NameGenericContracts(host);
+                    foreach (var endpoint in host.Description.Endpoints) endpoint.Behaviors.Add(new FreshCallContext());
                     host.Open();
                     opened++;
                     Console.WriteLine("open " + address);

@@ -4,7 +4,8 @@ Imports MySqlConnector
 
 ''' <summary>
 ''' Starts bin/ServiceHost.exe on the loaded database (db/load.sh) with the rows of the tests: the
-''' company CLT with its own licence row, admin in it with SAM02700 on the menu, one platform type.
+''' company CLT with its own licence row, admin in it with SAM02700 and GST01100 on the menu, one
+''' platform type; CLN with no licence row and SAM02700 on the menu; CLM with a licence row and RCD's menu.
 ''' </summary>
 Public Class ClientFixture
     Implements IDisposable
@@ -15,13 +16,14 @@ Public Class ClientFixture
     Private ReadOnly _Process As Process
 
     Public Sub New()
-        ' Mono resumes a web request on the caller's synchronisation context; the test thread runs no message loop.
-        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+        ' the client's own start (R_Client.exe's Main)
+        R_Client.R_ClientMain.R_Start()
         Cleanup()
-        Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('CLT', 'Client test', 'SMTP01');" &
-                "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('CLT', 'admin', 'ADMIN');" &
-                "INSERT INTO SAM_MENU_PROGRAM (CCOMPANY_ID, CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS) VALUES ('CLT', 'ADMIN', 'SAM02700', 'A,U,D');" &
-                "INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('CLT', 'CONCURRENT USER', 5, 30);" &
+        Execute("INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('CLT', 'Client test', 'SMTP01'), ('CLN', 'No licence', 'SMTP01'), ('CLM', 'Seeded menu', 'SMTP01');" &
+                "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('CLT', 'admin', 'ADMIN'), ('CLN', 'admin', 'ADMIN'), ('CLM', 'admin', 'ADMIN');" &
+                "INSERT INTO SAM_MENU_PROGRAM (CCOMPANY_ID, CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS) VALUES ('CLT', 'ADMIN', 'SAM02700', 'A,U,D'), ('CLT', 'ADMIN', 'GST01100', 'A,U,D'), ('CLN', 'ADMIN', 'SAM02700', 'A,U,D');" &
+                "INSERT INTO SAM_MENU_PROGRAM (CCOMPANY_ID, CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS) SELECT 'CLM', CMENU_ID, CPROGRAM_ID, CBUTTON_ACCESS FROM SAM_MENU_PROGRAM WHERE CCOMPANY_ID = 'RCD';" &
+                "INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('CLT', 'CONCURRENT USER', 5, 30), ('CLM', 'CONCURRENT USER', 5, 30);" &
                 "INSERT INTO SAB_PLATFORM_TYPE VALUES ('CLT1', 'First', 'admin', NOW(), 'admin', NOW())")
         ' The host runs as ClientTestHost.exe on its own port, so that it meets no other test's host;
         ' the client's service address is pointed at it.
@@ -29,9 +31,9 @@ Public Class ClientFixture
     End Sub
 
     Public Shared Sub Cleanup()
-        Execute("DELETE FROM SAM_COMPANIES WHERE CCOMPANY_ID = 'CLT'; DELETE FROM SAM_USER_COMPANY WHERE CCOMPANY_ID = 'CLT';" &
-                "DELETE FROM SAM_MENU_PROGRAM WHERE CCOMPANY_ID = 'CLT'; DELETE FROM GST_LICENSE WHERE CCOMPANY_ID = 'CLT';" &
-                "DELETE FROM SAT_LOCKING WHERE CCOMPANY_ID = 'CLT'; DELETE FROM SAB_PLATFORM_TYPE WHERE CPLATFORM_TYPE LIKE 'CLT%';" &
+        Execute("DELETE FROM SAM_COMPANIES WHERE CCOMPANY_ID IN ('CLT', 'CLN', 'CLM'); DELETE FROM SAM_USER_COMPANY WHERE CCOMPANY_ID IN ('CLT', 'CLN', 'CLM');" &
+                "DELETE FROM SAM_MENU_PROGRAM WHERE CCOMPANY_ID IN ('CLT', 'CLN', 'CLM'); DELETE FROM GST_LICENSE WHERE CCOMPANY_ID IN ('CLT', 'CLM');" &
+                "DELETE FROM SAT_LOCKING WHERE CCOMPANY_ID IN ('CLT', 'CLN', 'CLM'); DELETE FROM SAB_PLATFORM_TYPE WHERE CPLATFORM_TYPE LIKE 'CLT%';" &
                 "DELETE FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAB_PLATFORM_TYPE';" &
                 "UPDATE SAM_USER SET IFAILED_LOGIN = 0, DLAST_FAILED_LOGIN = NULL, DLOCKOUT_DATE = NULL WHERE CUSER_ID = 'admin'")
     End Sub

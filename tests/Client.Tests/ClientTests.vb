@@ -32,6 +32,11 @@ Public Class ClientTests
         End Using
     End Sub
 
+    ''' <summary>The program of the list with that id.</summary>
+    Private Shared Function Listed(poMain As MainForm, pcProgramId As String) As ProgramDTO
+        Return CType(poMain.lvProgram.Items.Cast(Of ListViewItem).Single(Function(x) x.Text = pcProgramId).Tag, ProgramDTO)
+    End Function
+
     Private Shared Function Refusal(pcCompanyId As String, pcUserId As String, pcPassword As String) As String
         Dim loEx = Assert.Throws(Of R_Exception)(Sub() Login.R_Logon(pcCompanyId, pcUserId, pcPassword))
         Return String.Join("|", loEx.ErrorList.Select(Function(x) x.ErrDescp))
@@ -51,7 +56,7 @@ Public Class ClientTests
                                            Application.DoEvents()
                                        End Sub)
             Assert.Empty(_Boxes)
-            Assert.Equal({"SAM02700 Platform Type"}, loMain.lvProgram.Items.Cast(Of ListViewItem).Select(Function(x) x.Text & " " & x.SubItems(1).Text))
+            Assert.Equal({"GST01100 GST01100", "SAM02700 Platform Type"}, loMain.lvProgram.Items.Cast(Of ListViewItem).Select(Function(x) x.Text & " " & x.SubItems(1).Text))
         End Using
 
         ' GST01100's re-check of a password
@@ -76,7 +81,7 @@ Public Class ClientTests
             Using loMain As New MainForm
                 loMain.Show()
                 Application.DoEvents()
-                Dim loForm = loMain.R_OpenProgram(CType(loMain.lvProgram.Items(0).Tag, ProgramDTO))
+                Dim loForm = loMain.R_OpenProgram(Listed(loMain, "SAM02700"))
                 Application.DoEvents()
                 Dim loGv = CType(loForm.Controls("gvPlatformType"), R_RadGridView)
                 Assert.Equal("SAM02700", R_GlobalVar.PrgId)
@@ -114,6 +119,61 @@ Public Class ClientTests
                 loForm.Close()
             End Using
         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub An_error_a_screen_lets_escape_is_shown_and_the_client_goes_on()
+        Login.R_Logon(ClientFixture.COMPANY, "admin", "admin123")
+        Using loMain As New MainForm
+            loMain.Show()
+            Application.DoEvents()
+            ' GST01100 hands its answer to the form that opened it; opened from the list it has none, so its closing fails
+            Dim loPopup = loMain.R_OpenProgram(Listed(loMain, "GST01100"))
+            WithBoxes(DialogResult.OK, Sub()
+                                           Application.DoEvents()
+                                           _Boxes.Clear()
+                                           loPopup.Close()
+                                           Application.DoEvents()
+                                       End Sub)
+            Assert.Equal({"Object reference not set to an instance of an object"}, _Boxes)
+            loPopup.Dispose()
+            Assert.True(loMain.Visible)
+            WithBoxes(DialogResult.OK, Sub() loMain.R_OpenProgram(Listed(loMain, "SAM02700")).Close())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_company_without_a_licence_logs_on_and_gets_the_licence_refusal_from_its_program()
+        Login.R_Logon("CLN", "admin", "admin123")
+        Assert.Equal(" 0", R_GlobalVar.LicenseMode & " " & R_GlobalVar.LicenseNumber)
+        Using loMain As New MainForm
+            WithBoxes(DialogResult.OK, Sub()
+                                           loMain.Show()
+                                           Application.DoEvents()
+                                           loMain.R_OpenProgram(Listed(loMain, "SAM02700")).Close()
+                                       End Sub)
+        End Using
+        Assert.Equal({"[01] License not found"}, _Boxes.Distinct())
+    End Sub
+
+    <Fact>
+    Public Sub Each_program_of_the_seeded_menu_opens_from_the_list()
+        Login.R_Logon("CLM", "admin", "admin123")
+        Using loMain As New MainForm
+            loMain.Show()
+            Application.DoEvents()
+            Assert.NotEmpty(loMain.lvProgram.Items)
+            For Each loItem As ListViewItem In loMain.lvProgram.Items
+                WithBoxes(DialogResult.OK, Sub()
+                                               loMain.R_OpenProgram(CType(loItem.Tag, ProgramDTO))
+                                               Application.DoEvents()
+                                               Assert.Equal(loItem.Text, R_GlobalVar.PrgId)
+                                               For Each loOpen In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot loMain).ToList()
+                                                   loOpen.Close()
+                                               Next
+                                           End Sub)
+            Next
+        End Using
     End Sub
 
     <Fact>
