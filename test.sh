@@ -7,12 +7,20 @@ if ! dotnet build All.slnx -nologo -v q -clp:ErrorsOnly; then
   echo "0 passed, 1 failed"; exit 1
 fi
 RUNNER="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-XVFB=""; command -v xvfb-run >/dev/null && XVFB="xvfb-run -a"
+# One X server for the whole run: Xvfb picks a free display (-displayfd) and every test assembly gets it.
+if command -v Xvfb >/dev/null; then
+  XFD=$(mktemp)
+  Xvfb -displayfd 3 -screen 0 1280x1024x24 -nolisten tcp 3>"$XFD" >/dev/null 2>&1 &
+  XPID=$!
+  trap 'kill $XPID; rm -f "$XFD"' EXIT
+  for i in $(seq 100); do [ -s "$XFD" ] && break; sleep 0.1; done
+  export DISPLAY=":$(cat "$XFD")"
+fi
 rm -rf bin/TestResults; mkdir -p bin/TestResults
 for t in bin/*.Tests.dll; do
   [ -e "$t" ] || continue
   x="bin/TestResults/$(basename "$t" .dll).xml"
-  $XVFB mono "$RUNNER" "$t" -noshadow -xml "$x" || true
+  mono "$RUNNER" "$t" -noshadow -xml "$x" || true
   [ -s "$x" ] || echo '<assemblies><assembly failed="1"/></assemblies>' > "$x"
 done
 python3 - <<'PY'
