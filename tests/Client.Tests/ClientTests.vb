@@ -163,16 +163,21 @@ Public Class ClientTests
             loMain.Show()
             Application.DoEvents()
             Assert.NotEmpty(loMain.lvProgram.Items)
+            Dim loFaults As New List(Of String)
             For Each loItem As ListViewItem In loMain.lvProgram.Items
                 WithBoxes(DialogResult.OK, Sub()
+                                               _Boxes.Clear()
                                                loMain.R_OpenProgram(CType(loItem.Tag, ProgramDTO))
                                                Application.DoEvents()
-                                               Assert.Equal(loItem.Text, R_GlobalVar.PrgId)
+                                               Dim lcPrgId As String = R_GlobalVar.PrgId
                                                For Each loOpen In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot loMain).ToList()
                                                    loOpen.Close()
                                                Next
+                                               ' each opens as the running program; a pop-up opened without its caller fails at its owner or parameter
+                                               If lcPrgId <> loItem.Text OrElse _Boxes.Any(Function(x) x.Contains("Object reference not set")) Then loFaults.Add(loItem.Text & ": " & lcPrgId & " " & String.Join("|", _Boxes))
                                            End Sub)
             Next
+            Assert.Empty(loFaults)
         End Using
     End Sub
 
