@@ -120,6 +120,7 @@ Public Class R_Conductor
                  If llCancel Then Exit Sub
                  _Saved = _Entity
                  Dim loEntity As Object = Activator.CreateInstance(_EntityType)
+                 _EmptyText(loEntity)
                  RaiseEvent R_AfterAdd(loEntity)
                  _Bind(loEntity)
                  _SetMode(e_Mode.Add)
@@ -288,6 +289,14 @@ Public Class R_Conductor
         ' Other controls follow this conductor's own rows: a child's stay usable while its parent adds or edits
         RaiseEvent R_SetOther(Not _Busy AndAlso Not _Children.Any(Function(c) c._Busy))
         RaiseEvent R_SetHasData(llNormal AndAlso _HasData)
+    End Sub
+
+    ''' <summary>A new record's text fields start empty, not Nothing: the screens read them with .Trim and .ToString.</summary>
+    Friend Shared Sub _EmptyText(poEntity As Object)
+        If poEntity Is Nothing Then Exit Sub
+        For Each loProp As PropertyDescriptor In TypeDescriptor.GetProperties(poEntity)
+            If loProp.PropertyType Is GetType(String) AndAlso Not loProp.IsReadOnly AndAlso loProp.GetValue(poEntity) Is Nothing Then loProp.SetValue(poEntity, "")
+        Next
     End Sub
 
     Friend Shared Function _Flag(poCtl As Object, pcName As String) As Boolean

@@ -43,7 +43,7 @@ Public Class BPM00100CLS
         Try
             With poEntity
                 ExecNonQuery("EXEC RSP_BP_MAINTAIN_PROPERTY @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, @p18, @p19, @p20, @p21",
-                              If(.CCOMPANY_ID, R_BackGlobalVar.COMPANY_ID), .CPROPERTY_ID, .CPROPERTY_NAME, .CADDRESS, .CCITY, .CSTATE_ID, .CCOUNTRY_ID, .CZIP_CODE, .CPHONE_NO, .CCO_EMAIL,
+                              If(String.IsNullOrEmpty(.CCOMPANY_ID), R_BackGlobalVar.COMPANY_ID, .CCOMPANY_ID), .CPROPERTY_ID, .CPROPERTY_NAME, .CADDRESS, .CCITY, .CSTATE_ID, .CCOUNTRY_ID, .CZIP_CODE, .CPHONE_NO, .CCO_EMAIL,
                               .CCOMPANY_URL, .CCONTACT_NAME, .CCONTACT_NO, .CCONTACT_EMAIL, .CCONTACT_POSITION, If(.LLINK_TO_BIMASAKTI_CORE, 1, 0),
                               .CINTERNAL_CO_ID, .CINTERNAL_CO_ID_URL, .CPROPERTY_LANGUAGE_ID, .CPROPERTY_FLAG, .CUSER_ID, pcAction)
             End With
