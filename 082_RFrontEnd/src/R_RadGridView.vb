@@ -40,7 +40,7 @@ Public Class R_RadGridView
     Public Property R_FontType As R_FontTypeEnumeration.eFontType
     Private _GridMode As R_eGridMode = R_eGridMode.NoData
     Private _EditRow As Integer = -1
-    Private _Saved As Object
+    Private _Saved As Dictionary(Of PropertyDescriptor, Object)
     Private _Loading As Boolean
     Private _Hidden As Object
 
@@ -113,14 +113,15 @@ Public Class R_RadGridView
     ''' <summary>Lists again for poEntity through R_ServiceGetListRecord.</summary>
     Public Sub R_RefreshGrid(poEntity As Object)
         Dim loResult As Object = Nothing
+        Dim loCurrent As Object = CurrentRow?.DataBoundItem
         _Try(Sub()
                  RaiseEvent R_ServiceGetListRecord(poEntity, loResult)
-                 _Loading = True
-                 Try
-                     _Fill(loResult)
-                 Finally
-                     _Loading = False
-                 End Try
+                 _Quietly(Sub()
+                              _Fill(loResult)
+                              ' the record shown before stays current where the new list still holds it, wherever it is now
+                              Dim lnRow As Integer = _Find(loCurrent)
+                              If lnRow >= 0 Then CurrentRow = Rows(lnRow)
+                          End Sub)
                  _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
                  _ShowCurrent()
              End Sub)
@@ -135,6 +136,25 @@ Public Class R_RadGridView
             MasterTemplate.DataSource = poList
         End If
     End Sub
+
+    ''' <summary>
+    ''' The row of the record poOld was: the same item, or the one that alone shares the most of its values with
+    ''' it (its key is among them; a value that several rows hold identifies none). -1 when none shares any.
+    ''' </summary>
+    Private Function _Find(poOld As Object) As Integer
+        If poOld Is Nothing Then Return -1
+        Dim loItems As List(Of Object) = Rows.Select(Function(r) r.DataBoundItem).ToList()
+        If loItems.Contains(poOld) Then Return loItems.IndexOf(poOld)
+        Dim lnScore(loItems.Count - 1) As Integer
+        For Each loProp As PropertyDescriptor In TypeDescriptor.GetProperties(poOld)
+            Dim loValue As Object = loProp.GetValue(poOld)
+            If loValue Is Nothing OrElse "".Equals(loValue) Then Continue For
+            Dim loSame = Enumerable.Range(0, loItems.Count).Where(Function(i) loItems(i) IsNot Nothing AndAlso loItems(i).GetType() Is poOld.GetType() AndAlso Equals(loProp.GetValue(loItems(i)), loValue)).Take(2).ToList()
+            If loSame.Count = 1 Then lnScore(loSame(0)) += 1
+        Next
+        Dim lnBest As Integer = If(loItems.Count = 0, 0, lnScore.Max())
+        Return If(lnBest = 0, -1, Array.IndexOf(lnScore, lnBest))
+    End Function
 
     Friend Overridable ReadOnly Property _BatchData As Object
         Get
@@ -195,20 +215,29 @@ Public Class R_RadGridView
         If _EditRow < 0 Then _ShowCurrent()
     End Sub
 
+    ''' <summary>A new row: current while R_BeforeAdd prepares it, out of the bound list while R_AfterAdd fills it, as in the real grid.</summary>
     Private Sub _UserAddedRow(sender As Object, e As GridViewRowEventArgs) Handles Me.UserAddedRow
         Dim llCancel As Boolean
         Dim llAllow As Boolean = True
         If Not _Inline Then Exit Sub
+        R_Conductor._EmptyText(e.Row.DataBoundItem)
+        Dim loBefore As GridViewRowInfo = CurrentRow
         _Try(Sub()
                  RaiseEvent R_CheckGridAdd(_List, llAllow)
-                 If llAllow Then RaiseEvent R_BeforeAdd(llCancel)
+                 If llAllow Then
+                     _Quietly(Sub() CurrentRow = e.Row)
+                     RaiseEvent R_BeforeAdd(llCancel)
+                 End If
                  If Not llAllow OrElse llCancel Then
-                     Rows.Remove(e.Row)
+                     _Quietly(Sub()
+                                  Rows.Remove(e.Row)
+                                  CurrentRow = loBefore
+                              End Sub)
                      Exit Sub
                  End If
                  _EditRow = e.Row.Index
                  _SetMode(R_eGridMode.Add)
-                 RaiseEvent R_AfterAdd(e.Row.Cells)
+                 _OutOfList(_EditRow, Sub() RaiseEvent R_AfterAdd(e.Row.Cells))
                  RaiseEvent R_SetAddGridColumn(e.Row.Cells, MasterTemplate.Columns)
              End Sub)
     End Sub
@@ -234,6 +263,8 @@ Public Class R_RadGridView
                      Exit Sub
                  End If
                  _EditRow = e.RowIndex
+                 ' the values the edit started from, for Escape
+                 _Saved = If(loEntity Is Nothing, Nothing, TypeDescriptor.GetProperties(loEntity).Cast(Of PropertyDescriptor)().Where(Function(p) Not p.IsReadOnly).ToDictionary(Function(p) p, Function(p) p.GetValue(loEntity)))
                  _SetMode(R_eGridMode.Edit)
                  RaiseEvent R_SetEditGridColumn(loEntity, e.Row.Cells, MasterTemplate.Columns)
              End Sub, Sub() e.Cancel = True)
@@ -255,14 +286,11 @@ Public Class R_RadGridView
                  Dim llCancel As Boolean
                  Dim lcError As String = ""
                  ' A new row joins the bound list only once it is saved: its validation sees the list without it.
-                 _Hidden = If(leMode = R_eGridMode.Add AndAlso _Source IsNot Nothing, _Item(lnRow), Nothing)
-                 If _Hidden IsNot Nothing Then _Source.RaiseListChangedEvents = False : _Source.List.Remove(_Hidden)
-                 Try
+                 If leMode = R_eGridMode.Add Then
+                     _OutOfList(lnRow, Sub() RaiseEvent R_Validation(loCells, leMode, llCancel, lcError))
+                 Else
                      RaiseEvent R_Validation(loCells, leMode, llCancel, lcError)
-                 Finally
-                     If _Hidden IsNot Nothing Then _Source.List.Insert(lnRow, _Hidden) : _Source.RaiseListChangedEvents = True
-                     _Hidden = Nothing
-                 End Try
+                 End If
                  If llCancel Then
                      If Not String.IsNullOrEmpty(lcError) Then R_RadMessageBox.Show(lcError)
                      Exit Sub
@@ -274,6 +302,7 @@ Public Class R_RadGridView
                  If leMode = R_eGridMode.Edit Then _LockUnlock(R_eLockUnlock.Unlock, loEntity)
                  If loResult IsNot Nothing AndAlso loResult IsNot loEntity AndAlso _Source IsNot Nothing Then _Source(lnRow) = loResult
                  _EditRow = -1
+                 _Saved = Nothing
                  _SetMode(R_eGridMode.Normal)
                  R_DataAdded = R_DataAdded OrElse leMode = R_eGridMode.Add
                  RaiseEvent R_Display(_Item(lnRow), _Cells(lnRow), R_eGridMode.Normal)
@@ -281,6 +310,42 @@ Public Class R_RadGridView
              End Sub)
         Return llDone
     End Function
+
+    ''' <summary>Runs poAction with the new row's item out of the bound list (the real grid holds a new row apart until it is saved).</summary>
+    Private Sub _OutOfList(pnRow As Integer, poAction As Action)
+        _Hidden = If(_Source IsNot Nothing, _Item(pnRow), Nothing)
+        If _Hidden IsNot Nothing Then _Source.RaiseListChangedEvents = False : _Source.List.Remove(_Hidden)
+        Try
+            poAction()
+        Finally
+            If _Hidden IsNot Nothing Then _Source.List.Insert(pnRow, _Hidden) : _Source.RaiseListChangedEvents = True
+            _Hidden = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>Escape cancels the row being added or edited: a new row goes, an edited one gets its values back and its lock is released.</summary>
+    Private Sub _KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode <> Keys.Escape OrElse _EditRow < 0 OrElse (_GridMode <> R_eGridMode.Add AndAlso _GridMode <> R_eGridMode.Edit) Then Exit Sub
+        Dim leMode As R_eGridMode = _GridMode
+        Dim lnRow As Integer = _EditRow
+        Dim loEntity As Object = _Item(lnRow)
+        e.Handled = True
+        _EditRow = -1
+        _Try(Sub()
+                 If leMode = R_eGridMode.Add Then
+                     Rows.Remove(Rows(lnRow))
+                 Else
+                     For Each loValue In If(_Saved, New Dictionary(Of PropertyDescriptor, Object))
+                         loValue.Key.SetValue(loEntity, loValue.Value)
+                     Next
+                     Rows(lnRow).InvalidateRow()
+                     _LockUnlock(R_eLockUnlock.Unlock, loEntity)
+                 End If
+             End Sub)
+        _Saved = Nothing
+        _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
+        _ShowCurrent()
+    End Sub
 
     Private Sub _UserDeletingRow(sender As Object, e As GridViewRowCancelEventArgs) Handles Me.UserDeletingRow
         If Not _Inline OrElse e.Cancel Then Exit Sub
@@ -322,16 +387,13 @@ Public Class R_RadGridView
     ''' <summary>After its conductor saved: the row shows the new entity, or gets it added.</summary>
     Friend Sub _FromConductor(poGridEntity As Object, plNew As Boolean)
         If _Source Is Nothing Then Exit Sub
-        _Loading = True
-        Try
-            If plNew Then
-                _Source.Position = _Source.Add(poGridEntity)
-            ElseIf _Source.Position >= 0 Then
-                _Source(_Source.Position) = poGridEntity
-            End If
-        Finally
-            _Loading = False
-        End Try
+        _Quietly(Sub()
+                     If plNew Then
+                         _Source.Position = _Source.Add(poGridEntity)
+                     ElseIf _Source.Position >= 0 Then
+                         _Source(_Source.Position) = poGridEntity
+                     End If
+                 End Sub)
         _SetMode(R_eGridMode.Normal)
     End Sub
 
@@ -346,6 +408,17 @@ Public Class R_RadGridView
         Dim loParent As R_Conductor = R_ConductorGridSource?.R_ConductorParent
         Return loForm Is Nothing OrElse (loParent IsNot Nothing AndAlso loParent._Busy) OrElse loForm._LockUnlock(peLock, poEntity)
     End Function
+
+    ''' <summary>Runs poAction without a change of the current row saving, showing or returning to a row.</summary>
+    Private Sub _Quietly(poAction As Action)
+        Dim llLoading As Boolean = _Loading
+        _Loading = True
+        Try
+            poAction()
+        Finally
+            _Loading = llLoading
+        End Try
+    End Sub
 
     Private Sub _Try(poAction As Action, Optional poOnError As Action = Nothing)
         Try

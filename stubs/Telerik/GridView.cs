@@ -239,6 +239,8 @@ namespace Telerik.WinControls.UI
         readonly Label newRowStrip = new Label { Dock = DockStyle.Top, Height = 22, TextAlign = ContentAlignment.MiddleLeft, Cursor = Cursors.Hand, BorderStyle = BorderStyle.FixedSingle };
         readonly ConditionalWeakTable<object, GridViewRowInfo> boundRows = new ConditionalWeakTable<object, GridViewRowInfo>();
         GridViewRowInfo lastRow, addedRow;
+        BindingSource boundSource;
+        Type boundType;
         bool fitting;
         string newRowText;
 
@@ -382,12 +384,11 @@ namespace Telerik.WinControls.UI
         /// <summary>Adds a row as the add-row strip does; null when refused or cancelled.</summary>
         public GridViewRowInfo AddNewRow()
         {
-            if (!Enabled || ReadOnly || !AllowAddNewRow || !EndEdit()) return null;
+            // The current row is left first, so that it is committed; a refusal keeps it current and adds none.
+            if (!Enabled || ReadOnly || !AllowAddNewRow || !EndEdit() || !LeaveRow(null)) return null;
             var adding = new GridViewRowCancelEventArgs();
             OnUserAddingRow(adding);
             if (adding.Cancel) return null;
-            // A row added before and still current is left first, so that it is committed.
-            if (addedRow != null && CurrentRow == addedRow) SetCurrent(null, null);
             var row = Rows.AddNew();
             if (row == null) return null;
             addedRow = row;
@@ -446,8 +447,19 @@ namespace Telerik.WinControls.UI
             return row == null || col == null ? null : new GridViewCellEventArgs(row, col, ActiveEditor);
         }
 
+        /// <summary>Asks whether the current row may be left for another (RowValidating); false when that is refused.</summary>
+        bool LeaveRow(GridViewRowInfo next)
+        {
+            var row = CurrentRow;
+            if (row == null || row == next) return true;
+            var args = new RowValidatingEventArgs(row);
+            OnRowValidating(args);
+            return !args.Cancel;
+        }
+
         void SetCurrent(GridViewRowInfo row, GridViewDataColumn column)
         {
+            if (!LeaveRow(row)) return;
             var r = row?.GridRow;
             try
             {
@@ -471,10 +483,25 @@ namespace Telerik.WinControls.UI
 
         internal void Bind()
         {
+            if (boundSource != null) boundSource.DataSourceChanged -= OnSourceChanged;
+            boundSource = MasterTemplate.DataSource as BindingSource;
+            boundType = boundSource == null ? null : ListBindingHelper.GetListItemType(boundSource.List);
+            if (boundSource != null) boundSource.DataSourceChanged += OnSourceChanged;
             Grid.AutoGenerateColumns = MasterTemplate.AutoGenerateColumns;
             Grid.DataMember = MasterTemplate.DataMember ?? "";
             Grid.DataSource = MasterTemplate.DataSource;
             MasterTemplate.SyncColumns();
+        }
+
+        /// <summary>
+        /// Mono's DataGridView binds its columns only when its DataSource is set: when the source's list comes with
+        /// another item type (a source given none in its designer), the grid is bound again, so its columns read the items.
+        /// </summary>
+        void OnSourceChanged(object sender, EventArgs e)
+        {
+            if (ListBindingHelper.GetListItemType(boundSource.List) == boundType) return;
+            Grid.DataSource = null;
+            Bind();
         }
 
         internal void RefreshData()
@@ -648,6 +675,18 @@ namespace Telerik.WinControls.UI
         {
             OnKeyDown(e);
             if (!e.Handled && e.KeyCode == Keys.Delete && !Grid.IsCurrentCellInEditMode && DeleteCurrentRow()) e.Handled = true;
+        }
+
+        /// <summary>Escape in a cell's editor drops what was typed there and goes on to KeyDown, as Escape on the grid does.</summary>
+        protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
+        {
+            if (keyData != Keys.Escape || !Grid.IsCurrentCellInEditMode) return base.ProcessCmdKey(ref msg, keyData);
+            Grid.CancelEdit();
+            Grid.EndEdit();
+            ActiveEditor = null;
+            Grid.Focus();
+            OnKeyDown(new KeyEventArgs(keyData));
+            return true;
         }
 
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Grid.Focus(); }
