@@ -225,6 +225,8 @@ Public Class BpmFrontTests
                                           loGv.CurrentRow = loGv.Rows(0)
                                       End Sub
                         AddUser(New Date(2027, 12, 31))
+                        ' the row current before each add keeps its user: the screen blanks the new row
+                        lcUsers &= " " & String.Join(",", loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CUSER_ID").Value))) & " " & CStr(loGv.Rows(0).Cells("_cUser_Name").Value)
                         lcStored = Stored("SELECT CONCAT(LTIME_LIMITATION, ' ', CSTART_DATE, ' ', CEND_DATE) FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1' AND CUSER_ID = 'tbmuser'")
                         loGv.CurrentRow = loGv.Rows.Cast(Of Object).Single(Function(r) CStr(r.Cells("_CUSER_ID").Value) = "tbmuser")
                         loGv.DeleteCurrentRow()
@@ -233,7 +235,7 @@ Public Class BpmFrontTests
                         AddUser(New Date(2027, 1, 1))
                         poPopUp.DialogResult = DialogResult.Cancel
                     End Sub)
-        Assert.Equal("Test Tower: admin", lcUsers)
+        Assert.Equal("Test Tower: admin admin,tbmuser Administrator", lcUsers)
         Assert.Equal("1 20270131 20271231 0", lcStored)
         Assert.Contains("End date may not be before the start date.", _Boxes.Last())
         Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM BPM_PROPERTY_USER WHERE CUSER_ID = 'tbmuser'"))

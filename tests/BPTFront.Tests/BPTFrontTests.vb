@@ -189,6 +189,14 @@ Public Class BPTFrontTests
                End Sub
     End Function
 
+    ''' <summary>Types pcText into the current row's cell of pcColumn through the cell's editor, as the user does.</summary>
+    Private Shared Sub Type(poGrid As R_RadGridView, pcColumn As String, pcText As String)
+        poGrid.CurrentColumn = poGrid.Columns(pcColumn)
+        poGrid.BeginEdit()
+        poGrid.GridControl.EditingControl.Text = pcText
+        poGrid.EndEdit()
+    End Sub
+
     ''' <summary>
     ''' Adds a request on the screen as the user does: property, tenant (the screen's lookup) and unit (BIMASAKTI_LookUp),
     ''' a first save without PIC refused with the screen's message, then the rest typed and one work item; returns the number.
@@ -218,7 +226,8 @@ Public Class BPTFrontTests
         Written(Ctl("txtPICName"))
         Dim loDetail = CType(Ctl("gvDetail"), R_RadGridView)
         loDetail.AddNewRow()
-        loDetail.Rows(0).Cells("_CWORK_ITEM_LIST").Value = "Partition"
+        Type(loDetail, "_CWORK_ITEM_LIST", "Partition")
+        If loDetail.Columns.Contains("_IQTY") Then Type(loDetail, "_IQTY", "4")
         Dim lcRefNo As String = Ctl("txtReferenceNo").Text
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnSave")))
         Return lcRefNo
@@ -230,8 +239,8 @@ Public Class BPTFrontTests
             Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
             Assert.Empty(_Boxes)
             Assert.Equal("WP" & Format(Today, "yyyyMM") & "0001", lcRefNo)
-            Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. 08:00 Partition",
-                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', D.CWORK_ITEM_LIST)" &
+            Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. 08:00 1 Partition",
+                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', D.ISEQ_NO, ' ', D.CWORK_ITEM_LIST)" &
                                                 " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110010' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
             ' a work item added and the first one deleted: the one left keeps its text and is numbered 1
             Edit(loForm, "txtPICName", "Kiki", "Drilling")
@@ -292,7 +301,15 @@ Public Class BPTFrontTests
     Public Sub BPT00100_submits_a_draft_and_redrafts_it()
         WithBoxes(DialogResult.Yes, Sub()
             Using loForm = OpenAt("BPT00100", "WP-S1")
-                Click(Ctl(loForm, "btnSubmit"))
+                ' a newer request comes in meanwhile: the refreshed list holds the submitted one a row further down, where it stays current
+                BPTFrontFixture.Execute("INSERT INTO BPT_TRANSACTION_HD (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, CREFERENCE_DATE, CTENANT_ID, CUNIT_TYPE, CTRANSACTION_STATUS, CCREATE_BY)" &
+                                        " VALUES ('BPF01', '110010', 'WP-N1', '20991231', 'T001', 'KIOSK', '00', 'admin')")
+                Try
+                    Click(Ctl(loForm, "btnSubmit"))
+                Finally
+                    BPTFrontFixture.Execute("DELETE FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = 'WP-N1'")
+                End Try
+                Assert.Equal("WP-S1 WP-S1", CType(Ctl(loForm, "gvList"), R_RadGridView).CurrentRow.Cells("_CREFERENCE_NO").Value & " " & CType(Ctl(loForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
             End Using
         End Sub)
         Assert.Equal("01", Status("WP-S1"))
@@ -318,12 +335,12 @@ Public Class BPTFrontTests
             Assert.Empty(_Boxes)
             Assert.Equal("FG" & Format(Today, "yyyyMM") & "0001", lcRefNo)
             Assert.False(loForm.Controls.Find("txtTermCondition", True).Single().Enabled)
-            ' only the goods typed for it, none of the request shown before the add
-            Dim lcStored = "SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', GROUP_CONCAT(D.CWORK_ITEM_LIST))" &
+            ' only the goods typed for it (numbered 1), none of the request shown before the add
+            Dim lcStored = "SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', GROUP_CONCAT(CONCAT_WS(' ', D.ISEQ_NO, D.CWORK_ITEM_LIST, D.IQTY)))" &
                            " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110020' AND H.CREFERENCE_NO = '" & lcRefNo & "'"
-            Assert.Equal("00 T001 Indra Goods move through the loading dock only. Partition", BPTFrontFixture.Scalar(lcStored))
+            Assert.Equal("00 T001 Indra Goods move through the loading dock only. 1 Partition 4", BPTFrontFixture.Scalar(lcStored))
             Edit(loForm, "txtPICName", "Joko", "Crates")
-            Assert.Equal("00 T001 Joko Goods move through the loading dock only. Crates", BPTFrontFixture.Scalar(lcStored))
+            Assert.Equal("00 T001 Joko Goods move through the loading dock only. 1 Crates 0", BPTFrontFixture.Scalar(lcStored))
             Assert.Equal(0L, Locks())
             WithBoxes(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDelete", True).Single()))
             Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))

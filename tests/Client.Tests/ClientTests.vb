@@ -68,16 +68,22 @@ Public Class ClientTests
         ClientFixture.Execute("UPDATE SAM_USER SET IFAILED_LOGIN = 0, DLAST_FAILED_LOGIN = NULL WHERE CUSER_ID = 'admin'")
     End Sub
 
+    ''' <summary>Shows the program list and opens its first program (SAM02700) as Open does.</summary>
+    Private Shared Function OpenFirstProgram(poMain As MainForm) As R_FormBase
+        poMain.Show()
+        Application.DoEvents()
+        Dim loForm = poMain.R_OpenProgram(CType(poMain.lvProgram.Items(0).Tag, ProgramDTO))
+        Application.DoEvents()
+        Return loForm
+    End Function
+
     <Fact>
     Public Sub SAM02700_from_the_program_list_lists_adds_edits_and_deletes_platform_types()
         Dim Stored = Function(pcCode As String) ClientFixture.Scalar("SELECT CONCAT(CPLATFORM_TYPE_NAME, ' ', CCREATE_BY, ' ', CUPDATE_BY) FROM SAB_PLATFORM_TYPE WHERE CPLATFORM_TYPE = '" & pcCode & "'")
         WithBoxes(DialogResult.Yes, Sub()
             Login.R_Logon(ClientFixture.COMPANY, "admin", "admin123")
             Using loMain As New MainForm
-                loMain.Show()
-                Application.DoEvents()
-                Dim loForm = loMain.R_OpenProgram(CType(loMain.lvProgram.Items(0).Tag, ProgramDTO))
-                Application.DoEvents()
+                Dim loForm = OpenFirstProgram(loMain)
                 Dim loGv = CType(loForm.Controls("gvPlatformType"), R_RadGridView)
                 Assert.Equal("SAM02700", R_GlobalVar.PrgId)
                 Assert.Equal({"CLT1 First"}, loGv.Rows.Cast(Of Object).Select(Function(r) r.Cells("_CPLATFORM_TYPE").Value & " " & r.Cells("_CPLATFORM_TYPE_NAME").Value))
@@ -114,6 +120,54 @@ Public Class ClientTests
                 loForm.Close()
             End Using
         End Sub)
+    End Sub
+
+    ''' <summary>A key pressed on the control as Windows Forms hands it on: as a command key first, then to KeyDown.</summary>
+    Private Shared Sub Press(poControl As Control, peKey As Keys)
+        Dim leFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        If Not CBool(GetType(Control).GetMethod("ProcessCmdKey", leFlags).Invoke(poControl, {New Message(), peKey})) Then
+            GetType(Control).GetMethod("OnKeyDown", leFlags).Invoke(poControl, {New KeyEventArgs(peKey)})
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub SAM02700_keeps_a_refused_new_row_until_Escape_drops_it_and_Escape_ends_an_edit_and_its_lock()
+        Dim Locks = Function() ClientFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAB_PLATFORM_TYPE'")
+        WithBoxes(DialogResult.OK, Sub()
+            Login.R_Logon(ClientFixture.COMPANY, "admin", "admin123")
+            Using loMain As New MainForm
+                Dim loForm = OpenFirstProgram(loMain)
+                Dim loGv = CType(loForm.Controls("gvPlatformType"), R_RadGridView)
+                Dim Listed = Function() String.Join(",", loGv.Rows.Select(Function(r) r.Cells("_CPLATFORM_TYPE").Value & " " & r.Cells("_CPLATFORM_TYPE_NAME").Value))
+                Dim lcListed As String = Listed()
+
+                ' the code left untouched: the screen's own message; the row stays, unsaved, and no other is added
+                Dim loRow = loGv.AddNewRow()
+                loRow.Cells("_CPLATFORM_TYPE_NAME").Value = "Nameless"
+                loGv.CurrentRow = loGv.Rows(0)
+                Assert.Contains("Platform type is required.", _Boxes.Single())
+                Assert.Null(loGv.AddNewRow())
+                Assert.Equal(2, _Boxes.Count)
+                Assert.Equal(loRow.Index, loGv.CurrentRow.Index)
+                Assert.Equal(R_eGridMode.Add, loGv.R_GridMode)
+                Press(loGv.GridControl, Keys.Escape)
+                Assert.Equal(lcListed, Listed())
+                Assert.Equal(R_eGridMode.Normal, loGv.R_GridMode)
+
+                ' Escape in the cell's editor ends the edit: its typing is dropped and its lock released
+                loGv.CurrentRow = loGv.Rows(0)
+                loGv.CurrentColumn = loGv.Columns("_CPLATFORM_TYPE_NAME")
+                loGv.BeginEdit()
+                Assert.Equal(1L, Locks())
+                loGv.GridControl.EditingControl.Text = "Typed"
+                Press(loGv.GridControl.EditingControl, Keys.Escape)
+                Assert.Equal(0L, Locks())
+                Assert.Equal(R_eGridMode.Normal, loGv.R_GridMode)
+                Assert.Equal(lcListed, Listed())
+                loForm.Close()
+            End Using
+        End Sub)
+        Assert.Equal(0L, ClientFixture.Scalar("SELECT COUNT(*) FROM SAB_PLATFORM_TYPE WHERE CPLATFORM_TYPE_NAME = 'Nameless' OR CPLATFORM_TYPE_NAME = 'Typed'"))
     End Sub
 
     <Fact>

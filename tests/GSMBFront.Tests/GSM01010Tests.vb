@@ -207,9 +207,8 @@ Public Class GSM01010Tests
                 Using loForm = OpenSetup()
                     Dialog(Of GSM01000Front.GSM01020)(Sub() Click(loForm, "btnApproval"),
                         Sub(f)
+                            ' straight from Add: the new approver's user id is empty text, which the return compares
                             Click(f, "btnAdd")
-                            ' leaving the empty user box for the lookup button hands its text to the record
-                            CType(Ctl(f, "txtUser"), Control).DataBindings(0).WriteValue()
                             Dialog(Of GSM01000Front.GSL00300)(Sub() Click(f, "luvUser"),
                                 Sub(l)
                                     Dim loGrid = CType(Ctl(l, "gvListUser"), R_RadGridView)

@@ -74,6 +74,9 @@ Public Class LookUpTests
         poHost.SetSession()
     End Sub
 
+    ''' <summary>The texts the lookup's grid showed in the visible cells of the row Pick chose.</summary>
+    Private Shared _Shown As String
+
     ''' <summary>Opens poForm from a lookup button with poParameter, picks the row that pcCode names in the form's list, presses OK; returns what the button hands back.</summary>
     Private Shared Function Pick(poForm As R_FormBase, poParameter As Object, pcField As String, pcCode As String) As Object
         Dim loOwner As New R_FormBase
@@ -84,6 +87,8 @@ Public Class LookUpTests
                 Dim loReturn As R_ReturnLookUpAndFind = poForm.Controls.OfType(Of R_ReturnLookUpAndFind)().Single()
                 Dim loList As IList = CType(loReturn.R_BindingSource.List, IList)
                 loReturn.R_BindingSource.Position = loList.Cast(Of Object)().ToList().FindIndex(Function(r) CStr(CallByName(r, pcField, CallType.Get)) = pcCode)
+                Dim loGrid As DataGridView = poForm.Controls.OfType(Of R_RadGridView)().Single().GridControl
+                _Shown = String.Join("|", loGrid.CurrentRow.Cells.Cast(Of DataGridViewCell)().Where(Function(c) c.Visible).Select(Function(c) c.FormattedValue))
                 loReturn.R_OKButton.PerformClick()
             End Sub))
         AddHandler loButton.R_Before_Open_Form, Sub(ByRef poTarget As R_FormBase, ByRef poPar As Object)
@@ -110,6 +115,7 @@ Public Class LookUpTests
         Assert.Equal("Shop", loUnit.CUNIT_TYPE_NAME)
         Assert.Equal("Floor 1", loUnit.CFLOOR_NAME)
         Assert.Equal("PT Kopi Pagi", loUnit.CTENANT_NAME)
+        Assert.Equal("Shop|Floor 1|Tower A|PT Kopi Pagi", _Shown)
     End Sub
 
     <Fact>
@@ -117,6 +123,7 @@ Public Class LookUpTests
         Dim loParam As New GENERAL_PUB_DTO With {._cLookUpSenderFlag = "GSL03000", ._cCompanyId = "RCD", ._cCategoryItem = "21", ._cCategoryType = "S", ._cCategoryParent = "ELC"}
         Dim loRow As GSL03000DTO = Pick(New RHAPSODY_LookUp.LookUpForm, loParam, "cCategoryCode", "LMP")
         Assert.Equal("Lamps", loRow.cCategoryDesc)
+        Assert.Contains("Lamps", _Shown)
 
         Assert.Equal({"CBL", "LMP"}, RHAPSODY_LookUp.LookUpForm.getLookUpList(loParam, GetType(GSL03000DTO)).Cast(Of GSL03000DTO).Select(Function(r) r.cCategoryCode))
         loParam._cCategoryType = "C"
