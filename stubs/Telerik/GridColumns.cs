@@ -62,16 +62,19 @@ namespace Telerik.WinControls.UI
             public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter)
             {
                 var type = ValueType;
-                if (type == null || type == typeof(object))
-                {
-                    var item = RowIndex >= 0 ? DataGridView?.Rows[RowIndex].DataBoundItem : null;
-                    var name = OwningColumn?.DataPropertyName;
-                    type = item == null || string.IsNullOrEmpty(name) ? (OwningColumn?.Tag as GridViewDataColumn)?.DataType : TypeDescriptor.GetProperties(item).Find(name, true)?.PropertyType;
-                }
+                if (type == null || type == typeof(object)) type = FieldType(this);
                 if (formattedValue is string && type != null && type != typeof(string) && type != typeof(object))
                     try { return RadGridView.ChangeType(formattedValue, type); } catch (Exception ex) when (ex is FormatException || ex is NotSupportedException || ex is ArgumentException) { }
                 return base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
             }
+        }
+
+        /// <summary>The type of the field a cell shows: its row item's property, or else the column's DataType.</summary>
+        internal static Type FieldType(DataGridViewCell cell)
+        {
+            var item = cell.RowIndex >= 0 ? cell.DataGridView?.Rows[cell.RowIndex].DataBoundItem : null;
+            var name = cell.OwningColumn?.DataPropertyName;
+            return item == null || string.IsNullOrEmpty(name) ? (cell.OwningColumn?.Tag as GridViewDataColumn)?.DataType : TypeDescriptor.GetProperties(item).Find(name, true)?.PropertyType;
         }
 
         protected internal virtual void Apply(DataGridViewColumn c)
@@ -144,7 +147,26 @@ namespace Telerik.WinControls.UI
         public EditMode EditMode { get; set; }
         /// <summary>A click on the header checks or unchecks every row.</summary>
         public bool EnableHeaderCheckBox { get; set; }
-        protected internal override DataGridViewColumn CreateGridColumn() => new DataGridViewCheckBoxColumn();
+        protected internal override DataGridViewColumn CreateGridColumn() => new DataGridViewCheckBoxColumn { CellTemplate = new CheckCell() };
+
+        /// <summary>
+        /// A check cell on a field of another type (an Integer 1 or 0): the hosted grid knows only
+        /// Boolean values, so the cell shows the field as ticked when it holds TrueValue and writes
+        /// TrueValue or FalseValue back.
+        /// </summary>
+        class CheckCell : DataGridViewCheckBoxCell
+        {
+            object TrueOf => (OwningColumn as DataGridViewCheckBoxColumn)?.TrueValue;
+            protected override object GetValue(int rowIndex)
+            {
+                var value = base.GetValue(rowIndex);
+                return TrueOf == null || value == null || value is DBNull || value is bool ? value : (object)Equals(value, TrueOf);
+            }
+            protected override bool SetValue(int rowIndex, object value) => !(TrueOf != null && Equals(base.GetValue(rowIndex), value)) && base.SetValue(rowIndex, value);
+            public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter) =>
+                TrueOf != null && formattedValue is bool ticked ? (ticked ? TrueOf : ((DataGridViewCheckBoxColumn)OwningColumn).FalseValue)
+                    : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
+        }
         protected internal override void Apply(DataGridViewColumn c)
         {
             base.Apply(c);
@@ -167,7 +189,41 @@ namespace Telerik.WinControls.UI
         public string DisplayMember { get => displayMember; set { displayMember = value; Sync(); } }
         public string ValueMember { get => valueMember; set { valueMember = value; Sync(); } }
         protected internal override DataGridViewColumn CreateGridColumn() =>
-            new DataGridViewComboBoxColumn { DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing, FlatStyle = FlatStyle.Flat };
+            new DataGridViewComboBoxColumn { CellTemplate = new ComboCell(), DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing, FlatStyle = FlatStyle.Flat };
+
+        /// <summary>The value of an item of the list (its ValueMember or DisplayMember, or the item itself).</summary>
+        static object Member(object item, string member) => string.IsNullOrEmpty(member) ? item : TypeDescriptor.GetProperties(item).Find(member, true)?.GetValue(item);
+
+        /// <summary>A combo cell: it holds the chosen item's ValueMember, in the field's type, and shows its DisplayMember.</summary>
+        class ComboCell : DataGridViewComboBoxCell
+        {
+            GridViewComboBoxColumn Column => OwningColumn?.Tag as GridViewComboBoxColumn;
+            List<object> Choices => Column?.DataSource == null ? new List<object>() : ((IEnumerable)ListBindingHelper.GetList(Column.DataSource)).Cast<object>().ToList();
+            object ChoiceOf(object value) =>
+                value == null || value is DBNull ? null : Choices.FirstOrDefault(i => Convert.ToString(Member(i, Column.ValueMember), CultureInfo.InvariantCulture) == Convert.ToString(value, CultureInfo.InvariantCulture));
+
+            protected override object GetFormattedValue(object value, int rowIndex, ref DataGridViewCellStyle cellStyle, TypeConverter valueTypeConverter, TypeConverter formattedValueTypeConverter, DataGridViewDataErrorContexts context)
+            {
+                var choice = ChoiceOf(value);
+                return base.GetFormattedValue(choice == null ? value : Member(choice, Column.DisplayMember), rowIndex, ref cellStyle, valueTypeConverter, formattedValueTypeConverter, context);
+            }
+
+            public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter)
+            {
+                var choice = Choices.FirstOrDefault(i => Convert.ToString(Member(i, Column.DisplayMember), CultureInfo.CurrentCulture) == formattedValue as string);
+                if (choice == null) return base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
+                var type = FieldType(this);
+                return type == null ? Member(choice, Column.ValueMember) : RadGridView.ChangeType(Member(choice, Column.ValueMember), type);
+            }
+
+            /// <summary>The editor opens on the cell's own item.</summary>
+            public override void InitializeEditingControl(int rowIndex, object initialFormattedValue, DataGridViewCellStyle dataGridViewCellStyle)
+            {
+                base.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle);
+                var choice = ChoiceOf(GetValue(rowIndex));
+                if (choice != null && DataGridView.EditingControl is ComboBox box) box.SelectedIndex = Choices.IndexOf(choice);
+            }
+        }
         protected internal override void Apply(DataGridViewColumn c)
         {
             base.Apply(c);
@@ -200,7 +256,18 @@ namespace Telerik.WinControls.UI
         public GridViewImageColumn() { }
         public GridViewImageColumn(string fieldName) : base(fieldName) { }
         protected internal override DataGridViewColumn CreateGridColumn() =>
-            new DataGridViewImageColumn { ImageLayout = DataGridViewImageCellLayout.Zoom, DefaultCellStyle = { NullValue = null } };
+            new DataGridViewImageColumn { CellTemplate = new ImageCell(), ImageLayout = DataGridViewImageCellLayout.Zoom, DefaultCellStyle = { NullValue = null } };
+
+        /// <summary>An image cell whose bytes are no image (a PDF or Word document) shows no image.</summary>
+        class ImageCell : DataGridViewImageCell
+        {
+            static readonly Image none = new Bitmap(1, 1);
+            protected override object GetFormattedValue(object value, int rowIndex, ref DataGridViewCellStyle cellStyle, TypeConverter valueTypeConverter, TypeConverter formattedValueTypeConverter, DataGridViewDataErrorContexts context)
+            {
+                try { return base.GetFormattedValue(value, rowIndex, ref cellStyle, valueTypeConverter, formattedValueTypeConverter, context); }
+                catch (ArgumentException) when (value is byte[]) { return none; }
+            }
+        }
     }
 
     /// <summary>The columns of a template; a name lookup that misses tries again ignoring case.</summary>

@@ -254,6 +254,8 @@ namespace Telerik.WinControls.UI
             Grid.CellEndEdit += (s, e) => { var args = CellArgs(e.RowIndex, e.ColumnIndex); ActiveEditor = null; if (args != null) OnCellEndEdit(args); };
             Grid.CellValueChanged += (s, e) => { var args = CellArgs(e.RowIndex, e.ColumnIndex); if (args != null) OnCellValueChanged(args); };
             Grid.CellClick += (s, e) => { var args = CellArgs(e.RowIndex, e.ColumnIndex); if (args != null) OnCellClick(args); };
+            // a click on a check box changes its cell without making it dirty in the hosted grid
+            Grid.CellContentClick += (s, e) => { if (Grid.IsCurrentCellInEditMode && Grid.CurrentCell?.OwningColumn?.Tag is GridViewCheckBoxColumn) OnGridCellChanged(); };
             Grid.CellDoubleClick += (s, e) =>
             {
                 var args = CellArgs(e.RowIndex, e.ColumnIndex);
@@ -594,7 +596,12 @@ namespace Telerik.WinControls.UI
 
         void OnGridDirtyStateChanged(object sender, EventArgs e)
         {
-            if (!Grid.IsCurrentCellDirty) return;
+            if (Grid.IsCurrentCellDirty) OnGridCellChanged();
+        }
+
+        /// <summary>The edited cell's value changed: a check box whose column commits on a change commits.</summary>
+        void OnGridCellChanged()
+        {
             OnValueChanged(EventArgs.Empty);
             if (Grid.CurrentCell?.OwningColumn?.Tag is GridViewCheckBoxColumn check && check.EditMode != EditMode.OnValidate)
                 Grid.CommitEdit(DataGridViewDataErrorContexts.Commit);

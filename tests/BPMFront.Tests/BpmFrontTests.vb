@@ -321,7 +321,13 @@ Public Class BpmFrontTests
                         poPopUp.Close()
                     End Sub)
         Assert.Equal("Upload Success", _Boxes.Last())
-        Assert.Equal({"KTP"}, CType(Ctl("gvTenantDoc"), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CDOCUMENT_TYPE").Value)))
+        Dim loDocs = CType(Ctl("gvTenantDoc"), R_RadGridView)
+        Assert.Equal({"KTP"}, loDocs.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CDOCUMENT_TYPE").Value)))
+        ' the list shows the designer's columns only, and the PDF's bytes, being no image, as no image
+        Assert.DoesNotContain("ExtensionData", loDocs.Columns.Select(Function(c) c.Name))
+        Using loShown As New Drawing.Bitmap(loDocs.Width, loDocs.Height)
+            loDocs.GridControl.DrawToBitmap(loShown, New Drawing.Rectangle(Drawing.Point.Empty, loShown.Size))
+        End Using
         loForm.Close()
     End Sub
 
@@ -334,10 +340,12 @@ Public Class BpmFrontTests
         loGv.CurrentColumn = loGv.Columns("_CAPPROVAL_OPTION")
         loGv.BeginEdit()
         Assert.Equal(1L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSM_ACTIVITY_APPROVAL'"))
-        loGv.EndEdit()
-        loGv.Rows(0).Cells("_CAPPROVAL_OPTION").Value = "2"
+        ' the type is chosen by its name in the cell's list; the cell keeps its code
+        Choose(loGv, "_CAPPROVAL_OPTION", "All Approvers")
         loGv.CurrentRow = loGv.Rows(1)
+        Assert.Empty(_Boxes)
         Assert.Equal("2", Stored("SELECT IAPPROVAL_OPTION FROM GSM_ACTIVITY_APPROVAL WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00100'"))
+        Assert.Equal("One Approver", loGv.GridControl.Rows(1).Cells("_CAPPROVAL_OPTION").FormattedValue)
         Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSM_ACTIVITY_APPROVAL'"))
 
         ' the approvers of BP00300 in BPM00110's grid: one already there is refused
@@ -393,9 +401,11 @@ Public Class BpmFrontTests
                         If poPopUp.Name = "BPM00111" Then
                             Dim loGv = CType(poPopUp.Controls.Find("gvBPM00111", True).Single(), R_RadGridView)
                             lcCandidates = String.Join(",", loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("CAPPROVAL_USER").Value)).OrderBy(Function(x) x))
-                            For Each loRow In loGv.Rows
-                                loRow.Cells("LSELECTED").Value = 1
+                            ' each user is ticked by a click on its box, moving from row to row
+                            For lnRow As Integer = 0 To loGv.Rows.Count - 1
+                                ClickRow(loGv, lnRow, "LSELECTED")
                             Next
+                            Assert.Equal({True, True}, loGv.GridControl.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells("LSELECTED").FormattedValue)))
                             ' the batch reports back on the screen's thread, as in the program, which has a WinForms context
                             Dim loContext = Threading.SynchronizationContext.Current
                             Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())

@@ -194,8 +194,9 @@ Public Class GSMBFrontTests
                 Dim loRow = loGrid.CurrentRow
                 loRow.Cells("_cGlAccountNo").Value = "9002"
                 loRow.Cells("_cGlAccountName").Value = "Site cash"
-                loRow.Cells("_cBsIs").Value = "B"
-                loRow.Cells("_cDbCr").Value = "D"
+                ' BS/IS and debit/credit are chosen by name; their cells keep the codes
+                Choose(loGrid, "_cBsIs", "Balance sheet")
+                Choose(loGrid, "_cDbCr", "Debit")
                 loGrid.CurrentRow = loGrid.Rows(0)
                 Application.DoEvents()
             End Using
