@@ -284,6 +284,7 @@ namespace Telerik.WinControls.UI
             Grid.ColumnHeaderMouseClick += OnGridHeaderClick;
             Grid.DataError += (s, e) => e.ThrowException = false;
             Grid.KeyDown += OnGridKeyDown;
+            Grid.MouseDown += OnGridMouseDown;
             Grid.KeyPress += (s, e) => OnKeyPress(e);
             Grid.KeyUp += (s, e) => OnKeyUp(e);
             Grid.Click += (s, e) => OnClick(e);
@@ -654,7 +655,17 @@ namespace Telerik.WinControls.UI
         void OnGridKeyDown(object sender, KeyEventArgs e)
         {
             OnKeyDown(e);
-            if (!e.Handled && e.KeyCode == Keys.Delete && !Grid.IsCurrentCellInEditMode && DeleteCurrentRow()) e.Handled = true;
+            if (e.Handled || e.KeyCode != Keys.Delete || Grid.IsCurrentCellInEditMode) return;
+            e.Handled = DeleteCurrentRow();
+            // the confirmation took the focus: the grid takes it back for the next key
+            Grid.Focus();
+        }
+
+        /// <summary>A click on a row's header makes that row current, so that Delete removes the row selected.</summary>
+        void OnGridMouseDown(object sender, MouseEventArgs e)
+        {
+            var hit = Grid.HitTest(e.X, e.Y);
+            if (hit.Type == DataGridViewHitTestType.RowHeader && RowAt(hit.RowIndex) is GridViewRowInfo row) SetCurrent(row, CurrentColumn);
         }
 
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Grid.Focus(); }

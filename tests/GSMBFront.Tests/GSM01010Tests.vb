@@ -111,10 +111,13 @@ Public Class GSM01010Tests
                                 Assert.Equal("202401 5,202402 7", GSMBFrontFixture.Scalar(lcStored))
 
                                 ' a row another user holds stays; the free one goes after the confirmation
+                                ' (the rows are chosen by a click on their header, the Delete key deletes)
                                 GSMBFrontFixture.Execute("INSERT INTO SAM_USER_LOCKING VALUES ('GBF', 'appr1', 'GSM01010', 'GSM_TRANSACTION_NUMBER', 'GBF 110040 0 202401 ')")
-                                Assert.False(loGrid.DeleteCurrentRow())
-                                loGrid.CurrentRow = loGrid.Rows(1)
-                                Assert.True(loGrid.DeleteCurrentRow())
+                                ClickRow(loGrid, 0)
+                                Press(loGrid, Keys.Delete)
+                                Assert.Equal(2, loGrid.Rows.Count)
+                                ClickRow(loGrid, 1)
+                                Press(loGrid, Keys.Delete)
                                 Assert.Equal("202401 5", GSMBFrontFixture.Scalar(lcStored))
                             End Sub)
                     End Using

@@ -260,14 +260,18 @@ Public Class SAMBFrontTests
             Assert.Equal("Renamed", HostFixture.Scalar("SELECT CLOB_NAME FROM SAM_LOB WHERE CLOB_CODE = 'XL2'"))
             Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAM_LOB'"))
 
-            loGv.CurrentRow = loGv.Rows(Column(loGv, "_CLOB_CODE").IndexOf("XL2"))
-            WithBoxes(DialogResult.Yes, Sub() loGv.DeleteCurrentRow())
+            ' the Delete key deletes the row clicked, again and again: the grid keeps the keys after each confirmation
+            ClickRow(loGv, Column(loGv, "_CLOB_CODE").IndexOf("XL2"), "_CLOB_NAME")
+            WithBoxes(DialogResult.Yes, Sub() Press(loGv, Keys.Delete))
             Assert.Null(HostFixture.Scalar("SELECT CLOB_NAME FROM SAM_LOB WHERE CLOB_CODE = 'XL2'"))
+            Assert.True(loGv.GridControl.Focused)
 
             ' RES is the line of business of RCD: the delete is refused
-            loGv.CurrentRow = loGv.Rows(Column(loGv, "_CLOB_CODE").IndexOf("RES"))
-            WithBoxes(DialogResult.Yes, Sub() loGv.DeleteCurrentRow())
+            ClickRow(loGv, Column(loGv, "_CLOB_CODE").IndexOf("RES"), "_CLOB_NAME")
+            WithBoxes(DialogResult.Yes, Sub() Press(loGv, Keys.Delete))
             Assert.NotNull(HostFixture.Scalar("SELECT CLOB_NAME FROM SAM_LOB WHERE CLOB_CODE = 'RES'"))
+            Assert.True(loGv.GridControl.Focused)
+            Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAM_LOB'"))
 
             WithBoxes(DialogResult.OK, Sub()
                                            loGv.AddNewRow()
