@@ -81,7 +81,7 @@ Public Class R_RadGridUnbound
         Dim lnOld As Integer = Rows.Count
         For Each loItem As Object In CType(poList, IEnumerable)
             ' A grid the designer gave no columns shows the item's properties in their order
-            If Columns.Count = 0 Then Columns.AddRange(loItem.GetType().GetProperties().Select(Function(p) New GridViewTextBoxColumn With {.Name = p.Name, .FieldName = p.Name}).ToArray())
+            If Columns.Count = 0 Then Columns.AddRange(loItem.GetType().GetProperties().Select(Function(p) New GridViewTextBoxColumn(p.Name)).ToArray())
             Rows.Add(Columns.Select(Function(c) R_FormBase._Prop(loItem, c.FieldName)).ToArray())
         Next
         For lnRow As Integer = 1 To lnOld

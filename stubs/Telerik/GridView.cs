@@ -47,7 +47,7 @@ namespace Telerik.WinControls.UI
         public GroupDescriptorCollection GroupDescriptors { get; } = new GroupDescriptorCollection();
         public object DataSource { get => dataSource; set { dataSource = value; Owner?.Bind(); } }
         public string DataMember { get => dataMember; set { dataMember = value; Owner?.Bind(); } }
-        public bool AutoGenerateColumns { get => autoGenerate; set { autoGenerate = value; if (Owner != null) Owner.Grid.AutoGenerateColumns = value; } }
+        public bool AutoGenerateColumns { get => autoGenerate; set { autoGenerate = value; if (Owner != null) Owner.Grid.AutoGenerateColumns = Generates; } }
         public GridViewAutoSizeColumnsMode AutoSizeColumnsMode { get => autoSize; set { autoSize = value; Owner?.ApplyLayout(); } }
         public bool AllowAddNewRow { get => allowAddNewRow; set { allowAddNewRow = value; Owner?.ApplyLayout(); } }
         public bool ReadOnly { get => readOnly; set { readOnly = value; Owner?.ApplyLayout(); } }
@@ -77,6 +77,8 @@ namespace Telerik.WinControls.UI
         public virtual void BeginInit() { }
         public virtual void EndInit() { }
 
+        /// <summary>Columns are made from the bound list only for a grid the designer gave no columns.</summary>
+        internal bool Generates => autoGenerate && Columns.All(c => c.Adopted);
         internal IList List => dataSource == null ? null : ListBindingHelper.GetList(dataSource, dataMember) as IList;
         internal bool CanSort => dataSource == null || List is IBindingList list && list.SupportsSorting;
 
@@ -239,6 +241,8 @@ namespace Telerik.WinControls.UI
         readonly Label newRowStrip = new Label { Dock = DockStyle.Top, Height = 22, TextAlign = ContentAlignment.MiddleLeft, Cursor = Cursors.Hand, BorderStyle = BorderStyle.FixedSingle };
         readonly ConditionalWeakTable<object, GridViewRowInfo> boundRows = new ConditionalWeakTable<object, GridViewRowInfo>();
         GridViewRowInfo lastRow, addedRow;
+        BindingSource boundSource;
+        Type boundType;
         bool fitting;
         string newRowText;
 
@@ -474,10 +478,27 @@ namespace Telerik.WinControls.UI
 
         internal void Bind()
         {
-            Grid.AutoGenerateColumns = MasterTemplate.AutoGenerateColumns;
+            Grid.AutoGenerateColumns = MasterTemplate.Generates;
             Grid.DataMember = MasterTemplate.DataMember ?? "";
             Grid.DataSource = MasterTemplate.DataSource;
             MasterTemplate.SyncColumns();
+            if (boundSource != null) boundSource.DataSourceChanged -= OnSourceListChanged;
+            boundSource = MasterTemplate.DataSource as BindingSource;
+            boundType = boundSource == null ? null : ListBindingHelper.GetListItemType(boundSource);
+            if (boundSource != null) boundSource.DataSourceChanged += OnSourceListChanged;
+        }
+
+        /// <summary>
+        /// The hosted grid finds a column's field by its place among the properties of the items it
+        /// was bound to: when the source gets a list of another type, the grid is bound again.
+        /// </summary>
+        void OnSourceListChanged(object sender, EventArgs e)
+        {
+            var type = ListBindingHelper.GetListItemType(boundSource);
+            if (type == boundType) return;
+            boundType = type;
+            Grid.DataSource = null;
+            Grid.DataSource = boundSource;
         }
 
         internal void RefreshData()

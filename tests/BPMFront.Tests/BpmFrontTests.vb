@@ -244,7 +244,9 @@ Public Class BpmFrontTests
     Public Sub BPM00300_edits_the_terms_of_a_transaction_code_under_a_lock()
         Dim loForm = Open("BPM00300")
         Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()
-        Assert.Equal({"110010", "110020"}, CType(Ctl("gvBPM00300"), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value)))
+        Dim loGv = CType(Ctl("gvBPM00300"), R_RadGridView)
+        Assert.Equal({"110010", "110020"}, loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value)))
+        Assert.Equal({"_CTRANSACTION_CODE", "_CTRANSACTION_NAME"}, loGv.Columns.Select(Function(c) c.Name))
         Click(Ctl("R_Edit1"))
         Assert.Equal(1L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_TERM_CONDITION'"))
         Ctl("tbTermCondition").Text = "No work after 22:00."

@@ -190,6 +190,7 @@ Public Class GSM01010Tests
                                 Sub(p)
                                     Dim loGrid = CType(Ctl(p, "gvUnbound"), R_RadGridView)
                                     Assert.Equal({"appr1", "admin"}, loGrid.Rows.Select(Function(r) CStr(r.Cells(0).Value)))
+                                    Assert.Equal({"cUserId", "cUserName", "nValue"}, loGrid.Columns.Select(Function(c) c.HeaderText))
                                     loGrid.CurrentRow = loGrid.Rows(1)
                                     CType(CType(Ctl(p, "R_MoverUnbound1"), Control).Controls(0), Button).PerformClick()
                                     CType(CType(Ctl(p, "R_ReturnPopUp1"), Control).Controls(0), Button).PerformClick()

@@ -121,6 +121,7 @@ Public Class GSMBFrontTests
                 Assert.Equal("GBF01", CStr(Ctl(loForm, "cmbProperty").SelectedValue))
                 Dim loGrid = CType(Ctl(loForm, "gvTransactionCode"), R_RadGridView)
                 Assert.Contains("110020", loGrid.Rows.Select(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value)))
+                Assert.Equal({"_CTRANSACTION_NAME", "_CTRANSACTION_CODE"}, loGrid.Columns.Select(Function(c) c.Name))
                 loGrid.CurrentRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value) = "110020")
                 Application.DoEvents()
                 Click(loForm, "R_Edit1")

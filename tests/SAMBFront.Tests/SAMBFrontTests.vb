@@ -304,6 +304,9 @@ Public Class SAMBFrontTests
                                                Find(Of Control)(loForm, "txtPath").Text = Path.Combine(Path.GetDirectoryName(GetType(SAMBFrontTests).Assembly.Location), "LOB.xls")
                                                Find(Of IButtonControl)(loForm, "btnLoad").PerformClick()
                                                loLoaded = Column(Find(Of R_RadGridView)(loForm, "gvLOB"), "CLOB_CODE")
+                                               ' each value shows under its own column's header
+                                               Dim loShown = Find(Of R_RadGridView)(loForm, "gvLOB").GridControl.Rows(0)
+                                               Assert.Equal({"XL1", "Test LOB"}, {loShown.Cells("CLOB_CODE").FormattedValue, loShown.Cells("CLOB_NAME").FormattedValue})
                                                Find(Of IButtonControl)(loForm, "btnSaveBatch").PerformClick()
                                            End Sub)
                                            ' the batch ends after the dialog closed: its message, and the list again
