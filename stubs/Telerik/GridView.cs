@@ -47,7 +47,7 @@ namespace Telerik.WinControls.UI
         public GroupDescriptorCollection GroupDescriptors { get; } = new GroupDescriptorCollection();
         public object DataSource { get => dataSource; set { dataSource = value; Owner?.Bind(); } }
         public string DataMember { get => dataMember; set { dataMember = value; Owner?.Bind(); } }
-        public bool AutoGenerateColumns { get => autoGenerate; set { autoGenerate = value; if (Owner != null) Owner.Grid.AutoGenerateColumns = value; } }
+        public bool AutoGenerateColumns { get => autoGenerate; set { autoGenerate = value; if (Owner != null) Owner.Grid.AutoGenerateColumns = Generates; } }
         public GridViewAutoSizeColumnsMode AutoSizeColumnsMode { get => autoSize; set { autoSize = value; Owner?.ApplyLayout(); } }
         public bool AllowAddNewRow { get => allowAddNewRow; set { allowAddNewRow = value; Owner?.ApplyLayout(); } }
         public bool ReadOnly { get => readOnly; set { readOnly = value; Owner?.ApplyLayout(); } }
@@ -77,6 +77,8 @@ namespace Telerik.WinControls.UI
         public virtual void BeginInit() { }
         public virtual void EndInit() { }
 
+        /// <summary>Columns are made from the bound list only for a grid the designer gave no columns.</summary>
+        internal bool Generates => autoGenerate && Columns.All(c => c.Adopted);
         internal IList List => dataSource == null ? null : ListBindingHelper.GetList(dataSource, dataMember) as IList;
         internal bool CanSort => dataSource == null || List is IBindingList list && list.SupportsSorting;
 
@@ -256,6 +258,8 @@ namespace Telerik.WinControls.UI
             Grid.CellEndEdit += (s, e) => { var args = CellArgs(e.RowIndex, e.ColumnIndex); ActiveEditor = null; if (args != null) OnCellEndEdit(args); };
             Grid.CellValueChanged += (s, e) => { var args = CellArgs(e.RowIndex, e.ColumnIndex); if (args != null) OnCellValueChanged(args); };
             Grid.CellClick += (s, e) => { var args = CellArgs(e.RowIndex, e.ColumnIndex); if (args != null) OnCellClick(args); };
+            // a click on a check box changes its cell without making it dirty in the hosted grid
+            Grid.CellContentClick += (s, e) => { if (Grid.IsCurrentCellInEditMode && Grid.CurrentCell?.OwningColumn?.Tag is GridViewCheckBoxColumn) OnGridCellChanged(); };
             Grid.CellDoubleClick += (s, e) =>
             {
                 var args = CellArgs(e.RowIndex, e.ColumnIndex);
@@ -284,6 +288,7 @@ namespace Telerik.WinControls.UI
             Grid.ColumnHeaderMouseClick += OnGridHeaderClick;
             Grid.DataError += (s, e) => e.ThrowException = false;
             Grid.KeyDown += OnGridKeyDown;
+            Grid.MouseDown += OnGridMouseDown;
             Grid.KeyPress += (s, e) => OnKeyPress(e);
             Grid.KeyUp += (s, e) => OnKeyUp(e);
             Grid.Click += (s, e) => OnClick(e);
@@ -487,15 +492,16 @@ namespace Telerik.WinControls.UI
             boundSource = MasterTemplate.DataSource as BindingSource;
             boundType = boundSource == null ? null : ListBindingHelper.GetListItemType(boundSource.List);
             if (boundSource != null) boundSource.DataSourceChanged += OnSourceChanged;
-            Grid.AutoGenerateColumns = MasterTemplate.AutoGenerateColumns;
+            Grid.AutoGenerateColumns = MasterTemplate.Generates;
             Grid.DataMember = MasterTemplate.DataMember ?? "";
             Grid.DataSource = MasterTemplate.DataSource;
             MasterTemplate.SyncColumns();
         }
 
         /// <summary>
-        /// Mono's DataGridView binds its columns only when its DataSource is set: when the source's list comes with
-        /// another item type (a source given none in its designer), the grid is bound again, so its columns read the items.
+        /// Mono's DataGridView binds its columns only when its DataSource is set, and finds a column's field by its
+        /// place among the properties of the items it was bound to: when the source's list comes with another item
+        /// type (a source given none in its designer), the grid is bound again, so its columns read the items.
         /// </summary>
         void OnSourceChanged(object sender, EventArgs e)
         {
@@ -621,7 +627,12 @@ namespace Telerik.WinControls.UI
 
         void OnGridDirtyStateChanged(object sender, EventArgs e)
         {
-            if (!Grid.IsCurrentCellDirty) return;
+            if (Grid.IsCurrentCellDirty) OnGridCellChanged();
+        }
+
+        /// <summary>The edited cell's value changed: a check box whose column commits on a change commits.</summary>
+        void OnGridCellChanged()
+        {
             OnValueChanged(EventArgs.Empty);
             if (Grid.CurrentCell?.OwningColumn?.Tag is GridViewCheckBoxColumn check && check.EditMode != EditMode.OnValidate)
                 Grid.CommitEdit(DataGridViewDataErrorContexts.Commit);
@@ -674,7 +685,17 @@ namespace Telerik.WinControls.UI
         void OnGridKeyDown(object sender, KeyEventArgs e)
         {
             OnKeyDown(e);
-            if (!e.Handled && e.KeyCode == Keys.Delete && !Grid.IsCurrentCellInEditMode && DeleteCurrentRow()) e.Handled = true;
+            if (e.Handled || e.KeyCode != Keys.Delete || Grid.IsCurrentCellInEditMode) return;
+            e.Handled = DeleteCurrentRow();
+            // the confirmation took the focus: the grid takes it back for the next key
+            Grid.Focus();
+        }
+
+        /// <summary>A click on a row's header makes that row current, so that Delete removes the row selected.</summary>
+        void OnGridMouseDown(object sender, MouseEventArgs e)
+        {
+            var hit = Grid.HitTest(e.X, e.Y);
+            if (hit.Type == DataGridViewHitTestType.RowHeader && RowAt(hit.RowIndex) is GridViewRowInfo row) SetCurrent(row, CurrentColumn);
         }
 
         /// <summary>Escape in a cell's editor drops what was typed there and goes on to KeyDown, as Escape on the grid does.</summary>

@@ -122,6 +122,7 @@ Public Class GSMBFrontTests
                 Assert.Equal({"Edit", "Save", "Cancel"}, {"R_Edit1", "R_Save1", "R_Cancel1"}.Select(Function(c) CStr(Ctl(loForm, c).Text)))
                 Dim loGrid = CType(Ctl(loForm, "gvTransactionCode"), R_RadGridView)
                 Assert.Contains("110020", loGrid.Rows.Select(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value)))
+                Assert.Equal({"_CTRANSACTION_NAME", "_CTRANSACTION_CODE"}, loGrid.Columns.Select(Function(c) c.Name))
                 loGrid.CurrentRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_CTRANSACTION_CODE").Value) = "110020")
                 Application.DoEvents()
                 Click(loForm, "R_Edit1")
@@ -221,8 +222,9 @@ Public Class GSMBFrontTests
                 Dim loRow = loGrid.CurrentRow
                 loRow.Cells("_cGlAccountNo").Value = "9002"
                 loRow.Cells("_cGlAccountName").Value = "Site cash"
-                loRow.Cells("_cBsIs").Value = "B"
-                loRow.Cells("_cDbCr").Value = "D"
+                ' BS/IS and debit/credit are chosen by name; their cells keep the codes
+                Choose(loGrid, "_cBsIs", "Balance sheet")
+                Choose(loGrid, "_cDbCr", "Debit")
                 loGrid.CurrentRow = loGrid.Rows(0)
                 Application.DoEvents()
             End Using

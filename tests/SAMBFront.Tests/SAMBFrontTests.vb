@@ -268,14 +268,18 @@ Public Class SAMBFrontTests
             Assert.Equal("Renamed", HostFixture.Scalar("SELECT CLOB_NAME FROM SAM_LOB WHERE CLOB_CODE = 'XL2'"))
             Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAM_LOB'"))
 
-            loGv.CurrentRow = loGv.Rows(Column(loGv, "_CLOB_CODE").IndexOf("XL2"))
-            WithBoxes(DialogResult.Yes, Sub() loGv.DeleteCurrentRow())
+            ' the Delete key deletes the row clicked, again and again: the grid keeps the keys after each confirmation
+            ClickRow(loGv, Column(loGv, "_CLOB_CODE").IndexOf("XL2"), "_CLOB_NAME")
+            WithBoxes(DialogResult.Yes, Sub() Press(loGv, Keys.Delete))
             Assert.Null(HostFixture.Scalar("SELECT CLOB_NAME FROM SAM_LOB WHERE CLOB_CODE = 'XL2'"))
+            Assert.True(loGv.GridControl.Focused)
 
             ' RES is the line of business of RCD: the delete is refused
-            loGv.CurrentRow = loGv.Rows(Column(loGv, "_CLOB_CODE").IndexOf("RES"))
-            WithBoxes(DialogResult.Yes, Sub() loGv.DeleteCurrentRow())
+            ClickRow(loGv, Column(loGv, "_CLOB_CODE").IndexOf("RES"), "_CLOB_NAME")
+            WithBoxes(DialogResult.Yes, Sub() Press(loGv, Keys.Delete))
             Assert.NotNull(HostFixture.Scalar("SELECT CLOB_NAME FROM SAM_LOB WHERE CLOB_CODE = 'RES'"))
+            Assert.True(loGv.GridControl.Focused)
+            Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAM_LOB'"))
 
             WithBoxes(DialogResult.OK, Sub()
                                            loGv.AddNewRow()
@@ -308,6 +312,9 @@ Public Class SAMBFrontTests
                                                Find(Of Control)(loForm, "txtPath").Text = Path.Combine(Path.GetDirectoryName(GetType(SAMBFrontTests).Assembly.Location), "LOB.xls")
                                                Find(Of IButtonControl)(loForm, "btnLoad").PerformClick()
                                                loLoaded = Column(Find(Of R_RadGridView)(loForm, "gvLOB"), "CLOB_CODE")
+                                               ' each value shows under its own column's header
+                                               Dim loShown = Find(Of R_RadGridView)(loForm, "gvLOB").GridControl.Rows(0)
+                                               Assert.Equal({"XL1", "Test LOB"}, {loShown.Cells("CLOB_CODE").FormattedValue, loShown.Cells("CLOB_NAME").FormattedValue})
                                                Find(Of IButtonControl)(loForm, "btnSaveBatch").PerformClick()
                                            End Sub)
                                            ' the batch ends after the dialog closed: its message, and the list again
