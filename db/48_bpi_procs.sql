@@ -63,9 +63,10 @@ BEGIN
   ORDER BY A.CREFERENCE_DATE, A.CREFERENCE_NO;
 END //
 
--- The rows of the BPR00100 reports. SR: one row per e-form type with the count of each transaction status;
--- DR: the e-forms; both for the property and period (yyyyMMdd), all types or one, all units or one unit
--- type, all tenants ('') or one, and the ticked statuses. ER: the one e-form pcReferenceNo of pcTransactionCode.
+-- The rows of the BPR00100 reports. SR: one row per e-form type with the count of each transaction status,
+-- for the property and period (yyyyMMdd) only (the screen sends no type, unit or status filter for it);
+-- DR: the e-forms of the property and period, all types or one, all units or one unit type, all tenants ('')
+-- or one, and the ticked statuses. ER: the one e-form pcReferenceNo of pcTransactionCode.
 CREATE PROCEDURE RSP_BP_REPORT_EFORM(pcPropertyId VARCHAR(20), pcPeriodFrom VARCHAR(8), pcPeriodTo VARCHAR(8),
   pcReportType VARCHAR(2), plAllEform TINYINT, pcTransactionCode VARCHAR(10), plAllUnit TINYINT, pcUnitType VARCHAR(20),
   pcTenantId VARCHAR(20), plDraft TINYINT, plOpen TINYINT, plInProgress TINYINT, plApproved TINYINT, plClosed TINYINT,
@@ -91,12 +92,12 @@ BEGIN
     LEFT JOIN GSM_TRANSACTION_CODE C ON C.CPROPERTY_ID = A.CPROPERTY_ID AND C.CTRANSACTION_CODE = A.CTRANSACTION_CODE
     WHERE A.CPROPERTY_ID = pcPropertyId AND (CASE WHEN pcReportType = 'ER'
       THEN A.CREFERENCE_NO = pcReferenceNo AND A.CTRANSACTION_CODE = pcTransactionCode
-      ELSE (plAllEform = 1 OR A.CTRANSACTION_CODE = pcTransactionCode)
-        AND (IFNULL(pcPeriodFrom, '') = '' OR A.CREFERENCE_DATE >= pcPeriodFrom)
+      ELSE (IFNULL(pcPeriodFrom, '') = '' OR A.CREFERENCE_DATE >= pcPeriodFrom)
         AND (IFNULL(pcPeriodTo, '') = '' OR A.CREFERENCE_DATE <= pcPeriodTo)
-        AND (plAllUnit = 1 OR IFNULL(pcUnitType, '') = '' OR A.CUNIT_TYPE = pcUnitType)
-        AND (IFNULL(pcTenantId, '') = '' OR A.CTENANT_ID = pcTenantId)
-        AND RFN_BP_EFORM_STATUS_IN(A.CTRANSACTION_STATUS, plDraft, plOpen, plInProgress, plApproved, plClosed, plRejected, plCancelled) = 1
+        AND (pcReportType = 'SR' OR ((plAllEform = 1 OR A.CTRANSACTION_CODE = pcTransactionCode)
+          AND (plAllUnit = 1 OR IFNULL(pcUnitType, '') = '' OR A.CUNIT_TYPE = pcUnitType)
+          AND (IFNULL(pcTenantId, '') = '' OR A.CTENANT_ID = pcTenantId)
+          AND RFN_BP_EFORM_STATUS_IN(A.CTRANSACTION_STATUS, plDraft, plOpen, plInProgress, plApproved, plClosed, plRejected, plCancelled) = 1))
       END);
   IF pcReportType = 'SR' THEN
     SELECT CPROPERTY_ID, MAX(CPROPERTY_NAME) AS CPROPERTY_NAME, CTRANSACTION_CODE, MAX(CTRANSACTION_NAME) AS CTRANSACTION_NAME,

@@ -205,8 +205,8 @@ Public Class BPIFrontTests
                 Assert.Equal("BPQ01", Ctl(loForm, "cmbProperty").SelectedValue)
                 Ctl(loForm, "dtpFrom").Value = New Date(2024, 1, 1)
                 Ctl(loForm, "dtpTo").Value = New Date(2024, 1, 31)
-                Ctl(loForm, "cbAlleForm").Checked = True
-                Ctl(loForm, "cbAllTrxStatus").Checked = True
+                ' summary mode, as the screen opens: its e-form and status filters are off and unticked
+                Assert.False(Ctl(loForm, "pnlDetail").Enabled OrElse Ctl(loForm, "cbAllTrxStatus").Checked)
                 ' The print button's own data handler (the report itself is shown modally).
                 loForm.GetType().GetMethod("btnPrint_R_GetData", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, loData)
                 loForm.Close()
