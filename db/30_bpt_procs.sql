@@ -66,6 +66,7 @@ END //
 
 -- Add, edit or delete a request (ADD, EDIT, DELETE in pcAction) with its work items, which come in the
 -- table of RDT_WORKING_LIST named by pcWorkingList. A new request is a draft ('00') unless a status is given.
+-- The callers pass no user: the user who saves is the one R_Db's connection writes into #__LogTable.
 CREATE PROCEDURE RSP_BP_MAINTAIN_WORKKING_PERMIT(pcPropertyId VARCHAR(20), pcTransactionCode VARCHAR(10),
   pcReferenceDate VARCHAR(8), pcReferenceNo VARCHAR(30), pcUnitType VARCHAR(20), pcTenantId VARCHAR(20), pcPicName VARCHAR(100),
   pcPhoneNo VARCHAR(30), pcWorkSchDateFrom VARCHAR(8), pcWorkSchDateTo VARCHAR(8), pcWorkSchTimeFrom VARCHAR(8),
@@ -73,6 +74,11 @@ CREATE PROCEDURE RSP_BP_MAINTAIN_WORKKING_PERMIT(pcPropertyId VARCHAR(20), pcTra
   pcTermCondition TEXT, pcTransactionStatus VARCHAR(2), pcOvtFor VARCHAR(20), pcOvtZone VARCHAR(100), pcAction VARCHAR(10),
   pcWorkingList VARCHAR(64), pcOvtDesc VARCHAR(255))
 BEGIN
+  DECLARE lcUserId VARCHAR(20) DEFAULT '';
+  BEGIN
+    DECLARE CONTINUE HANDLER FOR 1146 SET lcUserId = '';
+    SELECT IFNULL(MAX(CUSER_ID), '') INTO lcUserId FROM `#__LogTable`;
+  END;
   IF IFNULL(pcReferenceNo, '') = '' THEN
     SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'Reference No. is required';
   END IF;
@@ -84,10 +90,10 @@ BEGIN
     INSERT INTO BPT_TRANSACTION_HD (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, CREFERENCE_DATE, CTENANT_ID, CUNIT_TYPE,
       CPIC_NAME, CPHONE_NO, CTRANSACTION_STATUS, CWORKING_STATUS, CTERMCONDITION, CWORK_SCH_DATE_FROM, CWORK_SCH_DATE_TO,
       CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CVENDOR_NAME, CVENDOR_PIC, CVENDOR_PHONE_NO, COVT_FOR, COVT_ZONE, COVT_DESC,
-      DCREATE_DATE, DUPDATE_DATE)
+      CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE)
     VALUES (pcPropertyId, pcTransactionCode, pcReferenceNo, pcReferenceDate, pcTenantId, pcUnitType, pcPicName, pcPhoneNo,
       IF(IFNULL(pcTransactionStatus, '') = '', '00', pcTransactionStatus), '', pcTermCondition, pcWorkSchDateFrom, pcWorkSchDateTo,
-      pcWorkSchTimeFrom, pcWorkSchTimeTo, pcVendorName, pcVendorPic, pcVendorPhoneNo, pcOvtFor, pcOvtZone, pcOvtDesc, NOW(), NOW());
+      pcWorkSchTimeFrom, pcWorkSchTimeTo, pcVendorName, pcVendorPic, pcVendorPhoneNo, pcOvtFor, pcOvtZone, pcOvtDesc, lcUserId, NOW(), lcUserId, NOW());
   ELSE
     IF NOT EXISTS (SELECT 1 FROM BPT_TRANSACTION_HD WHERE CPROPERTY_ID = pcPropertyId AND CTRANSACTION_CODE = pcTransactionCode
                    AND CREFERENCE_NO = pcReferenceNo) THEN
@@ -98,7 +104,7 @@ BEGIN
         CPHONE_NO = pcPhoneNo, CTERMCONDITION = pcTermCondition, CWORK_SCH_DATE_FROM = pcWorkSchDateFrom,
         CWORK_SCH_DATE_TO = pcWorkSchDateTo, CWORK_SCH_TIME_FROM = pcWorkSchTimeFrom, CWORK_SCH_TIME_TO = pcWorkSchTimeTo,
         CVENDOR_NAME = pcVendorName, CVENDOR_PIC = pcVendorPic, CVENDOR_PHONE_NO = pcVendorPhoneNo, COVT_FOR = pcOvtFor,
-        COVT_ZONE = pcOvtZone, COVT_DESC = pcOvtDesc, DUPDATE_DATE = NOW()
+        COVT_ZONE = pcOvtZone, COVT_DESC = pcOvtDesc, CUPDATE_BY = lcUserId, DUPDATE_DATE = NOW()
       WHERE CPROPERTY_ID = pcPropertyId AND CTRANSACTION_CODE = pcTransactionCode AND CREFERENCE_NO = pcReferenceNo;
     END IF;
     DELETE FROM BPT_TRANSACTION_DT

@@ -230,8 +230,8 @@ Public Class BPTFrontTests
             Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
             Assert.Empty(_Boxes)
             Assert.Equal("WP" & Format(Today, "yyyyMM") & "0001", lcRefNo)
-            Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. 08:00 Partition",
-                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', D.CWORK_ITEM_LIST)" &
+            Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. 08:00 Partition admin",
+                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', D.CWORK_ITEM_LIST, ' ', H.CCREATE_BY)" &
                                                 " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110010' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
             ' a work item added and the first one deleted: the one left keeps its text and is numbered 1
             Edit(loForm, "txtPICName", "Kiki", "Drilling")
@@ -397,11 +397,11 @@ Public Class BPTFrontTests
             Click(Ctl("btnSave"))
             Assert.Empty(_Boxes)
             Assert.Equal("OT" & Format(Today, "yyyyMM") & "0001", lcRefNo)
-            Dim lcStored = "SELECT CONCAT_WS(' ', CTRANSACTION_STATUS, CTENANT_ID, CUNIT_TYPE, COVT_FOR, COVT_ZONE, COVT_DESC, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CTERMCONDITION)" &
+            Dim lcStored = "SELECT CONCAT_WS(' ', CCREATE_BY, CUPDATE_BY, CTRANSACTION_STATUS, CTENANT_ID, CUNIT_TYPE, COVT_FOR, COVT_ZONE, COVT_DESC, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CTERMCONDITION)" &
                            " FROM BPT_TRANSACTION_HD WHERE CTRANSACTION_CODE = '110040' AND CREFERENCE_NO = '" & lcRefNo & "'"
-            Assert.Equal("00 T001 KIOSK AC Zone A Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.", BPTFrontFixture.Scalar(lcStored))
+            Assert.Equal("admin admin 00 T001 KIOSK AC Zone A Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.", BPTFrontFixture.Scalar(lcStored))
             Edit(loForm, "txtZone", "Zone B")
-            Assert.Equal("00 T001 KIOSK AC Zone B Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.", BPTFrontFixture.Scalar(lcStored))
+            Assert.Equal("admin admin 00 T001 KIOSK AC Zone B Stock taking 18:00 21:00 Overtime air conditioning and lighting are charged per hour.", BPTFrontFixture.Scalar(lcStored))
             WithBoxes(DialogResult.Yes, Sub() Click(Ctl("btnDelete")))
             Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
         End Using
