@@ -15,8 +15,12 @@ INSERT INTO GSM_CATEGORY (CCOMPANY_ID, CCATEGORY_ITEM, CCATEGORY_TYPE, CCATEGORY
   ('RCD', '21', 'C', 'ELC', 'Electrical', ''), ('RCD', '21', 'C', 'MEC', 'Mechanical', ''),
   ('RCD', '21', 'S', 'LMP', 'Lamps', 'ELC'), ('RCD', '21', 'S', 'CBL', 'Cables', 'ELC'), ('RCD', '21', 'S', 'FLT', 'Filters', 'MEC');
 INSERT INTO GSM_TAX (CCOMPANY_ID, CTAX_CODE, CTAX_NAME) VALUES ('RCD', 'VAT11', 'VAT 11%'), ('RCD', 'NOTAX', 'No Tax');
-INSERT INTO GSM_DEPARTMENT (CPROPERTY_ID, CDEPT_CODE, CDEPT_NAME, LACTIVE_FLAG) VALUES
-  ('P001', 'ENG', 'Engineering', 1), ('P001', 'FIN', 'Finance', 1), ('P001', 'OLD', 'Closed Department', 0);
+-- P001's departments under its root RCD (91_gsmb_seed.sql), complete as GSM00500 writes them.
+INSERT INTO GSM_DEPARTMENT (CPROPERTY_ID, CDEPT_CODE, CDEPT_NAME, CPARENT_DEPT, IDEPT_LEVEL, HLVL, CCENTER_CODE, LEVERYONE_FLAG,
+  LACTIVE_FLAG, CNON_ACTIVE_DATE, NNUMBER_OF_USE, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES
+  ('P001', 'ENG', 'Engineering', 'RCD', 1, 'RCD/ENG', '', 0, 1, '', 0, 'admin', NOW(), 'admin', NOW()),
+  ('P001', 'FIN', 'Finance', 'RCD', 1, 'RCD/FIN', '', 0, 1, '', 0, 'admin', NOW(), 'admin', NOW()),
+  ('P001', 'OLD', 'Closed Department', 'RCD', 1, 'RCD/OLD', '', 0, 0, '20240101', 0, 'admin', NOW(), 'admin', NOW());
 INSERT INTO ICM_REQUEST_MASTER (CCOMPANY_ID, CDEPT_CODE, CREQUEST_CODE, CREQUEST_DESCRIPTION) VALUES
   ('RCD', 'ENG', 'SR01', 'Engineering Store Request'), ('RCD', 'FIN', 'SR02', 'Finance Store Request');
 INSERT INTO PJM_REQUEST_MASTER (CCOMPANY_ID, CDEPT_CODE, CREQUEST_CODE, CREQUEST_DESCRIPTION) VALUES

@@ -197,6 +197,37 @@ Public Class GSMAFrontTests
         End Sub)
     End Sub
 
+    <Fact>
+    Public Sub GSM00500_shows_the_seeded_department_tree_of_RCDs_first_property()
+        ' P001's departments as db/ seeds them, on a property of this test's company
+        GSMAFrontFixture.Execute("INSERT INTO BPM_PROPERTY (CPROPERTY_ID, CCOMPANY_ID, CPROPERTY_NAME, CPROPERTY_STATUS) VALUES ('GSF03', 'GSF', 'Copy of P001', '08');" &
+                                 "INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID) VALUES ('GSF', 'GSF03', 'admin');" &
+                                 "CREATE TEMPORARY TABLE T AS SELECT * FROM GSM_DEPARTMENT WHERE CPROPERTY_ID = 'P001'; UPDATE T SET CPROPERTY_ID = 'GSF03';" &
+                                 "INSERT INTO GSM_DEPARTMENT SELECT * FROM T; DROP TEMPORARY TABLE T;" &
+                                 "INSERT INTO GSM_DEPT_USER SELECT 'GSF03', CDEPT_CODE, CUSER_ID, CCREATE_BY, DCREATE_DATE FROM GSM_DEPT_USER WHERE CPROPERTY_ID = 'P001'")
+        Try
+            WithBoxes(DialogResult.OK, Sub()
+                Using loForm = Open("GSM00500")
+                    CType(Ctl(loForm, "cmbProperty"), Telerik.WinControls.UI.RadDropDownList).SelectedValue = "GSF03"
+                    Application.DoEvents()
+                    Dim loTree = CType(Ctl(loForm, "trvDepartment"), Telerik.WinControls.UI.RadTreeView)
+                    Assert.Equal({"[0] RCD - All departments", "[1] ENG - Engineering", "[1] FIN - Finance"}, Nodes(loTree))
+                    loTree.SelectedNode = loTree.Find("[0] RCD - All departments")
+                    Application.DoEvents()
+                    Assert.Equal("All departments", CType(Ctl(loForm, "txtDeptName"), Control).Text)
+                    loTree.SelectedNode = loTree.Find("[1] FIN - Finance")
+                    Application.DoEvents()
+                    Assert.Equal("Finance", CType(Ctl(loForm, "txtDeptName"), Control).Text)
+                    ' and its users in the users dock
+                    Assert.Equal({"appr2"}, Rows(Ctl(Ctl(CType(loForm.R_DockCollection(1), Form), "_Form"), "gvUser")))
+                End Using
+            End Sub)
+        Finally
+            GSMAFrontFixture.Execute("DELETE FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'GSF03'; DELETE FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'GSF03'; DELETE FROM GSM_DEPARTMENT WHERE CPROPERTY_ID = 'GSF03'; DELETE FROM GSM_DEPT_USER WHERE CPROPERTY_ID = 'GSF03'")
+        End Try
+        Assert.Empty(_Boxes)
+    End Sub
+
     ''' <summary>GSM00500 on FIN, whose users are admin and paUsers, and the users dock (GSM00510) that it feeds.</summary>
     Private Function OpenDock(ByRef poForm As R_FormBase, ParamArray paUsers As String()) As R_FormBase
         GSMAFrontFixture.Execute("DELETE FROM GSM_DEPT_USER WHERE CPROPERTY_ID = 'GSF01' AND CDEPT_CODE = 'FIN' AND CUSER_ID <> 'admin'" &
