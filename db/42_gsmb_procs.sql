@@ -1,7 +1,7 @@
 -- GSM-B family (GSM01000 numbering and approval setup, GSM01100 transaction codes, GSM01300 chart of accounts,
 -- GSB01010 synchronisation). Tables of GSM01000/GSM01100 are in 05_screens_schema.sql; RSP_GET_REFERENCE_NUMBER
 -- (25_shared_procs.sql) reads the format this file's procedure writes.
--- Chart of accounts of a company (GSB_COA of 38_lookup_procs.sql, types N normal and H header; GSM01300) with its
+-- Chart of accounts of a company (GSB_COA of 38_lookup_procs.sql, types 0 normal and 1 header; GSM01300) with its
 -- audit columns, its property assignment (GSM01302), and the data a property receives
 -- from a source property (GSB01010); 05_screens_schema.sql lacks them.
 ALTER TABLE GSB_COA ADD COLUMN IF NOT EXISTS CCREATE_BY VARCHAR(20), ADD COLUMN IF NOT EXISTS DCREATE_DATE DATETIME,

@@ -22,7 +22,7 @@ INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CCREATE_BY, DCREATE_DATE) VALUES
 INSERT INTO GSM_DEPT_USER (CPROPERTY_ID, CDEPT_CODE, CUSER_ID, CCREATE_BY, DCREATE_DATE) VALUES
   ('P001', 'ENG', 'appr1', 'admin', NOW()), ('P001', 'ENG', 'appr2', 'admin', NOW()), ('P001', 'FIN', 'appr2', 'admin', NOW());
 INSERT INTO GSB_CODE_INFO (CCLASS_ID, CLANG_ID, CCODE, CNAME, ISEQ) VALUES
-  ('_GSB_COA_TYPE', 'EN', 'N', 'Normal account', 1), ('_GSB_COA_TYPE', 'EN', 'H', 'Header account', 2),
+  ('_GSB_COA_TYPE', 'EN', '0', 'Normal account', 1), ('_GSB_COA_TYPE', 'EN', '1', 'Header account', 2),
   ('_GSB_BSIS', 'EN', 'B', 'Balance sheet', 1), ('_GSB_BSIS', 'EN', 'I', 'Income statement', 2),
   ('_GSB_DBCR', 'EN', 'D', 'Debit', 1), ('_GSB_DBCR', 'EN', 'C', 'Credit', 2),
   ('_GSB_DATA_CODE', 'EN', '0003', 'Chart of accounts', 1);

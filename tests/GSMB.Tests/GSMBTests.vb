@@ -135,30 +135,30 @@ Public Class GSMBTests
     <Fact>
     Public Sub ChartOfAccounts_AddEditDeleteImportAssign_RefusesDuplicateAndBadRows()
         Dim loCls As New GSM01300Back.GSM01300Cls()
-        Dim loAcc As New GSM01300Back.GSM01300DTO With {.cCompanyId = "ZTS", .cGlAccountTp = "N", .cGlAccountNo = "Z100", .cGlAccountName = "Petty cash", .cBsIs = "B", .cDbCr = "D", .cCreateBy = "ztest", .cUpdateBy = "ztest"}
+        Dim loAcc As New GSM01300Back.GSM01300DTO With {.cCompanyId = "ZTS", .cGlAccountTp = "0", .cGlAccountNo = "Z100", .cGlAccountName = "Petty cash", .cBsIs = "B", .cDbCr = "D", .cCreateBy = "ztest", .cUpdateBy = "ztest"}
         loCls.R_Save(loAcc, eCRUDMode.AddMode)
         Assert.Contains("already exists", Refused(Sub() loCls.R_Save(loAcc, eCRUDMode.AddMode)))
         loAcc.cGlAccountName = "Small cash"
         loCls.R_Save(loAcc, eCRUDMode.EditMode)
-        Assert.Equal("Small cash", loCls.getCoaList("ZTS", "N").Single().cGlAccountName)
+        Assert.Equal("Small cash", loCls.getCoaList("ZTS", "0").Single().cGlAccountName)
 
         Dim loKey = Batch("GSM01300Back.GSM01300Cls", New List(Of GSM01300BackCommon.GSM01300TemporaryDTO) From {
             New GSM01300BackCommon.GSM01300TemporaryDTO With {.CGLACCOUNT_NO = "Z200", .CGLACCOUNT_NAME = "Imported", .CBSIS = "I", .CDBCR = "C"},
             New GSM01300BackCommon.GSM01300TemporaryDTO With {.CGLACCOUNT_NO = "Z300", .CGLACCOUNT_NAME = "Bad", .CBSIS = "X", .CDBCR = "C"}},
-            "cGlAccountTp", "N", "dDate", "20240101", "CACTION", "IMPORT")
-        Assert.Equal({"Z100", "Z200"}, loCls.getCoaList("ZTS", "N").Select(Function(x) x.cGlAccountNo))
+            "cGlAccountTp", "0", "dDate", "20240101", "CACTION", "IMPORT")
+        Assert.Equal({"Z100", "Z200"}, loCls.getCoaList("ZTS", "0").Select(Function(x) x.cGlAccountNo))
         Assert.Contains("B or I", CStr(Scalar("SELECT CERROR_MESSAGE FROM GST_UPLOAD_ERROR_STATUS WHERE CKEY_GUID = '" & loKey.KEY_GUID & "'")))
 
         Batch("GSM01300Back.GSM01300Cls", New List(Of GSM01300BackCommon.GSM01302CommonDTO) From {New GSM01300BackCommon.GSM01302CommonDTO With {.cPropertyId = "P001"}},
-              "cCompanyId", "RCD", "cGlAccountNo", "Z100", "cGlAccountTp", "N", "cUserId", "ztest", "dCreateDate", "20240101")
+              "cCompanyId", "RCD", "cGlAccountNo", "Z100", "cGlAccountTp", "0", "cUserId", "ztest", "dCreateDate", "20240101")
         Assert.Equal({"P001"}, loCls.getPropertyList("RCD", "Z100", True).Select(Function(x) x.cPropertyId))
         Assert.DoesNotContain("P001", loCls.getPropertyList("RCD", "Z100", False).Select(Function(x) x.cPropertyId))
 
-        Dim loReport = loCls.getReport(New GSM01300Back.GSM01300DTO With {.cCompanyId = "RCD", .cGlAccountTp = "N", .cFrAcno = "1101", .cToAcno = "4101", .lCGlAccountBS = True, .nSortBy = 1, .lPrtAsgn = True})
+        Dim loReport = loCls.getReport(New GSM01300Back.GSM01300DTO With {.cCompanyId = "RCD", .cGlAccountTp = "0", .cFrAcno = "1101", .cToAcno = "4101", .lCGlAccountBS = True, .nSortBy = 1, .lPrtAsgn = True})
         Assert.Equal({"1101|P001", "1102|"}, loReport.Select(Function(x) x.CGLACCOUNT_NO & "|" & x.CPROPERTY_ID))
 
         loCls.R_Delete(loAcc)
-        Assert.Equal({"Z200"}, loCls.getCoaList("ZTS", "N").Select(Function(x) x.cGlAccountNo))
+        Assert.Equal({"Z200"}, loCls.getCoaList("ZTS", "0").Select(Function(x) x.cGlAccountNo))
     End Sub
 
     <Fact>

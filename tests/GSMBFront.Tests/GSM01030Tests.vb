@@ -155,11 +155,11 @@ Public Class GSM01030Tests
                                                                   "WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040' AND CCODE LIKE 'ZU%'"))
     End Sub
 
-    ''' <summary>GSM01300 on account type N, listed, with the pop-up of button pcButton answered by poAction.</summary>
+    ''' <summary>GSM01300 on account type 0, listed, with the pop-up of button pcButton answered by poAction.</summary>
     Private Sub InAccounts(pcButton As String, poType As Type, poAction As Action(Of Form), Optional poBefore As Action(Of R_FormBase) = Nothing)
         _Dialogs(poType) = poAction
         InProgram("GSM01300", Sub(loForm)
-                                  Ctl(Of Object)(loForm, "cmbAccountType").SelectedValue = "N"
+                                  Ctl(Of Object)(loForm, "cmbAccountType").SelectedValue = "0"
                                   Click(Ctl(Of Control)(loForm, "btnRefresh"))
                                   poBefore?.Invoke(loForm)
                                   Click(Ctl(Of Control)(loForm, pcButton))
@@ -177,13 +177,13 @@ Public Class GSM01030Tests
                        Assert.Equal(3, Ctl(Of R_RadGridView)(loDialog, "gvGSM01301").Rows.Count)
                        Batch(Ctl(Of Control)(loDialog, "btnProcess"), "3 - BS/IS must be B or I and Db/Cr D or C.")
                    End Sub)
-        Assert.Equal("9101 Imported cash N B D 9102 Imported sales N I C", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR) " &
+        Assert.Equal("9101 Imported cash 0 B D 9102 Imported sales 0 I C", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR) " &
                                                                                                 "ORDER BY CGLACCOUNT_NO SEPARATOR ' ') FROM GSB_COA WHERE CCOMPANY_ID = 'GBF' AND CGLACCOUNT_NO LIKE '91%'"))
     End Sub
 
     <Fact>
     Public Sub GSM01302_assigns_the_chosen_property_to_the_account()
-        GSMBFrontFixture.Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES ('GBF', '9201', 'Deposits', 'N', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
+        GSMBFrontFixture.Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES ('GBF', '9201', 'Deposits', '0', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
         InAccounts("btnProperty", GetType(GSM01300Front.GSM01302),
                    Sub(loDialog)
                        Assert.Equal("9201 Deposits", Ctl(Of Control)(loDialog, "txtAccountNo").Text & " " & Ctl(Of Control)(loDialog, "txtAccountName").Text)
@@ -205,8 +205,8 @@ Public Class GSM01030Tests
     <Fact>
     Public Sub GSM01303_prints_the_account_range_chosen_by_code_and_lookup_sorted_by_number_or_name()
         GSMBFrontFixture.Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES " &
-                                 "('GBF', '9301', 'Range start', 'N', 'B', 'D', 'admin', NOW(), 'admin', NOW()), ('GBF', '9302', 'Range end', 'N', 'I', 'C', 'admin', NOW(), 'admin', NOW()), " &
-                                 "('GBF', '9303', 'Beyond range', 'N', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
+                                 "('GBF', '9301', 'Range start', '0', 'B', 'D', 'admin', NOW(), 'admin', NOW()), ('GBF', '9302', 'Range end', '0', 'I', 'C', 'admin', NOW(), 'admin', NOW()), " &
+                                 "('GBF', '9303', 'Beyond range', '0', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
         Dim loReports As New List(Of String)
         _Dialogs(GetType(RHAPSODY_LookUp.LookUpForm)) = Sub(loLookUp)
                                                             Dim loReturn = loLookUp.Controls.OfType(Of R_ReturnLookUpAndFind)().Single()

@@ -181,26 +181,33 @@ Public Class GSMBFrontTests
     End Sub
 
     <Fact>
-    Public Sub GSM01300_lists_the_accounts_of_a_type_and_adds_one_inline()
+    Public Sub GSM01300_lists_the_accounts_of_a_type_and_adds_one_inline_a_normal_one_only_with_BS_IS_and_Db_Cr()
         GSMBFrontFixture.Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE)" &
-                                 " VALUES ('GBF', '9001', 'Petty cash', 'N', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
+                                 " VALUES ('GBF', '9001', 'Petty cash', '0', 'B', 'D', 'admin', NOW(), 'admin', NOW())")
+        Dim lcStored = "SELECT GROUP_CONCAT(CONCAT_WS(' ', CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR)) FROM GSB_COA WHERE CCOMPANY_ID = 'GBF' AND CGLACCOUNT_NO IN ('9002', '9003')"
+        Dim loBoxes As String() = Nothing
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("GSM01300")
-                Ctl(loForm, "cmbAccountType").SelectedValue = "N"
+                ' the first type of the list
+                Ctl(loForm, "cmbAccountType").SelectedIndex = 0
+                Assert.Equal("Normal account", CType(Ctl(loForm, "cmbAccountType"), Control).Text)
                 Click(loForm, "btnRefresh")
                 Dim loGrid = CType(Ctl(loForm, "gvCoa"), R_RadGridView)
                 Assert.Contains("9001", loGrid.Rows.Select(Function(r) CStr(r.Cells("_cGlAccountNo").Value)))
-                loGrid.AddNewRow()
-                Dim loRow = loGrid.CurrentRow
-                loRow.Cells("_cGlAccountNo").Value = "9002"
-                loRow.Cells("_cGlAccountName").Value = "Site cash"
-                loRow.Cells("_cBsIs").Value = "B"
-                loRow.Cells("_cDbCr").Value = "D"
-                loGrid.CurrentRow = loGrid.Rows(0)
-                Application.DoEvents()
+                For Each laRow In {({"9002", "Site cash", "B", "D"}), ({"9003", "Loose cash", "", ""})}
+                    loGrid.AddNewRow()
+                    Dim loRow = loGrid.CurrentRow
+                    loRow.Cells("_cGlAccountNo").Value = laRow(0)
+                    loRow.Cells("_cGlAccountName").Value = laRow(1)
+                    loRow.Cells("_cBsIs").Value = laRow(2)
+                    loRow.Cells("_cDbCr").Value = laRow(3)
+                    loGrid.CurrentRow = loGrid.Rows(0)
+                    Application.DoEvents()
+                Next
+                loBoxes = _Boxes.ToArray()
             End Using
         End Sub)
-        Assert.Empty(_Boxes)
-        Assert.Equal("Site cash N B D", GSMBFrontFixture.Scalar("SELECT CONCAT_WS(' ', CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR) FROM GSB_COA WHERE CCOMPANY_ID = 'GBF' AND CGLACCOUNT_NO = '9002'"))
+        Assert.Equal({"PS008 - BS/IS is required." & vbLf & "PS009 - Db/Cr is required."}, loBoxes)
+        Assert.Equal("9002 Site cash 0 B D", GSMBFrontFixture.Scalar(lcStored))
     End Sub
 End Class

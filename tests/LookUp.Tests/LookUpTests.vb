@@ -150,8 +150,8 @@ Public Class LookUpTests
         Assert.Equal("Closed Department", loGeneral.LookUpDepartmentMasterDesc(New GENERAL_PUB_DTO With {._cCompanyId = "RCD", ._cDeptCode = "OLD"}))
         Assert.Null(loGeneral.LookUpJournalGroupDesc(New GENERAL_PUB_DTO With {._cCompanyId = "RCD", ._cJrngrpType = "3", ._cJrngrpCode = "JG09"}))
         Dim loClient = R_ServiceClientWrapper.R_GetServiceClient(Of IRHAPSODY_PUB_Service, RHAPSODY_PUB_ServiceClient)(e_ServiceClientType.RegularService, "RHAPSODY_PUB_Service/RHAPSODY_PUB_Service.svc")
-        Assert.Null(loClient.getLookUpCOATableDesc(New GENERAL_PUB_DTO With {._cCompanyId = "RCD", ._cGlaccountTp = "N", ._cGlaccountNo = "1100"}))
-        Assert.Equal("Bank", loClient.getLookUpCOATableDesc(New GENERAL_PUB_DTO With {._cCompanyId = "RCD", ._cGlaccountTp = "N", ._cGlaccountNo = "1102"}))
+        Assert.Null(loClient.getLookUpCOATableDesc(New GENERAL_PUB_DTO With {._cCompanyId = "RCD", ._cGlaccountTp = "0", ._cGlaccountNo = "1100"}))
+        Assert.Equal("Bank", loClient.getLookUpCOATableDesc(New GENERAL_PUB_DTO With {._cCompanyId = "RCD", ._cGlaccountTp = "0", ._cGlaccountNo = "1102"}))
     End Sub
 
     <Fact>
