@@ -494,8 +494,8 @@ Partial Public Class GSM04300
             poTargetForm = New GSM05005Front.GSM05005
             With loGSM05005DTO
                 ._cTableName = "GSM_PRODUCT"
-                ._cCode = loGsm04300GridHeaderDTO.cProductId
-                ._cDescription = loGsm04300GridHeaderDTO.cProductName
+                ._cCodeFields = "CPRODUCT_ID"
+                ._cDescField = "CPRODUCT_NAME"
                 ' Code and description length limits for the translation window.
                 ._nCodeMaxLength = 8
                 ._nDescMaxLength = 60

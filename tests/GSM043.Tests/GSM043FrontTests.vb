@@ -326,12 +326,18 @@ Public Class GSM043004PrintTest
     End Sub
 
     <Fact>
-    Public Sub GSM043004_prints_the_product_list_and_the_translate_and_change_log_popups_get_their_parameters()
+    Public Sub GSM043004_prints_the_product_list_the_translate_popup_lists_the_products_and_the_change_log_gets_its_parameter()
         Dim lcViewer As String = Nothing
         Dim lcTable As String = Nothing
         _Dialogs(GetType(GSM04300Front.GSM043004)) = Sub(loDialog) Click(loDialog, "btnPrint")
         _Dialogs(GetType(Form)) = Sub(loViewer) lcViewer = loViewer.Text
-        _Dialogs(GetType(GSM05005Front.GSM05005)) = Sub(loDialog) lcTable = Member(Of String)(loDialog, "pcTableName")
+        Dim lcRows As String = Nothing
+        _Dialogs(GetType(GSM05005Front.GSM05005)) = Sub(loDialog)
+                                                        lcTable = Member(Of String)(loDialog, "pcTableName")
+                                                        Member(Of Control)(loDialog, "txtId").Text = "id"
+                                                        Click(loDialog, "btnRefresh")
+                                                        lcRows = String.Join(" ", Member(Of R_RadGridView)(loDialog, "gvGSM05005").Rows.Select(Function(r) r.Cells("_cCode").Value & "=" & r.Cells("_cDescription").Value))
+                                                    End Sub
         Dim llCalled As Boolean
         ' the change log opens in its call mode (its filter panel hidden) only when it gets its parameter
         _Dialogs(GetType(GSI00200Front.GSI00200)) = Sub(loDialog) llCalled = Not Member(Of Control)(loDialog, "Panel_1").Visible
@@ -342,6 +348,8 @@ Public Class GSM043004PrintTest
             SelectRow(loForm, 0)
             Click(loForm, "btnPopupTranslate")
             Assert.Equal("GSM_PRODUCT", lcTable)
+            Assert.Empty(_Boxes)
+            Assert.Contains("ZP1=Hammer ZP2=Wrench", lcRows)
             Click(loForm, "btnPopupChanges")
             Assert.True(llCalled)
         End Sub)
