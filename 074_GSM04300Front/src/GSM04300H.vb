@@ -327,7 +327,7 @@ Partial Public Class GSM04300
         Dim loData As GSM04300ConDTO
         Dim lcCodeUnit As GSM04300ComboBoxDTO
 
-        If Me.conHeader.R_Mode = e_Mode.NONE Or Me.conHeader.R_Mode = e_Mode.NONE Then
+        If Me.conHeader.R_Mode = e_Mode.NONE Or Me.conHeader.R_Mode = e_Mode.NORMAL Then
             loData = bsconHeader.Current
             Dim loListCombo As List(Of GSM04300ComboBoxDTO) = New List(Of GSM04300ComboBoxDTO)
 

@@ -70,6 +70,7 @@ Public Class R_Conductor
     Public Property R_DisableDataNotFound As Boolean
 
     Private _Mode As e_Mode = e_Mode.None
+    Private _AddShown As Boolean?
     Private _Saved As Object
     Friend ReadOnly _Controls As New List(Of Control)
     Friend ReadOnly _Children As New List(Of R_Conductor)
@@ -283,7 +284,12 @@ Public Class R_Conductor
                 End Select
             End If
         Next
-        RaiseEvent R_SetAdd(_Mode = e_Mode.Add)
+        ' R_SetAdd marks the start and end of an add: a screen prepares its new record there (GSM04300 clears its
+        ' purchase-unit list), which an edit or a refresh from a relative must not repeat.
+        If Not _AddShown.HasValue OrElse _AddShown.Value <> (_Mode = e_Mode.Add) Then
+            _AddShown = (_Mode = e_Mode.Add)
+            RaiseEvent R_SetAdd(_AddShown.Value)
+        End If
         RaiseEvent R_SetEdit(_Mode = e_Mode.Edit)
         ' Other controls follow this conductor's own rows: a child's stay usable while its parent adds or edits
         RaiseEvent R_SetOther(Not _Busy AndAlso Not _Children.Any(Function(c) c._Busy))

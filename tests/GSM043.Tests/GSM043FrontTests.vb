@@ -131,12 +131,14 @@ Public Class GSM04300RecordTest
             Assert.True(_Boxes.Count = 0, String.Join(" | ", _Boxes))
             Assert.Equal("Chisel G43 1", String.Join(" ", Stored("CPRODUCT_NAME", "ZP5"), Stored("CCREATED_COMPANY_ID", "ZP5"), Stored("IPURCHASE_UNIT", "ZP5")))
             Assert.Equal({"ZP1", "ZP2", "ZP5"}, Ids(loForm).OrderBy(Function(x) x))
+            ' after the save the list and its buttons are back, and the purchase unit keeps its list
+            Assert.True(Member(Of Control)(loForm, "gvHeader").Enabled AndAlso Member(Of Control)(loForm, "panelButton").Enabled)
+            Assert.Equal("PCS", Member(Of ComboBox)(loForm, "cmbPrchseUnit").Text)
 
             Click(loForm, "btnEdit")
             Type(loForm, "txtPrdctNameAlias", "Cold chisel")
-            Type(loForm, "txtUnit1", "PCS")
-            Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 0
             Click(loForm, "btnSave")
+            Assert.Empty(_Boxes)
             Assert.Equal("Cold chisel", Stored("CPRODUCT_NAME_ALIAS", "ZP5"))
 
             Click(loForm, "btnDelete")
