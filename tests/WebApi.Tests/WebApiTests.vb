@@ -20,12 +20,16 @@ Public Class WebApiTests
     End Function
 
     <Fact>
-    Public Sub Login_of_a_company_user_returns_a_token()
+    Public Sub Login_of_a_company_user_returns_a_token_of_the_login_settings_also_after_a_public_token()
+        Assert.Equal(200, PublicToken("TSTAPI", ApiFixture.CLIENT_SECRET).Item1)
         Dim loReply = _Api.Post("api/Login", New With {.CCOMPANY_ID = "RCD", .CUSER_ID = "admin", .CPASSWORD = "admin123"})
 
         Assert.Equal(200, loReply.Item1)
         Assert.Equal("Administrator", CStr(loReply.Item2("CUSER_NAME")))
-        Assert.Equal(3, CStr(loReply.Item2("CTOKEN")).Split("."c).Length)
+        ' the settings Global.asax registers for the login
+        Dim loPar As New R_WebAPIUtility.R_TokenValidatorParameter With {.SecretCode = "YOUR_SECRET_CODE", .TokenIssuer = "tokenissuer.example",
+            .TokenAudience = "mobile", .CoId = "RCD", .UserId = "admin", .TokenString = CStr(loReply.Item2("CTOKEN"))}
+        Assert.Equal("AdminRole", R_WebAPIUtility.R_ValidateToken(loPar).UserRole)
     End Sub
 
     <Fact>

@@ -46,7 +46,8 @@ Namespace Controllers
                     ' The parameters registered at application start are reused here. The public
                     ' secret, audience and issuer are set, and the customer and application IDs
                     ' returned by validation become CoId and UserId.
-                    Dim loTokenManParam As R_WebAPIUtility.R_TokenGeneratorParameter = HttpContext.Current.Application.Item(R_PublicTokenConstant.APPLICATION_TOKEN_PARAMETER_NAME)
+                    Dim loAppParam As R_WebAPIUtility.R_TokenGeneratorParameter = HttpContext.Current.Application.Item(R_PublicTokenConstant.APPLICATION_TOKEN_PARAMETER_NAME)
+                    Dim loTokenManParam As New R_WebAPIUtility.R_TokenGeneratorParameter With {.ExpiredMode = loAppParam.ExpiredMode, .ExpiredValue = loAppParam.ExpiredValue, .ExpiredToleranceValueInMinutes = loAppParam.ExpiredToleranceValueInMinutes}
                     loTokenManParam.SecretCode = R_PublicTokenConstant.PUBLIC_SECRET_CODE
                     loTokenManParam.TokenAudience = R_PublicTokenConstant.PUBLIC_TOKEN_AUDIENCE
                     loTokenManParam.TokenIssuer = R_PublicTokenConstant.PUBLIC_TOKEN_ISSUER
