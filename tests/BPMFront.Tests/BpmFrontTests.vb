@@ -282,46 +282,25 @@ Public Class BpmFrontTests
     End Sub
 
     <Fact>
-    Public Sub BPM00200_adds_a_tenant_with_its_units_and_uploads_its_document()
+    Public Sub BPM00200_lists_the_tenants_of_a_property_with_their_units_and_documents()
+        ' BPM00200 is browse-only (its designer hides the record, upload and view buttons): the rows come from the core system
+        HostFixture.Execute("INSERT INTO BPM_TENANT (CPROPERTY_ID, CTENANT_ID, CTENANT_NAME, CEMAIL_ADDRESS) VALUES ('TBM1', 'TBMT1', 'Tenant One', 'one@localhost');" &
+                            "INSERT INTO BPM_TENANT_PROPERTY (CPROPERTY_ID, CTENANT_ID, CSEQ_NO, CBUILDING_NAME, CUNIT_ID) VALUES ('TBM1', 'TBMT1', 1, 'A', 'U1'), ('TBM1', 'TBMT1', 2, 'A', 'U2');" &
+                            "INSERT INTO BPM_TENANT_DOCUMENT (CPROPERTY_ID, CTENANT_ID, CDOCUMENT_TYPE, OFILE_NAME) VALUES ('TBM1', 'TBMT1', 'KTP', 0x010203)")
         Dim loForm = Open("BPM00200")
         Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()
         Assert.Equal("TBM1", CStr(CType(Ctl("cmbProperty"), R_RadDropDownList).SelectedValue))
-        Click(Ctl("R_Add1"))
-        Ctl("txtTenantId2").Text = "TBMT1"
-        Written(Ctl("txtTenantId2"))
-        WithDialogs(DialogResult.OK, Sub() Click(Ctl("R_Save1")))
-        Assert.Contains("Tenant name is required.", _Boxes.Last())
-        For Each loField In {"txtTenantName2=Tenant One", "txtId2=3171", "txtnpwp2=0123", "txtaddress2=Jl. Satu", "txtphone12=021555", "txtemail2=one@localhost"}
-            Ctl(loField.Split("="c)(0)).Text = loField.Split("="c)(1)
-            Written(Ctl(loField.Split("="c)(0)))
-        Next
-        Dim loUnits = CType(Ctl("gvTenantDetails"), R_RadGridView)
-        For Each lcUnit In {"U1", "U2"}
-            Dim loRow = loUnits.AddNewRow()
-            loRow.Cells("_CBUILDING_NAME").Value = "A"
-            loRow.Cells("_CUNIT_ID").Value = lcUnit
-        Next
-        loUnits.EndEdit()
-        Click(Ctl("R_Save1"))
-        Assert.Equal("Tenant One", Stored("SELECT CTENANT_NAME FROM BPM_TENANT WHERE CPROPERTY_ID = 'TBM1' AND CTENANT_ID = 'TBMT1'"))
-        Assert.Equal("U1,U2", Stored("SELECT GROUP_CONCAT(CUNIT_ID ORDER BY CUNIT_ID) FROM BPM_TENANT_PROPERTY WHERE CTENANT_ID = 'TBMT1'"))
-
-        ' its document, through the upload pop-up
-        Dim lcFile As String = Path.Combine(Path.GetTempPath(), "TBMT1-ktp.pdf")
-        File.WriteAllBytes(lcFile, {1, 2, 3})
-        CType(Ctl("pvTenantProfile"), R_RadPageView).SelectedPage = CType(Ctl("pvTenantDocument"), Telerik.WinControls.UI.RadPageViewPage)
-        Assert.Equal("TBMT1", Ctl("txtTenantId3").Text)
-        WithDialogs(DialogResult.OK, Sub() Click(Ctl("btnPopUpUpload")),
-                    Sub(poPopUp)
-                        Dim loOfd = Field(Of OpenFileDialog)(poPopUp, "ofd")
-                        loOfd.FileName = lcFile
-                        GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loOfd, {New ComponentModel.CancelEventArgs()})
-                        poPopUp.Controls.Find("txtDocType", True).Single().Text = "KTP"
-                        Click(poPopUp.Controls.Find("btnSave", True).Single())
-                        poPopUp.Close()
-                    End Sub)
-        Assert.Equal("Upload Success", _Boxes.Last())
+        Click(Ctl("btnRefresh"))
+        Dim loList = CType(Ctl("gvTenantList"), R_RadGridView)
+        Assert.Equal({"TBMT1"}, loList.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CTENANT_ID").Value)))
+        ' its details page, then its documents page
+        Dim loPages = CType(Ctl("pvTenantProfile"), R_RadPageView)
+        loPages.SelectedPage = CType(Ctl("pvTenantDetails"), Telerik.WinControls.UI.RadPageViewPage)
+        Assert.Equal("Tenant One", Ctl("txtTenantName2").Text)
+        Assert.Equal({"U1", "U2"}, CType(Ctl("gvTenantDetails"), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CUNIT_ID").Value)))
+        loPages.SelectedPage = CType(Ctl("pvTenantDocument"), Telerik.WinControls.UI.RadPageViewPage)
         Assert.Equal({"KTP"}, CType(Ctl("gvTenantDoc"), R_RadGridView).Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CDOCUMENT_TYPE").Value)))
+        Assert.Empty(_Boxes)
         loForm.Close()
     End Sub
 
