@@ -54,6 +54,8 @@ Public Class ApiFixture
 
         Dim lcEndpointConfig = Path.Combine(Bin, "PushEndpoint.exe.config")
         PushFolder = Path.Combine(Bin, Setting(lcEndpointConfig, "PushEndpointFolder"))
+        ' notifications an earlier run saved would be counted again
+        If Directory.Exists(PushFolder) Then Directory.Delete(PushFolder, True)
         _Endpoint = Process.Start(New ProcessStartInfo("mono", "PushEndpoint.exe") With {
             .WorkingDirectory = Bin, .UseShellExecute = False, .RedirectStandardOutput = True})
         _Endpoint.StandardOutput.ReadLine()
