@@ -5,8 +5,8 @@ INSERT INTO GSB_GEOGRAPHY (CCODE, CPARENT_CODE, CNAME) VALUES
   ('ID', '', 'Indonesia'), ('DKI', 'ID', 'DKI Jakarta'), ('JBR', 'ID', 'Jawa Barat'),
   ('JKT', 'DKI', 'Jakarta'), ('BDG', 'JBR', 'Bandung'), ('BGR', 'JBR', 'Bogor');
 INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR) VALUES
-  ('RCD', '1101', 'Cash', 'N', 'B', 'D'), ('RCD', '1102', 'Bank', 'N', 'B', 'D'), ('RCD', '4101', 'Rental Income', 'N', 'I', 'C'),
-  ('RCD', '1100', 'Cash and Bank', 'H', 'B', 'D');
+  ('RCD', '1101', 'Cash', '0', 'B', 'D'), ('RCD', '1102', 'Bank', '0', 'B', 'D'), ('RCD', '4101', 'Rental Income', '0', 'I', 'C'),
+  ('RCD', '1100', 'Cash and Bank', '1', 'B', 'D');
 INSERT INTO GSM_PRODUCT (CCOMPANY_ID, CPRODUCT_ID, CPRODUCT_NAME) VALUES
   ('RCD', 'PRD001', 'Light Bulb'), ('RCD', 'PRD002', 'Air Filter'), ('RCD', 'PRD003', 'Door Lock');
 INSERT INTO GSM_JOURNAL_GROUP (CCOMPANY_ID, CJRNGRP_TYPE, CJRNGRP_CODE, CJRNGRP_NAME) VALUES
@@ -15,8 +15,12 @@ INSERT INTO GSM_CATEGORY (CCOMPANY_ID, CCATEGORY_ITEM, CCATEGORY_TYPE, CCATEGORY
   ('RCD', '21', 'C', 'ELC', 'Electrical', ''), ('RCD', '21', 'C', 'MEC', 'Mechanical', ''),
   ('RCD', '21', 'S', 'LMP', 'Lamps', 'ELC'), ('RCD', '21', 'S', 'CBL', 'Cables', 'ELC'), ('RCD', '21', 'S', 'FLT', 'Filters', 'MEC');
 INSERT INTO GSM_TAX (CCOMPANY_ID, CTAX_CODE, CTAX_NAME) VALUES ('RCD', 'VAT11', 'VAT 11%'), ('RCD', 'NOTAX', 'No Tax');
-INSERT INTO GSM_DEPARTMENT (CPROPERTY_ID, CDEPT_CODE, CDEPT_NAME, LACTIVE_FLAG) VALUES
-  ('P001', 'ENG', 'Engineering', 1), ('P001', 'FIN', 'Finance', 1), ('P001', 'OLD', 'Closed Department', 0);
+-- P001's departments under its root RCD (91_gsmb_seed.sql), complete as GSM00500 writes them.
+INSERT INTO GSM_DEPARTMENT (CPROPERTY_ID, CDEPT_CODE, CDEPT_NAME, CPARENT_DEPT, IDEPT_LEVEL, HLVL, CCENTER_CODE, LEVERYONE_FLAG,
+  LACTIVE_FLAG, CNON_ACTIVE_DATE, NNUMBER_OF_USE, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES
+  ('P001', 'ENG', 'Engineering', 'RCD', 1, 'RCD/ENG', '', 0, 1, '', 0, 'admin', NOW(), 'admin', NOW()),
+  ('P001', 'FIN', 'Finance', 'RCD', 1, 'RCD/FIN', '', 0, 1, '', 0, 'admin', NOW(), 'admin', NOW()),
+  ('P001', 'OLD', 'Closed Department', 'RCD', 1, 'RCD/OLD', '', 0, 0, '20240101', 0, 'admin', NOW(), 'admin', NOW());
 INSERT INTO ICM_REQUEST_MASTER (CCOMPANY_ID, CDEPT_CODE, CREQUEST_CODE, CREQUEST_DESCRIPTION) VALUES
   ('RCD', 'ENG', 'SR01', 'Engineering Store Request'), ('RCD', 'FIN', 'SR02', 'Finance Store Request');
 INSERT INTO PJM_REQUEST_MASTER (CCOMPANY_ID, CDEPT_CODE, CREQUEST_CODE, CREQUEST_DESCRIPTION) VALUES
