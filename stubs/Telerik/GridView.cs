@@ -452,11 +452,15 @@ namespace Telerik.WinControls.UI
             return row == null || col == null ? null : new GridViewCellEventArgs(row, col, ActiveEditor);
         }
 
-        /// <summary>Asks whether the current row may be left for another (RowValidating); false when that is refused.</summary>
+        /// <summary>
+        /// Asks whether the current row may be left for another (RowValidating, after the cell being edited is
+        /// committed, as a click on another row does); false when that is refused.
+        /// </summary>
         bool LeaveRow(GridViewRowInfo next)
         {
             var row = CurrentRow;
             if (row == null || row == next) return true;
+            if (Grid.IsCurrentCellInEditMode && !Grid.EndEdit()) return false;
             var args = new RowValidatingEventArgs(row);
             OnRowValidating(args);
             return !args.Cancel;
