@@ -2,8 +2,8 @@
 -- their units, the four transaction codes with their terms (110030: number typed by the user, approval
 -- by the approval setup, so approve/reject are off on the screen), the status names, the overtime
 -- purposes, and one draft request made by a tenant in the tenant apps.
-INSERT INTO BPM_PROPERTY (CCOMPANY_ID, CPROPERTY_ID, CPROPERTY_NAME, CADDRESS, CCITY, CPROPERTY_STATUS, CCREATE_BY, DCREATE_DATE) VALUES
-  ('RCD', 'TWR01', 'Harbour Tower', 'Jl. Pelabuhan 5', 'JKT', '08', 'admin', NOW());
+INSERT INTO BPM_PROPERTY (CCOMPANY_ID, CPROPERTY_ID, CPROPERTY_NAME, CADDRESS, CCITY, CPROPERTY_STATUS, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES
+  ('RCD', 'TWR01', 'Harbour Tower', 'Jl. Pelabuhan 5', 'JKT', '08', 'admin', NOW(), 'admin', NOW());
 INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID, LTIME_LIMITATION, CSTART_DATE, CEND_DATE, CCREATE_BY, DCREATE_DATE) VALUES
   ('RCD', 'TWR01', 'admin', 0, '', '', 'admin', NOW());
 INSERT INTO BPM_TENANT (CPROPERTY_ID, CTENANT_ID, CTENANT_NAME, CPHONE_NO1, CEMAIL_ADDRESS, CCREATE_BY, DCREATE_DATE) VALUES

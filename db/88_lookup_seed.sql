@@ -4,9 +4,10 @@
 INSERT INTO GSB_GEOGRAPHY (CCODE, CPARENT_CODE, CNAME) VALUES
   ('ID', '', 'Indonesia'), ('DKI', 'ID', 'DKI Jakarta'), ('JBR', 'ID', 'Jawa Barat'),
   ('JKT', 'DKI', 'Jakarta'), ('BDG', 'JBR', 'Bandung'), ('BGR', 'JBR', 'Bogor');
-INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR) VALUES
-  ('RCD', '1101', 'Cash', '0', 'B', 'D'), ('RCD', '1102', 'Bank', '0', 'B', 'D'), ('RCD', '4101', 'Rental Income', '0', 'I', 'C'),
-  ('RCD', '1100', 'Cash and Bank', '1', 'B', 'D');
+-- The accounts complete as GSM01300 writes them: its list reads the creator and both dates.
+INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES
+  ('RCD', '1101', 'Cash', '0', 'B', 'D', 'admin', NOW(), 'admin', NOW()), ('RCD', '1102', 'Bank', '0', 'B', 'D', 'admin', NOW(), 'admin', NOW()),
+  ('RCD', '4101', 'Rental Income', '0', 'I', 'C', 'admin', NOW(), 'admin', NOW()), ('RCD', '1100', 'Cash and Bank', '1', 'B', 'D', 'admin', NOW(), 'admin', NOW());
 INSERT INTO GSM_PRODUCT (CCOMPANY_ID, CPRODUCT_ID, CPRODUCT_NAME) VALUES
   ('RCD', 'PRD001', 'Light Bulb'), ('RCD', 'PRD002', 'Air Filter'), ('RCD', 'PRD003', 'Door Lock');
 INSERT INTO GSM_JOURNAL_GROUP (CCOMPANY_ID, CJRNGRP_TYPE, CJRNGRP_CODE, CJRNGRP_NAME) VALUES

@@ -45,6 +45,8 @@ Public Class BPM00500CLS
             ' FirstOrDefault yields Nothing when no row matches, so callers must handle a Nothing
             ' result.
             loRtn = loDb.SqlExecObjectQuery(Of BPM00500DTO)(lcQuery, loConn, False).FirstOrDefault()
+            ' The grid's option column reads CAPPROVAL_OPTION, as the list fills it from IAPPROVAL_OPTION.
+            If loRtn IsNot Nothing Then loRtn.CAPPROVAL_OPTION = loRtn.IAPPROVAL_OPTION
         Catch ex As Exception
             loEx.Add(ex)
         Finally

@@ -29,8 +29,8 @@ Public Class U_GlobalVar
     End Function
 End Class
 
-''' <summary>The client's paths, from its configuration file.</summary>
+''' <summary>The client's paths, from its configuration file; the report folder, like R_GlobalVar.TemporaryPath, is in the program's folder.</summary>
 Public Class U_GlobalVarDTO
-    Public Property cReportFilePath As String = If(ConfigurationManager.AppSettings("ReportFilePath"), "")
+    Public Property cReportFilePath As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, If(ConfigurationManager.AppSettings("ReportFilePath"), ""))
     Public Property cCompanyLogoFilePath As String = If(ConfigurationManager.AppSettings("CompanyLogoFilePath"), "")
 End Class

@@ -1,7 +1,8 @@
 // Stand-in for SQL Server over MariaDB: rewrites the T-SQL forms that the project's statements use
 // into MariaDB statements. Rule-based, token by token; forms the code does not use are left as they are.
 // Conventions that db/ follows (see db/load.sh):
-//  - #name temp tables keep their name, quoted: `#name`. SELECT .. INTO #t becomes CREATE TEMPORARY TABLE .. AS SELECT.
+//  - #name temp tables keep their name, quoted: `#name`. SELECT .. INTO #t becomes CREATE TEMPORARY TABLE .. AS SELECT;
+//    CREATE TABLE #t (..) becomes CREATE TEMPORARY TABLE `#t` (..).
 //  - DECLARE @v <type> [= e] becomes SET @v = e (a session variable); EXEC p a, @v OUTPUT becomes CALL p(a, @v).
 //  - DECLARE @v <user table type RDT_X> becomes the temporary table `#RDT_X` made LIKE the plain table RDT_X;
 //    an EXEC argument @v is passed as the string '#RDT_X', and the procedure reads `#RDT_X`.
@@ -263,6 +264,7 @@ namespace SqlServerStandIn
                 for (int j = 0; j < s.Count; j++)
                     if (s[j].K == 'v' && tvars.TryGetValue(s[j].S, out var tt)) s[j] = new T('t', tt);
                 if (head == "DELETE" && s.Count > 1 && !s[1].Is("FROM")) s.Insert(1, new T('w', "FROM"));
+                if (head == "CREATE" && s.Count > 2 && s[1].Is("TABLE") && s[2].K == 't') s.Insert(1, new T('w', "TEMPORARY"));
                 if (head == "SELECT")
                     for (int d = 0, j = 0; j + 1 < s.Count; j++)
                     {

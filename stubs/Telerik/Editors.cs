@@ -143,9 +143,18 @@ namespace Telerik.WinControls.UI
         public virtual void EndInit() { }
     }
 
+    /// <summary>
+    /// Number box with arrows. A value outside Minimum..Maximum takes the nearest bound. A click on the arrows takes
+    /// the focus and a typed number is taken on leaving the box as well (Mono takes it on Enter or a click
+    /// elsewhere, not on Tab), so the binding writes the stepped or typed value when the box is left.
+    /// </summary>
     public class RadSpinEditor : NumericUpDown
     {
         public RootRadElement RootElement { get; } = new RootRadElement();
+        public new decimal Value { get => base.Value; set => base.Value = Math.Max(Minimum, Math.Min(Maximum, value)); }
+        protected override void OnValidating(CancelEventArgs e) { ValidateEditText(); base.OnValidating(e); }
+        public override void UpButton() { if (!ContainsFocus) Focus(); base.UpButton(); }
+        public override void DownButton() { if (!ContainsFocus) Focus(); base.DownButton(); }
     }
 
     /// <summary>
@@ -336,8 +345,24 @@ namespace Telerik.WinControls.UI
         /// </summary>
         protected override void OnSelectedValueChanged(EventArgs e)
         {
+            if (restoring) return;
             try { base.OnSelectedValueChanged(e); }
             catch (ArgumentException) when (SelectedValue == null) { }
+        }
+        bool restoring;
+        /// <summary>
+        /// Mono's ComboBox empties its selection without an event whenever its list is reset (a BindingSource given
+        /// a new list resets it twice) and takes it up again only for a one-item list. A selection is kept, as under
+        /// .NET, at the list's position: silently where that is the index selected before, as a change where not.
+        /// </summary>
+        protected override void SetItemsCore(IList value)
+        {
+            int before = SelectedIndex;
+            base.SetItemsCore(value);
+            if (before == -1 || DataManager == null || SelectedIndex != -1 || DataManager.Position < 0 || DataManager.Position >= Items.Count) return;
+            restoring = DataManager.Position == before;
+            try { SelectedIndex = DataManager.Position; }
+            finally { restoring = false; }
         }
         /// <summary>Null empties the selection (a ComboBox would refuse it while it has a list).</summary>
         public new object SelectedValue { get => base.SelectedValue; set { if (value == null) SelectedIndex = -1; else base.SelectedValue = value; } }
@@ -348,6 +373,7 @@ namespace Telerik.WinControls.UI
         public new event EventHandler<PositionChangedEventArgs> SelectedIndexChanged;
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
+            if (restoring) return;
             base.OnSelectedIndexChanged(e);
             SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs(SelectedIndex));
         }

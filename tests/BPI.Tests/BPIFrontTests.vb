@@ -230,7 +230,14 @@ Public Class BPIFrontTests
                     ._CREFERENCE_NO = "QW-1", ._CTRANSACTION_CODE = "110010", ._CTENANT_ID = "Q001"}})
                 loForm.GetType().GetMethod("btnPrint_R_GetData", leFlags).Invoke(loForm, laData)
                 loForm.GetType().GetMethod("btnPrint_R_GetSubReportData", leFlags).Invoke(loForm, laItems)
-                Click(loForm, "btnEmail")
+                ' the report is found in the program's folder also when the program was started from another one
+                Dim lcFolder As String = Directory.GetCurrentDirectory()
+                Directory.SetCurrentDirectory(Path.GetTempPath())
+                Try
+                    Click(loForm, "btnEmail")
+                Finally
+                    Directory.SetCurrentDirectory(lcFolder)
+                End Try
                 loForm.Close()
             End Using
         End Sub)

@@ -328,6 +328,8 @@ Public Class BpmFrontTests
         loGv.CurrentRow = loGv.Rows(1)
         Assert.Empty(_Boxes)
         Assert.Equal("2", Stored("SELECT IAPPROVAL_OPTION FROM GSM_ACTIVITY_APPROVAL WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00100'"))
+        ' the saved record the server returns keeps the choice in its cell
+        Assert.Equal("All Approvers", loGv.GridControl.Rows(0).Cells("_CAPPROVAL_OPTION").FormattedValue)
         Assert.Equal("One Approver", loGv.GridControl.Rows(1).Cells("_CAPPROVAL_OPTION").FormattedValue)
         Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSM_ACTIVITY_APPROVAL'"))
 

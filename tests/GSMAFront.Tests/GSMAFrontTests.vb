@@ -198,7 +198,7 @@ Public Class GSMAFrontTests
     End Sub
 
     <Fact>
-    Public Sub GSM00500_shows_the_seeded_department_tree_of_RCDs_first_property()
+    Public Sub GSM00500_opens_on_the_first_of_two_properties_and_shows_the_seeded_department_tree_of_RCDs_first_property()
         ' P001's departments as db/ seeds them, on a property of this test's company
         GSMAFrontFixture.Execute("INSERT INTO BPM_PROPERTY (CPROPERTY_ID, CCOMPANY_ID, CPROPERTY_NAME, CPROPERTY_STATUS) VALUES ('GSF03', 'GSF', 'Copy of P001', '08');" &
                                  "INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID) VALUES ('GSF', 'GSF03', 'admin');" &
@@ -208,9 +208,15 @@ Public Class GSMAFrontTests
         Try
             WithBoxes(DialogResult.OK, Sub()
                 Using loForm = Open("GSM00500")
-                    CType(Ctl(loForm, "cmbProperty"), Telerik.WinControls.UI.RadDropDownList).SelectedValue = "GSF03"
-                    Application.DoEvents()
+                    ' the first property stays chosen as the screen opens, and its departments are read with it
+                    Dim loProperty = CType(Ctl(loForm, "cmbProperty"), Telerik.WinControls.UI.RadDropDownList)
+                    Assert.Equal("Green Tower", loProperty.Text)
                     Dim loTree = CType(Ctl(loForm, "trvDepartment"), Telerik.WinControls.UI.RadTreeView)
+                    loTree.SelectedNode = loTree.Find("[1] FIN - Finance")
+                    Application.DoEvents()
+                    Assert.Equal("Finance", CType(Ctl(loForm, "txtDeptName"), Control).Text)
+                    loProperty.SelectedValue = "GSF03"
+                    Application.DoEvents()
                     Assert.Equal({"[0] RCD - All departments", "[1] ENG - Engineering", "[1] FIN - Finance"}, Nodes(loTree))
                     loTree.SelectedNode = loTree.Find("[0] RCD - All departments")
                     Application.DoEvents()

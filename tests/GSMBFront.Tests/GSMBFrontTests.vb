@@ -172,6 +172,7 @@ Public Class GSMBFrontTests
 
     <Fact>
     Public Sub GSM01000_draws_the_example_number_for_a_length_typed_into_its_spin_editor()
+        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET INUMBER_LENGTH = 0 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'")
         WithBoxes(DialogResult.OK, Sub()
             Using loForm = Open("GSM01000")
                 Dim loGrid = CType(Ctl(loForm, "gvTransCode"), R_RadGridView)
@@ -191,6 +192,8 @@ Public Class GSMBFrontTests
                     loLabel.DrawToBitmap(loPicture, New Drawing.Rectangle(Drawing.Point.Empty, loLabel.Size))
                     Assert.True(Enumerable.Range(0, loPicture.Width * loPicture.Height).Select(Function(i) loPicture.GetPixel(i Mod loPicture.Width, i \ loPicture.Width).ToArgb()).Distinct().Count() > 1)
                 End Using
+                ' Cancel brings back the stored record, whose length of 0 is below the edit's least of 2
+                Click(loForm, "btnCancel")
             End Using
         End Sub)
         Assert.Empty(_Boxes)

@@ -271,12 +271,15 @@ Public Class ScreenTests
                           Using loForm = Open(New SAM01400Front.GST0210, Nothing)
                               Assert.Contains("SCT", Find(Of R_RadDropDownList)(loForm, "rrddlCompany").Items.Cast(Of Object).Select(Function(x) CStr(x._CCOMPANY_ID)))
                               Click(loForm, "R_Edit1")
-                              Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength").Value = 12
-                              Bind(Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength"))
+                              ' the length typed and the box left, the history count stepped with its arrow, then Save clicked
+                              TypeKeys(Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength"), "12")
+                              Find(Of R_RadCheckBox)(loForm, "rrcbEnforcePasswordHistoryFor").Focus()
                               Find(Of R_RadCheckBox)(loForm, "rrcbEnforcePasswordHistoryFor").Checked = True
                               Bind(Find(Of R_RadCheckBox)(loForm, "rrcbEnforcePasswordHistoryFor"))
-                              Find(Of R_RadSpinEditor)(loForm, "rrseEnforcePasswordHistoryFor").Value = 3
+                              Find(Of R_RadSpinEditor)(loForm, "rrseEnforcePasswordHistoryFor").Value = 2
                               Bind(Find(Of R_RadSpinEditor)(loForm, "rrseEnforcePasswordHistoryFor"))
+                              Find(Of R_RadSpinEditor)(loForm, "rrseEnforcePasswordHistoryFor").UpButton()
+                              Find(Of Control)(loForm, "R_Save1").Focus()
                               Click(loForm, "R_Save1")
                           End Using
                           Assert.Equal("12 1 3", SAMCFixture.Scalar("SELECT CONCAT(IMINIMUM_PASSWORD_LENGTH, ' ', LENFORCE_PASSWORD_HISTORY, ' ', IENFORCE_PASSWORD_HISTORY) FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'"))

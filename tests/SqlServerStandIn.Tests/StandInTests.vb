@@ -318,6 +318,27 @@ Public Class StandInTests
         End Using
     End Sub
 
+    ' GSM00500Cls.vb batch: CREATE TABLE #RAW_DATA is the session's own table; each upload's connection makes it anew.
+    <Fact>
+    Public Sub CreateTableOfTempName()
+        Dim lcQuery = " CREATE TABLE #RAW_DATA ( " & _
+                    "    SequenceNo             INT, " & _
+                    "    ParentDepartment       VARCHAR(8), " & _
+                    "    DepartmentLevel        INT, " & _
+                    "    DepartmentCode         VARCHAR(8), " & _
+                    "    DepartmentName         NVARCHAR(50), " & _
+                    "    IsAvailableForEveryone BIT, " & _
+                    "    IsActive               BIT, " & _
+                    "    InactiveDate           VARCHAR(8) )"
+        For Each lcCode In {"D1", "D2"}
+            Using loConn = Open()
+                Exec(loConn, lcQuery)
+                Exec(loConn, "INSERT INTO #RAW_DATA (SequenceNo, DepartmentCode) VALUES (1, '" & lcCode & "')")
+                Assert.Equal(lcCode, Table(loConn, "SELECT DepartmentCode FROM #RAW_DATA").Rows.Cast(Of DataRow).Single()(0))
+            End Using
+        Next
+    End Sub
+
     ' R_TokenContextInspector.vb: getdate() in an INSERT, then "JUMLAH=(count(..))".
     <Fact>
     Public Sub GetDateAndCountAlias()
