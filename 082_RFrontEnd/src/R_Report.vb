@@ -101,6 +101,12 @@ Public Class R_CrystalOptionButton
 
     Private WithEvents _Cls As CrystalClass
 
+    ''' <summary>A print button the designer gives no text shows its R_Text caption ("Print").</summary>
+    Protected Overrides Sub OnCreateControl()
+        MyBase.OnCreateControl()
+        If String.IsNullOrEmpty(Text) Then R_Text = _Text
+    End Sub
+
     Protected Overrides Sub OnClick(e As EventArgs)
         MyBase.OnClick(e)
         _Cls = New CrystalClass With {.R_ReportTitle = R_ReportTitle, ._NoDataMessage = R_NoDataMessage, ._ShowWithNoData = R_ShowMainReportWithNoData}

@@ -41,6 +41,7 @@ namespace Telerik.WinControls.UI
         /// </summary>
         public RadLabel()
         {
+            AutoSize = true;
             if (typeof(Label).GetField("string_format", BindingFlags.NonPublic | BindingFlags.Instance)?.GetValue(this) is StringFormat format)
                 format.FormatFlags &= ~StringFormatFlags.LineLimit;
         }
@@ -59,6 +60,8 @@ namespace Telerik.WinControls.UI
 
     public class RadCheckBox : CheckBox, ISupportInitialize
     {
+        /// <summary>Sized to its text unless the designer says AutoSize = False, as the real control (and RadLabel, RadRadioButton).</summary>
+        public RadCheckBox() { AutoSize = true; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public ToggleState ToggleState { get => Toggle.From(CheckState); set => CheckState = Toggle.To(value); }
         public bool IsChecked { get => Checked; set => Checked = value; }
@@ -81,6 +84,7 @@ namespace Telerik.WinControls.UI
 
     public class RadRadioButton : RadioButton, ISupportInitialize
     {
+        public RadRadioButton() { AutoSize = true; }
         public RootRadElement RootElement { get; } = new RootRadElement();
         public ToggleState ToggleState { get => Checked ? ToggleState.On : ToggleState.Off; set => Checked = value == ToggleState.On; }
         public CheckState CheckState { get => Checked ? CheckState.Checked : CheckState.Unchecked; set => Checked = value == CheckState.Checked; }

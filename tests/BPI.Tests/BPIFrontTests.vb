@@ -203,6 +203,7 @@ Public Class BPIFrontTests
         WithDialogs(DialogResult.OK, Sub()
             Using loForm = Open("BPR00100")
                 Assert.Equal("BPQ01", Ctl(loForm, "cmbProperty").SelectedValue)
+                Assert.Equal("Print", Ctl(loForm, "btnPrint").Text)
                 Ctl(loForm, "dtpFrom").Value = New Date(2024, 1, 1)
                 Ctl(loForm, "dtpTo").Value = New Date(2024, 1, 31)
                 ' summary mode, as the screen opens: its e-form and status filters are off and unticked

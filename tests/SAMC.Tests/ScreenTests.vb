@@ -270,6 +270,9 @@ Public Class ScreenTests
             WithBoxes(Sub()
                           Using loForm = Open(New SAM01400Front.GST0210, Nothing)
                               Assert.Contains("SCT", Find(Of R_RadDropDownList)(loForm, "rrddlCompany").Items.Cast(Of Object).Select(Function(x) CStr(x._CCOMPANY_ID)))
+                              ' a tick's text is shown whole
+                              Dim loTick = Find(Of R_RadCheckBox)(loForm, "rrcbUppercase")
+                              Assert.True(loTick.Width >= TextRenderer.MeasureText(loTick.Text, loTick.Font).Width + SystemInformation.MenuCheckSize.Width, loTick.Text)
                               Click(loForm, "R_Edit1")
                               ' the length typed and the box left, the history count stepped with its arrow, then Save clicked
                               TypeKeys(Find(Of R_RadSpinEditor)(loForm, "rrseMinimumPasswordLength"), "12")
