@@ -20,7 +20,8 @@ rm -rf bin/TestResults; mkdir -p bin/TestResults
 for t in bin/*.Tests.dll; do
   [ -e "$t" ] || continue
   x="bin/TestResults/$(basename "$t" .dll).xml"
-  mono "$RUNNER" "$t" -noshadow -xml "$x" || true
+  # an assembly that hangs counts as failed, so that the run ends
+  timeout -k 10 1200 mono "$RUNNER" "$t" -noshadow -xml "$x" || true
   [ -s "$x" ] || echo '<assemblies><assembly failed="1"/></assemblies>' > "$x"
 done
 python3 - <<'PY'

@@ -26,7 +26,16 @@ namespace WebApiHost
             var config = new HttpSelfHostConfiguration(baseAddress);
             config.MessageHandlers.Add(new HttpContextHandler());
             DigitalPulseAPI.WebApiConfig.Register(config);
-            new HttpSelfHostServer(config).OpenAsync().Wait();
+            try
+            {
+                new HttpSelfHostServer(config).OpenAsync().Wait();
+            }
+            // Mono's channel listener may end the first accept before it hands back its IAsyncResult, and
+            // then hands back none: the self-host's open fails, while the accept goes on through its
+            // callback and the server serves.
+            catch (AggregateException ex) when (ex.InnerException is NullReferenceException)
+            {
+            }
             Console.WriteLine("Web API at " + baseAddress);
             Thread.Sleep(Timeout.Infinite);
             return 0;
