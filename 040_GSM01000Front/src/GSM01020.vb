@@ -742,6 +742,7 @@ Public Class GSM01020
                                 ' and allows at most 20. User and replacement state are reset
                                 ' because they belonged to the previous department choice.
                                 ._iSequence = lcClient.getMaxSeq(loResult)
+                                ._cDeptCode = cmbDeptCode.SelectedValue
                                 ._cUserId = ""
                                 ._cUserName = ""
                                 ._CPROPERTY_ID = GCPROPERTY_ID

@@ -464,7 +464,7 @@ Partial Public Class BPT00200
                 ElseIf peMode = R_Conductor.e_Mode.ADD Then
                     ' Entering add clears the detail rows, as in BPT00100; a record's rows are loaded
                     ' in EndEdit.
-                    bsGridDetail.Clear()
+                    bsGridDetail.DataSource = New List(Of BPT00200ServiceRef.BPT00200CommonDTO)
                     gvDetail.ReadOnly = False
                 ElseIf peMode = R_Conductor.e_Mode.EDIT Then
                     gvDetail.ReadOnly = False

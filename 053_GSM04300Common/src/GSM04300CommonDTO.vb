@@ -1,9 +1,10 @@
 ''' <summary>
-''' Unit combo row of GSM04300: the unit box position and its text.
+''' Unit combo row of GSM04300: the unit box position and its text. The position is a Byte, as the
+''' record's iPurchaseUnit that the combo's SelectedValue is bound to, so that a bound value finds its row.
 ''' </summary>
 <Serializable()>
 Public Class GSM04300ComboBoxDTO
-    Public Property iCode As Integer
+    Public Property iCode As Byte
     Public Property cDescription As String
 End Class
 

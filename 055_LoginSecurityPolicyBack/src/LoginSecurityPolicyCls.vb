@@ -91,8 +91,8 @@ Public Class LoginSecurityPolicyCls
     Private Shared Function _Expired(poPolicy As R_SecurityPolicyDTO, poUser As DataRow) As Boolean
         Dim ldDue As Date
 
-        If Not poPolicy.lMaximumPasswordAge Then Return False
         If IsDBNull(poUser("DLAST_UPDATE_PSWD")) Then Return True
+        If Not poPolicy.lMaximumPasswordAge Then Return False
         If poPolicy.cMaximumPasswordAgeOption = "days" Then
             Return poPolicy.nMaximumPasswordAgeDays > 0 AndAlso CDate(poUser("DLAST_UPDATE_PSWD")).AddDays(poPolicy.nMaximumPasswordAgeDays) <= Now
         End If

@@ -355,7 +355,7 @@ Partial Public Class BPT00100
                     gvDetail.ReadOnly = True
                     gvDetail.R_RefreshGrid(loTmp)
                 ElseIf peMode = R_Conductor.e_Mode.Add Then
-                    bsGridDetail.Clear()
+                    bsGridDetail.DataSource = New List(Of BPT00100ServiceRef.BPT00100CommonDTO)
                     gvDetail.ReadOnly = False
                 ElseIf peMode = R_Conductor.e_Mode.Edit Then
                     gvDetail.ReadOnly = False

@@ -335,6 +335,8 @@ Partial Public Class GSM04300
             bsComboBox.Clear()
 
             If bsconHeader.Count > 0 Then
+                ' Read before the new list is bound: binding it selects the first unit and writes it back.
+                Dim liPurchaseUnit As Byte = loData.iPurchaseUnit
                 If Not String.IsNullOrWhiteSpace(loData.CUNIT1) Then
                     lcCodeUnit = New GSM04300ComboBoxDTO()
                     ' Each code matches the unit slot, and blank units are skipped. So units 1 and
@@ -364,6 +366,7 @@ Partial Public Class GSM04300
                 bsComboBox.DataSource = loListCombo
 
                 cmbPrchseUnit.DataSource = loListCombo
+                cmbPrchseUnit.SelectedValue = liPurchaseUnit
             End If
 
             gvHeader.Enabled = True

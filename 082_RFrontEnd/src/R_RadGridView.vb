@@ -254,6 +254,8 @@ Public Class R_RadGridView
             e.Cancel = e.RowIndex <> _EditRow
             Exit Sub
         End If
+        ' a tick in a selection column is taken at once, without editing (and locking) its row
+        If TypeOf e.Column Is R_GridViewCheckBoxSelectColumn Then Exit Sub
         Dim llAllow As Boolean = True
         Dim loEntity As Object = e.Row.DataBoundItem
         _Try(Sub()

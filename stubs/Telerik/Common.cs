@@ -3,6 +3,7 @@
 using System;
 using System.Collections.ObjectModel;
 using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Telerik.WinControls
@@ -40,7 +41,10 @@ namespace Telerik.WinControls
 
     public enum RadMessageIcon { None, Info, Question, Exclamation, Error }
 
-    /// <summary>Message box; shows the standard Windows Forms message box.</summary>
+    /// <summary>
+    /// Message box; shows the standard Windows Forms message box, owned by the window that has the keyboard
+    /// (the active form when none is given), which gets the keyboard back once the box closes.
+    /// </summary>
     public static class RadMessageBox
     {
         public static DialogResult Show(string text) => Show(null, text, "", MessageBoxButtons.OK, RadMessageIcon.None);
@@ -51,7 +55,16 @@ namespace Telerik.WinControls
         {
             var boxIcon = icon == RadMessageIcon.Info ? MessageBoxIcon.Information : icon == RadMessageIcon.Question ? MessageBoxIcon.Question
                 : icon == RadMessageIcon.Exclamation ? MessageBoxIcon.Exclamation : icon == RadMessageIcon.Error ? MessageBoxIcon.Error : MessageBoxIcon.None;
-            return owner == null ? MessageBox.Show(text, caption ?? "", buttons, boxIcon) : MessageBox.Show(owner, text, caption ?? "", buttons, boxIcon);
+            Control focused = null;
+            foreach (Form form in Application.OpenForms) if (form.ContainsFocus) { focused = form; break; }
+            while (focused != null && !focused.Focused) focused = focused.Controls.Cast<Control>().FirstOrDefault(c => c.ContainsFocus);
+            owner = owner ?? focused?.TopLevelControl ?? Form.ActiveForm;
+            var result = owner == null ? MessageBox.Show(text, caption ?? "", buttons, boxIcon) : MessageBox.Show(owner, text, caption ?? "", buttons, boxIcon);
+            // the keyboard went with the box (no window manager gives it back): the control that had it takes it back,
+            // or, when that went while the box was up, the nearest one around it
+            if (!Application.OpenForms.Cast<Form>().Any(f => f.ContainsFocus))
+                for (var c = focused; c != null; c = c.Parent) if (!c.IsDisposed && c.CanFocus) { c.Focus(); break; }
+            return result;
         }
     }
 }

@@ -199,8 +199,10 @@ namespace Telerik.WinControls.UI
         {
             GridViewComboBoxColumn Column => OwningColumn?.Tag as GridViewComboBoxColumn;
             List<object> Choices => Column?.DataSource == null ? new List<object>() : ((IEnumerable)ListBindingHelper.GetList(Column.DataSource)).Cast<object>().ToList();
+            /// <summary>The member the cell holds: the ValueMember, or with none the DisplayMember, as a bound list control takes.</summary>
+            string ValueMember => string.IsNullOrEmpty(Column.ValueMember) ? Column.DisplayMember : Column.ValueMember;
             object ChoiceOf(object value) =>
-                value == null || value is DBNull ? null : Choices.FirstOrDefault(i => Convert.ToString(Member(i, Column.ValueMember), CultureInfo.InvariantCulture) == Convert.ToString(value, CultureInfo.InvariantCulture));
+                value == null || value is DBNull ? null : Choices.FirstOrDefault(i => Convert.ToString(Member(i, ValueMember), CultureInfo.InvariantCulture) == Convert.ToString(value, CultureInfo.InvariantCulture));
 
             protected override object GetFormattedValue(object value, int rowIndex, ref DataGridViewCellStyle cellStyle, TypeConverter valueTypeConverter, TypeConverter formattedValueTypeConverter, DataGridViewDataErrorContexts context)
             {
@@ -213,7 +215,7 @@ namespace Telerik.WinControls.UI
                 var choice = Choices.FirstOrDefault(i => Convert.ToString(Member(i, Column.DisplayMember), CultureInfo.CurrentCulture) == formattedValue as string);
                 if (choice == null) return base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
                 var type = FieldType(this);
-                return type == null ? Member(choice, Column.ValueMember) : RadGridView.ChangeType(Member(choice, Column.ValueMember), type);
+                return type == null ? Member(choice, ValueMember) : RadGridView.ChangeType(Member(choice, ValueMember), type);
             }
 
             /// <summary>The editor opens on the cell's own item.</summary>

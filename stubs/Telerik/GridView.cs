@@ -474,18 +474,29 @@ namespace Telerik.WinControls.UI
             {
                 if (r == null) { Grid.CurrentCell = null; return; }
                 var c = column?.GridColumn;
-                if (c == null || !c.Visible) c = Grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible);
+                // the first visible column (Mono's GetFirstColumn finds no column by its Visible state)
+                if (c == null || !c.Visible) c = Grid.Columns.Cast<DataGridViewColumn>().Where(x => x.Visible).OrderBy(x => x.DisplayIndex).FirstOrDefault();
                 if (c != null && r.Visible) Grid.CurrentCell = r.Cells[c.Index];
             }
             catch (InvalidOperationException) { }
         }
 
+        /// <summary>
+        /// Raises CurrentRowChanged. A row being added that a click or a key left (Mono's grid validates no row) is
+        /// validated first, as the real grid does: refused, it stays the row being added and becomes current again.
+        /// </summary>
         void CheckCurrentRow()
         {
             var row = CurrentRow;
             if (row == lastRow) return;
             var old = lastRow;
             lastRow = row;
+            if (old != null && old == addedRow && old.Index >= 0)
+            {
+                var leaving = new RowValidatingEventArgs(old);
+                OnRowValidating(leaving);
+                if (leaving.Cancel) { lastRow = old; if (IsHandleCreated) BeginInvoke((MethodInvoker)(() => SetCurrent(old, CurrentColumn))); return; }
+            }
             if (row != addedRow) addedRow = null;
             OnCurrentRowChanged(new CurrentRowChangedEventArgs(old, row));
         }
@@ -695,9 +706,13 @@ namespace Telerik.WinControls.UI
             Grid.Focus();
         }
 
-        /// <summary>A click on a row's header makes that row current, so that Delete removes the row selected.</summary>
+        /// <summary>
+        /// A click gives the grid the keyboard, as the real grid takes it (also in a window that is not the active one);
+        /// a click on a row's header makes that row current, so that Delete removes the row selected.
+        /// </summary>
         void OnGridMouseDown(object sender, MouseEventArgs e)
         {
+            if (!Grid.ContainsFocus) Grid.Focus();
             var hit = Grid.HitTest(e.X, e.Y);
             if (hit.Type == DataGridViewHitTestType.RowHeader && RowAt(hit.RowIndex) is GridViewRowInfo row) SetCurrent(row, CurrentColumn);
         }

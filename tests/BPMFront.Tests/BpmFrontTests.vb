@@ -243,6 +243,26 @@ Public Class BpmFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPM00100_user_assignment_stores_users_picked_from_the_list_on_a_property_that_had_none()
+        HostFixture.Execute("DELETE FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1'")
+        Dim loForm = Open("BPM00100")
+        WithDialogs(DialogResult.OK, Sub() Click(loForm.Controls.Find("btnUserAssignment", True).Single()),
+                    Sub(poPopUp)
+                        Dim loGv = CType(poPopUp.Controls.Find("gv", True).Single(), R_RadGridView)
+                        ' each user is picked from the column's list; a click on the first row stores the last
+                        For Each lcUser In {"tbmuser", "tbmuser2"}
+                            loGv.AddNewRow()
+                            Choose(loGv, "_CUSER_ID", lcUser)
+                        Next
+                        ClickRow(loGv, 0, "_cUser_Name")
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("tbmuser,tbmuser2", Stored("SELECT IFNULL(GROUP_CONCAT(CUSER_ID ORDER BY CUSER_ID), '') FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
     Public Sub BPM00300_edits_the_terms_of_a_transaction_code_under_a_lock()
         Dim loForm = Open("BPM00300")
         Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()

@@ -17,8 +17,8 @@ Public Class BPTFrontFixture
     Public Const COMPANY As String = "BPF"
     Private Const BASE_ADDRESS As String = "127.0.0.1:8097/"
     Private ReadOnly _Process As Process
-    Private Shared ReadOnly _Tables As String() = {"BPM_PROPERTY", "BPM_PROPERTY_USER", "BPM_TENANT", "BPM_TENANT_PROPERTY", "GSM_TRANSACTION_CODE",
-                                                  "GSM_TRANSACTION_NUMBER", "BPM_TERM_CONDITION", "BPT_TRANSACTION_HD", "BPT_TRANSACTION_DT"}
+    Friend Shared ReadOnly _Tables As String() = {"BPM_PROPERTY", "BPM_PROPERTY_USER", "BPM_TENANT", "BPM_TENANT_PROPERTY", "GSM_TRANSACTION_CODE",
+                                                 "GSM_TRANSACTION_NUMBER", "BPM_TERM_CONDITION", "BPT_TRANSACTION_HD", "BPT_TRANSACTION_DT"}
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(BPTFrontFixture).Assembly.Location)
@@ -199,13 +199,13 @@ Public Class BPTFrontTests
 
     ''' <summary>
     ''' Adds a request on the screen as the user does: property, tenant (the screen's lookup) and unit (BIMASAKTI_LookUp),
-    ''' a first save without PIC refused with the screen's message, then the rest typed and one work item; returns the number.
+    ''' a first save without PIC refused with the screen's message, then the rest typed and the work items (one unless given); returns the number.
     ''' </summary>
-    Private Function AddRequest(poForm As R_FormBase, pcPicError As String) As String
+    Private Function AddRequest(poForm As R_FormBase, pcPicError As String, Optional pcProperty As String = "BPF01", Optional paItems As String() = Nothing) As String
         Dim Ctl = Function(pcName As String) CObj(poForm.Controls.Find(pcName, True).Single())
         Click(Ctl("btnAdd"))
         Ctl("cmbPropertyDetail").SelectedIndex = -1
-        Ctl("cmbPropertyDetail").SelectedValue = "BPF01"
+        Ctl("cmbPropertyDetail").SelectedValue = pcProperty
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupTenant")), Pick("_CTENANT_ID", "T001"))
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupUnit")), Pick("CUNIT_TYPE", "SHOP"))
         Assert.Equal("PT Kopi Pagi Shop Tower A Floor 1", String.Join(" ", {"txtTenant", "txtUnit", "txtBuilding", "txtFloor"}.Select(Function(c) Ctl(c).Text)))
@@ -226,9 +226,11 @@ Public Class BPTFrontTests
         Ctl("txtPICName").Text = "Indra"
         Written(Ctl("txtPICName"))
         Dim loDetail = CType(Ctl("gvDetail"), R_RadGridView)
-        loDetail.AddNewRow()
-        Type(loDetail, "_CWORK_ITEM_LIST", "Partition")
-        If loDetail.Columns.Contains("_IQTY") Then Type(loDetail, "_IQTY", "4")
+        For Each lcItem In If(paItems, {"Partition"})
+            loDetail.AddNewRow()
+            Type(loDetail, "_CWORK_ITEM_LIST", lcItem)
+            If loDetail.Columns.Contains("_IQTY") Then Type(loDetail, "_IQTY", "4")
+        Next
         Dim lcRefNo As String = Ctl("txtReferenceNo").Text
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnSave")))
         Return lcRefNo
@@ -346,6 +348,30 @@ Public Class BPTFrontTests
             WithBoxes(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDelete", True).Single()))
             Assert.Equal(0L, CLng(BPTFrontFixture.Scalar("SELECT COUNT(*) FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = '" & lcRefNo & "'")))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_and_BPT00200_store_a_first_request_with_two_work_items_in_a_window_that_showed_none()
+        ' property BPF00, BPF01 without requests, comes first in the property list: each window opens on no request
+        For Each lcTable As String In BPTFrontFixture._Tables.Where(Function(t) Not t.StartsWith("BPT_"))
+            BPTFrontFixture.Execute("CREATE TEMPORARY TABLE T AS SELECT * FROM " & lcTable & " WHERE CPROPERTY_ID = 'BPF01'; UPDATE T SET CPROPERTY_ID = 'BPF00';" &
+                                    "INSERT INTO " & lcTable & " SELECT * FROM T; DROP TEMPORARY TABLE T")
+        Next
+        Try
+            For Each lcProgram In {"BPT00100", "BPT00200"}
+                Using loForm = Open(lcProgram)
+                    Assert.Equal(0, CType(Ctl(loForm, "gvList"), R_RadGridView).Rows.Count)
+                    Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.", "BPF00", {"Partition", "Door"})
+                    Assert.Empty(_Boxes)
+                    Assert.Equal("1 Partition,2 Door", BPTFrontFixture.Scalar("SELECT GROUP_CONCAT(ISEQ_NO, ' ', CWORK_ITEM_LIST ORDER BY ISEQ_NO) FROM BPT_TRANSACTION_DT" &
+                                                                          " WHERE CPROPERTY_ID = 'BPF00' AND CREFERENCE_NO = '" & lcRefNo & "'"))
+                End Using
+            Next
+        Finally
+            For Each lcTable As String In BPTFrontFixture._Tables
+                BPTFrontFixture.Execute("DELETE FROM " & lcTable & " WHERE CPROPERTY_ID = 'BPF00'")
+            Next
+        End Try
     End Sub
 
     <Fact>

@@ -153,6 +153,22 @@ Public Class GSM04300RecordTest
             Click(loForm, "btnCancel")
         End Sub)
     End Sub
+
+    <Fact>
+    Public Sub GSM04300_shows_a_products_own_purchase_unit_and_an_edit_of_its_lead_time_keeps_it()
+        GSM043Fixture.Execute("UPDATE GSM_PRODUCT SET IPURCHASE_UNIT = 2 WHERE CCOMPANY_ID = 'G43' AND CPRODUCT_ID = 'ZP1'")
+        InProgram(DialogResult.Yes, Sub(loForm)
+            SelectRow(loForm, 1)
+            SelectRow(loForm, 0)
+            Assert.Equal("BOX", Member(Of ComboBox)(loForm, "cmbPrchseUnit").Text)
+            Click(loForm, "btnEdit")
+            Type(loForm, "R_RadMaskedEditBox5", "7")
+            Click(loForm, "btnSave")
+            Assert.Empty(_Boxes)
+            Assert.Equal("BOX", Member(Of ComboBox)(loForm, "cmbPrchseUnit").Text)
+        End Sub)
+        Assert.Equal("7 2", Stored("CONCAT(ILEAD_TIME, ' ', IPURCHASE_UNIT)", "ZP1"))
+    End Sub
 End Class
 
 Public Class GSM04300ActionsTest

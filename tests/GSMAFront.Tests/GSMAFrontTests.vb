@@ -309,6 +309,46 @@ Public Class GSMAFrontTests
     End Sub
 
     <Fact>
+    Public Sub GSM00510_takes_the_keys_after_a_click_on_a_row()
+        WithBoxes(DialogResult.Yes, Sub()
+            Dim loForm As R_FormBase = Nothing
+            Dim loDock = OpenDock(loForm, "gsu1")
+            Using loForm
+                Dim loGrid = CType(Ctl(loDock, "gvUser"), R_RadGridView)
+                ' the dock's window is not the active one: the click on gsu1 gives its grid the keyboard, and Delete deletes gsu1
+                ClickRow(loGrid, Array.IndexOf(Rows(loGrid), "gsu1"), "_cUserName")
+                Key(Keys.Delete)
+                Assert.Equal("admin", Users("FIN"))
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GSM00510_keeps_a_refused_new_row_to_be_corrected_and_saved_or_dropped_with_Escape()
+        WithBoxes(DialogResult.OK, Sub()
+            Dim loForm As R_FormBase = Nothing
+            Dim loDock = OpenDock(loForm)
+            Using loForm
+                Dim loGrid = CType(Ctl(loDock, "gvUser"), R_RadGridView)
+                ' a new row left without a user is refused and stays; the user picks one and leaves it again
+                loGrid.AddNewRow()
+                ClickRow(loGrid, 0, "_cUserName")
+                Assert.StartsWith("PSUSER", _Boxes.Single())
+                Assert.Equal(1, loGrid.CurrentRow.Index)
+                Choose(loGrid, "_cUserId", "gsu1")
+                ClickRow(loGrid, 0, "_cUserName")
+                Assert.Equal("admin,gsu1", Users("FIN"))
+                ' another one, refused in the same way, goes with Escape
+                loGrid.AddNewRow()
+                ClickRow(loGrid, 0, "_cUserName")
+                Key(Keys.Escape)
+                Assert.Equal({"admin", "gsu1"}, Rows(loGrid))
+                Assert.Equal(2, _Boxes.Count)
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GSM00511_copies_the_chosen_users_of_another_department()
         WithBoxes(DialogResult.Yes, Sub()
             Dim loForm As R_FormBase = Nothing
@@ -342,6 +382,29 @@ Public Class GSMAFrontTests
                         Click(f, "btnProcess")
                         WaitFor(Function() f.IsDisposed OrElse Not f.Visible)
                     End Sub)
+                Assert.Equal("admin", Users("FIN"))
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GSM00512_takes_a_tick_at_once_so_a_one_row_list_reaches_Process()
+        WithBoxes(DialogResult.Yes, Sub()
+            Dim loForm As R_FormBase = Nothing
+            Dim loDock = OpenDock(loForm)
+            Using loForm
+                Popup(Of GSM00500Front.GSM00512)(Sub() Click(loDock, "btnMultiple"),
+                    Sub(f)
+                        Dim loGrid = CType(Ctl(f, "gvUserMultiple"), R_RadGridView)
+                        Assert.Equal({"admin"}, Rows(loGrid))
+                        ' the user's box is clicked off and on again; there is no other row to click
+                        ClickRow(loGrid, 0, "_lSelected")
+                        ClickRow(loGrid, 0, "_lSelected")
+                        Assert.True(CType(Ctl(f, "btnProcess"), Button).Enabled)
+                        Click(f, "btnProcess")
+                        WaitFor(Function() f.IsDisposed OrElse Not f.Visible)
+                    End Sub)
+                Assert.Contains("Process complete.", _Boxes)
                 Assert.Equal("admin", Users("FIN"))
             End Using
         End Sub)

@@ -129,6 +129,31 @@ Public Class GSM01010Tests
     End Sub
 
     <Fact>
+    Public Sub GSM01010_keeps_a_new_row_refused_for_its_period_until_the_period_is_picked_and_it_is_saved()
+        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LINCREMENT_FLAG = 1, CPERIOD_MODE = '1', LDEPT_MODE = 0, INUMBER_LENGTH = 6 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040';" &
+                                 "INSERT INTO GSM_TRANSACTION_NUMBER (CPROPERTY_ID, CTRANSACTION_CODE, CCYEAR, CPERIOD_NO, CDEPT_CODE, ILAST_NUMBER) VALUES ('GBF01', '110040', '2024', '01', '', 5)")
+        Try
+            Run(Sub()
+                    Using loForm = OpenSetup()
+                        Dialog(Of GSM01000Front.GSM01010)(Sub() Click(loForm, "btnNumbering"),
+                            Sub(f)
+                                Dim loGrid = CType(Ctl(f, "gvGSM01010List"), R_RadGridView)
+                                ' a new row left without its period is refused and stays; the user picks the period and leaves it again
+                                loGrid.AddNewRow()
+                                ClickRow(loGrid, 0, "_iLastNumber")
+                                Assert.StartsWith("PS048", _Boxes.Single())
+                                Choose(loGrid, "_cPeriodNo", "202402")
+                                ClickRow(loGrid, 0, "_iLastNumber")
+                            End Sub)
+                    End Using
+                End Sub)
+            Assert.Equal("202401 5,202402 0", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT(CCYEAR, CPERIOD_NO, ' ', ILAST_NUMBER) ORDER BY CPERIOD_NO) FROM GSM_TRANSACTION_NUMBER WHERE CPROPERTY_ID = 'GBF01'"))
+        Finally
+            GSMBFrontFixture.Execute("DELETE FROM GSM_TRANSACTION_NUMBER WHERE CPROPERTY_ID = 'GBF01'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GSM01020_adds_an_approver_edits_its_limit_and_replacement_user_and_renumbers_the_rest_after_a_delete()
         SeedApprovers()
         Run(Sub()
@@ -177,6 +202,33 @@ Public Class GSM01010Tests
             End Sub)
         Assert.True(_Boxes.Count = 2, String.Join("|", _Boxes))
         Assert.Equal("1 admin 200, 2 appr2 750", Approvers())
+    End Sub
+
+    <Fact>
+    Public Sub GSM01020_stores_a_new_approver_with_the_department_picked_in_department_mode()
+        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_FLAG = 1, LUSE_THIRD_PARTY = 0, LAPPROVAL_DEPT = 1, CAPPROVAL_MODE = '1' WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040';" &
+                                 "DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'")
+        Try
+            Run(Sub()
+                    Using loForm = OpenSetup()
+                        Dialog(Of GSM01000Front.GSM01020)(Sub() Click(loForm, "btnApproval"),
+                            Sub(f)
+                                Click(f, "btnAdd")
+                                Ctl(f, "cmbDeptCode").SelectedValue = "ENG"
+                                Application.DoEvents()
+                                Assert.Equal("ENG", Ctl(f, "cmbDeptCode").SelectedValue)
+                                TypeUser(f, "appr2")
+                                SetLimit(f, 300)
+                                Click(f, "btnSave")
+                            End Sub)
+                    End Using
+                End Sub)
+            Assert.Empty(_Boxes)
+            Assert.Equal("ENG 1 appr2 300", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CDEPT_CODE, ISEQUENCE, CUSER_ID, ROUND(NVALUE))) FROM GSM_TRANSACTION_APPROVAL" &
+                                                                    " WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'"))
+        Finally
+            GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_DEPT = 0 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'")
+        End Try
     End Sub
 
     <Fact>

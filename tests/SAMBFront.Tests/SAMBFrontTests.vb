@@ -293,6 +293,28 @@ Public Class SAMBFrontTests
     End Sub
 
     <Fact>
+    Public Sub SAM00200_keeps_the_keyboard_in_the_grid_after_another_users_lock_refused_an_edit()
+        HostFixture.Execute("INSERT INTO SAM_USER_LOCKING VALUES ('SBF', 'tstlock', 'SAM00200', 'SAM_LOB', 'RES')")
+        Logon()
+        Try
+            Using loMain As New MainForm
+                Dim loForm = Open(loMain, "SAM00200")
+                Dim loGv = Find(Of R_RadGridView)(loForm, "gvLOB")
+                Dim lnRes = Column(loGv, "_CLOB_CODE").IndexOf("RES")
+                ClickRow(loGv, lnRes, "_CLOB_NAME")
+                WithBoxes(DialogResult.OK, Sub() Key(Keys.F2))
+                Assert.StartsWith("R_LOCK", _Boxes.Single())
+                ' the user goes on with the keys at once: up to the row above
+                Key(Keys.Up)
+                Assert.Equal(lnRes - 1, loGv.CurrentRow.Index)
+                loForm.Close()
+            End Using
+        Finally
+            HostFixture.Execute("DELETE FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAM_LOB'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SAM00210_reads_its_template_and_uploads_the_new_lines_of_business()
         ' the template is the sheet LOB with the upload's header row
         Dim lcTemplate = Path.Combine(Path.GetTempPath(), "samb_template.xls")

@@ -102,6 +102,32 @@ Public Class ScreenTests
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Logs pcUser on in the login window with pcOld, which is refused as expired; the change the window
+    ''' then opens is given pcNew.
+    ''' </summary>
+    Private Shared Sub ChangeAtLogin(pcUser As String, pcOld As String, pcNew As String)
+        Dim Accept = Sub(poForm As Form) CType(poForm.AcceptButton, Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(poForm.AcceptButton, {EventArgs.Empty})
+        Using loLogin As New Login, loTimer As New Timer With {.Interval = 100}
+            AddHandler loTimer.Tick, Sub()
+                                         Dim loChange = Application.OpenForms.OfType(Of ChangePass)().FirstOrDefault()
+                                         If loChange Is Nothing OrElse Not loChange.Visible Then Exit Sub
+                                         loTimer.Stop()
+                                         For Each loField In {"_Old", "_New", "_Confirm"}
+                                             CType(GetType(ChangePass).GetField(loField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loChange), Control).Text = If(loField = "_Old", pcOld, pcNew)
+                                         Next
+                                         Accept(loChange)
+                                     End Sub
+            loTimer.Start()
+            loLogin.Show()
+            For Each loField In {("txtCompanyId", SAMCFixture.COMPANY), ("txtUserId", pcUser), ("txtPassword", pcOld)}
+                CType(GetType(Login).GetField(loField.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loLogin), Control).Text = loField.Item2
+            Next
+            Accept(loLogin)
+            Assert.NotEqual(DialogResult.OK, loLogin.DialogResult)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SAM01400_from_the_program_list_shows_and_edits_the_system_parameters()
         Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CPARAMETER_VALUE FROM GST_PARAMETER WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'"))
@@ -262,10 +288,9 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub GST0200_details_edit_company_and_user_exceptions_with_the_history_tick_and_force_expiration()
+    Public Sub GST0200_details_edit_company_and_user_exceptions_with_the_history_tick()
         SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LMINIMUM_PASSWORD_LENGTH, IMINIMUM_PASSWORD_LENGTH, CMAXIMUM_PASSWORD_AGE_OPTION) VALUES ('SCT', 1, 6, 'days')")
         SAMCFixture.Execute("INSERT INTO GST_USER_SECURITY_POLICY (CUSER_ID, LMAXIMUM_PASSWORD_AGE, CMAXIMUM_PASSWORD_AGE_OPTION, IMAXIMUM_PASSWORD_AGE_DAYS) VALUES ('admin', 1, 'days', 30)")
-        Dim ldChanged = SAMCFixture.Scalar("SELECT DLAST_UPDATE_PSWD FROM SAM_USER WHERE CUSER_ID = 'admin'")
         Try
             WithBoxes(Sub()
                           Using loForm = Open(New SAM01400Front.GST0210, Nothing)
@@ -294,16 +319,11 @@ Public Class ScreenTests
                               Click(loForm, "R_Save1")
                           End Using
                           Assert.Equal(45, CInt(SAMCFixture.Scalar("SELECT IMAXIMUM_PASSWORD_AGE_DAYS FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID = 'admin'")))
-                          Using loForm = Open(New SAM01400Front.GST0230, Nothing)
-                              Click(loForm, "rrbOk")
-                          End Using
-                          Assert.Equal(0, CInt(SAMCFixture.Scalar("SELECT COUNT(1) FROM SAM_USER WHERE DLAST_UPDATE_PSWD IS NOT NULL")))
                       End Sub)
             Assert.Empty(_Boxes)
         Finally
             SAMCFixture.Execute("DELETE FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'")
             SAMCFixture.Execute("DELETE FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID = 'admin'")
-            If ldChanged IsNot Nothing AndAlso Not IsDBNull(ldChanged) Then SAMCFixture.Execute(String.Format("UPDATE SAM_USER SET DLAST_UPDATE_PSWD = '{0:yyyy-MM-dd HH:mm:ss}' WHERE CUSER_ID = 'admin'", ldChanged))
         End Try
     End Sub
 
@@ -383,7 +403,7 @@ Public Class ScreenTests
         ' SCT's own exception (GST0210) locks at 3.
         SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LACCOUNT_LOCKOUT_THRESHOLD, IACCOUNT_LOCKOUT_THRESHOLD) VALUES ('SCT', 1, 3)")
         For Each lcUser In {"zlg1", "zlg2", "zlg3"}
-            SAMCFixture.Execute("INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CPWD) VALUES ('" & lcUser & "', 'Login test', '" & R_Common.R_Utility.HashPassword("pw1", lcUser) & "')")
+            SAMCFixture.Execute("INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CPWD, DLAST_UPDATE_PSWD) VALUES ('" & lcUser & "', 'Login test', '" & R_Common.R_Utility.HashPassword("pw1", lcUser) & "', NOW())")
             SAMCFixture.Execute("INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SCT', '" & lcUser & "', 'ADMIN')")
         Next
         Dim Locked = Function(pcUser As String) Not IsDBNull(SAMCFixture.Scalar("SELECT DLOCKOUT_DATE FROM SAM_USER WHERE CUSER_ID = '" & pcUser & "'"))
@@ -418,32 +438,11 @@ Public Class ScreenTests
         ' SCT's exception sets no expiration; zlx1's own (GST0220) expires a password after 7 days.
         SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID) VALUES ('SCT')")
         SAMCFixture.Execute("INSERT INTO GST_USER_SECURITY_POLICY (CUSER_ID, LMAXIMUM_PASSWORD_AGE, CMAXIMUM_PASSWORD_AGE_OPTION, IMAXIMUM_PASSWORD_AGE_DAYS) VALUES ('zlx1', 1, 'days', 7)")
-        Dim Accept = Sub(poForm As Form) CType(poForm.AcceptButton, Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(poForm.AcceptButton, {EventArgs.Empty})
         Try
             SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'bycompany' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
             Login.R_Logon(SAMCFixture.COMPANY, "zlx1", "pw1")
             SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'byuser' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
-            WithBoxes(Sub()
-                          Using loLogin As New Login, loTimer As New Timer With {.Interval = 100}
-                              ' The change the login window opens for the expired password.
-                              AddHandler loTimer.Tick, Sub()
-                                                           Dim loChange = Application.OpenForms.OfType(Of ChangePass)().FirstOrDefault()
-                                                           If loChange Is Nothing OrElse Not loChange.Visible Then Exit Sub
-                                                           loTimer.Stop()
-                                                           For Each loField In {"_Old", "_New", "_Confirm"}
-                                                               CType(GetType(ChangePass).GetField(loField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loChange), Control).Text = If(loField = "_Old", "pw1", "pw2new")
-                                                           Next
-                                                           Accept(loChange)
-                                                       End Sub
-                              loTimer.Start()
-                              loLogin.Show()
-                              For Each loField In {("txtCompanyId", SAMCFixture.COMPANY), ("txtUserId", "zlx1"), ("txtPassword", "pw1")}
-                                  CType(GetType(Login).GetField(loField.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loLogin), Control).Text = loField.Item2
-                              Next
-                              Accept(loLogin)
-                              Assert.NotEqual(DialogResult.OK, loLogin.DialogResult)
-                          End Using
-                      End Sub)
+            WithBoxes(Sub() ChangeAtLogin("zlx1", "pw1", "pw2new"))
             Assert.Contains("The password of zlx1 has expired", _Boxes.Single())
             Login.R_Logon(SAMCFixture.COMPANY, "zlx1", "pw2new")
         Finally
@@ -453,6 +452,63 @@ Public Class ScreenTests
             SAMCFixture.Execute("DELETE FROM SAM_USER WHERE CUSER_ID = 'zlx1'")
             SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID = 'zlx1'")
             SAMCFixture.Execute("DELETE FROM SAM_USER_PASSWORD_HISTORY WHERE CUSER_ID = 'zlx1'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GST0230_from_SAM01400_has_each_user_change_the_password_at_the_next_login_with_or_without_an_expiry()
+        Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CPARAMETER_VALUE FROM GST_PARAMETER WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'"))
+        ' Other test assemblies log on to this database meanwhile: the dates the OK blanks are put back at once.
+        Dim loDates = New R_BackEnd.R_Db().SqlExecQuery("SELECT CUSER_ID, DLAST_UPDATE_PSWD FROM SAM_USER WHERE DLAST_UPDATE_PSWD IS NOT NULL")
+        Dim Restore = Sub()
+                          For Each loRow As DataRow In loDates.Rows
+                              SAMCFixture.Execute(String.Format("UPDATE SAM_USER SET DLAST_UPDATE_PSWD = '{0:yyyy-MM-dd HH:mm:ss}' WHERE CUSER_ID = '{1}'", loRow(1), loRow(0)))
+                          Next
+                      End Sub
+        For Each lcUser In {"zfx1", "zfx2"}
+            SAMCFixture.Execute("INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CPWD, DLAST_UPDATE_PSWD) VALUES ('" & lcUser & "', 'Force test', '" & R_Common.R_Utility.HashPassword("pw1", lcUser) & "', NOW())")
+            SAMCFixture.Execute("INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('SCT', '" & lcUser & "', 'ADMIN')")
+        Next
+        ' SCT's exception (GST0210) sets no expiration; zfx2's own (GST0220) expires a password after 30 days.
+        SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID) VALUES ('SCT')")
+        SAMCFixture.Execute("INSERT INTO GST_USER_SECURITY_POLICY (CUSER_ID, LMAXIMUM_PASSWORD_AGE, CMAXIMUM_PASSWORD_AGE_OPTION, IMAXIMUM_PASSWORD_AGE_DAYS) VALUES ('zfx2', 1, 'days', 30)")
+        Try
+            WithBoxes(Sub()
+                          Using loMain As New MainForm, loTimer As New Timer With {.Interval = 100}
+                              loMain.Show()
+                              Application.DoEvents()
+                              Dim loForm = loMain.R_OpenProgram(CType(loMain.lvProgram.Items.Cast(Of ListViewItem).Single(Function(x) x.Text = "SAM01400").Tag, AccessButtonBack.ProgramDTO))
+                              Application.DoEvents()
+                              ' GST0230 opens from the docked GST0200's Force Expiration button; its OK blanks the dates
+                              AddHandler loTimer.Tick, Sub()
+                                                           Dim loForce = Application.OpenForms.OfType(Of SAM01400Front.GST0230)().FirstOrDefault()
+                                                           If loForce Is Nothing OrElse Not loForce.Visible Then Exit Sub
+                                                           loTimer.Stop()
+                                                           Click(loForce, "rrbOk")
+                                                           Restore()
+                                                           loForce.Close()
+                                                       End Sub
+                              loTimer.Start()
+                              Click(loForm.OwnedForms.SelectMany(Function(f) f.Controls.Find("rdForceExpiration", True)).Single().FindForm(), "rdForceExpiration")
+                              loForm.Close()
+                          End Using
+                          Assert.Equal(0, CInt(SAMCFixture.Scalar("SELECT COUNT(1) FROM SAM_USER WHERE CUSER_ID LIKE 'zfx%' AND DLAST_UPDATE_PSWD IS NOT NULL")))
+                          ' under bycompany SCT's exception without expiry, under byuser zfx2's own with it
+                          For Each loCase In {("zfx1", "bycompany"), ("zfx2", "byuser")}
+                              SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & loCase.Item2 & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+                              ChangeAtLogin(loCase.Item1, "pw1", "pw2new")
+                              Login.R_Logon(SAMCFixture.COMPANY, loCase.Item1, "pw2new")
+                          Next
+                      End Sub)
+            Assert.Equal(2, _Boxes.Where(Function(x) x.Contains("has expired")).Count())
+        Finally
+            Restore()
+            SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & lcOld & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+            SAMCFixture.Execute("DELETE FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'")
+            SAMCFixture.Execute("DELETE FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID = 'zfx2'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER WHERE CUSER_ID LIKE 'zfx%'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_COMPANY WHERE CUSER_ID LIKE 'zfx%'")
+            SAMCFixture.Execute("DELETE FROM SAM_USER_PASSWORD_HISTORY WHERE CUSER_ID LIKE 'zfx%'")
         End Try
     End Sub
 End Class

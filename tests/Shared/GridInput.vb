@@ -16,6 +16,16 @@ Friend Module GridInput
         Raise(poGrid, "OnKeyDown", New KeyEventArgs(peKey))
     End Sub
 
+    ''' <summary>Presses a key on the keyboard: it goes to whichever control holds the keyboard focus, as the window system hands it on.</summary>
+    Friend Sub Key(peKey As Keys)
+        Dim loXplat As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim leFlags As BindingFlags = BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public
+        Dim lnFocus = CType(loXplat.GetMethod("GetFocus", leFlags).Invoke(Nothing, Nothing), IntPtr)
+        Dim loPost = loXplat.GetMethods(leFlags).First(Function(m) m.Name = "PostMessage" AndAlso m.GetParameters().Length = 4)
+        If lnFocus <> IntPtr.Zero Then loPost.Invoke(Nothing, {lnFocus, [Enum].ToObject(loPost.GetParameters()(1).ParameterType, &H100), New IntPtr(peKey), IntPtr.Zero})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Opens the current row's cell of the column for editing (F2) and picks the item shown as pcItem from its list.</summary>
     Friend Sub Choose(poGrid As R_RadGridView, pcColumn As String, pcItem As String)
         poGrid.CurrentColumn = poGrid.Columns(pcColumn)
