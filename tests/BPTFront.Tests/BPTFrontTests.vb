@@ -17,8 +17,8 @@ Public Class BPTFrontFixture
     Public Const COMPANY As String = "BPF"
     Private Const BASE_ADDRESS As String = "127.0.0.1:8097/"
     Private ReadOnly _Process As Process
-    Friend Shared ReadOnly _Tables As String() = {"BPM_PROPERTY", "BPM_PROPERTY_USER", "BPM_TENANT", "BPM_TENANT_PROPERTY", "GSM_TRANSACTION_CODE",
-                                                 "GSM_TRANSACTION_NUMBER", "BPM_TERM_CONDITION", "BPT_TRANSACTION_HD", "BPT_TRANSACTION_DT"}
+    Private Shared ReadOnly _Tables As String() = {"BPM_PROPERTY", "BPM_PROPERTY_USER", "BPM_TENANT", "BPM_TENANT_PROPERTY", "GSM_TRANSACTION_CODE",
+                                                  "GSM_TRANSACTION_NUMBER", "BPM_TERM_CONDITION", "BPT_TRANSACTION_HD", "BPT_TRANSACTION_DT"}
 
     Public Sub New()
         Dim lcBin As String = Path.GetDirectoryName(GetType(BPTFrontFixture).Assembly.Location)
@@ -29,11 +29,7 @@ Public Class BPTFrontFixture
                 "INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID) VALUES ('BPF', 'admin', 'ADMIN');" &
                 "INSERT INTO GST_LICENSE (CCOMPANY_ID, CLICENSE_MODE, NLICENSEE, NTIMEOUT) VALUES ('BPF', 'CONCURRENT USER', 5, 30)")
         ' Property BPF01 of company BPF: a copy of the seed's TWR01 rows.
-        For Each lcTable As String In _Tables
-            Execute("CREATE TEMPORARY TABLE T AS SELECT * FROM " & lcTable & " WHERE CPROPERTY_ID = 'TWR01';" &
-                    "UPDATE T SET CPROPERTY_ID = 'BPF01'" & If(lcTable.StartsWith("BPM_PROPERTY"), ", CCOMPANY_ID = 'BPF'", "") & ";" &
-                    "INSERT INTO " & lcTable & " SELECT * FROM T; DROP TEMPORARY TABLE T")
-        Next
+        CopyProperty("TWR01", "BPF01", True)
         ' Only the BPT seed's own request; other seeds add more requests to TWR01.
         Execute("DELETE FROM BPT_TRANSACTION_DT WHERE CPROPERTY_ID = 'BPF01' AND CREFERENCE_NO <> 'WP2024010001';" &
                 "DELETE FROM BPT_TRANSACTION_HD WHERE CPROPERTY_ID = 'BPF01' AND CREFERENCE_NO <> 'WP2024010001'")
@@ -65,8 +61,21 @@ Public Class BPTFrontFixture
         Execute("DELETE FROM SAM_COMPANIES WHERE CCOMPANY_ID = 'BPF'; DELETE FROM SAM_USER_COMPANY WHERE CCOMPANY_ID = 'BPF';" &
                 "DELETE FROM GST_LICENSE WHERE CCOMPANY_ID = 'BPF'; DELETE FROM SAT_LOCKING WHERE CCOMPANY_ID = 'BPF';" &
                 "UPDATE SAM_USER SET IFAILED_LOGIN = 0, DLAST_FAILED_LOGIN = NULL, DLOCKOUT_DATE = NULL WHERE CUSER_ID = 'admin'")
+        DeleteProperty("BPF01")
+    End Sub
+
+    ''' <summary>Copies property pcFrom's rows (its requests too where plRequests) as property pcTo of company BPF.</summary>
+    Friend Shared Sub CopyProperty(pcFrom As String, pcTo As String, plRequests As Boolean)
+        For Each lcTable As String In _Tables.Where(Function(t) plRequests OrElse Not t.StartsWith("BPT_"))
+            Execute("CREATE TEMPORARY TABLE T AS SELECT * FROM " & lcTable & " WHERE CPROPERTY_ID = '" & pcFrom & "';" &
+                    "UPDATE T SET CPROPERTY_ID = '" & pcTo & "'" & If(lcTable.StartsWith("BPM_PROPERTY"), ", CCOMPANY_ID = 'BPF'", "") & ";" &
+                    "INSERT INTO " & lcTable & " SELECT * FROM T; DROP TEMPORARY TABLE T")
+        Next
+    End Sub
+
+    Friend Shared Sub DeleteProperty(pcProperty As String)
         For Each lcTable As String In _Tables
-            Execute("DELETE FROM " & lcTable & " WHERE CPROPERTY_ID = 'BPF01'")
+            Execute("DELETE FROM " & lcTable & " WHERE CPROPERTY_ID = '" & pcProperty & "'")
         Next
     End Sub
 
@@ -353,10 +362,7 @@ Public Class BPTFrontTests
     <Fact>
     Public Sub BPT00100_and_BPT00200_store_a_first_request_with_two_work_items_in_a_window_that_showed_none()
         ' property BPF00, BPF01 without requests, comes first in the property list: each window opens on no request
-        For Each lcTable As String In BPTFrontFixture._Tables.Where(Function(t) Not t.StartsWith("BPT_"))
-            BPTFrontFixture.Execute("CREATE TEMPORARY TABLE T AS SELECT * FROM " & lcTable & " WHERE CPROPERTY_ID = 'BPF01'; UPDATE T SET CPROPERTY_ID = 'BPF00';" &
-                                    "INSERT INTO " & lcTable & " SELECT * FROM T; DROP TEMPORARY TABLE T")
-        Next
+        BPTFrontFixture.CopyProperty("BPF01", "BPF00", False)
         Try
             For Each lcProgram In {"BPT00100", "BPT00200"}
                 Using loForm = Open(lcProgram)
@@ -368,9 +374,7 @@ Public Class BPTFrontTests
                 End Using
             Next
         Finally
-            For Each lcTable As String In BPTFrontFixture._Tables
-                BPTFrontFixture.Execute("DELETE FROM " & lcTable & " WHERE CPROPERTY_ID = 'BPF00'")
-            Next
+            BPTFrontFixture.DeleteProperty("BPF00")
         End Try
     End Sub
 
