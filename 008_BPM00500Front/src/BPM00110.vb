@@ -259,8 +259,8 @@ Public Class BPM00110
         Dim loClient As BPM00110ServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of BPM00110ServiceRef.IBPM00110Service, BPM00110ServiceClient)(e_ServiceClientType.RegularServiceClient, cService)
         Dim loRtn As BPM00110DTO = New BPM00110DTO()
         Dim loEx As New R_Exception
-        Dim loResult As BPM00500StreamDTO
-        loResult = CType(poEntity, BPM00500StreamDTO)
+        Dim loResult As BPM00110DTO
+        loResult = CType(poEntity, BPM00110DTO)
         Dim loResultDisplay As New BPM00110DTO
 
         Try

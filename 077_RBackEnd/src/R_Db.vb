@@ -686,6 +686,10 @@ ExitAttribute:
             loContext.CommandTimeout = pnCommandTimeout
             ' ToList runs the query now. Without it, results would be enumerated lazily after the
             ' Finally below had already closed and disposed the connection.
+            ' A Nothing parameter is NULL, as .NET's ExecuteQuery sends it (Mono's refuses Nothing and DBNull.Value)
+            For lnParam As Integer = 0 To poParams.Length - 1
+                If poParams(lnParam) Is Nothing Then pcStatement = pcStatement.Replace("{" & lnParam & "}", "NULL") : poParams(lnParam) = ""
+            Next
             loListObject = loContext.ExecuteQuery(Of E)(pcStatement, poParams).ToList()
 
         Catch ex As Exception

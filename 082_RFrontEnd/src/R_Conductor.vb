@@ -190,8 +190,9 @@ Public Class R_Conductor
                      _LockUnlock(R_eLockUnlock.Unlock, loEntity)
                  End Try
                  _Bind(Nothing)
-                 _Grid(Sub(poGrid) poGrid._RemoveCurrent())
                  _SetMode(e_Mode.None)
+                 ' the grid then shows the row now current, where one is left
+                 _Grid(Sub(poGrid) poGrid._RemoveCurrent())
                  RaiseEvent R_AfterDelete()
              End Sub)
     End Sub
@@ -217,6 +218,9 @@ Public Class R_Conductor
     End Property
 
     Private Sub _Bind(poEntity As Object)
+        ' An add ends while its own record is still bound: what a screen resets there (GSM04300 ticks Taxable and
+        ' clears the purchase unit) doesn't reach the record shown next.
+        If _AddShown.GetValueOrDefault() Then _AddShown = False : RaiseEvent R_SetAdd(False)
         If R_BindingSource Is Nothing Then Exit Sub
         ' An empty value reaches a field as Nothing, as under .NET (Mono's DBNull is refused by a String field).
         For Each loBinding As Windows.Forms.Binding In R_BindingSource.CurrencyManager.Bindings
@@ -229,8 +233,9 @@ Public Class R_Conductor
     Friend Sub _SetMode(peMode As e_Mode)
         _Mode = peMode
         If peMode <> e_Mode.Add AndAlso peMode <> e_Mode.Edit AndAlso _ErrorProvider IsNot Nothing Then _ErrorProvider.Clear()
-        _Refresh()
+        ' the parent first: what this conductor's R_SetOther sets on the parent's buttons (GSM01020) then stands
         If R_ConductorParent IsNot Nothing Then R_ConductorParent._Refresh()
+        _Refresh()
         For Each loChild As R_Conductor In _Children
             loChild._Refresh()
         Next

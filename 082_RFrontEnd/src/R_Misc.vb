@@ -3,8 +3,12 @@ Imports Telerik.WinForms.Documents.Model
 Imports Telerik.WinForms.Documents.FormatProviders.OpenXml.Docx
 
 Public Class R_RadMessageBox
+    ''' <summary>The answer to the last box: a grid reads its screen's own delete question by it.</summary>
+    Friend Shared _Answer As DialogResult
+
     Public Shared Function Show(pcText As String, Optional pcCaption As String = "", Optional peButtons As MessageBoxButtons = MessageBoxButtons.OK) As DialogResult
-        Return Telerik.WinControls.RadMessageBox.Show(pcText, pcCaption, peButtons)
+        _Answer = Telerik.WinControls.RadMessageBox.Show(pcText, pcCaption, peButtons)
+        Return _Answer
     End Function
 End Class
 

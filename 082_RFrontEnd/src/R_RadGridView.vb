@@ -43,6 +43,7 @@ Public Class R_RadGridView
     Private _Saved As Dictionary(Of PropertyDescriptor, Object)
     Private _Loading As Boolean
     Private _Hidden As Object
+    Private ReadOnly _Locked As New Runtime.CompilerServices.ConditionalWeakTable(Of Object, Object)
 
     Public Sub New()
     End Sub
@@ -128,6 +129,8 @@ Public Class R_RadGridView
     End Sub
 
     Friend Overridable Sub _Fill(poList As Object)
+        ' an edit still open ends first, or is dropped when its text is no value: Mono's grid would end it on the new list's rows
+        If Not EndEdit() Then CancelEdit()
         If _Source IsNot Nothing Then
             ' Mono keeps the position of the old list, also past the end of a shorter new one
             If TypeOf poList Is IList AndAlso _Source.Position >= CType(poList, IList).Count Then _Source.Position = 0
@@ -309,6 +312,13 @@ Public Class R_RadGridView
                  R_DataAdded = R_DataAdded OrElse leMode = R_eGridMode.Add
                  RaiseEvent R_Display(_Item(lnRow), _Cells(lnRow), R_eGridMode.Normal)
                  llDone = True
+                 ' the row then shows the record as stored, where the screen reads one back
+                 Dim loRecord As Object = Nothing
+                 RaiseEvent R_ServiceGetRecord(_Item(lnRow), loRecord)
+                 If loRecord IsNot Nothing AndAlso loRecord IsNot _Item(lnRow) AndAlso _Source IsNot Nothing Then
+                     _Source(lnRow) = loRecord
+                     RaiseEvent R_Display(loRecord, _Cells(lnRow), R_eGridMode.Normal)
+                 End If
              End Sub)
         Return llDone
     End Function
@@ -350,7 +360,10 @@ Public Class R_RadGridView
     End Sub
 
     Private Sub _UserDeletingRow(sender As Object, e As GridViewRowCancelEventArgs) Handles Me.UserDeletingRow
-        If Not _Inline OrElse e.Cancel Then Exit Sub
+        If e.Cancel Then Exit Sub
+        ' a grid whose screen deletes nothing through it lets no row go, but for rows of a record its parent adds or edits
+        Dim loParent As R_Conductor = R_ConductorGridSource?.R_ConductorParent
+        If Not _Inline OrElse (R_ServiceDeleteEvent Is Nothing AndAlso Not (loParent IsNot Nothing AndAlso loParent._Busy)) Then e.Cancel = True : Exit Sub
         Dim loEntity As Object = e.Row.DataBoundItem
         _Try(Sub()
                  Dim llAllow As Boolean = True
@@ -362,11 +375,14 @@ Public Class R_RadGridView
                      e.Cancel = True
                      Exit Sub
                  End If
+                 R_RadMessageBox._Answer = DialogResult.None
                  Try
                      RaiseEvent R_ServiceDelete(loEntity)
                  Finally
                      _LockUnlock(R_eLockUnlock.Unlock, loEntity)
                  End Try
+                 ' a screen that asks its own question, answered Cancel or No, deleted nothing: its row stays
+                 e.Cancel = R_DisableDeleteConfirmation AndAlso (R_RadMessageBox._Answer = DialogResult.Cancel OrElse R_RadMessageBox._Answer = DialogResult.No)
              End Sub, Sub() e.Cancel = True)
     End Sub
 
@@ -400,15 +416,26 @@ Public Class R_RadGridView
     End Sub
 
     Friend Sub _RemoveCurrent()
-        If _Source IsNot Nothing AndAlso _Source.Position >= 0 Then _Source.RemoveCurrent()
+        ' Mono's grid tells of a new current row only while the removed one is still there: the row now current is shown after
+        If _Source IsNot Nothing AndAlso _Source.Position >= 0 Then _Quietly(Sub() _Source.RemoveCurrent())
         _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
+        _ShowCurrent()
     End Sub
 
-    ''' <summary>Rows changed while the parent conductor adds or edits its record belong to that record, under its lock.</summary>
+    ''' <summary>
+    ''' Rows changed while the parent conductor adds or edits its record belong to that record, under its lock.
+    ''' A row is unlocked as it was when locked: the screen makes both keys from its fields, which saving and deleting may change.
+    ''' </summary>
     Private Function _LockUnlock(peLock As R_eLockUnlock, poEntity As Object) As Boolean
         Dim loForm As R_FormBase = TryCast(FindForm(), R_FormBase)
         Dim loParent As R_Conductor = R_ConductorGridSource?.R_ConductorParent
-        Return loForm Is Nothing OrElse (loParent IsNot Nothing AndAlso loParent._Busy) OrElse loForm._LockUnlock(peLock, poEntity)
+        If loForm Is Nothing OrElse (loParent IsNot Nothing AndAlso loParent._Busy) Then Return True
+        Dim loLocked As Object = Nothing
+        If poEntity IsNot Nothing AndAlso _Locked.TryGetValue(poEntity, loLocked) Then _Locked.Remove(poEntity)
+        If peLock = R_eLockUnlock.Unlock Then Return loForm._LockUnlock(peLock, If(loLocked, poEntity))
+        If Not loForm._LockUnlock(peLock, poEntity) Then Return False
+        If poEntity IsNot Nothing Then _Locked.Add(poEntity, GetType(Object).GetMethod("MemberwiseClone", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(poEntity, Nothing))
+        Return True
     End Function
 
     ''' <summary>Runs poAction without a change of the current row saving, showing or returning to a row.</summary>

@@ -59,12 +59,23 @@ namespace Telerik.WinControls
             foreach (Form form in Application.OpenForms) if (form.ContainsFocus) { focused = form; break; }
             while (focused != null && !focused.Focused) focused = focused.Controls.Cast<Control>().FirstOrDefault(c => c.ContainsFocus);
             owner = owner ?? focused?.TopLevelControl ?? Form.ActiveForm;
-            var result = owner == null ? MessageBox.Show(text, caption ?? "", buttons, boxIcon) : MessageBox.Show(owner, text, caption ?? "", buttons, boxIcon);
+            // Mono's box takes I (or i) for its Ignore button and reads a third button that the other boxes lack: there it names no button
+            var noIgnore = buttons == MessageBoxButtons.AbortRetryIgnore ? null : new NoIgnoreKey();
+            if (noIgnore != null) Application.AddMessageFilter(noIgnore);
+            DialogResult result;
+            try { result = owner == null ? MessageBox.Show(text, caption ?? "", buttons, boxIcon) : MessageBox.Show(owner, text, caption ?? "", buttons, boxIcon); }
+            finally { if (noIgnore != null) Application.RemoveMessageFilter(noIgnore); }
             // the keyboard went with the box (no window manager gives it back): the control that had it takes it back,
             // or, when that went while the box was up, the nearest one around it
             if (!Application.OpenForms.Cast<Form>().Any(f => f.ContainsFocus))
                 for (var c = focused; c != null; c = c.Parent) if (!c.IsDisposed && c.CanFocus) { c.Focus(); break; }
             return result;
+        }
+
+        /// <summary>Drops the character I or i while a box without an Ignore button is up.</summary>
+        sealed class NoIgnoreKey : IMessageFilter
+        {
+            public bool PreFilterMessage(ref Message m) => m.Msg == 0x102 && char.ToUpperInvariant((char)(int)m.WParam) == 'I';
         }
     }
 }

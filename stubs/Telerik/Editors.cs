@@ -123,7 +123,7 @@ namespace Telerik.WinControls.UI
         public virtual void EndInit() { }
     }
 
-    /// <summary>Free-text box with a typed Value: the text read back in the type of the last value set.</summary>
+    /// <summary>Free-text box with a typed Value: the text read back in the type of the last value set (that value while the text is none of that type, as a minus sign alone).</summary>
     public class RadMaskedEditBox : TextBox, ISupportInitialize
     {
         object value;
@@ -138,7 +138,7 @@ namespace Telerik.WinControls.UI
                 if (text.Length == 0) return null;
                 if (value == null || value is string) return text;
                 if (Convert.ToString(value, CultureInfo.CurrentCulture) == text) return value;
-                try { return Convert.ChangeType(text, value.GetType(), CultureInfo.CurrentCulture); } catch (Exception) { return text; }
+                try { return Convert.ChangeType(text, value.GetType(), CultureInfo.CurrentCulture); } catch (Exception) { return value; }
             }
             set { this.value = value is DBNull ? null : value; Text = Convert.ToString(this.value, CultureInfo.CurrentCulture) ?? ""; }
         }
@@ -580,7 +580,8 @@ namespace Telerik.WinControls.UI
             TabPages.Insert(index, page);
         }
         public virtual void BeginInit() { }
-        public virtual void EndInit() { }
+        /// <summary>The page view opens on its DefaultPage; SelectedPage counts only where there is none.</summary>
+        public virtual void EndInit() { if (DefaultPage != null) SelectedPage = DefaultPage; }
     }
 
     public class RadProgressBar : ProgressBar, ISupportInitialize

@@ -218,12 +218,15 @@ namespace Telerik.WinControls.UI
                 return type == null ? Member(choice, ValueMember) : RadGridView.ChangeType(Member(choice, ValueMember), type);
             }
 
-            /// <summary>The editor opens on the cell's own item.</summary>
+            /// <summary>The editor opens on the cell's own item, on none for an empty cell.</summary>
             public override void InitializeEditingControl(int rowIndex, object initialFormattedValue, DataGridViewCellStyle dataGridViewCellStyle)
             {
                 base.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle);
                 var choice = ChoiceOf(GetValue(rowIndex));
-                if (choice != null && DataGridView.EditingControl is ComboBox box) box.SelectedIndex = Choices.IndexOf(choice);
+                if (!(DataGridView.EditingControl is ComboBox box)) return;
+                box.SelectedIndex = choice == null ? -1 : Choices.IndexOf(choice);
+                // a bound list's position answers the first -1 with its first item; the second stays
+                if (choice == null) box.SelectedIndex = -1;
             }
         }
         protected internal override void Apply(DataGridViewColumn c)

@@ -8,6 +8,7 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Globalization;
 using System.Linq;
+using System.Reflection;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Telerik.WinControls.Data;
@@ -504,13 +505,28 @@ namespace Telerik.WinControls.UI
         internal void Bind()
         {
             if (boundSource != null) boundSource.DataSourceChanged -= OnSourceChanged;
-            boundSource = MasterTemplate.DataSource as BindingSource;
+            var source = MasterTemplate.DataSource as BindingSource;
+            // heard before the hosted grid, which hears of its source's lists from the time it binds
+            if (source != null && source != boundSource) source.CurrencyManager.ListChanged += OnSourceListChanged;
+            boundSource = source;
             boundType = boundSource == null ? null : ListBindingHelper.GetListItemType(boundSource.List);
             if (boundSource != null) boundSource.DataSourceChanged += OnSourceChanged;
             Grid.AutoGenerateColumns = MasterTemplate.Generates;
             Grid.DataMember = MasterTemplate.DataMember ?? "";
             Grid.DataSource = MasterTemplate.DataSource;
             MasterTemplate.SyncColumns();
+        }
+
+        static readonly FieldInfo listPosition = typeof(CurrencyManager).GetField("listposition", BindingFlags.NonPublic | BindingFlags.Instance);
+
+        /// <summary>
+        /// Mono's source given a shorter list tells of it while its position is still past the list's end, and the hosted
+        /// grid then moves to a row it no longer has: the position goes back into the list first, as .NET has it.
+        /// </summary>
+        void OnSourceListChanged(object sender, ListChangedEventArgs e)
+        {
+            var manager = (CurrencyManager)sender;
+            if (manager.Position >= manager.Count) listPosition.SetValue(manager, manager.Count > 0 ? 0 : -1);
         }
 
         /// <summary>
@@ -634,10 +650,20 @@ namespace Telerik.WinControls.UI
             {
                 box.CharacterCasing = col is GridViewTextBoxColumn text ? text.CharacterCasing : CharacterCasing.Normal;
                 box.AcceptsReturn = col is GridViewTextBoxColumn multi && multi.Multiline && multi.AcceptsReturn;
+                box.KeyPress -= OnGridNumberKeyPress;
+                box.KeyPress += OnGridNumberKeyPress;
             }
             if (ActiveEditor != null) ActiveEditor.EditorControl = e.Control;
             var args = CellArgs(Grid.CurrentCell?.RowIndex ?? -1, Grid.CurrentCell?.ColumnIndex ?? -1);
             if (args != null) OnCellEditorInitialized(args);
+        }
+
+        /// <summary>A number cell's editor, as the spin editor, takes digits, the decimal and group separators and the minus sign only.</summary>
+        void OnGridNumberKeyPress(object sender, KeyPressEventArgs e)
+        {
+            var f = CultureInfo.CurrentCulture.NumberFormat;
+            if (Grid.CurrentCell?.OwningColumn?.Tag is GridViewDecimalColumn && !char.IsControl(e.KeyChar) && !char.IsDigit(e.KeyChar)
+                && (f.NumberDecimalSeparator + f.NumberGroupSeparator + f.NegativeSign).IndexOf(e.KeyChar) < 0) e.Handled = true;
         }
 
         void OnGridDirtyStateChanged(object sender, EventArgs e)
@@ -726,6 +752,15 @@ namespace Telerik.WinControls.UI
             ActiveEditor = null;
             Grid.Focus();
             OnKeyDown(new KeyEventArgs(keyData));
+            return true;
+        }
+
+        /// <summary>Up and Down while a drop-down cell's editor is open choose within its list, and the row stays.</summary>
+        protected override bool ProcessKeyPreview(ref Message m)
+        {
+            var key = (Keys)m.WParam.ToInt32() | ModifierKeys;
+            if (m.Msg != 0x100 || key != Keys.Up && key != Keys.Down || !Grid.IsCurrentCellInEditMode || !(Grid.EditingControl is ComboBox box)) return base.ProcessKeyPreview(ref m);
+            if (box.Items.Count > 0) box.SelectedIndex = key == Keys.Up ? Math.Max(box.SelectedIndex - 1, 0) : Math.Min(box.SelectedIndex + 1, box.Items.Count - 1);
             return true;
         }
 

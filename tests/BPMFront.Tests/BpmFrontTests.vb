@@ -263,6 +263,59 @@ Public Class BpmFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPM00100_user_assignment_leaves_no_lock_after_an_edit_and_a_delete()
+        HostFixture.Execute("INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID, LTIME_LIMITATION, CSTART_DATE, CEND_DATE) VALUES ('TBM', 'TBM1', 'tbmuser', 0, '', ''), ('TBM', 'TBM1', 'tbmuser2', 0, '', '')")
+        Dim loForm = Open("BPM00100")
+        Dim Locks = Function() CStr(HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_PROPERTY_USER'"))
+        Dim lcLocks As String = Nothing
+        WithDialogs(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnUserAssignment", True).Single()),
+                    Sub(poPopUp)
+                        Dim loGv = CType(poPopUp.Controls.Find("gv", True).Single(), R_RadGridView)
+                        ' tbmuser gets a time limit under a lock, saved on moving to the first row
+                        ClickRow(loGv, 1, "_LTIME_LIMITATION")
+                        loGv.Rows(1).Cells("_DSTART_DATE").Value = New Date(2027, 1, 31)
+                        loGv.Rows(1).Cells("_DEND_DATE").Value = New Date(2027, 12, 31)
+                        lcLocks = Locks()
+                        loGv.CurrentRow = loGv.Rows(0)
+                        lcLocks &= " " & Locks()
+                        loGv.CurrentRow = loGv.Rows(2)
+                        loGv.DeleteCurrentRow()
+                        lcLocks &= " " & Locks()
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Equal("1 20270131 20271231", Stored("SELECT CONCAT(LTIME_LIMITATION, ' ', CSTART_DATE, ' ', CEND_DATE) FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1' AND CUSER_ID = 'tbmuser'"))
+        Assert.Equal("admin,tbmuser", Stored("SELECT GROUP_CONCAT(CUSER_ID ORDER BY CUSER_ID) FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1'"))
+        Assert.Equal("1 0 0", lcLocks)
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00100_user_assignment_shows_the_user_name_right_after_each_save()
+        Dim loForm = Open("BPM00100")
+        Dim lcNames As String = Nothing
+        WithDialogs(DialogResult.OK, Sub() Click(loForm.Controls.Find("btnUserAssignment", True).Single()),
+                    Sub(poPopUp)
+                        Dim loGv = CType(poPopUp.Controls.Find("gv", True).Single(), R_RadGridView)
+                        Dim Name = Function() CStr(loGv.Rows.Cast(Of Object).Single(Function(r) CStr(r.Cells("_CUSER_ID").Value) = "tbmuser").Cells("_cUser_Name").Value)
+                        loGv.AddNewRow()
+                        Choose(loGv, "_CUSER_ID", "tbmuser")
+                        ClickRow(loGv, 0, "_cUser_Name")
+                        lcNames = Name()
+                        ' an edit of the row saved
+                        ClickRow(loGv, 1, "_LTIME_LIMITATION")
+                        loGv.Rows(1).Cells("_DSTART_DATE").Value = New Date(2027, 1, 31)
+                        loGv.Rows(1).Cells("_DEND_DATE").Value = New Date(2027, 12, 31)
+                        ClickRow(loGv, 0, "_cUser_Name")
+                        lcNames &= "," & Name()
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("1 20270131 20271231", Stored("SELECT CONCAT(LTIME_LIMITATION, ' ', CSTART_DATE, ' ', CEND_DATE) FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1' AND CUSER_ID = 'tbmuser'"))
+        Assert.Equal("TBM User,TBM User", lcNames)
+        loForm.Close()
+    End Sub
+
+    <Fact>
     Public Sub BPM00300_edits_the_terms_of_a_transaction_code_under_a_lock()
         Dim loForm = Open("BPM00300")
         Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()
@@ -393,6 +446,27 @@ Public Class BpmFrontTests
         Assert.Empty(_Boxes)
         Assert.Equal("admin Administrator,tbmuser TBM User", lcListed)
         Assert.Equal("admin tbmuser", Stored("SELECT GROUP_CONCAT(CONCAT(CCREATE_BY, ' ', CAPPROVAL_USER)) FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00300' AND CAPPROVAL_USER <> 'admin'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00110_deletes_no_approver_and_asks_nothing_on_the_Delete_key()
+        Dim loForm = Open("BPM00500")
+        Dim loGv = CType(loForm.Controls.Find("gvBPM00500", True).Single(), R_RadGridView)
+        loGv.CurrentRow = loGv.Rows(1)
+        Dim lcListed As String = Nothing
+        WithDialogs(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnDetailUser", True).Single()),
+                    Sub(poPopUp)
+                        ' the screen deletes no approver: the row clicked and the Delete key pressed stays
+                        Dim loUsers = CType(poPopUp.Controls.Find("gvBPM00110", True).Single(), R_RadGridView)
+                        ClickRow(loUsers, 0, "_CAPPROVAL_USER")
+                        Press(loUsers, Keys.Delete)
+                        lcListed = String.Join(",", loUsers.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CAPPROVAL_USER").Value)))
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("admin", lcListed)
+        Assert.Equal("admin", Stored("SELECT GROUP_CONCAT(CAPPROVAL_USER) FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00300'"))
         loForm.Close()
     End Sub
 

@@ -53,7 +53,7 @@ Public Class BPTFrontFixture
                 " ('BPF01', '110020', 'FG-1', '20231201', 'T002', 'OFFICE', 'Gita', '0818', '00', '', '20991230', '20991231', '08:00', '17:00', 'PT Box', 'admin');" &
                 "INSERT INTO BPT_TRANSACTION_DT (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, ISEQ_NO, CREFERENCE_DATE, CWORK_ITEM_LIST, IQTY, CDESCRIPTION, CWORKING_STATUS)" &
                 " VALUES ('BPF01', '110030', 'RG-1', 1, '20240201', 'Desk', 3, 'Office desks', ''), ('BPF01', '110010', 'WP-E1', 1, '20231201', 'Welding', 1, '', ''), ('BPF01', '110020', 'FG-1', 1, '20231201', 'Boxes', 5, '', ''), ('BPF01', '110020', 'FG-2', 1, '20231201', 'Crates', 2, '', '02');" &
-                "UPDATE BPT_TRANSACTION_HD SET CVENDOR_PIC = 'Gani', CVENDOR_PHONE_NO = '0817', CTERMCONDITION = 'Keep clear.' WHERE CREFERENCE_NO LIKE 'WP-%'")
+                "UPDATE BPT_TRANSACTION_HD SET CVENDOR_PIC = 'Gani', CVENDOR_PHONE_NO = '0817', CTERMCONDITION = 'Keep clear.' WHERE CREFERENCE_NO LIKE 'WP-%' OR CREFERENCE_NO = 'FG-1'")
         _Process = StartHost(lcBin, "BPTFrontHost", BASE_ADDRESS)
     End Sub
 
@@ -177,6 +177,18 @@ Public Class BPTFrontTests
         Assert.Empty(_Boxes)
     End Sub
 
+    <Fact>
+    Public Sub BPT_BPM_and_BPI_screens_open_their_page_views_on_the_designers_default_page()
+        WithBoxes(DialogResult.OK, Sub()
+            For Each lcView In {"BPT00100 pv", "BPT00200 pv", "BPT00400 pv", "BPM00100 pvProperty", "BPM00200 pvTenantProfile", "BPI00200 pv"}
+                Using loForm = Open(lcView.Split(" "c)(0))
+                    Dim loPages = CType(Ctl(loForm, lcView.Split(" "c)(1)), R_RadPageView)
+                    Assert.Equal(lcView & " " & loPages.DefaultPage.Name, lcView & " " & loPages.SelectedPage.Name)
+                End Using
+            Next
+        End Sub)
+    End Sub
+
     Private Shared Sub Click(poButton As Object)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(poButton, {EventArgs.Empty})
         Application.DoEvents()
@@ -212,6 +224,7 @@ Public Class BPTFrontTests
     ''' </summary>
     Private Function AddRequest(poForm As R_FormBase, pcPicError As String, Optional pcProperty As String = "BPF01", Optional paItems As String() = Nothing) As String
         Dim Ctl = Function(pcName As String) CObj(poForm.Controls.Find(pcName, True).Single())
+        Ctl("pv").SelectedPage = Ctl("pvDetail")
         Click(Ctl("btnAdd"))
         Ctl("cmbPropertyDetail").SelectedIndex = -1
         Ctl("cmbPropertyDetail").SelectedValue = pcProperty
@@ -265,12 +278,13 @@ Public Class BPTFrontTests
         Assert.Equal(0L, Locks())
     End Sub
 
-    ''' <summary>Opens the program with request pcRefNo in front of its list.</summary>
+    ''' <summary>Opens the program with request pcRefNo in front of its list, and goes to its detail page.</summary>
     Private Shared Function OpenAt(pcProgram As String, pcRefNo As String) As R_FormBase
         Dim loForm = Open(pcProgram)
         Dim loList = CType(Ctl(loForm, "gvList"), R_RadGridView)
         loList.CurrentRow = loList.Rows.Single(Function(r) CStr(r.Cells("_CREFERENCE_NO").Value) = pcRefNo)
         Assert.Equal(pcRefNo, CType(Ctl(loForm, "bsForm"), BindingSource).Current._CREFERENCE_NO)
+        Ctl(loForm, "pv").SelectedPage = Ctl(loForm, "pvDetail")
         Return loForm
     End Function
 
@@ -360,6 +374,28 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPT00200_refuses_letters_in_a_goods_quantity_and_stays_usable_after_the_save()
+        WithBoxes(DialogResult.OK, Sub()
+            Using loForm = OpenAt("BPT00200", "FG-1")
+                Click(Ctl(loForm, "btnEdit"))
+                Dim loDetail = CType(Ctl(loForm, "gvDetail"), R_RadGridView)
+                loDetail.CurrentColumn = loDetail.Columns("_IQTY")
+                ' the letter is refused, the number taken on leaving the cell
+                loDetail.BeginEdit()
+                TypeKeys(loDetail.GridControl.EditingControl, "x9")
+                loDetail.EndEdit()
+                ' a minus sign alone is no number: the editor is still open at the save
+                loDetail.BeginEdit()
+                TypeKeys(loDetail.GridControl.EditingControl, "-")
+                Click(Ctl(loForm, "btnSave"))
+                Assert.True(CType(Ctl(loForm, "btnEdit"), Control).Enabled)
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal(9L, CLng(BPTFrontFixture.Scalar("SELECT IQTY FROM BPT_TRANSACTION_DT WHERE CREFERENCE_NO = 'FG-1'")))
+    End Sub
+
+    <Fact>
     Public Sub BPT00100_and_BPT00200_store_a_first_request_with_two_work_items_in_a_window_that_showed_none()
         ' property BPF00, BPF01 without requests, comes first in the property list: each window opens on no request
         BPTFrontFixture.CopyProperty("BPF01", "BPF00", False)
@@ -423,6 +459,7 @@ Public Class BPTFrontTests
             Dim Ctl = Function(pcName As String) CObj(loForm.Controls.Find(pcName, True).Single())
             ' the request shown first (OT-2) with its status, not its (empty) zone
             Assert.NotEmpty(CStr(Ctl("txtTransactionStatus").Text))
+            Ctl("pv").SelectedPage = Ctl("pvDetail")
             Click(Ctl("btnAdd"))
             Ctl("cmbPropertyDetail").SelectedIndex = -1
             Ctl("cmbPropertyDetail").SelectedValue = "BPF01"

@@ -214,4 +214,26 @@ Public Class GSIFrontTests
                     Sub() Assert.Equal({"fine"}, Column(loForm, "gvLogReference", "cReason_Desc")))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub GSI00200_and_GSI01100_delete_no_row_and_ask_nothing_on_the_Delete_key()
+        ' neither screen deletes: a row clicked and the Delete key pressed stays listed and stored, without a question
+        InProgram("GSI00200", Sub(loForm)
+            TypeKeys(Member(Of Control)(loForm, "DtpForm"), #2026-03-01#.ToShortDateString() & vbCr)
+            TypeKeys(Member(Of Control)(loForm, "DtpTo"), #2026-03-31#.ToShortDateString() & vbCr)
+            Click(loForm, "BtnRefresh")
+            ClickRow(Member(Of R_RadGridView)(loForm, "GvGridGSI00200"), 0, "cField_Name")
+            Press(Member(Of R_RadGridView)(loForm, "GvGridGSI00200"), Keys.Delete)
+            Assert.Equal({"CPRODUCT_NAME", "CDEPT_NAME"}, Column(loForm, "GvGridGSI00200", "cField_Name"))
+        End Sub)
+        InProgram("GSI01100", Sub(loForm)
+            TypeKeys(Member(Of Control)(loForm, "dtpFromModule"), #2026-03-01#.ToShortDateString() & vbCr)
+            TypeKeys(Member(Of Control)(loForm, "dtpToModule"), #2026-03-31#.ToShortDateString() & vbCr)
+            Click(loForm, "btnRefresh")
+            ClickRow(Member(Of R_RadGridView)(loForm, "gvLogModule"), 0, "cReference_No")
+            Press(Member(Of R_RadGridView)(loForm, "gvLogModule"), Keys.Delete)
+            Assert.Equal({"QP1", "QP2"}, Column(loForm, "gvLogModule", "cReference_No"))
+        End Sub)
+        Assert.Equal("2 2", CStr(New R_Db().SqlExecQuery("SELECT CONCAT((SELECT COUNT(*) FROM GST_AUDIT_LOG WHERE CCOMPANY_ID = 'GSQ'), ' ', (SELECT COUNT(*) FROM GST_ACTIVITY_APPROVAL_LOG WHERE CCOMPANY_ID = 'GSQ'))").Rows(0)(0)))
+    End Sub
 End Class

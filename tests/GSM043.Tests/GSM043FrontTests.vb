@@ -169,6 +169,27 @@ Public Class GSM04300RecordTest
         End Sub)
         Assert.Equal("7 2", Stored("CONCAT(ILEAD_TIME, ' ', IPURCHASE_UNIT)", "ZP1"))
     End Sub
+
+    <Fact>
+    Public Sub GSM04300_shows_a_just_added_products_purchase_unit_and_taxable_and_an_edit_right_after_keeps_them()
+        InProgram(DialogResult.Yes, Sub(loForm)
+            Click(loForm, "btnAdd")
+            For Each loBox In {("txtPrdctId", "ZP8"), ("txtPrdctName", "Saw"), ("txtPrdctNameAlias", "Saw"), ("txtJrnGrpCode", "ZJ1"), ("txtCatCode", "ZC1"), ("txtUnit1", "PCS"), ("txtUnit2", "BOX")}
+                Type(loForm, loBox.Item1, loBox.Item2)
+            Next
+            Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 1
+            Dim loTaxable = Member(Of R_RadCheckBox)(loForm, "cbTaxable")
+            loTaxable.Checked = False
+            loTaxable.DataBindings(0).WriteValue()
+            Click(loForm, "btnSave")
+            Assert.Equal("BOX False", Member(Of ComboBox)(loForm, "cmbPrchseUnit").Text & " " & loTaxable.Checked)
+            Click(loForm, "btnEdit")
+            Type(loForm, "R_RadMaskedEditBox5", "7")
+            Click(loForm, "btnSave")
+            Assert.Empty(_Boxes)
+        End Sub)
+        Assert.Equal("7 2 0", Stored("CONCAT_WS(' ', ILEAD_TIME, IPURCHASE_UNIT, LTAX_FLAG)", "ZP8"))
+    End Sub
 End Class
 
 Public Class GSM04300ActionsTest
@@ -210,6 +231,18 @@ Public Class GSM04300ActionsTest
             Type(loForm, "txtPrdctId", "PRD001")
             Dim loEntity = Member(Of BindingSource)(loForm, "bsconHeader").Current
             Assert.Equal("8990001 PCS BOX False", String.Join(" ", loEntity.cUpc, loEntity.cUnit1, loEntity.cUnit2, Member(Of Control)(loForm, "txtPrdctName").Enabled))
+            Click(loForm, "btnCancel")
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GSM04300_refuses_a_negative_maximum_stock_typed_minus_sign_first()
+        InProgram(DialogResult.OK, Sub(loForm)
+            SelectRow(loForm, 0)
+            Click(loForm, "btnEdit")
+            TypeKeys(Member(Of Control)(loForm, "R_RadMaskedEditBox9"), "-5")
+            Click(loForm, "btnSave")
+            Assert.Equal({"PS010 - Maximum stock cannot be negative"}, _Boxes)
             Click(loForm, "btnCancel")
         End Sub)
     End Sub
@@ -333,6 +366,27 @@ Public Class GSM043001ImportTest
             Assert.Equal("Pliers ZS1 Vise", String.Join(" ", Stored("CPRODUCT_NAME", "ZP3"), Stored("CSCATEGORY_CODE", "ZP3"), Stored("CPRODUCT_NAME", "ZP4")))
             Assert.Equal({"ZP1", "ZP2", "ZP3", "ZP4"}, Ids(loForm))
         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GSM043001_previews_a_shorter_workbook_after_a_longer_one()
+        Dim lcLong As String = Workbook({"ZP3", "Pliers", "ZJ1", "PCS", "ZC1", ""}, {"ZP4", "Vise", "ZJ2", "PCS", "ZC1", ""})
+        Dim lcShort As String = Workbook({"ZP5", "Saw", "ZJ1", "PCS", "ZC1", "ZS1"})
+        Dim lcShown As String = Nothing
+        _Dialogs(GetType(GSM04300Front.GSM043001)) = Sub(loDialog)
+                                                         Member(Of Control)(loDialog, "txtFileName").Text = lcLong
+                                                         Click(loDialog, "btnImport")
+                                                         ' the second row current, then the shorter workbook loaded
+                                                         Dim loGrid = Member(Of R_RadGridView)(loDialog, "gvImport")
+                                                         loGrid.CurrentRow = loGrid.Rows(1)
+                                                         Application.DoEvents()
+                                                         Member(Of Control)(loDialog, "txtFileName").Text = lcShort
+                                                         Click(loDialog, "btnImport")
+                                                         lcShown = String.Join(" ", loGrid.Rows.Select(Function(r) CStr(r.Cells("CPRODUCT_ID").Value)).Concat({"txtJrnGrpDesc", "txtCatDesc", "txtSubCatDesc"}.Select(Function(x) Member(Of Control)(loDialog, x).Text)))
+                                                     End Sub
+        InProgram(DialogResult.OK, Sub(loForm) Click(loForm, "btnPopupImport"))
+        Assert.Empty(_Boxes)
+        Assert.Equal("ZP5 Stock Tools Hand tools", lcShown)
     End Sub
 End Class
 

@@ -349,6 +349,30 @@ Public Class GSMAFrontTests
     End Sub
 
     <Fact>
+    Public Sub GSM00510_opens_a_new_rows_user_cell_on_no_user_after_another_was_picked()
+        WithBoxes(DialogResult.OK, Sub()
+            Dim loForm As R_FormBase = Nothing
+            Dim loDock = OpenDock(loForm)
+            Using loForm
+                Dim loGrid = CType(Ctl(loDock, "gvUser"), R_RadGridView)
+                ' gsu1 is picked for a new row, which is saved
+                loGrid.AddNewRow()
+                Choose(loGrid, "_cUserId", "gsu1")
+                ClickRow(loGrid, 0, "_cUserName")
+                ' the next new row's user cell opens (F2) on no user; left so, the screen asks for one
+                loGrid.AddNewRow()
+                loGrid.CurrentColumn = loGrid.Columns("_cUserId")
+                Key(Keys.F2)
+                Assert.Equal("", loGrid.GridControl.EditingControl.Text)
+                ClickRow(loGrid, 0, "_cUserName")
+                Assert.StartsWith("PSUSER -", _Boxes.Single())
+                Assert.Equal("admin,gsu1", Users("FIN"))
+                Key(Keys.Escape)
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GSM00511_copies_the_chosen_users_of_another_department()
         WithBoxes(DialogResult.Yes, Sub()
             Dim loForm As R_FormBase = Nothing

@@ -188,6 +188,8 @@ Public Class GSM01010Tests
                             loRow.Cells("_lTemporary").Value = True
                             loRow.Cells("_dStartDate").Value = New Date(2025, 1, 1)
                             loRow.Cells("_dEndDate").Value = New Date(2025, 1, 31)
+                            ' while the replacement row is open the approver can't be saved or cancelled
+                            Assert.False(CType(Ctl(f, "btnSave"), Control).Enabled OrElse CType(Ctl(f, "btnCancel"), Control).Enabled)
                             loReplacement.CurrentRow = Nothing
                             Click(f, "btnSave")
                             Assert.Equal("appr2 admin 1 20250101 20250131", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CUSER_ID, CUSER_REPLACEMENT, LTEMPORARY, CSTART_DATE, CEND_DATE))" &

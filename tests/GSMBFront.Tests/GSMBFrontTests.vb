@@ -246,4 +246,34 @@ Public Class GSMBFrontTests
         Assert.Equal({"PS008 - BS/IS is required." & vbLf & "PS009 - Db/Cr is required."}, loBoxes)
         Assert.Equal("9002 Site cash 0 B D", GSMBFrontFixture.Scalar(lcStored))
     End Sub
+
+    <Fact>
+    Public Sub GSM01300_Up_in_an_open_Db_Cr_cell_chooses_Debit_and_stores_it_only_when_the_row_is_left()
+        GSMBFrontFixture.Execute("INSERT INTO GSB_COA (CCOMPANY_ID, CGLACCOUNT_NO, CGLACCOUNT_NAME, CGLACCOUNT_TP, CBSIS, CDBCR, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE)" &
+                                 " VALUES ('GBF', '9004', 'Bank charges', '0', 'I', 'C', 'admin', NOW(), 'admin', NOW()), ('GBF', '9005', 'Bank interest', '0', 'I', 'C', 'admin', NOW(), 'admin', NOW())")
+        Dim lcStored = "SELECT CDBCR FROM GSB_COA WHERE CCOMPANY_ID = 'GBF' AND CGLACCOUNT_NO = '9005'"
+        Try
+            WithBoxes(DialogResult.OK, Sub()
+                Using loForm = Open("GSM01300")
+                    Ctl(loForm, "cmbAccountType").SelectedIndex = 0
+                    Click(loForm, "btnRefresh")
+                    Dim loGrid = CType(Ctl(loForm, "gvCoa"), R_RadGridView)
+                    Dim lnRow = loGrid.Rows.First(Function(r) CStr(r.Cells("_cGlAccountNo").Value) = "9005").Index
+                    ClickRow(loGrid, lnRow, "_cDbCr")
+                    Key(Keys.F2)
+                    Assert.Equal("Credit", loGrid.GridControl.EditingControl.Text)
+                    ' Up picks Debit in the open editor; the row stays and nothing is stored yet
+                    Key(Keys.Up)
+                    Assert.Equal("Debit", loGrid.GridControl.EditingControl?.Text)
+                    Assert.Equal(lnRow, loGrid.CurrentRow.Index)
+                    Assert.Equal("C", GSMBFrontFixture.Scalar(lcStored))
+                    ClickRow(loGrid, lnRow - 1, "_cGlAccountName")
+                End Using
+            End Sub)
+            Assert.Empty(_Boxes)
+            Assert.Equal("D", GSMBFrontFixture.Scalar(lcStored))
+        Finally
+            GSMBFrontFixture.Execute("DELETE FROM GSB_COA WHERE CCOMPANY_ID = 'GBF' AND CGLACCOUNT_NO IN ('9004', '9005')")
+        End Try
+    End Sub
 End Class

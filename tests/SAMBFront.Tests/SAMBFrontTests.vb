@@ -315,6 +315,32 @@ Public Class SAMBFrontTests
     End Sub
 
     <Fact>
+    Public Sub SAM00200_takes_a_letter_that_names_no_button_of_its_delete_question_for_nothing()
+        Logon()
+        Using loMain As New MainForm
+            Dim loForm = Open(loMain, "SAM00200")
+            Dim loGv = Find(Of R_RadGridView)(loForm, "gvLOB")
+            ClickRow(loGv, Column(loGv, "_CLOB_CODE").IndexOf("RES"), "_CLOB_NAME")
+            ' i typed while the question is up, then No; each box after it is answered OK
+            Dim llTyped As Boolean
+            Using loTimer As New Timer With {.Interval = 50}
+                AddHandler loTimer.Tick, Sub()
+                                             For Each loBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None).ToList()
+                                                 If Not llTyped Then llTyped = True : TypeChar("i"c) : Exit For
+                                                 _Boxes.Add(CStr(loBox.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loBox)))
+                                                 loBox.DialogResult = If(_Boxes.Count = 1, DialogResult.No, DialogResult.OK)
+                                             Next
+                                         End Sub
+                loTimer.Start()
+                Press(loGv, Keys.Delete)
+            End Using
+            Assert.Equal({"Are you sure you want to delete this record?"}, _Boxes)
+            Assert.Contains("RES", Column(loGv, "_CLOB_CODE"))
+            loForm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SAM00210_reads_its_template_and_uploads_the_new_lines_of_business()
         ' the template is the sheet LOB with the upload's header row
         Dim lcTemplate = Path.Combine(Path.GetTempPath(), "samb_template.xls")
@@ -383,6 +409,28 @@ Public Class SAMBFrontTests
             Assert.Equal("The template has been deleted.", _Boxes.Last())
             Assert.Equal({"T1"}, Column(loGv, "_CTEMPLATE_ID"))
             Assert.Equal("T1", HostFixture.Scalar("SELECT GROUP_CONCAT(CTEMPLATE_ID) FROM SAM_MAIL_MERGE_TEMPLATE WHERE CCOMPANY_ID = 'SBF'"))
+            loForm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SAM02200_keeps_a_template_whose_delete_was_cancelled_and_drops_the_one_deleted()
+        HostFixture.Execute("DELETE FROM SAM_MAIL_MERGE_TEMPLATE WHERE CCOMPANY_ID = 'SBF';" &
+                            "INSERT INTO SAM_MAIL_MERGE_TEMPLATE (CCOMPANY_ID, CPROGRAM_ID, CTEMPLATE_ID, CTEMPLATE_NAME, OTEMPLATE_DATA) " &
+                            "SELECT 'SBF', 'SAM00100', T.ID, T.ID, OTEMPLATE_DATA FROM SAM_MAIL_MERGE_TEMPLATE, (SELECT 'T1' AS ID UNION SELECT 'T2') T WHERE CCOMPANY_ID = 'RCD'")
+        Logon()
+        Using loMain As New MainForm
+            Dim loForm = Open(loMain, "SAM02200")
+            Dim loGv = Find(Of R_RadGridView)(loForm, "gvTemplate")
+            ' the screen asks its own question on the Delete key: Cancel keeps the template, OK deletes it
+            ClickRow(loGv, 0)
+            WithBoxes(DialogResult.Cancel, Sub() Press(loGv, Keys.Delete))
+            Assert.Equal({"T1", "T2"}, Column(loGv, "_CTEMPLATE_ID"))
+            Assert.Equal("T1", CStr(loGv.CurrentRow.Cells("_CTEMPLATE_ID").Value))
+            WithBoxes(DialogResult.OK, Sub() Press(loGv, Keys.Delete))
+            Assert.Equal({"T2"}, Column(loGv, "_CTEMPLATE_ID"))
+            Assert.Equal("T2", HostFixture.Scalar("SELECT GROUP_CONCAT(CTEMPLATE_ID) FROM SAM_MAIL_MERGE_TEMPLATE WHERE CCOMPANY_ID = 'SBF'"))
+            Assert.Equal("Delete Successfuly!", _Boxes.Last())
             loForm.Close()
         End Using
     End Sub

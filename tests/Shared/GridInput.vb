@@ -18,12 +18,21 @@ Friend Module GridInput
 
     ''' <summary>Presses a key on the keyboard: it goes to whichever control holds the keyboard focus, as the window system hands it on.</summary>
     Friend Sub Key(peKey As Keys)
+        Post(&H100, peKey)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types a character on the keyboard, left for the loop that runs (a message box's own) to hand on to the control that holds the keyboard focus.</summary>
+    Friend Sub TypeChar(pcChar As Char)
+        Post(&H102, AscW(pcChar))
+    End Sub
+
+    Private Sub Post(pnMessage As Integer, pnParam As Integer)
         Dim loXplat As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
         Dim leFlags As BindingFlags = BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public
         Dim lnFocus = CType(loXplat.GetMethod("GetFocus", leFlags).Invoke(Nothing, Nothing), IntPtr)
         Dim loPost = loXplat.GetMethods(leFlags).First(Function(m) m.Name = "PostMessage" AndAlso m.GetParameters().Length = 4)
-        If lnFocus <> IntPtr.Zero Then loPost.Invoke(Nothing, {lnFocus, [Enum].ToObject(loPost.GetParameters()(1).ParameterType, &H100), New IntPtr(peKey), IntPtr.Zero})
-        Application.DoEvents()
+        If lnFocus <> IntPtr.Zero Then loPost.Invoke(Nothing, {lnFocus, [Enum].ToObject(loPost.GetParameters()(1).ParameterType, pnMessage), New IntPtr(pnParam), IntPtr.Zero})
     End Sub
 
     ''' <summary>Opens the current row's cell of the column for editing (F2) and picks the item shown as pcItem from its list.</summary>
