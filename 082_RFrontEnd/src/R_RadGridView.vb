@@ -91,6 +91,14 @@ Public Class R_RadGridView
         End Get
     End Property
 
+    ''' <summary>Rows changed while the parent conductor adds or edits its record belong to that record, under its lock.</summary>
+    Private ReadOnly Property _ParentBusy As Boolean
+        Get
+            Dim loParent As R_Conductor = R_ConductorGridSource?.R_ConductorParent
+            Return loParent IsNot Nothing AndAlso loParent._Busy
+        End Get
+    End Property
+
     Private ReadOnly Property _Source As BindingSource
         Get
             Return TryCast(MasterTemplate.DataSource, BindingSource)
@@ -362,8 +370,7 @@ Public Class R_RadGridView
     Private Sub _UserDeletingRow(sender As Object, e As GridViewRowCancelEventArgs) Handles Me.UserDeletingRow
         If e.Cancel Then Exit Sub
         ' a grid whose screen deletes nothing through it lets no row go, but for rows of a record its parent adds or edits
-        Dim loParent As R_Conductor = R_ConductorGridSource?.R_ConductorParent
-        If Not _Inline OrElse (R_ServiceDeleteEvent Is Nothing AndAlso Not (loParent IsNot Nothing AndAlso loParent._Busy)) Then e.Cancel = True : Exit Sub
+        If Not _Inline OrElse (R_ServiceDeleteEvent Is Nothing AndAlso Not _ParentBusy) Then e.Cancel = True : Exit Sub
         Dim loEntity As Object = e.Row.DataBoundItem
         _Try(Sub()
                  Dim llAllow As Boolean = True
@@ -423,13 +430,12 @@ Public Class R_RadGridView
     End Sub
 
     ''' <summary>
-    ''' Rows changed while the parent conductor adds or edits its record belong to that record, under its lock.
+    ''' No lock for rows of a record the parent adds or edits (_ParentBusy).
     ''' A row is unlocked as it was when locked: the screen makes both keys from its fields, which saving and deleting may change.
     ''' </summary>
     Private Function _LockUnlock(peLock As R_eLockUnlock, poEntity As Object) As Boolean
         Dim loForm As R_FormBase = TryCast(FindForm(), R_FormBase)
-        Dim loParent As R_Conductor = R_ConductorGridSource?.R_ConductorParent
-        If loForm Is Nothing OrElse (loParent IsNot Nothing AndAlso loParent._Busy) Then Return True
+        If loForm Is Nothing OrElse _ParentBusy Then Return True
         Dim loLocked As Object = Nothing
         If poEntity IsNot Nothing AndAlso _Locked.TryGetValue(poEntity, loLocked) Then _Locked.Remove(poEntity)
         If peLock = R_eLockUnlock.Unlock Then Return loForm._LockUnlock(peLock, If(loLocked, poEntity))

@@ -52,11 +52,12 @@ End Class
 Public Class SAMBFrontTests
     Private ReadOnly _Boxes As New List(Of String)
 
-    ''' <summary>Answers each message box with peAnswer while poAction runs, keeping their texts.</summary>
-    Private Sub WithBoxes(peAnswer As DialogResult, poAction As Action)
+    ''' <summary>Answers each message box with peAnswer while poAction runs, keeping their texts; pcTyped is first typed into the first box.</summary>
+    Private Sub WithBoxes(peAnswer As DialogResult, poAction As Action, Optional pcTyped As Char = Nothing)
         Using loTimer As New Timer With {.Interval = 50}
             AddHandler loTimer.Tick, Sub()
                                          For Each loBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                             If pcTyped <> Nothing Then TypeChar(pcTyped) : pcTyped = Nothing : Exit For
                                              _Boxes.Add(CStr(loBox.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loBox)))
                                              loBox.DialogResult = peAnswer
                                          Next
@@ -321,19 +322,8 @@ Public Class SAMBFrontTests
             Dim loForm = Open(loMain, "SAM00200")
             Dim loGv = Find(Of R_RadGridView)(loForm, "gvLOB")
             ClickRow(loGv, Column(loGv, "_CLOB_CODE").IndexOf("RES"), "_CLOB_NAME")
-            ' i typed while the question is up, then No; each box after it is answered OK
-            Dim llTyped As Boolean
-            Using loTimer As New Timer With {.Interval = 50}
-                AddHandler loTimer.Tick, Sub()
-                                             For Each loBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None).ToList()
-                                                 If Not llTyped Then llTyped = True : TypeChar("i"c) : Exit For
-                                                 _Boxes.Add(CStr(loBox.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loBox)))
-                                                 loBox.DialogResult = If(_Boxes.Count = 1, DialogResult.No, DialogResult.OK)
-                                             Next
-                                         End Sub
-                loTimer.Start()
-                Press(loGv, Keys.Delete)
-            End Using
+            ' i typed while the question is up, then No
+            WithBoxes(DialogResult.No, Sub() Press(loGv, Keys.Delete), "i"c)
             Assert.Equal({"Are you sure you want to delete this record?"}, _Boxes)
             Assert.Contains("RES", Column(loGv, "_CLOB_CODE"))
             loForm.Close()
