@@ -181,8 +181,9 @@ Public Class BPT00200Cls
 	End Function
 
 	Public Function getDefaultTermCondition(ByVal poParam As String) As BPT00200DTO
+		' A property without terms for the code gets empty terms that staff may type.
 		Return List(Of BPT00200DTO)("SELECT CTERM_CONDITION as CTERMCONDITION, LEDITABLE_ON_TRX FROM BPM_TERM_CONDITION (NOLOCK) WHERE CPROPERTY_ID = {0} AND CTRANSACTION_CODE = {1}",
-								  poParam, CTRANSACTION_CODE).FirstOrDefault()
+								  poParam, CTRANSACTION_CODE).DefaultIfEmpty(New BPT00200DTO With {.LEDITABLE_ON_TRX = True}).First()
 	End Function
 
 	''' <summary>

@@ -37,6 +37,7 @@ Public Class GSM01020
     Private _FlagRecord As Boolean
     Private VAR_TRANSACTION_CODE As String
     Private cApprovalMode As String
+    Private lcDeletedDept As String
     Private Const cServiceNameSIAPP_PUB As String = "SIAPP_PUB_DTOService/SIAPP_PUB_DTOService.svc"
 
 
@@ -580,7 +581,7 @@ Public Class GSM01020
         ' After a delete, the remaining approvers are renumbered 1..n in the order the list holds
         ' them, then saved. For example, deleting the second of four leaves sequences 1, 2, 3
         ' instead of 1, 3, 4. With no rows left, nothing is sent.
-        Dim TempList As List(Of GSM01020UserAppDTO) = bsTransApprovalList.List.Cast(Of GSM01020UserAppDTO).ToList
+        Dim TempList As List(Of GSM01020UserAppDTO) = bsTransApprovalList.List.Cast(Of GSM01020UserAppDTO).Where(Function(x) x._cDeptCode = lcDeletedDept).ToList
 
         Try
             If TempList.Count > 0 Then
@@ -593,7 +594,7 @@ Public Class GSM01020
                                  ._cUserLogin = R_FrontEnd.R_GlobalVar.UserId,
                                  ._dDate = DateTime.Now,
                                  ._cCompanyId = R_FrontEnd.R_GlobalVar.CompId,
-                                 ._cDeptCode = cmbDeptCode.SelectedValue,
+                                 ._cDeptCode = selectedItem._cDeptCode,
                                  ._cTransactionCode = txtTransCode.Text,
                                  ._cUserId = selectedItem._cUserId,
                                  ._CPROPERTY_ID = GCPROPERTY_ID
@@ -632,6 +633,7 @@ Public Class GSM01020
                 ' another transaction.
                 ._CPROPERTY_ID = GCPROPERTY_ID
                 ._cTransactionCode = DirectCast(bsDetail.Current, GSM01020DTO)._cTransactionCode
+                lcDeletedDept = ._cDeptCode
             End With
 
             lcClient.Svc_R_Delete(DirectCast(poEntity, GSM01020DTO))

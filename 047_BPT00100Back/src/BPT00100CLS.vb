@@ -181,8 +181,9 @@ Public Class BPT00100CLS
 	End Function
 
 	Public Function getDefaultTermCondition(ByVal poParam As String) As BPT00100DTO
+		' A property without terms for the code gets empty terms that staff may type.
 		Return List(Of BPT00100DTO)("SELECT CTERM_CONDITION as CTERMCONDITION, LEDITABLE_ON_TRX FROM BPM_TERM_CONDITION (NOLOCK) WHERE CPROPERTY_ID = {0} AND CTRANSACTION_CODE = {1}",
-								  poParam, CTRANSACTION_CODE).FirstOrDefault()
+								  poParam, CTRANSACTION_CODE).DefaultIfEmpty(New BPT00100DTO With {.LEDITABLE_ON_TRX = True}).First()
 	End Function
 
 	''' <summary>

@@ -148,8 +148,10 @@ Public Class R_Conductor
                  RaiseEvent R_BeforeCancel(loEntity, _Mode, llCancel)
                  If llCancel Then Exit Sub
                  If _Mode = e_Mode.Edit Then _LockUnlock(R_eLockUnlock.Unlock, _Saved)
+                 ' the mode returned to is set first: what the saved record's binding raises on the screen sees no add
+                 _Mode = If(_Saved Is Nothing, e_Mode.None, e_Mode.Normal)
                  _Bind(_Saved)
-                 _SetMode(If(_Saved Is Nothing, e_Mode.None, e_Mode.Normal))
+                 _SetMode(_Mode)
              End Sub)
     End Sub
 

@@ -425,6 +425,8 @@ Public Class R_RadGridView
     Friend Sub _RemoveCurrent()
         ' Mono's grid tells of a new current row only while the removed one is still there: the row now current is shown after
         If _Source IsNot Nothing AndAlso _Source.Position >= 0 Then _Quietly(Sub() _Source.RemoveCurrent())
+        ' it also sets the source to the index the next row had before the removal, one past that row now: the source follows the row now current
+        If _Source IsNot Nothing AndAlso CurrentRow IsNot Nothing Then _Quietly(Sub() _Source.Position = CurrentRow.Index)
         _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
         _ShowCurrent()
     End Sub

@@ -306,6 +306,8 @@ namespace CrystalDecisions.CrystalReports.Engine
             {
                 laMembers.AddRange(loType.GetProperties(BindingFlags.Public | BindingFlags.Instance).Where(p => p.CanRead && p.GetIndexParameters().Length == 0));
                 laMembers.AddRange(loType.GetFields(BindingFlags.Public | BindingFlags.Instance));
+                // a list member (GSM04300StreamDTO's Journal and Category) is no field of a printed row
+                laMembers.RemoveAll(m => { var t = m is PropertyInfo ? ((PropertyInfo)m).PropertyType : ((FieldInfo)m).FieldType; return !IsSimple(t) && typeof(IEnumerable).IsAssignableFrom(t); });
                 foreach (var loMember in laMembers)
                 {
                     var loMemberType = loMember is PropertyInfo ? ((PropertyInfo)loMember).PropertyType : ((FieldInfo)loMember).FieldType;

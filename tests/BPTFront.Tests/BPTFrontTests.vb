@@ -415,6 +415,57 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPT00100_and_BPT00200_store_a_request_on_a_property_without_terms_with_the_terms_typed()
+        ' property BPF00, BPF01 without requests and without terms
+        BPTFrontFixture.CopyProperty("BPF01", "BPF00", False)
+        BPTFrontFixture.Execute("DELETE FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID = 'BPF00'")
+        Try
+            For Each lcProgram In {"BPT00100", "BPT00200"}
+                Using loForm = Open(lcProgram)
+                    ' the save is refused for the empty terms, then they are typed
+                    Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.", "BPF00")
+                    Assert.Equal({"PS008 - Terms and conditions are required."}, _Boxes)
+                    _Boxes.Clear()
+                    Dim loTerms = CType(Ctl(loForm, "txtTermCondition"), Control)
+                    loTerms.Text = "No noise after 17:00."
+                    Written(loTerms)
+                    Click(Ctl(loForm, "btnSave"))
+                    Assert.Empty(_Boxes)
+                    Assert.Equal("No noise after 17:00.", BPTFrontFixture.Scalar("SELECT CTERMCONDITION FROM BPT_TRANSACTION_HD WHERE CPROPERTY_ID = 'BPF00' AND CREFERENCE_NO = '" & lcRefNo & "'"))
+                    ' another add on the property, cancelled: the stored request shown again
+                    Click(Ctl(loForm, "btnAdd"))
+                    Ctl(loForm, "cmbPropertyDetail").SelectedValue = "BPF00"
+                    Click(Ctl(loForm, "R_Cancel1"))
+                    Assert.Empty(_Boxes)
+                    Assert.Equal(lcRefNo & " No noise after 17:00.", Ctl(loForm, "txtReferenceNo").Text & " " & Ctl(loForm, "txtTermCondition").Text)
+                End Using
+            Next
+        Finally
+            BPTFrontFixture.DeleteProperty("BPF00")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_and_BPT00200_show_the_stored_request_again_after_an_add_on_another_property_is_cancelled()
+        ' property BPF00, BPF01 with its requests, comes first in the property list; the number proposed in the add is BPF00's
+        BPTFrontFixture.CopyProperty("BPF01", "BPF00", True)
+        Try
+            For Each lcShown In {"BPT00100 WP-E1 Keep clear. Welding", "BPT00200 FG-1 Keep clear. Boxes"}
+                Using loForm = OpenAt(lcShown.Split(" "c)(0), lcShown.Split(" "c)(1))
+                    Click(Ctl(loForm, "btnAdd"))
+                    Ctl(loForm, "cmbPropertyDetail").SelectedValue = "BPF01"
+                    Click(Ctl(loForm, "R_Cancel1"))
+                    Assert.Equal(lcShown, String.Join(" ", {lcShown.Split(" "c)(0), Ctl(loForm, "txtReferenceNo").Text, Ctl(loForm, "txtTermCondition").Text}.Concat(
+                                 CType(Ctl(loForm, "gvDetail"), R_RadGridView).Rows.Select(Function(r) CStr(r.Cells("_CWORK_ITEM_LIST").Value)))))
+                End Using
+            Next
+        Finally
+            BPTFrontFixture.DeleteProperty("BPF00")
+        End Try
+        Assert.Empty(_Boxes)
+    End Sub
+
+    <Fact>
     Public Sub BPT00200_submits_a_draft_fit_out_goods_request_and_redrafts_it()
         Decide("BPT00200", "FG-1", "btnSubmit")
         Assert.Equal("01", Status("FG-1"))

@@ -246,6 +246,20 @@ Public Class GSM04300ActionsTest
             Click(loForm, "btnCancel")
         End Sub)
     End Sub
+
+    <Fact>
+    Public Sub GSM04300_refuses_a_new_product_without_alias_saying_the_alias_is_required()
+        InProgram(DialogResult.OK, Sub(loForm)
+            Click(loForm, "btnAdd")
+            For Each loBox In {("txtPrdctId", "ZP9"), ("txtPrdctName", "File"), ("txtJrnGrpCode", "ZJ1"), ("txtCatCode", "ZC1"), ("txtUnit1", "PCS")}
+                Type(loForm, loBox.Item1, loBox.Item2)
+            Next
+            Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 0
+            Click(loForm, "btnSave")
+            Assert.Equal({"PS003 - Alias is required, or the code is not found"}, _Boxes)
+            Click(loForm, "btnCancel")
+        End Sub)
+    End Sub
 End Class
 
 Public Class GSM04300RequestMasterTest
@@ -425,5 +439,30 @@ Public Class GSM043004PrintTest
             Click(loForm, "btnPopupChanges")
             Assert.True(llCalled)
         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GSM043004_prints_a_products_stored_reorder_level_yield_purchase_unit_factors_and_tax_name()
+        GSM043Fixture.Execute("UPDATE GSM_PRODUCT SET NQTY_REORDER = 40, NYIELD_PCT = 95, IPURCHASE_UNIT = 2, NCONV_FACTOR_STAKE = 2, NCONV_FACTOR_RECIPE = 3, CTAX_CODE1 = 'ZT1' " &
+                              "WHERE CCOMPANY_ID = 'G43' AND CPRODUCT_ID = 'ZP1'")
+        Dim loPrinted As New List(Of String)
+        _Dialogs(GetType(GSM04300Front.GSM043004)) = Sub(loDialog)
+                                                         Click(loDialog, "btnPrint")
+                                                         Member(Of R_RadRadioButton)(loDialog, "rbPrdctCard").IsChecked = True
+                                                         Click(loDialog, "btnPrint")
+                                                     End Sub
+        ' the PDF that the viewer's Export saves, its text as the BPI tests read it
+        _Dialogs(GetType(Form)) = Sub(loViewer)
+                                      Dim loReport = CType(loViewer.Controls.OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer).Single().ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                                      Using loPdf = PdfSharp.Pdf.IO.PdfReader.Open(loReport.ExportToStream(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat), PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
+                                          Dim laTexts = loPdf.Pages.Cast(Of PdfSharp.Pdf.PdfPage).SelectMany(Function(p) PdfSharp.Pdf.Content.ContentReader.ReadContent(p).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)) _
+                                                             .Where(Function(o) o.OpCode.Name = "Tj").Select(Function(o) CType(o.Operands(0), PdfSharp.Pdf.Content.Objects.CString).Value)
+                                          loPrinted.Add(loViewer.Text & ": " & String.Join(" | ", {"NQTY_REORDER", "NYIELD_PCT", "CPURCHASE_UNIT", "NCONV_FACTOR_STAKE", "NCONV_FACTOR_RECIPE", "CTAX_NAME1"}.Select(
+                                                            Function(c) laTexts.FirstOrDefault(Function(t) t.StartsWith(c & ":")))))
+                                      End Using
+                                  End Sub
+        InProgram(DialogResult.OK, Sub(loForm) Click(loForm, "btnPopupPrint"))
+        Assert.Empty(_Boxes)
+        Assert.Equal({"Product List", "Product Card"}.Select(Function(x) x & ": NQTY_REORDER: 40.0000 | NYIELD_PCT: 95.00 | CPURCHASE_UNIT: BOX | NCONV_FACTOR_STAKE: 2.0000 | NCONV_FACTOR_RECIPE: 3.0000 | CTAX_NAME1: Tax one"), loPrinted)
     End Sub
 End Class

@@ -234,6 +234,36 @@ Public Class GSM01010Tests
     End Sub
 
     <Fact>
+    Public Sub GSM01020_renumbers_only_the_deleted_approvers_department_in_department_mode()
+        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_FLAG = 1, LUSE_THIRD_PARTY = 0, LAPPROVAL_DEPT = 1, CAPPROVAL_MODE = '1' WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040';" &
+                                 "DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'; DELETE FROM GSM_TRANSACTION_REPLACEMENT WHERE CPROPERTY_ID = 'GBF01';" &
+                                 "INSERT INTO GSM_TRANSACTION_APPROVAL (CPROPERTY_ID, CTRANSACTION_CODE, CDEPT_CODE, CUSER_ID, ISEQUENCE, NVALUE) VALUES ('GBF01', '110040', 'FIN', 'appr2', 1, 6400)," &
+                                 " ('GBF01', '110040', 'ENG', 'admin', 1, 100), ('GBF01', '110040', 'ENG', 'appr1', 2, 200), ('GBF01', '110040', 'ENG', 'appr2', 3, 4321)")
+        Try
+            Run(Sub()
+                    Using loForm = OpenSetup()
+                        Dialog(Of GSM01000Front.GSM01020)(Sub() Click(loForm, "btnApproval"),
+                            Sub(f)
+                                Dim loList = CType(Ctl(f, "gvTransApprove"), R_RadGridView)
+                                loList.CurrentRow = loList.Rows.First(Function(r) r.DataBoundItem._cDeptCode = "ENG" AndAlso r.DataBoundItem._cUserId = "appr1")
+                                Application.DoEvents()
+                                Click(f, "btnDelete")
+                                ' the record in the detail is the row the grid shows current
+                                Dim loShown = CType(Ctl(f, "bsTransApproval"), BindingSource).Current
+                                Assert.Equal("ENG appr2", loList.CurrentRow.DataBoundItem._cDeptCode & " " & loList.CurrentRow.DataBoundItem._cUserId)
+                                Assert.Equal("ENG appr2 2", loShown._cDeptCode & " " & loShown._cUserId & " " & loShown._iSequence)
+                            End Sub)
+                    End Using
+                End Sub)
+            Assert.True(_Boxes.Count = 1, String.Join("|", _Boxes))
+            Assert.Equal("ENG 1 admin 100, ENG 2 appr2 4321, FIN 1 appr2 6400", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CDEPT_CODE, ISEQUENCE, CUSER_ID, ROUND(NVALUE)) ORDER BY CDEPT_CODE, ISEQUENCE SEPARATOR ', ')" &
+                                                                                                        " FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'"))
+        Finally
+            GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_DEPT = 0 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'; DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GSM01000ChangeUserSequence_saves_the_order_the_approvers_were_moved_into()
         SeedApprovers()
         Run(Sub()
