@@ -122,8 +122,11 @@ Public Class R_Conductor
                  _Saved = _Entity
                  Dim loEntity As Object = Activator.CreateInstance(_EntityType)
                  _EmptyText(loEntity)
-                 RaiseEvent R_AfterAdd(loEntity)
+                 ' bound before R_AfterAdd, which may set the screen's controls: their values go to the new record, not the stored one;
+                 ' the controls then show what it set in the record itself (or the record it hands back)
                  _Bind(loEntity)
+                 RaiseEvent R_AfterAdd(loEntity)
+                 If loEntity Is _Entity Then R_BindingSource.ResetBindings(False) Else _Bind(loEntity)
                  _SetMode(e_Mode.Add)
              End Sub)
     End Sub
@@ -147,6 +150,10 @@ Public Class R_Conductor
         _Try(Sub()
                  RaiseEvent R_BeforeCancel(loEntity, _Mode, llCancel)
                  If llCancel Then Exit Sub
+                 ' a child's row still open is dropped first, as Escape drops it: the child's add or edit would keep this one blocked
+                 For Each loChild As R_ConductorGridBase In _Children.OfType(Of R_ConductorGridBase)()
+                     loChild._Gridview?._CancelRow()
+                 Next
                  If _Mode = e_Mode.Edit Then _LockUnlock(R_eLockUnlock.Unlock, _Saved)
                  ' the mode returned to is set first: what the saved record's binding raises on the screen sees no add
                  _Mode = If(_Saved Is Nothing, e_Mode.None, e_Mode.Normal)
@@ -169,6 +176,8 @@ Public Class R_Conductor
                  RaiseEvent R_ServiceSave(loEntity, leMode, loResult)
                  If leMode = e_Mode.Edit Then _LockUnlock(R_eLockUnlock.Unlock, loEntity)
                  If loResult Is Nothing Then loResult = loEntity
+                 ' as in _Cancel, the mode returned to is set first: what the stored record's binding raises on the screen sees no add
+                 _Mode = e_Mode.Normal
                  _Bind(loResult)
                  _Grid(Sub(poGrid) poGrid._FromConductor(_ToGrid(loResult), leMode = e_Mode.Add))
                  _SetMode(e_Mode.Normal)
@@ -191,8 +200,8 @@ Public Class R_Conductor
                  Finally
                      _LockUnlock(R_eLockUnlock.Unlock, loEntity)
                  End Try
-                 _Bind(Nothing)
-                 _SetMode(e_Mode.None)
+                 ' a record the screen showed during its delete (GSM00500 reloads its tree) stays the one shown
+                 If _Entity Is Nothing OrElse _Entity Is loEntity Then _Bind(Nothing) : _SetMode(e_Mode.None)
                  ' the grid then shows the row now current, where one is left
                  _Grid(Sub(poGrid) poGrid._RemoveCurrent())
                  RaiseEvent R_AfterDelete()
@@ -200,8 +209,8 @@ Public Class R_Conductor
     End Sub
 
     Private Function _ToGrid(poEntity As Object) As Object
-        Dim loGridEntity As Object = poEntity
-        ' The screen gets a copy to turn into the grid's row; the shown record keeps its own values.
+        Dim loGridEntity As Object = R_Utility.Clone(poEntity)
+        ' The grid's row is a copy, as is what the screen gets to turn into it: the shown record keeps its own values.
         RaiseEvent R_ConvertToGridEntity(R_Utility.Clone(poEntity), loGridEntity)
         Return loGridEntity
     End Function

@@ -137,6 +137,8 @@ Public Class R_RadGridView
     End Sub
 
     Friend Overridable Sub _Fill(poList As Object)
+        ' a row still being added is dropped, as Escape drops it: its editor may have lost its pick to the screen's new lists
+        If _GridMode = R_eGridMode.Add Then _CancelRow()
         ' an edit still open ends first, or is dropped when its text is no value: Mono's grid would end it on the new list's rows
         If Not EndEdit() Then CancelEdit()
         If _Source IsNot Nothing Then
@@ -343,13 +345,21 @@ Public Class R_RadGridView
         End Try
     End Sub
 
-    ''' <summary>Escape cancels the row being added or edited: a new row goes, an edited one gets its values back and its lock is released.</summary>
+    ''' <summary>Escape cancels the row being added or edited.</summary>
     Private Sub _KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode <> Keys.Escape OrElse _EditRow < 0 OrElse (_GridMode <> R_eGridMode.Add AndAlso _GridMode <> R_eGridMode.Edit) Then Exit Sub
+        e.Handled = True
+        _CancelRow()
+        _ShowCurrent()
+    End Sub
+
+    ''' <summary>Cancels the row being added or edited: a new row goes, an edited one gets its values back and its lock is released.</summary>
+    Friend Sub _CancelRow()
+        If _EditRow < 0 OrElse (_GridMode <> R_eGridMode.Add AndAlso _GridMode <> R_eGridMode.Edit) Then Exit Sub
         Dim leMode As R_eGridMode = _GridMode
         Dim lnRow As Integer = _EditRow
         Dim loEntity As Object = _Item(lnRow)
-        e.Handled = True
+        CancelEdit()
         _EditRow = -1
         _Try(Sub()
                  If leMode = R_eGridMode.Add Then
@@ -364,7 +374,6 @@ Public Class R_RadGridView
              End Sub)
         _Saved = Nothing
         _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
-        _ShowCurrent()
     End Sub
 
     Private Sub _UserDeletingRow(sender As Object, e As GridViewRowCancelEventArgs) Handles Me.UserDeletingRow
@@ -425,8 +434,6 @@ Public Class R_RadGridView
     Friend Sub _RemoveCurrent()
         ' Mono's grid tells of a new current row only while the removed one is still there: the row now current is shown after
         If _Source IsNot Nothing AndAlso _Source.Position >= 0 Then _Quietly(Sub() _Source.RemoveCurrent())
-        ' it also sets the source to the index the next row had before the removal, one past that row now: the source follows the row now current
-        If _Source IsNot Nothing AndAlso CurrentRow IsNot Nothing Then _Quietly(Sub() _Source.Position = CurrentRow.Index)
         _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
         _ShowCurrent()
     End Sub

@@ -23,6 +23,9 @@ Public Module R_ClientMain
         ' An error a screen lets escape is shown, and the program goes on.
         RemoveHandler Application.ThreadException, AddressOf _ShowError
         AddHandler Application.ThreadException, AddressOf _ShowError
+        ' A key in a message box answers the box only, whoever raised the box.
+        Application.RemoveMessageFilter(Telerik.WinControls.RadMessageBox.BoxKeys)
+        Application.AddMessageFilter(Telerik.WinControls.RadMessageBox.BoxKeys)
         Application.EnableVisualStyles()
         R_GlobalVar.TemporaryPath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, If(ConfigurationManager.AppSettings("TemporaryPath"), ""))
         Directory.CreateDirectory(R_GlobalVar.TemporaryPath)

@@ -1,6 +1,7 @@
 // Stand-in for the Telerik WinForms control suite, written from the project's callers: the shared
 // element types, enumerations, event arguments and message box that the controls and screens use.
 using System;
+using System.Collections.Generic;
 using System.Collections.ObjectModel;
 using System.Drawing;
 using System.Linq;
@@ -59,12 +60,7 @@ namespace Telerik.WinControls
             foreach (Form form in Application.OpenForms) if (form.ContainsFocus) { focused = form; break; }
             while (focused != null && !focused.Focused) focused = focused.Controls.Cast<Control>().FirstOrDefault(c => c.ContainsFocus);
             owner = owner ?? focused?.TopLevelControl ?? Form.ActiveForm;
-            // Mono's box takes I (or i) for its Ignore button and reads a third button that the other boxes lack: there it names no button
-            var noIgnore = buttons == MessageBoxButtons.AbortRetryIgnore ? null : new NoIgnoreKey();
-            if (noIgnore != null) Application.AddMessageFilter(noIgnore);
-            DialogResult result;
-            try { result = owner == null ? MessageBox.Show(text, caption ?? "", buttons, boxIcon) : MessageBox.Show(owner, text, caption ?? "", buttons, boxIcon); }
-            finally { if (noIgnore != null) Application.RemoveMessageFilter(noIgnore); }
+            var result = owner == null ? MessageBox.Show(text, caption ?? "", buttons, boxIcon) : MessageBox.Show(owner, text, caption ?? "", buttons, boxIcon);
             // the keyboard went with the box (no window manager gives it back): the control that had it takes it back,
             // or, when that went while the box was up, the nearest one around it
             if (!Application.OpenForms.Cast<Form>().Any(f => f.ContainsFocus))
@@ -72,10 +68,27 @@ namespace Telerik.WinControls
             return result;
         }
 
-        /// <summary>Drops the character I or i while a box without an Ignore button is up.</summary>
-        sealed class NoIgnoreKey : IMessageFilter
+        /// <summary>
+        /// The keys of every message box (also Visual Basic's MsgBox), for the program to install once: the character I or i in a
+        /// box without an Ignore button is dropped (Mono's box takes it for Ignore and reads a third button that the other boxes
+        /// lack), and so is the release of a key pressed in a box, which the control under the box gets once the box has closed
+        /// (a grid opens its cell for editing on it).
+        /// </summary>
+        public static readonly IMessageFilter BoxKeys = new BoxKeyFilter();
+
+        sealed class BoxKeyFilter : IMessageFilter
         {
-            public bool PreFilterMessage(ref Message m) => m.Msg == 0x102 && char.ToUpperInvariant((char)(int)m.WParam) == 'I';
+            readonly HashSet<IntPtr> pressedInBox = new HashSet<IntPtr>();
+
+            public bool PreFilterMessage(ref Message m)
+            {
+                if (m.Msg < 0x100 || m.Msg > 0x102) return false;
+                var box = Control.FromHandle(m.HWnd)?.FindForm();
+                var inBox = box?.GetType().Name == "MessageBoxForm";
+                if (m.Msg == 0x100 && inBox) pressedInBox.Add(m.WParam);
+                if (m.Msg == 0x101) return pressedInBox.Remove(m.WParam) && !inBox;
+                return m.Msg == 0x102 && inBox && char.ToUpperInvariant((char)(int)m.WParam) == 'I' && box.Controls.OfType<Button>().All(b => b.Text != "Ignore");
+            }
         }
     }
 }

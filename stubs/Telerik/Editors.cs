@@ -368,6 +368,15 @@ namespace Telerik.WinControls.UI
             try { SelectedIndex = DataManager.Position; }
             finally { restoring = false; }
         }
+        /// <summary>
+        /// A list emptied or shortened without telling (GSM04300 clears the list its source shares with the drop-down) leaves
+        /// Mono's manager at a position past its end, where a new selection fails: the position goes back into the list first.
+        /// </summary>
+        public override int SelectedIndex
+        {
+            get => base.SelectedIndex;
+            set { if (DataManager != null && DataManager.Position >= DataManager.Count) DataManager.Refresh(); base.SelectedIndex = value; }
+        }
         /// <summary>Null empties the selection (a ComboBox would refuse it while it has a list).</summary>
         public new object SelectedValue { get => base.SelectedValue; set { if (value == null) SelectedIndex = -1; else base.SelectedValue = value; } }
         public RootRadElement RootElement { get; } = new RootRadElement();

@@ -296,7 +296,7 @@ namespace Telerik.WinControls.UI
             Grid.DoubleClick += (s, e) => OnDoubleClick(e);
             Grid.Resize += (s, e) => FillColumns();
             Grid.RowsAdded += (s, e) => FillColumns();
-            Grid.RowsRemoved += (s, e) => FillColumns();
+            Grid.RowsRemoved += (s, e) => { FillColumns(); FollowRemoval(); };
             ApplyLayout();
         }
 
@@ -480,6 +480,20 @@ namespace Telerik.WinControls.UI
                 if (c != null && r.Visible) Grid.CurrentCell = r.Cells[c.Index];
             }
             catch (InvalidOperationException) { }
+        }
+
+        /// <summary>
+        /// Mono's grid makes the next row current while the removed one is still there, and keeps that row's old index as
+        /// its current cell's address and its source's position, one past the row it shows after: both go back to the row
+        /// shown, which is then the current row here too, so the next click or key moves from it.
+        /// </summary>
+        void FollowRemoval()
+        {
+            var r = Grid.CurrentRow;
+            if (r == null || Grid.CurrentCellAddress.Y == r.Index) return;
+            Grid.CurrentCell = Grid.CurrentCell;
+            if (Grid.DataSource != null && Grid.BindingContext?[Grid.DataSource, Grid.DataMember] is CurrencyManager manager) manager.Position = r.Index;
+            CheckCurrentRow();
         }
 
         /// <summary>

@@ -415,6 +415,29 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPT00100_and_BPT00200_are_usable_after_a_first_add_is_cancelled_with_a_work_item_row_open()
+        ' property BPF00, BPF01 without requests, comes first in the property list: each window opens on no request
+        BPTFrontFixture.CopyProperty("BPF01", "BPF00", False)
+        Try
+            For Each lcProgram In {"BPT00100", "BPT00200"}
+                Using loForm = Open(lcProgram)
+                    Ctl(loForm, "pv").SelectedPage = Ctl(loForm, "pvDetail")
+                    Click(Ctl(loForm, "btnAdd"))
+                    Dim loDetail = CType(Ctl(loForm, "gvDetail"), R_RadGridView)
+                    loDetail.AddNewRow()
+                    Type(loDetail, "_CWORK_ITEM_LIST", "Partition")
+                    Click(Ctl(loForm, "R_Cancel1"))
+                    ' no request shown, no work item left, and Add on
+                    Assert.Equal(lcProgram & "  0 True", String.Join(" ", lcProgram, Ctl(loForm, "txtReferenceNo").Text, loDetail.Rows.Count, Ctl(loForm, "btnAdd").Enabled))
+                End Using
+            Next
+        Finally
+            BPTFrontFixture.DeleteProperty("BPF00")
+        End Try
+        Assert.Empty(_Boxes)
+    End Sub
+
+    <Fact>
     Public Sub BPT00100_and_BPT00200_store_a_request_on_a_property_without_terms_with_the_terms_typed()
         ' property BPF00, BPF01 without requests and without terms
         BPTFrontFixture.CopyProperty("BPF01", "BPF00", False)
@@ -463,6 +486,52 @@ Public Class BPTFrontTests
             BPTFrontFixture.DeleteProperty("BPF00")
         End Try
         Assert.Empty(_Boxes)
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_BPT00200_and_BPT00400_keep_a_stored_requests_dates_and_times_after_a_cancelled_add_and_store_them_unchanged_on_an_edit()
+        ' a request of today on each screen, its work scheduled ahead
+        BPTFrontFixture.Execute("INSERT INTO BPT_TRANSACTION_HD (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, CREFERENCE_DATE, CTENANT_ID, CUNIT_TYPE, CPIC_NAME, CPHONE_NO, CTRANSACTION_STATUS," &
+                                " CWORKING_STATUS, CWORK_SCH_DATE_FROM, CWORK_SCH_DATE_TO, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CVENDOR_NAME, CVENDOR_PIC, CVENDOR_PHONE_NO, CTERMCONDITION, COVT_FOR, COVT_DESC, CCREATE_BY)" &
+                                " SELECT 'BPF01', C, CONCAT(P, '-D1'), DATE_FORMAT(CURDATE(), '%Y%m%d'), 'T002', 'OFFICE', 'Lina', '0822', '00', '', '20991230', '20991231', '09:00', '16:00', 'PT Las', 'Gani', '0817', 'Keep clear.', 'AC', 'Stock taking', 'admin'" &
+                                " FROM (SELECT '110010' C, 'WP' P UNION SELECT '110020', 'FG' UNION SELECT '110040', 'OT') T")
+        Try
+            WithBoxes(DialogResult.OK, Sub()
+                For Each lcCase In {"BPT00100 WP-D1", "BPT00200 FG-D1", "BPT00400 OT-D1"}
+                    Using loForm = OpenAt(lcCase.Split(" "c)(0), lcCase.Split(" "c)(1))
+                        Click(Ctl(loForm, "btnAdd"))
+                        Click(Ctl(loForm, "R_Cancel1"))
+                        Click(Ctl(loForm, "btnEdit"))
+                        Click(Ctl(loForm, "btnSave"))
+                    End Using
+                Next
+            End Sub)
+            Assert.Empty(_Boxes)
+            Assert.Equal("FG-D1 20991230 09:00 16:00|OT-D1 20991230 09:00 16:00|WP-D1 20991230 09:00 16:00",
+                         BPTFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CREFERENCE_NO, CWORK_SCH_DATE_FROM, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO) ORDER BY CREFERENCE_NO SEPARATOR '|')" &
+                                                " FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO LIKE '%-D1'"))
+            Assert.Equal(0L, Locks())
+        Finally
+            BPTFrontFixture.Execute("DELETE FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO LIKE '%-D1'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BPT00100_shows_the_number_stored_after_an_add_whose_detail_is_on_another_property_than_the_list()
+        ' property BPF00, BPF01 without requests, comes first in the property list: the list is on it, the add's detail on BPF01
+        BPTFrontFixture.CopyProperty("BPF01", "BPF00", False)
+        Try
+            Using loForm = Open("BPT00100")
+                Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
+                Assert.Empty(_Boxes)
+                ' the screen stores the request on the list's property
+                Assert.Equal(String.Join(" ", Enumerable.Repeat(lcRefNo, 3)), String.Join(" ", {BPTFrontFixture.Scalar("SELECT GROUP_CONCAT(CREFERENCE_NO) FROM BPT_TRANSACTION_HD WHERE CPROPERTY_ID = 'BPF00'"),
+                             Ctl(loForm, "txtReferenceNo").Text}.Concat(
+                             CType(Ctl(loForm, "gvList"), R_RadGridView).Rows.Select(Function(r) r.Cells("_CREFERENCE_NO").Value))))
+            End Using
+        Finally
+            BPTFrontFixture.DeleteProperty("BPF00")
+        End Try
     End Sub
 
     <Fact>

@@ -176,6 +176,35 @@ Public Class ClientTests
     End Sub
 
     <Fact>
+    Public Sub SAM02700_Down_or_Up_after_a_delete_goes_to_the_row_below_or_above_the_one_shown()
+        ClientFixture.Execute("INSERT INTO SAB_PLATFORM_TYPE VALUES ('CLT2', 'Second', 'admin', NOW(), 'admin', NOW()), ('CLT3', 'Third', 'admin', NOW(), 'admin', NOW())," &
+                              " ('CLT4', 'Fourth', 'admin', NOW(), 'admin', NOW()), ('CLT5', 'Fifth', 'admin', NOW(), 'admin', NOW())")
+        Try
+            WithBoxes(DialogResult.Yes, Sub()
+                Login.R_Logon(ClientFixture.COMPANY, "admin", "admin123")
+                Using loMain As New MainForm
+                    Dim loForm = OpenSAM02700(loMain)
+                    Dim loGv = CType(loForm.Controls("gvPlatformType"), R_RadGridView)
+                    Dim Shown = Function() CStr(loGv.CurrentRow.Cells("_CPLATFORM_TYPE").Value)
+                    loGv.CurrentRow = loGv.Rows(1)
+                    Press(loGv.GridControl, Keys.Delete)
+                    Assert.Equal("CLT3", Shown())
+                    Press(loGv.GridControl, Keys.Down)
+                    Assert.Equal("CLT4", Shown())
+                    Press(loGv.GridControl, Keys.Delete)
+                    Assert.Equal("CLT5", Shown())
+                    Press(loGv.GridControl, Keys.Up)
+                    Assert.Equal("CLT3", Shown())
+                    loForm.Close()
+                End Using
+            End Sub)
+            Assert.Equal("CLT1,CLT3,CLT5", ClientFixture.Scalar("SELECT GROUP_CONCAT(CPLATFORM_TYPE ORDER BY CPLATFORM_TYPE) FROM SAB_PLATFORM_TYPE WHERE CPLATFORM_TYPE LIKE 'CLT%'"))
+        Finally
+            ClientFixture.Execute("DELETE FROM SAB_PLATFORM_TYPE WHERE CPLATFORM_TYPE IN ('CLT2', 'CLT3', 'CLT4', 'CLT5')")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub An_error_a_screen_lets_escape_is_shown_and_the_client_goes_on()
         Login.R_Logon(ClientFixture.COMPANY, "admin", "admin123")
         Using loMain As New MainForm

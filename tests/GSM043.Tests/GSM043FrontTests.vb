@@ -190,6 +190,24 @@ Public Class GSM04300RecordTest
         End Sub)
         Assert.Equal("7 2 0", Stored("CONCAT_WS(' ', ILEAD_TIME, IPURCHASE_UNIT, LTAX_FLAG)", "ZP8"))
     End Sub
+
+    <Fact>
+    Public Sub GSM04300_deletes_a_middle_and_a_last_product_showing_the_next_one_with_its_buttons()
+        GSM043Fixture.Execute("INSERT INTO GSM_PRODUCT (CCOMPANY_ID, CPRODUCT_ID, CPRODUCT_NAME, CPRODUCT_NAME_ALIAS, CCREATED_COMPANY_ID, CJRNGRP_CODE, CCATEGORY_CODE, CUNIT1, LACTIVE_FLAG, DCREATE_DATE)" &
+                              " VALUES ('G43', 'ZP3', 'Pliers', 'Pliers', 'G43', 'ZJ2', 'ZC1', 'PCS', 1, NOW())")
+        InProgram(DialogResult.Yes, Sub(loForm)
+            ' ZP2 in the middle, then ZP3 the last
+            For Each loCase In {(1, "ZP3"), (1, "ZP1")}
+                SelectRow(loForm, loCase.Item1)
+                Click(loForm, "btnDelete")
+                Assert.Equal(loCase.Item2, Member(Of Control)(loForm, "txtPrdctId").Text)
+                Assert.True({"btnEdit", "btnDelete", "btnCopy"}.All(Function(x) Member(Of Control)(loForm, x).Enabled))
+            Next
+        End Sub)
+        Assert.Equal(Enumerable.Repeat("Are you sure you want to delete this record?", 2), _Boxes)
+        Assert.Null(Stored("CPRODUCT_ID", "ZP2"))
+        Assert.Null(Stored("CPRODUCT_ID", "ZP3"))
+    End Sub
 End Class
 
 Public Class GSM04300ActionsTest

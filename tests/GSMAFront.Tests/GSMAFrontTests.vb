@@ -198,6 +198,29 @@ Public Class GSMAFrontTests
     End Sub
 
     <Fact>
+    Public Sub GSM00500_shows_the_next_department_with_edit_delete_and_its_users_dock_after_a_delete()
+        GSMAFrontFixture.Execute("INSERT INTO GSM_DEPARTMENT (CPROPERTY_ID, CDEPT_CODE, CDEPT_NAME, CPARENT_DEPT, IDEPT_LEVEL, HLVL, CCENTER_CODE, LEVERYONE_FLAG," &
+                                 " LACTIVE_FLAG, CNON_ACTIVE_DATE, NNUMBER_OF_USE, CCREATE_BY, DCREATE_DATE, CUPDATE_BY, DUPDATE_DATE) VALUES" &
+                                 " ('GSF01', 'HAA', 'Help', 'GSF01', 1, 'GSF01/HAA', '', 0, 1, '', 0, 'admin', NOW(), 'admin', NOW())")
+        Try
+            WithBoxes(DialogResult.Yes, Sub()
+                Using loForm = Open("GSM00500")
+                    Dim loTree = CType(Ctl(loForm, "trvDepartment"), Telerik.WinControls.UI.RadTreeView)
+                    loTree.SelectedNode = loTree.Find("[1] HAA - Help")
+                    Application.DoEvents()
+                    Click(loForm, "btnDelete")
+                    Assert.Null(Dept("HAA"))
+                    Assert.Equal("People", CType(Ctl(loForm, "txtDeptName"), Control).Text)
+                    Assert.Equal({True, True, True}, {CType(Ctl(loForm, "btnEdit"), Control).Enabled, CType(Ctl(loForm, "btnDelete"), Control).Enabled, loForm.R_DockCollection(1).Enabled})
+                End Using
+            End Sub)
+        Finally
+            ' the screen unlocks by the code it then shows (HRD), so HAA's lock stays behind
+            GSMAFrontFixture.Execute("DELETE FROM GSM_DEPARTMENT WHERE CPROPERTY_ID = 'GSF01' AND CDEPT_CODE = 'HAA'; DELETE FROM SAM_USER_LOCKING WHERE CKEY_VALUE = 'GSF HAA'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GSM00500_opens_on_the_first_of_two_properties_and_shows_the_seeded_department_tree_of_RCDs_first_property()
         ' P001's departments as db/ seeds them, on a property of this test's company
         GSMAFrontFixture.Execute("INSERT INTO BPM_PROPERTY (CPROPERTY_ID, CCOMPANY_ID, CPROPERTY_NAME, CPROPERTY_STATUS) VALUES ('GSF03', 'GSF', 'Copy of P001', '08');" &
@@ -370,6 +393,27 @@ Public Class GSMAFrontTests
                 Key(Keys.Escape)
             End Using
         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GSM00510_drops_a_new_row_quietly_when_another_department_is_picked_under_it()
+        WithBoxes(DialogResult.OK, Sub()
+            Dim loForm As R_FormBase = Nothing
+            Dim loDock = OpenDock(loForm)
+            Using loForm
+                Dim loGrid = CType(Ctl(loDock, "gvUser"), R_RadGridView)
+                ' a user picked for a new row, which is still the current row when HRD is clicked in the tree
+                loGrid.AddNewRow()
+                Choose(loGrid, "_cUserId", "gsu1")
+                ClickRow(loGrid, 1, "_cUserName")
+                Dim loTree = CType(Ctl(loForm, "trvDepartment"), Telerik.WinControls.UI.RadTreeView)
+                loTree.SelectedNode = loTree.Find("[1] HRD - People")
+                Application.DoEvents()
+                Assert.Equal({"gsu1", "gsu2"}, Rows(loGrid))
+            End Using
+        End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("admin", Users("FIN"))
     End Sub
 
     <Fact>

@@ -112,6 +112,11 @@ Public Class SAM02600Test
             Click(loForm, "btnSave")
             Assert.Equal("Test s2 admin", Stored("ZP1"))
             Assert.Equal(0L, CLng(SamaFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAB_PLATFORM'")))
+            ' an Edit then Cancel leaves the saved record's grid row as stored
+            Click(loForm, "btnEdit")
+            Type(loForm, "txtPlatformName", "CANCELLED NAME")
+            Click(loForm, "btnCancel")
+            Assert.Contains("ZP1 Test", Column(loGrid, "_CPLATFORM_ID").Zip(Column(loGrid, "_CPLATFORM_NAME"), Function(a, b) a & " " & b))
 
             Click(loForm, "btnDelete")
             Assert.Null(Stored("ZP1"))

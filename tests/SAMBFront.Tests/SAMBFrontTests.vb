@@ -331,6 +331,23 @@ Public Class SAMBFrontTests
     End Sub
 
     <Fact>
+    Public Sub SAM00200_answers_its_delete_question_with_n_and_opens_no_edit_when_the_key_comes_up()
+        Logon()
+        Using loMain As New MainForm
+            Dim loForm = Open(loMain, "SAM00200")
+            Dim loGv = Find(Of R_RadGridView)(loForm, "gvLOB")
+            ClickRow(loGv, Column(loGv, "_CLOB_CODE").IndexOf("RES"), "_CLOB_NAME")
+            ' n answers No (no box is left for WithBoxes to answer); the key comes up after the box has closed, in the grid
+            WithBoxes(DialogResult.Yes, Sub() Press(loGv, Keys.Delete), "n"c)
+            Release(Keys.N)
+            Assert.Empty(_Boxes)
+            Assert.False(loGv.IsInEditMode)
+            Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'SAM_LOB'"))
+            loForm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SAM00210_reads_its_template_and_uploads_the_new_lines_of_business()
         ' the template is the sheet LOB with the upload's header row
         Dim lcTemplate = Path.Combine(Path.GetTempPath(), "samb_template.xls")
@@ -421,6 +438,22 @@ Public Class SAMBFrontTests
             Assert.Equal({"T2"}, Column(loGv, "_CTEMPLATE_ID"))
             Assert.Equal("T2", HostFixture.Scalar("SELECT GROUP_CONCAT(CTEMPLATE_ID) FROM SAM_MAIL_MERGE_TEMPLATE WHERE CCOMPANY_ID = 'SBF'"))
             Assert.Equal("Delete Successfuly!", _Boxes.Last())
+            loForm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SAM02200_takes_a_letter_that_names_no_button_of_its_delete_question_for_nothing()
+        HostFixture.Execute("DELETE FROM SAM_MAIL_MERGE_TEMPLATE WHERE CCOMPANY_ID = 'SBF';" &
+                            "INSERT INTO SAM_MAIL_MERGE_TEMPLATE (CCOMPANY_ID, CPROGRAM_ID, CTEMPLATE_ID, CTEMPLATE_NAME, OTEMPLATE_DATA) " &
+                            "SELECT 'SBF', 'SAM00100', 'T1', 'T1', OTEMPLATE_DATA FROM SAM_MAIL_MERGE_TEMPLATE WHERE CCOMPANY_ID = 'RCD'")
+        Logon()
+        Using loMain As New MainForm
+            Dim loForm = Open(loMain, "SAM02200")
+            ' the Delete button's own question (Visual Basic's MsgBox): i typed while it is up, then Cancel
+            WithBoxes(DialogResult.Cancel, Sub() Find(Of IButtonControl)(loForm, "btnDelete").PerformClick(), "i"c)
+            Assert.Equal({"Are you sure delete SAM00100 template?"}, _Boxes)
+            Assert.Equal({"T1"}, Column(Find(Of R_RadGridView)(loForm, "gvTemplate"), "_CTEMPLATE_ID"))
             loForm.Close()
         End Using
     End Sub

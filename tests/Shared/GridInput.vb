@@ -22,9 +22,16 @@ Friend Module GridInput
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Types a character on the keyboard, left for the loop that runs (a message box's own) to hand on to the control that holds the keyboard focus.</summary>
+    ''' <summary>Types a character on the keyboard (its key pressed, then the character), left for the loop that runs (a message box's own) to hand on to the control that holds the keyboard focus.</summary>
     Friend Sub TypeChar(pcChar As Char)
+        Post(&H100, AscW(Char.ToUpperInvariant(pcChar)))
         Post(&H102, AscW(pcChar))
+    End Sub
+
+    ''' <summary>Lets a key go: its release goes to whichever control holds the keyboard focus by then.</summary>
+    Friend Sub Release(peKey As Keys)
+        Post(&H101, peKey)
+        Application.DoEvents()
     End Sub
 
     Private Sub Post(pnMessage As Integer, pnParam As Integer)
