@@ -347,15 +347,14 @@ Public Class R_RadGridView
 
     ''' <summary>Escape cancels the row being added or edited.</summary>
     Private Sub _KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode <> Keys.Escape OrElse _EditRow < 0 OrElse (_GridMode <> R_eGridMode.Add AndAlso _GridMode <> R_eGridMode.Edit) Then Exit Sub
+        If e.KeyCode <> Keys.Escape OrElse Not _CancelRow() Then Exit Sub
         e.Handled = True
-        _CancelRow()
         _ShowCurrent()
     End Sub
 
-    ''' <summary>Cancels the row being added or edited: a new row goes, an edited one gets its values back and its lock is released.</summary>
-    Friend Sub _CancelRow()
-        If _EditRow < 0 OrElse (_GridMode <> R_eGridMode.Add AndAlso _GridMode <> R_eGridMode.Edit) Then Exit Sub
+    ''' <summary>Cancels the row being added or edited, where there is one: a new row goes, an edited one gets its values back and its lock is released.</summary>
+    Friend Function _CancelRow() As Boolean
+        If _EditRow < 0 OrElse (_GridMode <> R_eGridMode.Add AndAlso _GridMode <> R_eGridMode.Edit) Then Return False
         Dim leMode As R_eGridMode = _GridMode
         Dim lnRow As Integer = _EditRow
         Dim loEntity As Object = _Item(lnRow)
@@ -374,7 +373,8 @@ Public Class R_RadGridView
              End Sub)
         _Saved = Nothing
         _SetMode(If(Rows.Count > 0, R_eGridMode.Normal, R_eGridMode.NoData))
-    End Sub
+        Return True
+    End Function
 
     Private Sub _UserDeletingRow(sender As Object, e As GridViewRowCancelEventArgs) Handles Me.UserDeletingRow
         If e.Cancel Then Exit Sub

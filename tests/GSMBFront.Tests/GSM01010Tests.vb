@@ -91,14 +91,6 @@ Public Class GSM01010Tests
                                  " ('GBF01', '110040', '', 'appr1', 1, 100), ('GBF01', '110040', '', 'admin', 2, 200)")
     End Sub
 
-    ''' <summary>Approval by department in mode 1: ENG admin (1, limit 100), appr1 (2, 200), appr2 (3, 4321) and FIN appr2 (1, 6400), listed in that order.</summary>
-    Private Shared Sub SeedDepartmentApprovers()
-        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_FLAG = 1, LUSE_THIRD_PARTY = 0, LAPPROVAL_DEPT = 1, CAPPROVAL_MODE = '1' WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040';" &
-                                 "DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'; DELETE FROM GSM_TRANSACTION_REPLACEMENT WHERE CPROPERTY_ID = 'GBF01';" &
-                                 "INSERT INTO GSM_TRANSACTION_APPROVAL (CPROPERTY_ID, CTRANSACTION_CODE, CDEPT_CODE, CUSER_ID, ISEQUENCE, NVALUE) VALUES ('GBF01', '110040', 'FIN', 'appr2', 1, 6400)," &
-                                 " ('GBF01', '110040', 'ENG', 'admin', 1, 100), ('GBF01', '110040', 'ENG', 'appr1', 2, 200), ('GBF01', '110040', 'ENG', 'appr2', 3, 4321)")
-    End Sub
-
     <Fact>
     Public Sub GSM01010_adds_the_last_number_of_a_period_and_deletes_only_an_unlocked_one()
         GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LINCREMENT_FLAG = 1, CPERIOD_MODE = '1', LDEPT_MODE = 0, INUMBER_LENGTH = 6 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040';" &
@@ -242,8 +234,13 @@ Public Class GSM01010Tests
     End Sub
 
     <Fact>
-    Public Sub GSM01020_renumbers_only_the_deleted_approvers_department_in_department_mode()
-        SeedDepartmentApprovers()
+    Public Sub GSM01020_renumbers_only_the_deleted_approvers_department_in_department_mode_and_deletes_the_row_clicked_next()
+        Dim Stored = Function() GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CDEPT_CODE, ISEQUENCE, CUSER_ID, ROUND(NVALUE)) ORDER BY CDEPT_CODE, ISEQUENCE SEPARATOR ', ')" &
+                                                        " FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'")
+        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_FLAG = 1, LUSE_THIRD_PARTY = 0, LAPPROVAL_DEPT = 1, CAPPROVAL_MODE = '1' WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040';" &
+                                 "DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'; DELETE FROM GSM_TRANSACTION_REPLACEMENT WHERE CPROPERTY_ID = 'GBF01';" &
+                                 "INSERT INTO GSM_TRANSACTION_APPROVAL (CPROPERTY_ID, CTRANSACTION_CODE, CDEPT_CODE, CUSER_ID, ISEQUENCE, NVALUE) VALUES ('GBF01', '110040', 'FIN', 'appr2', 1, 6400)," &
+                                 " ('GBF01', '110040', 'ENG', 'admin', 1, 100), ('GBF01', '110040', 'ENG', 'appr1', 2, 200), ('GBF01', '110040', 'ENG', 'appr2', 3, 4321)")
         Try
             Run(Sub()
                     Using loForm = OpenSetup()
@@ -257,32 +254,10 @@ Public Class GSM01010Tests
                                 Dim loShown = CType(Ctl(f, "bsTransApproval"), BindingSource).Current
                                 Assert.Equal("ENG appr2", loList.CurrentRow.DataBoundItem._cDeptCode & " " & loList.CurrentRow.DataBoundItem._cUserId)
                                 Assert.Equal("ENG appr2 2", loShown._cDeptCode & " " & loShown._cUserId & " " & loShown._iSequence)
-                            End Sub)
-                    End Using
-                End Sub)
-            Assert.True(_Boxes.Count = 1, String.Join("|", _Boxes))
-            Assert.Equal("ENG 1 admin 100, ENG 2 appr2 4321, FIN 1 appr2 6400", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CDEPT_CODE, ISEQUENCE, CUSER_ID, ROUND(NVALUE)) ORDER BY CDEPT_CODE, ISEQUENCE SEPARATOR ', ')" &
-                                                                                                        " FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'"))
-        Finally
-            GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_DEPT = 0 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'; DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'")
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub GSM01020_after_a_delete_a_click_on_the_row_below_shows_that_approver_and_Delete_deletes_exactly_it()
-        SeedDepartmentApprovers()
-        Try
-            Run(Sub()
-                    Using loForm = OpenSetup()
-                        Dialog(Of GSM01000Front.GSM01020)(Sub() Click(loForm, "btnApproval"),
-                            Sub(f)
-                                Dim loList = CType(Ctl(f, "gvTransApprove"), R_RadGridView)
-                                loList.CurrentRow = loList.Rows(1)
-                                Application.DoEvents()
-                                Click(f, "btnDelete")
-                                ' ENG appr2 is shown; a click on the row below it (FIN appr2) shows that one, which Delete then deletes
+                                Assert.Equal("ENG 1 admin 100, ENG 2 appr2 4321, FIN 1 appr2 6400", Stored())
+                                ' a click on the row below (FIN appr2) shows that one, which Delete then deletes
                                 ClickRow(loList, loList.CurrentRow.Index + 1)
-                                Dim loShown = CType(Ctl(f, "bsTransApproval"), BindingSource).Current
+                                loShown = CType(Ctl(f, "bsTransApproval"), BindingSource).Current
                                 Assert.Equal("FIN appr2", loShown._cDeptCode & " " & loShown._cUserId)
                                 Click(f, "btnDelete")
                                 Assert.Equal({"ENG admin", "ENG appr2"}, loList.Rows.Select(Function(r) r.DataBoundItem._cDeptCode & " " & r.DataBoundItem._cUserId))
@@ -290,8 +265,7 @@ Public Class GSM01010Tests
                     End Using
                 End Sub)
             Assert.True(_Boxes.Count = 2, String.Join("|", _Boxes))
-            Assert.Equal("ENG 1 admin 100, ENG 2 appr2 4321", GSMBFrontFixture.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', CDEPT_CODE, ISEQUENCE, CUSER_ID, ROUND(NVALUE)) ORDER BY CDEPT_CODE, ISEQUENCE SEPARATOR ', ')" &
-                                                                                      " FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'"))
+            Assert.Equal("ENG 1 admin 100, ENG 2 appr2 4321", Stored())
         Finally
             GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_DEPT = 0 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'; DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'")
         End Try
