@@ -357,15 +357,15 @@ Public Class BPT00400CLS
 		Dim loCmd As System.Data.Common.DbConnection = loDb.GetConnection()
 		Dim loResult As New BPT00400DTO
 		Try
-			' Returns Nothing when the property has no terms for 110040. LEDITABLE_ON_TRX comes
-			' back with the text.
+			' A property without terms for 110040 gets empty terms that staff may type.
+			' LEDITABLE_ON_TRX comes back with the text.
 			lcQuery = String.Format("SELECT CTERM_CONDITION as CTERMCONDITION, LEDITABLE_ON_TRX " & _
 									" FROM BPM_TERM_CONDITION (NOLOCK) " & _
 									" WHERE CPROPERTY_ID    = N'{0}' " & _
 									" AND CTRANSACTION_CODE = '110040'", _
 									EscapeSql(poParam))
 
-			loResult = loDb.SqlExecObjectQuery(Of BPT00400DTO)(lcQuery, loCmd, False).FirstOrDefault
+			loResult = loDb.SqlExecObjectQuery(Of BPT00400DTO)(lcQuery, loCmd, False).DefaultIfEmpty(New BPT00400DTO With {.LEDITABLE_ON_TRX = True}).First()
 			' Logged after execution, so a query that fails is not written at debug level, only
 			' its error message.
 			Logger.Log.Debug("Execute Query : " + lcQuery)

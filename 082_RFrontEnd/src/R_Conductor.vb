@@ -125,7 +125,12 @@ Public Class R_Conductor
                  ' bound before R_AfterAdd, which may set the screen's controls: their values go to the new record, not the stored one;
                  ' the controls then show what it set in the record itself (or the record it hands back)
                  _Bind(loEntity)
+                 Dim loShown = _Shown()
                  RaiseEvent R_AfterAdd(loEntity)
+                 ' (a value it set in a control that Mono's binding takes on validating only is written to the record first)
+                 For Each loBinding As Windows.Forms.Binding In _Shown().Where(Function(p) Not Equals(p.Value, loShown(p.Key))).Select(Function(p) p.Key)
+                     loBinding.WriteValue()
+                 Next
                  If loEntity Is _Entity Then R_BindingSource.ResetBindings(False) Else _Bind(loEntity)
                  _SetMode(e_Mode.Add)
              End Sub)
@@ -168,7 +173,13 @@ Public Class R_Conductor
                  Dim llCancel As Boolean
                  Dim loEntity As Object = _Entity
                  Dim loResult As Object = Nothing
-                 If R_BindingSource IsNot Nothing Then R_BindingSource.EndEdit()
+                 If R_BindingSource IsNot Nothing Then
+                     ' as .NET's EndEdit, a bound control's value goes to the record, one a screen's code set too
+                     For Each loBinding As Windows.Forms.Binding In _Shown().Keys
+                         loBinding.WriteValue()
+                     Next
+                     R_BindingSource.EndEdit()
+                 End If
                  RaiseEvent R_Validation(loEntity, leMode, llCancel)
                  ' A screen may only mark its fields on the error provider.
                  If llCancel OrElse (_ErrorProvider IsNot Nothing AndAlso _Controls.Any(Function(c) _ErrorProvider.GetError(c) <> "")) Then Exit Sub
@@ -227,6 +238,12 @@ Public Class R_Conductor
             Return If(TypeOf loSource Is Type, CType(loSource, Type), loSource.GetType())
         End Get
     End Property
+
+    ''' <summary>The bindings whose control's value Mono takes on validating only, each with the value its control shows.</summary>
+    Private Function _Shown() As Dictionary(Of Windows.Forms.Binding, Object)
+        Return R_BindingSource.CurrencyManager.Bindings.Cast(Of Windows.Forms.Binding)().Where(Function(b) b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation) _
+            .ToDictionary(Function(b) b, Function(b) TypeDescriptor.GetProperties(b.Control)(b.PropertyName).GetValue(b.Control))
+    End Function
 
     Private Sub _Bind(poEntity As Object)
         ' An add ends while its own record is still bound: what a screen resets there (GSM04300 ticks Taxable and

@@ -426,6 +426,8 @@ Public Class R_RadGridView
                          _Source.Position = _Source.Add(poGridEntity)
                      ElseIf _Source.Position >= 0 Then
                          _Source(_Source.Position) = poGridEntity
+                         ' Mono's source tells no change of a List(Of T)'s item: the grid is told, so the row shows it
+                         _Source.ResetItem(_Source.Position)
                      End If
                  End Sub)
         _SetMode(R_eGridMode.Normal)

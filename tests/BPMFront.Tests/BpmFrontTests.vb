@@ -153,6 +153,7 @@ Public Class BpmFrontTests
         CType(Ctl("cbNew"), R_RadCheckBox).Checked = False
         Assert.Equal({"TBM1"}, loGv.Rows.Cast(Of Object).Select(Function(r) CStr(r.Cells("_CPROPERTY_ID").Value)))
         Assert.Equal("Test Tower", Ctl("tbPropertyName").Text)
+        Assert.Equal("Indonesia", Ctl("tbCountry").Text)
 
         ' the link to the core system is checked through WS_BMSSoap before the save
         Dim lcCore As String = XDocument.Load(Path.Combine(HostFixture_Bin(), "WsBmsStandIn.exe.config")).Descendants("add").
@@ -194,6 +195,7 @@ Public Class BpmFrontTests
         Ctl("tbPropertyName").Text = "Test Plaza"
         Written(Ctl("tbPropertyName"))
         Click(Ctl("R_Save1"))
+        Assert.Equal("Indonesia", Ctl("tbCountry").Text)
         Assert.Equal("Test Plaza BGR JBR ID", Stored("SELECT CONCAT(CPROPERTY_NAME, ' ', CCITY, ' ', CSTATE_ID, ' ', CCOUNTRY_ID) FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM3'"))
         CType(Ctl("cbNew"), R_RadCheckBox).Checked = True
         loGv.CurrentRow = loGv.Rows.Cast(Of Object).Single(Function(r) CStr(r.Cells("_CPROPERTY_ID").Value) = "TBM3")

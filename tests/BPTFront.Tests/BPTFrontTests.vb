@@ -218,6 +218,9 @@ Public Class BPTFrontTests
         poGrid.EndEdit()
     End Sub
 
+    ''' <summary>The start time that AddRequest's add showed and left as it was.</summary>
+    Private _TimeShown As String
+
     ''' <summary>
     ''' Adds a request on the screen as the user does: property, tenant (the screen's lookup) and unit (BIMASAKTI_LookUp),
     ''' a first save without PIC refused with the screen's message, then the rest typed and the work items (one unless given); returns the number.
@@ -231,17 +234,17 @@ Public Class BPTFrontTests
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupTenant")), Pick("_CTENANT_ID", "T001"))
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnLookupUnit")), Pick("CUNIT_TYPE", "SHOP"))
         Assert.Equal("PT Kopi Pagi Shop Tower A Floor 1", String.Join(" ", {"txtTenant", "txtUnit", "txtBuilding", "txtFloor"}.Select(Function(c) Ctl(c).Text)))
-        ' dates and times typed into their pickers, each taken on Enter
+        ' dates and the end time typed into their pickers, each taken on Enter; the start time left as the add shows it
         For Each lcName In {"dtpReferenceDate", "dtpWorkSchDateFrom", "dtpWorkSchDateTo"}
             TypeKeys(Ctl(lcName), Today.AddDays(1).ToShortDateString() & vbCr)
         Next
-        TypeKeys(Ctl("dtpWorkSchTimeFrom"), "08:00" & vbCr)
+        _TimeShown = Format(Ctl("dtpWorkSchTimeFrom").Value, "HH:mm")
         TypeKeys(Ctl("dtpWorkSchTimeTo"), "17:00" & vbCr)
         Ctl("txtPhoneNo").Text = "0819"
         Ctl("txtVendorName").Text = "PT Rapi"
         Ctl("txtVendorPIC").Text = "Hadi"
         Ctl("txtVendorPhoneNo").Text = "0820"
-        Written(poForm.Controls.Find("pvDetail", True).Single().Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).ToArray())
+        Written(poForm.Controls.Find("pvDetail", True).Single().Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).Where(Function(c) c.Name <> "dtpWorkSchTimeFrom").ToArray())
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnSave")))
         Assert.Contains(pcPicError, String.Join("|", _Boxes))
         _Boxes.Clear()
@@ -264,8 +267,8 @@ Public Class BPTFrontTests
             Dim lcRefNo As String = AddRequest(loForm, "PIC name is required.")
             Assert.Empty(_Boxes)
             Assert.Equal("WP" & Format(Today, "yyyyMM") & "0001", lcRefNo)
-            Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. 08:00 1 Partition admin",
-                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', D.ISEQ_NO, ' ', D.CWORK_ITEM_LIST, ' ', H.CCREATE_BY)" &
+            Assert.Equal("00 T001 SHOP Indra Work only within the approved hours; keep the corridor clear. " & _TimeShown & " 17:00 1 Partition admin",
+                         BPTFrontFixture.Scalar("SELECT CONCAT(H.CTRANSACTION_STATUS, ' ', H.CTENANT_ID, ' ', H.CUNIT_TYPE, ' ', H.CPIC_NAME, ' ', H.CTERMCONDITION, ' ', H.CWORK_SCH_TIME_FROM, ' ', H.CWORK_SCH_TIME_TO, ' ', D.ISEQ_NO, ' ', D.CWORK_ITEM_LIST, ' ', H.CCREATE_BY)" &
                                                 " FROM BPT_TRANSACTION_HD H JOIN BPT_TRANSACTION_DT D USING (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO) WHERE H.CTRANSACTION_CODE = '110010' AND H.CREFERENCE_NO = '" & lcRefNo & "'"))
             ' a work item added and the first one deleted: the one left keeps its text and is numbered 1
             Edit(loForm, "txtPICName", "Kiki", "Drilling")
@@ -438,7 +441,7 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
-    Public Sub BPT00100_and_BPT00200_store_a_request_on_a_property_without_terms_with_the_terms_typed()
+    Public Sub BPT00100_and_BPT00200_store_a_request_on_a_property_without_terms_with_the_terms_typed_and_BPT00400_gives_it_empty_terms_to_type()
         ' property BPF00, BPF01 without requests and without terms
         BPTFrontFixture.CopyProperty("BPF01", "BPF00", False)
         BPTFrontFixture.Execute("DELETE FROM BPM_TERM_CONDITION WHERE CPROPERTY_ID = 'BPF00'")
@@ -463,6 +466,13 @@ Public Class BPTFrontTests
                     Assert.Equal(lcRefNo & " No noise after 17:00.", Ctl(loForm, "txtReferenceNo").Text & " " & Ctl(loForm, "txtTermCondition").Text)
                 End Using
             Next
+            ' BPT00400: no overtime terms either, its add on the property gives empty terms to type
+            Using loForm = Open("BPT00400")
+                Click(Ctl(loForm, "btnAdd"))
+                Ctl(loForm, "cmbPropertyDetail").SelectedValue = "BPF00"
+                Assert.Empty(_Boxes)
+                Assert.Equal(" True", Ctl(loForm, "txtTermCondition").Text & " " & Ctl(loForm, "txtTermCondition").Enabled)
+            End Using
         Finally
             BPTFrontFixture.DeleteProperty("BPF00")
         End Try

@@ -119,6 +119,14 @@ Public Class GSM04300RecordTest
             SelectRow(loForm, 1)
             Assert.Equal("Wrench", Member(Of Control)(loForm, "txtPrdctName").Text)
 
+            ' an empty product ID is refused with the screen's own message
+            Click(loForm, "btnAdd")
+            Click(loForm, "btnSave")
+            Assert.Contains(_Boxes, Function(x) x.Contains("Product ID is required"))
+            Click(loForm, "btnCancel")
+            _Boxes.Clear()
+
+            ' the next add shows Taxable ticked, and it is left so
             Click(loForm, "btnAdd")
             Type(loForm, "txtPrdctId", "ZP5")
             Type(loForm, "txtPrdctName", "Chisel")
@@ -129,11 +137,11 @@ Public Class GSM04300RecordTest
             Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 0
             Click(loForm, "btnSave")
             Assert.True(_Boxes.Count = 0, String.Join(" | ", _Boxes))
-            Assert.Equal("Chisel G43 1", String.Join(" ", Stored("CPRODUCT_NAME", "ZP5"), Stored("CCREATED_COMPANY_ID", "ZP5"), Stored("IPURCHASE_UNIT", "ZP5")))
+            Assert.Equal("Chisel G43 1 True", String.Join(" ", Stored("CPRODUCT_NAME", "ZP5"), Stored("CCREATED_COMPANY_ID", "ZP5"), Stored("IPURCHASE_UNIT", "ZP5"), Stored("LTAX_FLAG", "ZP5")))
             Assert.Equal({"ZP1", "ZP2", "ZP5"}, Ids(loForm).OrderBy(Function(x) x))
-            ' after the save the list and its buttons are back, and the purchase unit keeps its list
+            ' after the save the list and its buttons are back, the purchase unit keeps its list and Taxable its tick
             Assert.True(Member(Of Control)(loForm, "gvHeader").Enabled AndAlso Member(Of Control)(loForm, "panelButton").Enabled)
-            Assert.Equal("PCS", Member(Of ComboBox)(loForm, "cmbPrchseUnit").Text)
+            Assert.Equal("PCS True", Member(Of ComboBox)(loForm, "cmbPrchseUnit").Text & " " & Member(Of R_RadCheckBox)(loForm, "cbTaxable").Checked)
 
             Click(loForm, "btnEdit")
             Type(loForm, "txtPrdctNameAlias", "Cold chisel")
@@ -144,13 +152,6 @@ Public Class GSM04300RecordTest
             Click(loForm, "btnDelete")
             Assert.Null(Stored("CPRODUCT_ID", "ZP5"))
             Assert.Equal({"ZP1", "ZP2"}, Ids(loForm).OrderBy(Function(x) x))
-
-            ' an empty product ID is refused with the screen's own message
-            _Boxes.Clear()
-            Click(loForm, "btnAdd")
-            Click(loForm, "btnSave")
-            Assert.Contains(_Boxes, Function(x) x.Contains("Product ID is required"))
-            Click(loForm, "btnCancel")
         End Sub)
     End Sub
 

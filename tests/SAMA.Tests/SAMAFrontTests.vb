@@ -152,6 +152,15 @@ Public Class GSM00100Test
             Click(loForm, "btnTestSend")
             Assert.Contains("From: zs9@localhost", loSink.Result)
             Assert.Equal({"The test message was sent."}, _Boxes)
+            ' an Edit's save paints the stored port and address in the grid row at once
+            Dim loPainted(3) As Object
+            AddHandler loGrid.GridControl.CellFormatting, Sub(s, e) If e.RowIndex = 2 Then loPainted(e.ColumnIndex) = e.Value
+            Click(loForm, "btnEdit")
+            Type(loForm, "txtPort", "8339")
+            Type(loForm, "txtEmail", "zs8@localhost")
+            Click(loForm, "btnSave")
+            Assert.Equal("8339 zs8@localhost", SamaFixture.Scalar("SELECT CONCAT(ISMTP_PORT, ' ', CGENERAL_EMAIL_ADDRESS) FROM GSM_SMTP_CONFIG WHERE CSMTP_ID = 'ZS9'"))
+            Assert.Equal({"8339", "zs8@localhost"}, {loPainted(2), loPainted(3)})
 
             loGrid.CurrentRow = loGrid.Rows(0)
             Application.DoEvents()
