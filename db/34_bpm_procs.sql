@@ -16,6 +16,8 @@ CREATE PROCEDURE RSP_BP_MAINTAIN_PROPERTY(pcCompanyId VARCHAR(20), pcPropertyId 
   pcContactEmail VARCHAR(100), pcContactPosition VARCHAR(50), plLink TINYINT, pcInternalCoId VARCHAR(20),
   pcInternalCoIdUrl VARCHAR(255), pcLanguageId VARCHAR(10), pcFlag VARCHAR(10), pcUserId VARCHAR(20), pcAction VARCHAR(10))
 BEGIN
+  -- a box of the Property URL tab left empty is stored as NULL, as the seed holds it
+  SET pcCompanyUrl = NULLIF(pcCompanyUrl, ''), pcInternalCoId = NULLIF(pcInternalCoId, ''), pcInternalCoIdUrl = NULLIF(pcInternalCoIdUrl, ''), pcLanguageId = NULLIF(pcLanguageId, '');
   IF pcAction = 'ADD' THEN
     IF EXISTS (SELECT 1 FROM BPM_PROPERTY WHERE CPROPERTY_ID = pcPropertyId) THEN
       SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'Property Id already exists';

@@ -19,9 +19,10 @@ Public Class MyProfile
         _CUSERID = R_FrontEnd.R_GlobalVar.UserId
         _CCOMPID = R_FrontEnd.R_GlobalVar.CompId
 
+        ' The list first, so the combo shows the stored culture rather than its first item.
+        _loadCultures()
         ' The profile is always loaded for the signed-in user; poParameter is not used.
         conDetail.R_GetEntity(New MyProfileServiceRef.MyProfileDTO With {._CUSER_ID = _CUSERID})
-        _loadCultures()
     End Sub
 
     Private Sub conDetail_R_ServiceGetRecord(poEntity As Object, ByRef poEntityResult As Object) Handles conDetail.R_ServiceGetRecord

@@ -72,6 +72,7 @@ Public Class R_Conductor
     Private _Mode As e_Mode = e_Mode.None
     Private _AddShown As Boolean?
     Private _Saved As Object
+    Private ReadOnly _Pushed As New Dictionary(Of Windows.Forms.Binding, Object)
     Friend ReadOnly _Controls As New List(Of Control)
     Friend ReadOnly _Children As New List(Of R_Conductor)
     Friend _ErrorProvider As ErrorProvider
@@ -125,10 +126,9 @@ Public Class R_Conductor
                  ' bound before R_AfterAdd, which may set the screen's controls: their values go to the new record, not the stored one;
                  ' the controls then show what it set in the record itself (or the record it hands back)
                  _Bind(loEntity)
-                 Dim loShown = _Shown()
                  RaiseEvent R_AfterAdd(loEntity)
                  ' (a value it set in a control that Mono's binding takes on validating only is written to the record first)
-                 For Each loBinding As Windows.Forms.Binding In _Shown().Where(Function(p) Not Equals(p.Value, loShown(p.Key))).Select(Function(p) p.Key)
+                 For Each loBinding As Windows.Forms.Binding In _Shown()
                      loBinding.WriteValue()
                  Next
                  If loEntity Is _Entity Then R_BindingSource.ResetBindings(False) Else _Bind(loEntity)
@@ -174,8 +174,9 @@ Public Class R_Conductor
                  Dim loEntity As Object = _Entity
                  Dim loResult As Object = Nothing
                  If R_BindingSource IsNot Nothing Then
-                     ' as .NET's EndEdit, a bound control's value goes to the record, one a screen's code set too
-                     For Each loBinding As Windows.Forms.Binding In _Shown().Keys
+                     ' as .NET's EndEdit, a control changed since its binding last showed the record's value goes to the record (one a
+                     ' screen's code set too); the others leave the record as it is, and a value that doesn't parse is left out
+                     For Each loBinding As Windows.Forms.Binding In _Shown()
                          loBinding.WriteValue()
                      Next
                      R_BindingSource.EndEdit()
@@ -239,10 +240,19 @@ Public Class R_Conductor
         End Get
     End Property
 
-    ''' <summary>The bindings whose control's value Mono takes on validating only, each with the value its control shows.</summary>
-    Private Function _Shown() As Dictionary(Of Windows.Forms.Binding, Object)
-        Return R_BindingSource.CurrencyManager.Bindings.Cast(Of Windows.Forms.Binding)().Where(Function(b) b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation) _
-            .ToDictionary(Function(b) b, Function(b) TypeDescriptor.GetProperties(b.Control)(b.PropertyName).GetValue(b.Control))
+    ''' <summary>The bindings whose control's value Mono takes on validating only, whose control changed since their last push.</summary>
+    Private Function _Shown() As List(Of Windows.Forms.Binding)
+        Return R_BindingSource.CurrencyManager.Bindings.Cast(Of Windows.Forms.Binding)().Where(Function(b) b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation AndAlso
+            Not (_Pushed.ContainsKey(b) AndAlso Equals(_Pushed(b), _Value(b)))).ToList()
+    End Function
+
+    ''' <summary>Keeps what a binding's push of the record's value left in its control (Mono raises this with formatting on).</summary>
+    Private Sub _OnPush(sender As Object, e As BindingCompleteEventArgs)
+        If e.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then _Pushed(e.Binding) = _Value(e.Binding)
+    End Sub
+
+    Private Shared Function _Value(poBinding As Windows.Forms.Binding) As Object
+        Return TypeDescriptor.GetProperties(poBinding.Control)(poBinding.PropertyName).GetValue(poBinding.Control)
     End Function
 
     Private Sub _Bind(poEntity As Object)
@@ -251,8 +261,13 @@ Public Class R_Conductor
         If _AddShown.GetValueOrDefault() Then _AddShown = False : RaiseEvent R_SetAdd(False)
         If R_BindingSource Is Nothing Then Exit Sub
         ' An empty value reaches a field as Nothing, as under .NET (Mono's DBNull is refused by a String field).
+        ' The designers' formatting, which Mono's Binding constructor drops, leaves out a value that doesn't parse and
+        ' raises BindingComplete after each push: what the push shows is kept, so Save takes only a control changed since.
         For Each loBinding As Windows.Forms.Binding In R_BindingSource.CurrencyManager.Bindings
             loBinding.DataSourceNullValue = Nothing
+            loBinding.FormattingEnabled = True
+            RemoveHandler loBinding.BindingComplete, AddressOf _OnPush
+            AddHandler loBinding.BindingComplete, AddressOf _OnPush
         Next
         R_BindingSource.DataSource = If(poEntity, CObj(_EntityType))
     End Sub
@@ -263,7 +278,7 @@ Public Class R_Conductor
         If peMode <> e_Mode.Add AndAlso peMode <> e_Mode.Edit AndAlso _ErrorProvider IsNot Nothing Then _ErrorProvider.Clear()
         ' the parent first: what this conductor's R_SetOther sets on the parent's buttons (GSM01020) then stands
         If R_ConductorParent IsNot Nothing Then R_ConductorParent._Refresh()
-        _Refresh()
+        _Refresh(True)
         For Each loChild As R_Conductor In _Children
             loChild._Refresh()
         Next
@@ -299,7 +314,8 @@ Public Class R_Conductor
         End Get
     End Property
 
-    Friend Sub _Refresh()
+    ''' <summary>plOwnMode: this conductor's own mode changed; a relative's change leaves the fields of an Add or Edit as the screen set them.</summary>
+    Friend Sub _Refresh(Optional plOwnMode As Boolean = False)
         Dim llNormal As Boolean = Not _Busy AndAlso Not _Blocked
         For Each loCtl As Control In _Controls
             If TypeOf loCtl Is R_Add Then
@@ -312,8 +328,8 @@ Public Class R_Conductor
                 loCtl.Enabled = _Busy
             ElseIf _Flag(loCtl, "R_EnableADD") OrElse _Flag(loCtl, "R_EnableEDIT") OrElse _Flag(loCtl, "R_EnableOTHER") OrElse _Flag(loCtl, "R_EnableHASDATA") Then
                 Select Case _Mode
-                    Case e_Mode.Add : loCtl.Enabled = _Flag(loCtl, "R_EnableADD")
-                    Case e_Mode.Edit : loCtl.Enabled = _Flag(loCtl, "R_EnableEDIT")
+                    Case e_Mode.Add : If plOwnMode Then loCtl.Enabled = _Flag(loCtl, "R_EnableADD")
+                    Case e_Mode.Edit : If plOwnMode Then loCtl.Enabled = _Flag(loCtl, "R_EnableEDIT")
                     Case Else : loCtl.Enabled = llNormal AndAlso (_Flag(loCtl, "R_EnableOTHER") OrElse (_Flag(loCtl, "R_EnableHASDATA") AndAlso _HasData))
                 End Select
             End If

@@ -113,7 +113,7 @@ Public Class R_FormBase
 
         _Register(Me)
         For Each loCon As R_Conductor In _Conductors
-            loCon._Refresh()
+            loCon._Refresh(True)
         Next
         If Owner Is Nothing AndAlso R_DockParent Is Nothing Then R_GlobalVar.PrgId = [GetType]().Name
         MyBase.OnLoad(e)

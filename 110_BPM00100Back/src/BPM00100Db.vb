@@ -14,7 +14,8 @@ Friend Module BPM00100Db
         For lnIndex As Integer = 0 To poValues.Length - 1
             loPar = loDb.GetParameter()
             loPar.ParameterName = "@p" & lnIndex
-            loPar.Value = If(poValues(lnIndex), "")
+            ' a value the record doesn't hold stays NULL (an edit leaves a field nobody changed as stored)
+            loPar.Value = If(poValues(lnIndex), DBNull.Value)
             loCmd.Parameters.Add(loPar)
         Next
         loDb.SqlExecNonQuery(loDb.GetConnection(), loCmd, True)

@@ -123,7 +123,7 @@ namespace Telerik.WinControls.UI
         public virtual void EndInit() { }
     }
 
-    /// <summary>Free-text box with a typed Value: the text read back in the type of the last value set (that value while the text is none of that type, as a minus sign alone).</summary>
+    /// <summary>Free-text box with a typed Value: the text read back in the type of the last value set, as a Decimal when it is a number of no such type (88.5 after 100), and that value while the text is no number at all (a minus sign alone).</summary>
     public class RadMaskedEditBox : TextBox, ISupportInitialize
     {
         object value;
@@ -138,7 +138,7 @@ namespace Telerik.WinControls.UI
                 if (text.Length == 0) return null;
                 if (value == null || value is string) return text;
                 if (Convert.ToString(value, CultureInfo.CurrentCulture) == text) return value;
-                try { return Convert.ChangeType(text, value.GetType(), CultureInfo.CurrentCulture); } catch (Exception) { return value; }
+                try { return Convert.ChangeType(text, value.GetType(), CultureInfo.CurrentCulture); } catch (Exception) { return decimal.TryParse(text, NumberStyles.Number, CultureInfo.CurrentCulture, out var number) ? number : value; }
             }
             set { this.value = value is DBNull ? null : value; Text = Convert.ToString(this.value, CultureInfo.CurrentCulture) ?? ""; }
         }

@@ -180,6 +180,13 @@ Public Class BpmFrontTests
         End Using
         Assert.Equal("1 CORE2", Stored("SELECT CONCAT(LLINK_TO_BIMASAKTI_CORE, ' ', CINTERNAL_CO_ID) FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
         Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_PROPERTY'"))
+        ' a profile's edit leaves the fields nobody changed as stored (TBM1's zip code NULL)
+        CType(Ctl("pvProperty"), R_RadPageView).SelectedPage = CType(Ctl("pvPropertyProfile"), Telerik.WinControls.UI.RadPageViewPage)
+        Click(Ctl("R_Edit1"))
+        Ctl("tbPicName").Text = "Budi S"
+        Written(Ctl("tbPicName"))
+        Click(Ctl("R_Save1"))
+        Assert.Equal("Budi S -", Stored("SELECT CONCAT_WS(' ', CCONTACT_NAME, CZIP_CODE, '-') FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
 
         ' a new profile: a missing name gives the screen's message, then the property is added and deleted
         CType(Ctl("pvProperty"), R_RadPageView).SelectedPage = CType(Ctl("pvPropertyProfile"), Telerik.WinControls.UI.RadPageViewPage)
@@ -197,6 +204,8 @@ Public Class BpmFrontTests
         Click(Ctl("R_Save1"))
         Assert.Equal("Indonesia", Ctl("tbCountry").Text)
         Assert.Equal("Test Plaza BGR JBR ID", Stored("SELECT CONCAT(CPROPERTY_NAME, ' ', CCITY, ' ', CSTATE_ID, ' ', CCOUNTRY_ID) FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM3'"))
+        ' the Property URL tab's boxes left empty are stored as NULL
+        Assert.Equal("-", Stored("SELECT CONCAT_WS(',', CCOMPANY_URL, CINTERNAL_CO_ID, CINTERNAL_CO_ID_URL, CPROPERTY_LANGUAGE_ID, '-') FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM3'"))
         CType(Ctl("cbNew"), R_RadCheckBox).Checked = True
         loGv.CurrentRow = loGv.Rows.Cast(Of Object).Single(Function(r) CStr(r.Cells("_CPROPERTY_ID").Value) = "TBM3")
         WithDialogs(DialogResult.Yes, Sub() Click(Ctl("R_Delete1")))

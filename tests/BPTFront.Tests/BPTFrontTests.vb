@@ -251,11 +251,14 @@ Public Class BPTFrontTests
         Ctl("txtPICName").Text = "Indra"
         Written(Ctl("txtPICName"))
         Dim loDetail = CType(Ctl("gvDetail"), R_RadGridView)
+        Dim llTerms As Boolean = Ctl("txtTermCondition").Enabled
         For Each lcItem In If(paItems, {"Partition"})
             loDetail.AddNewRow()
             Type(loDetail, "_CWORK_ITEM_LIST", lcItem)
             If loDetail.Columns.Contains("_IQTY") Then Type(loDetail, "_IQTY", "4")
         Next
+        ' the rows leave the boxes as the add set them: the proposed number locked, the terms as the property allows
+        Assert.Equal("False " & llTerms, Ctl("txtReferenceNo").Enabled & " " & Ctl("txtTermCondition").Enabled)
         Dim lcRefNo As String = Ctl("txtReferenceNo").Text
         WithBoxes(DialogResult.OK, Sub() Click(Ctl("btnSave")))
         Return lcRefNo

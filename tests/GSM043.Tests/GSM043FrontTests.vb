@@ -134,9 +134,12 @@ Public Class GSM04300RecordTest
             Type(loForm, "txtJrnGrpCode", "ZJ1")
             Type(loForm, "txtCatCode", "ZC1")
             Type(loForm, "txtUnit1", "PCS")
+            Type(loForm, "txtMEYield", "88.5")
             Member(Of ComboBox)(loForm, "cmbPrchseUnit").SelectedIndex = 0
             Click(loForm, "btnSave")
             Assert.True(_Boxes.Count = 0, String.Join(" | ", _Boxes))
+            ' the yield typed with decimals over the Add's default of 100 is stored and shown
+            Assert.Equal("88.50 88.50", Stored("NYIELD_PCT", "ZP5") & " " & Member(Of Control)(loForm, "txtMEYield").Text)
             Assert.Equal("Chisel G43 1 True", String.Join(" ", Stored("CPRODUCT_NAME", "ZP5"), Stored("CCREATED_COMPANY_ID", "ZP5"), Stored("IPURCHASE_UNIT", "ZP5"), Stored("LTAX_FLAG", "ZP5")))
             Assert.Equal({"ZP1", "ZP2", "ZP5"}, Ids(loForm).OrderBy(Function(x) x))
             ' after the save the list and its buttons are back, the purchase unit keeps its list and Taxable its tick

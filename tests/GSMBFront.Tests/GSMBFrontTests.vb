@@ -194,9 +194,15 @@ Public Class GSMBFrontTests
                 End Using
                 ' Cancel brings back the stored record, whose length of 0 is below the edit's least of 2
                 Click(loForm, "btnCancel")
+                ' numbering ticked off in an edit: the length of 0 the screen sets is stored, not the spinner's least
+                Click(loForm, "btnEdit")
+                Ctl(loForm, "cbIncremental").Checked = True
+                Ctl(loForm, "cbIncremental").Checked = False
+                Click(loForm, "btnSave")
             End Using
         End Sub)
         Assert.Empty(_Boxes)
+        Assert.Equal(0, CInt(GSMBFrontFixture.Scalar("SELECT INUMBER_LENGTH FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'")))
     End Sub
 
     <Fact>

@@ -160,6 +160,8 @@ Public Class GSM00100Test
             Type(loForm, "txtEmail", "zs8@localhost")
             Click(loForm, "btnSave")
             Assert.Equal("8339 zs8@localhost", SamaFixture.Scalar("SELECT CONCAT(ISMTP_PORT, ' ', CGENERAL_EMAIL_ADDRESS) FROM GSM_SMTP_CONFIG WHERE CSMTP_ID = 'ZS9'"))
+            ' the user and password boxes nobody touched leave them NULL
+            Assert.Equal("-", SamaFixture.Scalar("SELECT CONCAT_WS(',', CSMTP_CREDENTIAL_USER, CSMTP_CREDENTIAL_PASSWORD, '-') FROM GSM_SMTP_CONFIG WHERE CSMTP_ID = 'ZS9'"))
             Assert.Equal({"8339", "zs8@localhost"}, {loPainted(2), loPainted(3)})
 
             loGrid.CurrentRow = loGrid.Rows(0)

@@ -217,7 +217,7 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub MyProfile_edits_the_own_name_refuses_a_bad_email_and_a_password_against_the_company_s_policy_and_changes_it()
+    Public Sub MyProfile_shows_and_keeps_the_stored_culture_edits_the_own_name_refuses_a_bad_email_and_a_password_against_the_company_s_policy_and_changes_it()
         Dim lcOld = CStr(SAMCFixture.Scalar("SELECT CUSER_NAME FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Dim lcOldEmail = CStr(SAMCFixture.Scalar("SELECT CEMAIL_ADDRESS FROM SAM_USER WHERE CUSER_ID = 'admin'"))
         Dim lcOldPwd = CStr(SAMCFixture.Scalar("SELECT CPWD FROM SAM_USER WHERE CUSER_ID = 'admin'"))
@@ -225,10 +225,14 @@ Public Class ScreenTests
         ' SCT's exception (GST0210): at least 8 characters with an uppercase letter, a number and a special character.
         SAMCFixture.Execute("INSERT INTO GST_COMPANY_SECURITY_POLICY (CCOMPANY_ID, LMINIMUM_PASSWORD_LENGTH, IMINIMUM_PASSWORD_LENGTH, LCOMPLEXITY, LINCLUDE_LETTER, LINCLUDE_UPPERCASE, LINCLUDE_NUMBER, LINCLUDE_SPECIAL_CHARACTER) VALUES ('SCT', 1, 8, 1, 1, 1, 1, 1)")
         SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = 'bycompany' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
+        SAMCFixture.Execute("UPDATE SAM_USER SET CCULTURE_ID = 'id' WHERE CUSER_ID = 'admin'")
         Try
             WithBoxes(Sub()
                           Using loForm = Open(New MyProfileFront.MyProfile, Nothing)
                               Assert.Equal(lcOld, Find(Of Control)(loForm, "txtUsername").Text)
+                              ' The stored culture is shown and kept by a save of the name; a picked one is stored.
+                              Dim loCulture = Find(Of R_RadDropDownList)(loForm, "cmbCultureUI")
+                              Assert.Equal("id Indonesian", loCulture.SelectedValue & " " & loCulture.Text)
                               Click(loForm, "R_Edit1")
                               SetText(loForm, "txtUsername", "Admin Renamed")
                               SetText(loForm, "txtEmail", "not an address")
@@ -236,7 +240,12 @@ Public Class ScreenTests
                               Assert.Equal(lcOld, SAMCFixture.Scalar("SELECT CUSER_NAME FROM SAM_USER WHERE CUSER_ID = 'admin'"))
                               SetText(loForm, "txtEmail", "admin@example.com")
                               Click(loForm, "R_Save1")
-                              Assert.Equal("Admin Renamed admin@example.com", SAMCFixture.Scalar("SELECT CONCAT(CUSER_NAME, ' ', CEMAIL_ADDRESS) FROM SAM_USER WHERE CUSER_ID = 'admin'"))
+                              Assert.Equal("Admin Renamed admin@example.com id", SAMCFixture.Scalar("SELECT CONCAT(CUSER_NAME, ' ', CEMAIL_ADDRESS, ' ', CCULTURE_ID) FROM SAM_USER WHERE CUSER_ID = 'admin'"))
+                              Click(loForm, "R_Edit1")
+                              loCulture.SelectedValue = "en"
+                              Bind(loCulture)
+                              Click(loForm, "R_Save1")
+                              Assert.Equal("en", SAMCFixture.Scalar("SELECT CCULTURE_ID FROM SAM_USER WHERE CUSER_ID = 'admin'"))
                               ' The change-password button's own handler picks R_FrontEnd.ChangePass and the user; the new password is typed there.
                               Dim laArgs As Object() = {Nothing, Nothing}
                               loForm.GetType().GetMethod("btnPopupChangePass_R_Before_Open_Form", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, laArgs)
@@ -258,7 +267,7 @@ Public Class ScreenTests
         Finally
             SAMCFixture.Execute("UPDATE GST_PARAMETER SET CPARAMETER_VALUE = '" & lcOldPolicy & "' WHERE CPARAMETER_ID = 'SecurityAndAccountPolicy'")
             SAMCFixture.Execute("DELETE FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'")
-            SAMCFixture.Execute("UPDATE SAM_USER SET CUSER_NAME = '" & lcOld & "', CEMAIL_ADDRESS = '" & lcOldEmail & "', CPWD = '" & lcOldPwd & "' WHERE CUSER_ID = 'admin'")
+            SAMCFixture.Execute("UPDATE SAM_USER SET CUSER_NAME = '" & lcOld & "', CEMAIL_ADDRESS = '" & lcOldEmail & "', CPWD = '" & lcOldPwd & "', CCULTURE_ID = NULL WHERE CUSER_ID = 'admin'")
             SAMCFixture.Execute("DELETE FROM SAM_USER_PASSWORD_HISTORY WHERE CUSER_ID = 'admin' AND CPWD <> '" & lcOldPwd & "'")
         End Try
     End Sub
