@@ -128,9 +128,7 @@ Public Class R_Conductor
                  _Bind(loEntity)
                  RaiseEvent R_AfterAdd(loEntity)
                  ' (a value it set in a control that Mono's binding takes on validating only is written to the record first)
-                 For Each loBinding As Windows.Forms.Binding In _Shown()
-                     loBinding.WriteValue()
-                 Next
+                 _WriteChanged()
                  If loEntity Is _Entity Then R_BindingSource.ResetBindings(False) Else _Bind(loEntity)
                  _SetMode(e_Mode.Add)
              End Sub)
@@ -176,9 +174,7 @@ Public Class R_Conductor
                  If R_BindingSource IsNot Nothing Then
                      ' as .NET's EndEdit, a control changed since its binding last showed the record's value goes to the record (one a
                      ' screen's code set too); the others leave the record as it is, and a value that doesn't parse is left out
-                     For Each loBinding As Windows.Forms.Binding In _Shown()
-                         loBinding.WriteValue()
-                     Next
+                     _WriteChanged()
                      R_BindingSource.EndEdit()
                  End If
                  RaiseEvent R_Validation(loEntity, leMode, llCancel)
@@ -240,11 +236,13 @@ Public Class R_Conductor
         End Get
     End Property
 
-    ''' <summary>The bindings whose control's value Mono takes on validating only, whose control changed since their last push.</summary>
-    Private Function _Shown() As List(Of Windows.Forms.Binding)
-        Return R_BindingSource.CurrencyManager.Bindings.Cast(Of Windows.Forms.Binding)().Where(Function(b) b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation AndAlso
+    ''' <summary>Writes to the record each binding whose control's value Mono takes on validating only, where the control changed since its last push.</summary>
+    Private Sub _WriteChanged()
+        For Each loBinding As Windows.Forms.Binding In R_BindingSource.CurrencyManager.Bindings.Cast(Of Windows.Forms.Binding)().Where(Function(b) b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation AndAlso
             Not (_Pushed.ContainsKey(b) AndAlso Equals(_Pushed(b), _Value(b)))).ToList()
-    End Function
+            loBinding.WriteValue()
+        Next
+    End Sub
 
     ''' <summary>Keeps what a binding's push of the record's value left in its control (Mono raises this with formatting on).</summary>
     Private Sub _OnPush(sender As Object, e As BindingCompleteEventArgs)
