@@ -73,6 +73,7 @@ Public Class R_Conductor
     Private _AddShown As Boolean?
     Private _Saved As Object
     Private ReadOnly _Pushed As New Dictionary(Of Windows.Forms.Binding, Object)
+    Private ReadOnly _Pushing As New Dictionary(Of Windows.Forms.Binding, Object)
     Friend ReadOnly _Controls As New List(Of Control)
     Friend ReadOnly _Children As New List(Of R_Conductor)
     Friend _ErrorProvider As ErrorProvider
@@ -246,7 +247,18 @@ Public Class R_Conductor
 
     ''' <summary>Keeps what a binding's push of the record's value left in its control (Mono raises this with formatting on).</summary>
     Private Sub _OnPush(sender As Object, e As BindingCompleteEventArgs)
-        If e.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then _Pushed(e.Binding) = _Value(e.Binding)
+        If e.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then _Pushed(e.Binding) = _Value(e.Binding) : _Pushing.Remove(e.Binding)
+    End Sub
+
+    ''' <summary>A push begins: the record's value it shows is kept until it ends.</summary>
+    Private Sub _OnFormat(sender As Object, e As ConvertEventArgs)
+        _Pushing(CType(sender, Windows.Forms.Binding)) = e.Value
+    End Sub
+
+    ''' <summary>What Mono writes back from a control while its own push sets it is the record's own value (as .NET writes nothing).</summary>
+    Private Sub _OnParse(sender As Object, e As ConvertEventArgs)
+        Dim loValue As Object = Nothing
+        If _Pushing.TryGetValue(CType(sender, Windows.Forms.Binding), loValue) Then e.Value = loValue
     End Sub
 
     Private Shared Function _Value(poBinding As Windows.Forms.Binding) As Object
@@ -261,11 +273,16 @@ Public Class R_Conductor
         ' An empty value reaches a field as Nothing, as under .NET (Mono's DBNull is refused by a String field).
         ' The designers' formatting, which Mono's Binding constructor drops, leaves out a value that doesn't parse and
         ' raises BindingComplete after each push: what the push shows is kept, so Save takes only a control changed since.
+        ' A control bound OnPropertyChanged, which Mono pulls from while the push sets it, gives the record back its own value (a NULL stays NULL).
         For Each loBinding As Windows.Forms.Binding In R_BindingSource.CurrencyManager.Bindings
             loBinding.DataSourceNullValue = Nothing
             loBinding.FormattingEnabled = True
             RemoveHandler loBinding.BindingComplete, AddressOf _OnPush
             AddHandler loBinding.BindingComplete, AddressOf _OnPush
+            RemoveHandler loBinding.Format, AddressOf _OnFormat
+            AddHandler loBinding.Format, AddressOf _OnFormat
+            RemoveHandler loBinding.Parse, AddressOf _OnParse
+            AddHandler loBinding.Parse, AddressOf _OnParse
         Next
         R_BindingSource.DataSource = If(poEntity, CObj(_EntityType))
     End Sub

@@ -48,7 +48,14 @@ Public Class R_ProcessAndUploadClient
         AddHandler _Worker.ProgressChanged, AddressOf _ProgressChanged
         AddHandler _Worker.RunWorkerCompleted, AddressOf _Completed
         _ShowProgress(0, R_FrontEndRes._GetMessage("Uploading"))
-        _Worker.RunWorkerAsync()
+        ' The worker reports on the context current here; R_Start installs none, so give the form thread's.
+        Dim loPrevious As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+        Try
+            _Worker.RunWorkerAsync()
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(loPrevious)
+        End Try
         Return _Command.Key.KEY_GUID
     End Function
 

@@ -150,13 +150,16 @@ namespace Telerik.WinControls.UI
     /// <summary>
     /// Number box with arrows. A value outside Minimum..Maximum takes the nearest bound. A click on the arrows takes
     /// the focus and a typed number is taken on leaving the box as well (Mono takes it on Enter or a click
-    /// elsewhere, not on Tab), so the binding writes the stepped or typed value when the box is left.
+    /// elsewhere, not on Tab), so the binding writes the stepped or typed value when the box is left; a box only
+    /// entered and left keeps its value, not the rounded text it shows (2222.4 shown as 2,222).
     /// </summary>
     public class RadSpinEditor : NumericUpDown
     {
         public RootRadElement RootElement { get; } = new RootRadElement();
         public new decimal Value { get => base.Value; set => base.Value = Math.Max(Minimum, Math.Min(Maximum, value)); }
-        protected override void OnValidating(CancelEventArgs e) { ValidateEditText(); base.OnValidating(e); }
+        protected override void OnValidating(CancelEventArgs e) { if (UserEdit) ValidateEditText(); base.OnValidating(e); }
+        /// <summary>Mono leaves ChangingText set when the text shown stays the same, so the next typed change would not count as the user's.</summary>
+        protected override void UpdateEditText() { base.UpdateEditText(); ChangingText = false; }
         public override void UpButton() { if (!ContainsFocus) Focus(); base.UpButton(); }
         public override void DownButton() { if (!ContainsFocus) Focus(); base.DownButton(); }
     }

@@ -496,11 +496,7 @@ Public Class BpmFrontTests
                                 ClickRow(loGv, lnRow, "LSELECTED")
                             Next
                             Assert.Equal({True, True}, loGv.GridControl.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells("LSELECTED").FormattedValue)))
-                            ' the batch reports back on the screen's thread, as in the program, which has a WinForms context
-                            Dim loContext = Threading.SynchronizationContext.Current
-                            Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                             Click(poPopUp.Controls.Find("btnProcess", True).Single())
-                            Threading.SynchronizationContext.SetSynchronizationContext(loContext)
                             Dim ldUntil As Date = Date.Now.AddSeconds(30)
                             Do While Not _Boxes.Contains("Process complete.") AndAlso Date.Now < ldUntil
                                 Application.DoEvents()

@@ -385,11 +385,7 @@ Public Class GSM043001ImportTest
                                                          Member(Of Control)(loDialog, "txtFileName").Text = lcFile
                                                          Click(loDialog, "btnImport")
                                                          Assert.Equal("Stock Tools Hand tools", String.Join(" ", {"txtJrnGrpDesc", "txtCatDesc", "txtSubCatDesc"}.Select(Function(x) Member(Of Control)(loDialog, x).Text)))
-                                                         ' the batch reports back on the screen's thread, as in the program, which has a WinForms context
-                                                         Dim loContext = Threading.SynchronizationContext.Current
-                                                         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                                          Click(loDialog, "btnProcess")
-                                                         Threading.SynchronizationContext.SetSynchronizationContext(loContext)
                                                          Dim ldUntil As Date = Date.Now.AddSeconds(30)
                                                          Do While Not _Boxes.Contains("Process complete") AndAlso Date.Now < ldUntil
                                                              Application.DoEvents()
@@ -401,6 +397,13 @@ Public Class GSM043001ImportTest
             Assert.Equal("Process complete", _Boxes.First())
             Assert.Equal("Pliers ZS1 Vise", String.Join(" ", Stored("CPRODUCT_NAME", "ZP3"), Stored("CSCATEGORY_CODE", "ZP3"), Stored("CPRODUCT_NAME", "ZP4")))
             Assert.Equal({"ZP1", "ZP2", "ZP3", "ZP4"}, Ids(loForm))
+            ' an edit of the name only of an imported product, shown after another one, leaves its empty units, taxes and UPC NULL
+            SelectRow(loForm, 2)
+            SelectRow(loForm, 3)
+            Click(loForm, "btnEdit")
+            Type(loForm, "txtPrdctName", "Bench vise")
+            Click(loForm, "btnSave")
+            Assert.Equal("Bench vise", Stored("CONCAT_WS('|', CPRODUCT_NAME, CUNIT2, CUNIT3, CUNIT_STAKE, CUNIT_RECIPE, CTAX_CODE1, CTAX_CODE2, CUPC)", "ZP4"))
         End Sub)
     End Sub
 

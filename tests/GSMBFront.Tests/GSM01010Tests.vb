@@ -156,6 +156,7 @@ Public Class GSM01010Tests
     <Fact>
     Public Sub GSM01020_adds_an_approver_edits_its_limit_and_replacement_user_and_renumbers_the_rest_after_a_delete()
         SeedApprovers()
+        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_APPROVAL SET NVALUE = 2222.4 WHERE CPROPERTY_ID = 'GBF01' AND CUSER_ID = 'admin'")
         Run(Sub()
                 Using loForm = OpenSetup()
                     Dialog(Of GSM01000Front.GSM01020)(Sub() Click(loForm, "btnApproval"),
@@ -168,7 +169,7 @@ Public Class GSM01010Tests
                             SetLimit(f, 500)
                             Click(f, "btnSave")
                             Assert.Empty(_Boxes)
-                            Assert.Equal("1 appr1 100, 2 admin 200, 3 appr2 500", Approvers())
+                            Assert.Equal("1 appr1 100, 2 admin 2222, 3 appr2 500", Approvers())
 
                             ' a user who already approves is refused
                             Click(f, "btnAdd")
@@ -199,11 +200,22 @@ Public Class GSM01010Tests
                             Application.DoEvents()
                             Click(f, "btnDelete")
                             Assert.Equal({"admin", "appr2"}, loList.Rows.Select(Function(r) CStr(r.DataBoundItem._cUserId)))
+
+                            ' admin's limit of 2222.4 shows as 2,222: a click into the box and out (onto Save) keeps it; a typed one is taken on leaving
+                            Dim lcAdmin = "SELECT NVALUE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040' AND CUSER_ID = 'admin'"
+                            For Each lcTyped In {"", "3333.5"}
+                                Click(f, "btnEdit")
+                                If lcTyped = "" Then CType(Ctl(f, "spinMinValue"), Control).Focus() Else TypeKeys(Ctl(f, "spinMinValue"), lcTyped)
+                                Application.DoEvents()
+                                CType(Ctl(f, "btnSave"), Control).Focus()
+                                Click(f, "btnSave")
+                                Assert.Equal(If(lcTyped = "", 2222.4D, 3333.5D), CDec(GSMBFrontFixture.Scalar(lcAdmin)))
+                            Next
                         End Sub)
                 End Using
             End Sub)
         Assert.True(_Boxes.Count = 2, String.Join("|", _Boxes))
-        Assert.Equal("1 admin 200, 2 appr2 750", Approvers())
+        Assert.Equal("1 admin 3334, 2 appr2 750", Approvers())
     End Sub
 
     <Fact>

@@ -68,14 +68,10 @@ Public Class GSM01030Tests
     End Sub
 
     ''' <summary>
-    ''' Clicks a button that starts a batch and waits for the box pcBox: the batch reports back on the
-    ''' screen's thread, as in the program, which has a WinForms context.
+    ''' Clicks a button that starts a batch and waits for the box pcBox, which the batch's end shows on the screen's thread.
     ''' </summary>
     Private Sub Batch(poButton As Control, pcBox As String)
-        Dim loContext = Threading.SynchronizationContext.Current
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Click(poButton)
-        Threading.SynchronizationContext.SetSynchronizationContext(loContext)
         Dim ldUntil As Date = Date.Now.AddSeconds(30)
         Do While Not _Boxes.Contains(pcBox) AndAlso Date.Now < ldUntil
             Application.DoEvents()

@@ -131,7 +131,8 @@ Public Class GSMBFrontTests
             End Using
         End Sub)
         Assert.Empty(_Boxes)
-        Assert.Equal("Goods Permit GBF", GSMBFrontFixture.Scalar("SELECT CTRANSACTION_NAME FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110020'"))
+        ' the related table, program and report left empty stay NULL
+        Assert.Equal("Goods Permit GBF", GSMBFrontFixture.Scalar("SELECT CONCAT_WS('|', CTRANSACTION_NAME, CTABLE_NAME, CPROGRAM_ID, CREPORT_ID) FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110020'"))
         Assert.Equal("Goods Permit", GSMBFrontFixture.Scalar("SELECT CTRANSACTION_NAME FROM GSM_TRANSACTION_CODE WHERE CPROPERTY_ID = 'P001' AND CTRANSACTION_CODE = '110020'"))
     End Sub
 

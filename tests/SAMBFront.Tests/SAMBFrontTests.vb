@@ -362,6 +362,9 @@ Public Class SAMBFrontTests
         Using loMain As New MainForm
             Dim loLob = Open(loMain, "SAM00200")
             Dim loLoaded As List(Of String) = Nothing
+            ' the batch's end reaches the screen on the form's thread, which then lists again
+            Dim lnListedOn As Integer
+            AddHandler Find(Of R_RadGridView)(loLob, "gvLOB").R_ServiceGetListRecord, Sub() lnListedOn = Threading.Thread.CurrentThread.ManagedThreadId
             WithBoxes(DialogResult.OK, Sub()
                                            InPopUp(Of SAM00200Front.SAM00210)(Find(Of IButtonControl)(loLob, "btnLoad"), Sub(loForm)
                                                Find(Of Control)(loForm, "txtPath").Text = Path.Combine(Path.GetDirectoryName(GetType(SAMBFrontTests).Assembly.Location), "LOB.xls")
@@ -376,6 +379,7 @@ Public Class SAMBFrontTests
                                            Until(Function() _Boxes.Count > 0 AndAlso Column(Find(Of R_RadGridView)(loLob, "gvLOB"), "_CLOB_CODE").Contains("XL1"))
                                        End Sub)
             Assert.Equal({"XL1", "RES"}, loLoaded)
+            Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, lnListedOn)
             Assert.Equal({"Test LOB", "Residential"}, {"XL1", "RES"}.Select(Function(x) HostFixture.Scalar("SELECT CLOB_NAME FROM SAM_LOB WHERE CLOB_CODE = '" & x & "'")))
             Assert.Single(_Boxes)
             loLob.Close()
