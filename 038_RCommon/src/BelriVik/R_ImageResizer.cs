@@ -244,11 +244,15 @@ namespace BelriVik
                 graphicsHandle.DrawImage(poImage, 0, 0, newWidth, newHeight);
             }
 
-            // Intermediate bitmaps from earlier steps are replaced without being disposed. Very
+            // Intermediate bitmaps from earlier steps are disposed once they are replaced. Very
             // small limits can shrink a dimension to zero, which makes the Bitmap constructor
             // throw.
             if (CheckImageSizeInKb(loNewImage, peFormat) > pnSizeKb)
-                loNewImage = R_ResizeImageInKb(loNewImage, pnSizeKb, peFormat);
+            {
+                System.Drawing.Image loPrevImage = loNewImage;
+                loNewImage = R_ResizeImageInKb(loPrevImage, pnSizeKb, peFormat);
+                loPrevImage.Dispose();
+            }
 
             return loNewImage;
         }
