@@ -92,14 +92,14 @@ Public Class BPR00100LookUp
     ''' </summary>
     Private Sub gv_R_ServiceGetListRecord(ByVal poEntity As Object, ByRef poListEntityResult As Object) Handles gv.R_ServiceGetListRecord
         Dim loEx As New R_Exception
-        Dim loDb As BPR00100Front.BPR00100StreamingServiceRef.BPR00100StreamingServiceClient
+        Dim loClient As BPR00100Front.BPR00100StreamingServiceRef.BPR00100StreamingServiceClient
         Dim ms As System.ServiceModel.Channels.Message
         Dim liStream As IEnumerable(Of Byte())
         Dim loResult As New List(Of BPR00100Common.BPR00100CommonDTO) ' Result from Read Streaming
         Dim loRtn As New List(Of BPR00100ServiceRef.BPR00100DTO)
         'Setup Connection to Service 
 
-        loDb = CType(R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of BPR00100Front.BPR00100StreamingServiceRef.IBPR00100StreamingService,
+        loClient = CType(R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of BPR00100Front.BPR00100StreamingServiceRef.IBPR00100StreamingService,
         BPR00100Front.BPR00100StreamingServiceRef.BPR00100StreamingServiceClient)(e_ServiceClientType.StreamingClientType, cServiceNameStreaming), BPR00100Front.BPR00100StreamingServiceRef.BPR00100StreamingServiceClient)
 
         Try
@@ -111,7 +111,7 @@ Public Class BPR00100LookUp
             R_Utility.R_SetStreamingContext("CTRANSACTION_CODE", Me.cmbeFormType.SelectedValue)
 
 
-            ms = loDb.geteFormLookupList()
+            ms = loClient.geteFormLookupList()
             liStream = R_StreamUtility(Of Byte()).ReadFromMessage(ms)
 
             loResult = R_Utility.R_CombineData(Of BPR00100Common.BPR00100CommonDTO)(liStream)
@@ -143,7 +143,7 @@ Public Class BPR00100LookUp
             Else
                 bsLookup.Clear()
             End If
-            loDb.Close()
+            loClient.Close()
 
 
         Catch ex As ServiceModel.FaultException(Of R_Common.R_ServiceExceptions)

@@ -53,7 +53,7 @@ Public Class SAI00100
     ''' that go through that handler.
     ''' </summary>
     Private Sub gvHistory_R_ServiceGetListRecord(ByVal poEntity As Object, ByRef poListEntityResult As Object) Handles gvHistory.R_ServiceGetListRecord
-        Dim loCNA5Client As SAM01700StreamingServiceRef.SAI00100StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM01700StreamingServiceRef.ISAI00100StreamingService,
+        Dim loClient As SAM01700StreamingServiceRef.SAI00100StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM01700StreamingServiceRef.ISAI00100StreamingService,
                                  SAM01700StreamingServiceRef.SAI00100StreamingServiceClient)(R_FrontEnd.e_ServiceClientType.StreamServiceModel, _
                                                                                              C_ServiceNameStream)
         Dim loEx As New R_Exception
@@ -69,7 +69,7 @@ Public Class SAI00100
                 R_Utility.R_SetStreamingContext("CACTION", .CACTION)
             End With
 
-            Dim loResultStream = loCNA5Client.GetHistory()
+            Dim loResultStream = loClient.GetHistory()
             Dim loReadData As IEnumerable(Of Byte()) = R_StreamUtility(Of Byte()).ReadFromMessage(loResultStream)
             loTempListResult = R_Utility.R_CombineData(Of SAI00100DTO)(loReadData)
 
@@ -98,11 +98,11 @@ Public Class SAI00100
         Finally
             ' The client is closed on success and on failure alike, so each call leaves no open
             ' channel behind.
-            If loCNA5Client IsNot Nothing Then
-                If loCNA5Client.State <> ServiceModel.CommunicationState.Closed Then
-                    loCNA5Client.Close()
+            If loClient IsNot Nothing Then
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
                 End If
-                loCNA5Client = Nothing
+                loClient = Nothing
             End If
         End Try
 
@@ -125,13 +125,13 @@ Public Class SAI00100
     End Sub
 
     Private Function LoadCmbProgram() As List(Of SAM01700StreamingServiceRef.CmbDTO)
-        Dim loCNA5Client As SAM01700StreamingServiceRef.SAI00100StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM01700StreamingServiceRef.ISAI00100StreamingService, _
+        Dim loClient As SAM01700StreamingServiceRef.SAI00100StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM01700StreamingServiceRef.ISAI00100StreamingService, _
                                                     SAM01700StreamingServiceRef.SAI00100StreamingServiceClient)(R_FrontEnd.e_ServiceClientType.StreamServiceModel, _
                                                                                                 C_ServiceNameStream)
         Dim loEx As New R_Exception
         Dim loTempResult As New List(Of SAM01700StreamingServiceRef.CmbDTO)
         Try
-            Dim loResultStream = loCNA5Client.GetCmbProgram()
+            Dim loResultStream = loClient.GetCmbProgram()
             Dim loReadData As IEnumerable(Of SAM01700StreamingServiceRef.CmbDTO) = R_StreamUtility(Of SAM01700StreamingServiceRef.CmbDTO).ReadFromMessage(loResultStream)
 
             For Each lodata In loReadData
@@ -151,11 +151,11 @@ Public Class SAI00100
         Catch ex As Exception
             loEx.Add(ex)
         Finally
-            If loCNA5Client IsNot Nothing Then
-                If loCNA5Client.State <> ServiceModel.CommunicationState.Closed Then
-                    loCNA5Client.Close()
+            If loClient IsNot Nothing Then
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
                 End If
-                loCNA5Client = Nothing
+                loClient = Nothing
             End If
         End Try
 
@@ -169,13 +169,13 @@ Public Class SAI00100
     End Function
 
     Private Function LoadCmbUser() As List(Of SAM01700StreamingServiceRef.CmbDTO)
-        Dim loCNA5Client As SAM01700StreamingServiceRef.SAI00100StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM01700StreamingServiceRef.ISAI00100StreamingService, _
+        Dim loClient As SAM01700StreamingServiceRef.SAI00100StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM01700StreamingServiceRef.ISAI00100StreamingService, _
                                                     SAM01700StreamingServiceRef.SAI00100StreamingServiceClient)(R_FrontEnd.e_ServiceClientType.StreamServiceModel, _
                                                                                                 C_ServiceNameStream)
         Dim loEx As New R_Exception
         Dim loTempResult As New List(Of SAM01700StreamingServiceRef.CmbDTO)
         Try
-            Dim loResultStream = loCNA5Client.GetCmbUser()
+            Dim loResultStream = loClient.GetCmbUser()
             Dim loReadData As IEnumerable(Of SAM01700StreamingServiceRef.CmbDTO) = R_StreamUtility(Of SAM01700StreamingServiceRef.CmbDTO).ReadFromMessage(loResultStream)
 
             For Each lodata In loReadData
@@ -195,11 +195,11 @@ Public Class SAI00100
         Catch ex As Exception
             loEx.Add(ex)
         Finally
-            If loCNA5Client IsNot Nothing Then
-                If loCNA5Client.State <> ServiceModel.CommunicationState.Closed Then
-                    loCNA5Client.Close()
+            If loClient IsNot Nothing Then
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
                 End If
-                loCNA5Client = Nothing
+                loClient = Nothing
             End If
         End Try
 

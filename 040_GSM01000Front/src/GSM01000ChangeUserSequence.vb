@@ -25,7 +25,7 @@ Public Class GSM01000ChangeUserSequence
 
     Public Function getDepartment() As Object
         Dim loEx As R_Exception
-        Dim loTempListResult As GSM01020StreamingServiceRef.GSM01020StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of GSM01020StreamingServiceRef.IGSM01020StreamingService,
+        Dim loClient As GSM01020StreamingServiceRef.GSM01020StreamingServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of GSM01020StreamingServiceRef.IGSM01020StreamingService,
                                                                                                                                        GSM01020StreamingServiceRef.GSM01020StreamingServiceClient)(e_ServiceClientType.StreamingServiceClient,
                                                                                                                                                                                                   cServiceNameStream)
         Dim loTempList As New List(Of GSM01000CommonDTO)
@@ -42,7 +42,7 @@ Public Class GSM01000ChangeUserSequence
             R_Utility.R_SetStreamingContext("cTransactionCode", goTemp.FirstOrDefault._cTransCode)
             oGSM01020UserAppDTO = Nothing
 
-            Dim Result = loTempListResult.getDepartment()
+            Dim Result = loClient.getDepartment()
             'ambil stream yang balik
 
             Dim loReadStream = R_StreamUtility(Of Byte()).ReadFromMessage(Result)

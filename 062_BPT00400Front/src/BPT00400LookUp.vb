@@ -52,14 +52,14 @@ Public Class BPT00400LookUp
     End Sub
 
     Private Sub gv_R_ServiceGetListRecord(ByVal poEntity As Object, ByRef poListEntityResult As Object) Handles gv.R_ServiceGetListRecord
-        Dim lo11Result As BPT00400StreamingServiceRef.BPT00400StreamingServiceClient
+        Dim loClient As BPT00400StreamingServiceRef.BPT00400StreamingServiceClient
         Dim loEx As R_Exception
         Dim lcListStream As List(Of BPT00400StreamDTO)
         Dim loResponse As System.ServiceModel.Channels.Message
         Dim complete As IEnumerable(Of Byte())
         Dim llListResult As List(Of BPT00400DTO)
 
-        lo11Result = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of BPT00400StreamingServiceRef.IBPT00400StreamingService, BPT00400StreamingServiceRef.BPT00400StreamingServiceClient)(R_FrontEnd.e_ServiceClientType.StreamingService,
+        loClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of BPT00400StreamingServiceRef.IBPT00400StreamingService, BPT00400StreamingServiceRef.BPT00400StreamingServiceClient)(R_FrontEnd.e_ServiceClientType.StreamingService,
                                                                                                                                                                                              cServiceNameStreaming)
         loEx = New R_Exception
         lcListStream = New List(Of BPT00400StreamDTO)
@@ -69,7 +69,7 @@ Public Class BPT00400LookUp
             ' be set before getTenantList.
             R_Common.R_Utility.R_SetStreamingContext("CPROPERTY_ID", goPar._CPROPERTY_ID)
 
-            loResponse = lo11Result.getTenantList()
+            loResponse = loClient.getTenantList()
 
             ' The reply arrives as byte chunks. R_CombineData rebuilds them into the streamed
             ' records.
@@ -95,7 +95,7 @@ Public Class BPT00400LookUp
 
             poListEntityResult = llListResult
 
-            lo11Result.Close()
+            loClient.Close()
 
         Catch ex As ServiceModel.FaultException(Of R_ServiceExceptions)
             loEx.ErrorList.AddRange(ex.Detail.Exceptions) 'Tambahkan List of error dari service exception kedalam list of error di R_Exception

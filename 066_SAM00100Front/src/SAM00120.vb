@@ -62,7 +62,7 @@ Public Class SAM00120
     ''' Company id is overwritten from the session before the delete call.
     ''' </summary>
     Private Sub gvCurr_R_ServiceDelete(poEntity As Object) Handles gvCurr.R_ServiceDelete
-        Dim loResult As SAM00110ServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM00110ServiceRef.ISAM00110Service, SAM00110ServiceClient)(R_FrontEnd.e_ServiceClientType.Master, C_ServiceName)
+        Dim loClient As SAM00110ServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM00110ServiceRef.ISAM00110Service, SAM00110ServiceClient)(R_FrontEnd.e_ServiceClientType.Master, C_ServiceName)
         Dim loEx As New R_Exception
 
         Try
@@ -70,7 +70,7 @@ Public Class SAM00120
                 ._cCompanyId = R_FrontEnd.R_GlobalVar.CompId
             End With
 
-            loResult.Svc_R_Delete(CType(poEntity, SAM00100Front.SAM00110ServiceRef.SAM00110DTO))
+            loClient.Svc_R_Delete(CType(poEntity, SAM00100Front.SAM00110ServiceRef.SAM00110DTO))
         Catch ex As Exception
             loEx.Add(ex)
         End Try
@@ -83,7 +83,7 @@ Public Class SAM00120
     ''' argument, so it must be set before getListRateType.
     ''' </summary>
     Private Sub gvCurr_R_ServiceGetListRecord(poEntity As Object, ByRef poListEntityResult As Object) Handles gvCurr.R_ServiceGetListRecord
-        Dim loResult As SAM00100StreamingServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM0100StreamingServiceRef.ISAM00100StreamingService, SAM00100StreamingServiceClient)(R_FrontEnd.e_ServiceClientType.Streaming, C_ServiceNameStream)
+        Dim loClient As SAM00100StreamingServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM0100StreamingServiceRef.ISAM00100StreamingService, SAM00100StreamingServiceClient)(R_FrontEnd.e_ServiceClientType.Streaming, C_ServiceNameStream)
         Dim loEx As New R_Exception
         Dim loCurrResult As New List(Of SAM00110DTO)
         Dim lcGuidKey As IEnumerable(Of Byte())
@@ -99,7 +99,7 @@ Public Class SAM00120
                 .Item("cCompanyId") = R_FrontEnd.R_GlobalVar.CompId
             End With
             R_Utility.R_SetStreamingContext(loDictionary)
-            loMessage = loResult.getListRateType()
+            loMessage = loClient.getListRateType()
 
             ' The message body is read as byte chunks, and R_CombineData rebuilds the DTOs from
             ' them.
@@ -137,14 +137,14 @@ Public Class SAM00120
     ''' Company id is set on the key entity before the fetch.
     ''' </summary>
     Private Sub gvCurr_R_ServiceGetRecord(poEntity As Object, ByRef poEntityResult As Object) Handles gvCurr.R_ServiceGetRecord
-        Dim loResult As SAM00110ServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM00110ServiceRef.ISAM00110Service, SAM00110ServiceClient)(R_FrontEnd.e_ServiceClientType.Master, C_ServiceName)
+        Dim loClient As SAM00110ServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM00110ServiceRef.ISAM00110Service, SAM00110ServiceClient)(R_FrontEnd.e_ServiceClientType.Master, C_ServiceName)
         Dim loEx As New R_Exception
 
         Try
             With CType(poEntity, SAM00100Front.SAM00110ServiceRef.SAM00110DTO)
                 ._cCompanyId = R_FrontEnd.R_GlobalVar.CompId
             End With
-            poEntityResult = loResult.Svc_R_GetRecord(CType(poEntity, SAM00100Front.SAM00110ServiceRef.SAM00110DTO))
+            poEntityResult = loClient.Svc_R_GetRecord(CType(poEntity, SAM00100Front.SAM00110ServiceRef.SAM00110DTO))
         Catch ex As Exception
             loEx.Add(ex)
         End Try
@@ -156,11 +156,11 @@ Public Class SAM00120
     ''' Grid mode is forwarded unchanged along with the entity.
     ''' </summary>
     Private Sub gvCurr_R_ServiceSave(poEntity As Object, peGridMode As R_eGridMode, ByRef poEntityResult As Object) Handles gvCurr.R_ServiceSave
-        Dim loResult As SAM00110ServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM00110ServiceRef.ISAM00110Service, SAM00110ServiceClient)(R_FrontEnd.e_ServiceClientType.Master, C_ServiceName)
+        Dim loClient As SAM00110ServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of SAM00110ServiceRef.ISAM00110Service, SAM00110ServiceClient)(R_FrontEnd.e_ServiceClientType.Master, C_ServiceName)
         Dim loEx As New R_Exception
 
         Try
-            poEntityResult = loResult.Svc_R_Save(CType(poEntity, SAM00110ServiceRef.SAM00110DTO), peGridMode)
+            poEntityResult = loClient.Svc_R_Save(CType(poEntity, SAM00110ServiceRef.SAM00110DTO), peGridMode)
         Catch ex As Exception
             loEx.Add(ex)
         End Try

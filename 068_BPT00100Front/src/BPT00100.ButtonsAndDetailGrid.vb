@@ -125,7 +125,7 @@ Partial Public Class BPT00100
     ''' exception.
     ''' </summary>
     Private Sub gvDetail_R_ServiceGetListRecord(poEntity As Object, ByRef poListEntityResult As Object) Handles gvDetail.R_ServiceGetListRecord
-        Dim loResult As BPT00100StreamingServiceRef.BPT00100StreamingServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of BPT00100StreamingServiceRef.IBPT00100StreamingService, BPT00100StreamingServiceRef.BPT00100StreamingServiceClient)(e_ServiceClientType.StreamingServiceClient, cServiceStreaming)
+        Dim loClient As BPT00100StreamingServiceRef.BPT00100StreamingServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of BPT00100StreamingServiceRef.IBPT00100StreamingService, BPT00100StreamingServiceRef.BPT00100StreamingServiceClient)(e_ServiceClientType.StreamingServiceClient, cServiceStreaming)
         Dim lcError As New R_Common.R_Exception
         Dim loMsgReq As Message = Nothing
         Dim loReturn As New List(Of BPT00100Common.BPT00100CommonDTO)
@@ -149,7 +149,7 @@ Partial Public Class BPT00100
             ' The four parameters travel in the streaming context rather than as call arguments,
             ' so they must be set before getWorkingList is called.
             R_Common.R_Utility.R_SetStreamingContext(lcParam)
-            loMsgReq = loResult.getWorkingList()
+            loMsgReq = loClient.getWorkingList()
             loTempResult = R_Common.R_StreamUtility(Of Byte()).ReadFromMessage(loMsgReq)
             loReturn = R_Common.R_Utility.R_CombineData(Of BPT00100CommonDTO)(loTempResult)
             ' Items are copied from the common DTO to the service-reference DTO the grid binds to.

@@ -42,8 +42,8 @@ Public Class BPT00100LookUp
     End Sub
 
     Private Sub gv_R_ServiceGetListRecord(ByVal poEntity As Object, ByRef poListEntityResult As Object) Handles gv.R_ServiceGetListRecord
-        Dim loResultStream As BPT00100StreamingServiceRef.BPT00100StreamingServiceClient = Nothing
-        loResultStream = R_ServiceClientWrapper.R_GetServiceClient(Of BPT00100StreamingServiceRef.IBPT00100StreamingService, _
+        Dim loClient As BPT00100StreamingServiceRef.BPT00100StreamingServiceClient = Nothing
+        loClient = R_ServiceClientWrapper.R_GetServiceClient(Of BPT00100StreamingServiceRef.IBPT00100StreamingService, _
                                                                    BPT00100StreamingServiceRef.BPT00100StreamingServiceClient)(e_ServiceClientType.Streaming, cServiceNameStreaming)
 
         Dim loEx As New R_Exception
@@ -57,7 +57,7 @@ Public Class BPT00100LookUp
             ' getTenantList takes no arguments, so the property ID must be put into the streaming
             ' context before the call.
             R_Utility.R_SetStreamingContext("CPROPERTY_ID", goPar._CPROPERTY_ID)
-            loMsg = loResultStream.getTenantList()
+            loMsg = loClient.getTenantList()
 
             loRtn = R_StreamUtility(Of Byte()).ReadFromMessage(loMsg)
 
@@ -80,7 +80,7 @@ Public Class BPT00100LookUp
             ' list is left untouched.
             poListEntityResult = loResult
 
-            loResultStream.Close()
+            loClient.Close()
         Catch ex As FaultException(Of R_ServiceExceptions)
             ' Each server-side error from the fault detail is kept as its own entry.
             loEx.ErrorList.AddRange(ex.Detail.Exceptions)

@@ -219,13 +219,13 @@ Public Class GSM043002
 #End Region
 
     Private Sub btnProcess_Click(sender As Object, e As EventArgs) Handles btnProcess.Click
-        Dim lcProd As GSM04300RegularServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of IGSM04300RegularService, GSM04300RegularServiceClient)(R_FrontEnd.e_ServiceClientType.Regular, cRegularService)
+        Dim loClient As GSM04300RegularServiceClient = R_FrontEnd.R_ServiceClientWrapper.R_GetServiceClient(Of IGSM04300RegularService, GSM04300RegularServiceClient)(R_FrontEnd.e_ServiceClientType.Regular, cRegularService)
         Dim loEx As New R_Common.R_Exception
-        Dim Prem As New GSM04300DTO
+        Dim loParam As New GSM04300DTO
         Dim llRtn As Boolean
 
         Try
-            With Prem
+            With loParam
 
                 .cCompanyId = R_FrontEnd.R_GlobalVar.CompId
                 .cUserId = R_FrontEnd.R_GlobalVar.UserId
@@ -237,9 +237,9 @@ Public Class GSM043002
 
             End With
 
-            lcProd.AddSRReqMaster(Prem)
+            loClient.AddSRReqMaster(loParam)
             ' The success message is reached only when AddSRReqMaster returns without a fault.
-            lcProd.Close()
+            loClient.Close()
 
             R_FrontEnd.R_RadMessageBox.Show(R_Common.R_Utility.R_GetMessage(GetType(GSM04300FrontResources.Resources_Dummy_Class), "_complete"),
                                                                 R_Common.R_Utility.R_GetMessage(GetType(GSM04300FrontResources.Resources_Dummy_Class), "_message"))
@@ -253,13 +253,13 @@ Public Class GSM043002
         Catch ex As Exception
             loEx.Add(ex)
         Finally
-            If lcProd IsNot Nothing Then
+            If loClient IsNot Nothing Then
                 ' On success Close has already run, so this closes the client only on the failure
                 ' paths.
-                If lcProd.State <> ServiceModel.CommunicationState.Closed Then
-                    lcProd.Close()
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
                 End If
-                lcProd = Nothing
+                loClient = Nothing
             End If
         End Try
         llRtn = (loEx.Haserror)

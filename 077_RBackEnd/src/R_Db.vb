@@ -23,7 +23,7 @@ Public Class R_Db
     ''' Key passed to R_Utility.Decrypt for every stored password, whether it comes from the config
     ''' section or the company table.
     ''' </summary>
-    Private Const K3Y54LT As String = "<DECRYPTION_KEY>"
+    Private Const DECRYPTION_KEY As String = "<DECRYPTION_KEY>"
     Private Const MASTER_CONNECTION_NAME As String = "R_MasterConnectionString"
 #End Region
 
@@ -219,7 +219,7 @@ Public Class R_Db
                     End If
 
                     Try
-                        lcPassword = R_Utility.Decrypt(lcPassword.Trim(), K3Y54LT)
+                        lcPassword = R_Utility.Decrypt(lcPassword.Trim(), DECRYPTION_KEY)
                     Catch ex As Exception
                         loEx.Add("EBC011", R_ExternalException.R_GetMessageError("EBC011").Trim() & " (Connection " & pcConnectionName.Trim() & ")")
                         GoTo ExitAttribute
@@ -273,7 +273,7 @@ Public Class R_Db
                         lcConnectionString = lcArrayOfLine(0)
                     End If
                     Try
-                        lcConnectionString = R_Utility.Decrypt(lcConnectionString.Trim(), K3Y54LT)
+                        lcConnectionString = R_Utility.Decrypt(lcConnectionString.Trim(), DECRYPTION_KEY)
                     Catch ex As Exception
                         loEx.Add("EBC011", R_ExternalException.R_GetMessageError("EBC011").Trim() & " (Connection " & pcConnectionName.Trim() & ")")
                         GoTo ExitAttribute
