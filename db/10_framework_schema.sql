@@ -1,4 +1,4 @@
--- Tables of the framework jobs: companies, users, programs and menus, login and security policy,
+-- Tables of the framework: companies, users, programs and menus, login and security policy,
 -- record locking, licence accounting, chunked upload and its process status, e-mail outbox,
 -- mail-merge and pivot templates. GST_LICENSE and GST_ACTIVATION ship empty.
 CREATE TABLE SAM_COMPANIES (

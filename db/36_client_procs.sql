@@ -1,5 +1,5 @@
 -- Tables of the client-start screens that 05_screens_schema.sql lacks (written here as CREATE TABLE
--- IF NOT EXISTS, as the allocation asks): SAM02700's platform types.
+-- IF NOT EXISTS): SAM02700's platform types.
 CREATE TABLE IF NOT EXISTS SAB_PLATFORM_TYPE (
   CPLATFORM_TYPE VARCHAR(20) NOT NULL PRIMARY KEY, CPLATFORM_TYPE_NAME VARCHAR(50),
   CCREATE_BY VARCHAR(20), DCREATE_DATE DATETIME, CUPDATE_BY VARCHAR(20), DUPDATE_DATE DATETIME);

@@ -1,6 +1,6 @@
 -- SAM-A family (SAM02600 platforms, SAM02400 SMTP types, GSM00100 SMTP settings, SAM02500 outbox,
 -- SAM02100 templates, SAM02300 reports, SAM01700/SAI00100 access history): the tables and columns its
--- back classes read and write that 05/10 lack (IF NOT EXISTS, as the allocation asks). It calls no
+-- back classes read and write that 05/10 lack (IF NOT EXISTS). It calls no
 -- procedure of its own.
 CREATE TABLE IF NOT EXISTS SAB_PLATFORM (CPLATFORM_ID VARCHAR(20) NOT NULL PRIMARY KEY, CPLATFORM_NAME VARCHAR(100));
 ALTER TABLE SAB_PLATFORM ADD COLUMN IF NOT EXISTS CPLATFORM_CUSTOMER_ID VARCHAR(100), ADD COLUMN IF NOT EXISTS CPLATFORM_APPLICATION_ID VARCHAR(100),

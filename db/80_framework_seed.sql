@@ -1,4 +1,4 @@
--- Seed of the framework jobs: one company, the user admin (password admin123, stored as
+-- Seed of the framework: one company, the user admin (password admin123, stored as
 -- R_Utility.HashPassword('admin123', 'admin')), the programs of the menu, the login parameters and
 -- the general security policy. No licence or activation row is shipped.
 INSERT INTO SAM_COMPANIES (CCOMPANY_ID, CCOMPANY_NAME, CSMTP_ID) VALUES ('RCD', 'Demo Company', 'SMTP01');
@@ -8,7 +8,7 @@ INSERT INTO SAM_USER (CUSER_ID, CUSER_NAME, CPWD, CEMAIL_ADDRESS, DLAST_UPDATE_P
 INSERT INTO SAM_USER_PASSWORD_HISTORY (CUSER_ID, CPWD, DCREATE_DATE) VALUES ('admin', '751CA9F5640FC0712AFF549135CD7FBF', NOW());
 INSERT INTO SAM_MENU (CCOMPANY_ID, CMENU_ID, CMENU_NAME) VALUES ('RCD', 'ADMIN', 'Administration');
 INSERT INTO SAM_USER_COMPANY (CCOMPANY_ID, CUSER_ID, CMENU_ID, IUSER_LEVEL) VALUES ('RCD', 'admin', 'ADMIN', 1);
--- The programs of the client's menu, one a screen part; each screen's issue sets its name.
+-- The programs of the client's menu, one a screen part, named by their ids; a screen's own seed renames it.
 INSERT INTO SAM_PROGRAM (CPROGRAM_ID, CPROGRAM_NAME) VALUES
   ('BPI00100', 'BPI00100'), ('BPI00200', 'BPI00200'), ('BPM00100', 'BPM00100'), ('BPM00200', 'BPM00200'),
   ('BPM00300', 'BPM00300'), ('BPM00500', 'BPM00500'), ('BPR00100', 'BPR00100'), ('BPT00100', 'BPT00100'),

@@ -7,8 +7,8 @@ Public Class ImageResizer
     Private ReadOnly _Source As String
     Private ReadOnly _Target As String
 
-    Public Sub New(plSize As Long, pcSource As String, pcTarget As String)
-        _Size = plSize
+    Public Sub New(pnSize As Long, pcSource As String, pcTarget As String)
+        _Size = pnSize
         _Source = pcSource
         _Target = pcTarget
     End Sub

@@ -2,7 +2,7 @@ Imports System.Data.Common
 Imports R_BackEnd
 
 ''' <summary>
-''' Parameterized statements of the classes that were missing; poPar holds name, value pairs and
+''' Parameterized statements of this part's back classes; poPar holds name, value pairs and
 ''' Nothing goes in as NULL.
 ''' </summary>
 Friend Module SAMCDb

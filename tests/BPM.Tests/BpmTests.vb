@@ -6,7 +6,7 @@ Imports BPM00500Back
 Imports BPF00900Back
 
 ''' <summary>
-''' One test a job of the BPM screens through their back classes, on the database of App.config
+''' Tests of the BPM screens through their back classes, on the database of App.config
 ''' (load it with DB_NAME=BIMASAKTI_BPM bash db/load.sh). Rows of the tests use ids starting with T.
 ''' </summary>
 Public Class BpmTests

@@ -3,7 +3,7 @@ Imports R_Common
 Imports Xunit
 
 ''' <summary>
-''' One test a framework job, through the host over HTTP: login, token and licence checks of the
+''' The framework services through the host over HTTP: login, token and licence checks of the
 ''' request inspector, locking, upload with a batch plug-in, the e-mail outbox, templates and the
 ''' program list, and the record operations of R_IServicebase(Of T) under the actions the fronts send.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports GSI00200Back
 Imports GSI01100Back
 
 ''' <summary>
-''' One test a GSI job through its back class on the seed of company RCD (db/93_gsi_seed.sql): product
+''' Tests of the GSI inquiries through their back classes on the seed of company RCD (db/93_gsi_seed.sql): product
 ''' PRD01 added (A0001) and edited in two fields (A0002), department D01 of P002 deleted (A0003); two
 ''' approvals of log group BPM (P001 on 2 February, P002 on 5 February 2026). Nothing is changed.
 ''' </summary>

@@ -3,7 +3,7 @@ Imports GSM04300Back
 Imports GSM04300Common
 
 ''' <summary>
-''' One test a GSM04300 job through GSM04300Cls on the loaded database, company G43 of the fixture,
+''' Tests of GSM04300 through GSM04300Cls on the loaded database, company G43 of the fixture,
 ''' with the mistakes the database or the class refuses.
 ''' </summary>
 Public Class GSM043BackTests

@@ -1,7 +1,7 @@
 Imports R_BackEnd
 
 ''' <summary>
-''' One test a GSM-B job through its back class on the loaded database (db/load.sh), each with a
+''' Tests of the GSM-B screens through their back classes on the loaded database (db/load.sh), each with a
 ''' mistake the code refuses. Test rows use the property ZP01 and the company ZTS, removed before
 ''' and after; RCD's chart of accounts (1101, 4101) is the seeded one.
 ''' </summary>

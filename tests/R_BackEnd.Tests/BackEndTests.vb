@@ -1,5 +1,5 @@
 ''' <summary>
-''' The R_BackEnd jobs that need no database: the record cycle of R_BusinessObject, R_Db's
+''' The parts of R_BackEnd that need no database: the record cycle of R_BusinessObject, R_Db's
 ''' connection settings from R_DBSection with the MeldaFen messages of its errors, and the access
 ''' token of R_TokenHelper.
 ''' </summary>

@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 Imports R_BackEnd
 
 ''' <summary>
-''' One test a SAM-A job through its back class on the loaded database (db/load.sh: company RCD, user
+''' Tests of the SAM-A screens through their back classes on the loaded database (db/load.sh: company RCD, user
 ''' admin, SMTP01 used by RCD), each with a mistake the code refuses. Test rows use IDs starting with Z
 ''' and the company ZTS, removed before and after.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports R_BackEnd
 
 ''' <summary>
-''' One test a SAM-B job through its back class on the loaded database (db/load.sh: the company RCD
+''' Tests of the SAM-B screens through their back classes on the loaded database (db/load.sh: the company RCD
 ''' uses the currencies IDR/USD, the line of business RES and the rate type BI), each with a mistake
 ''' the code refuses. Test rows use codes starting with Z and the company ZTS, removed before and after.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports R_BackEnd
 
 ''' <summary>
-''' One test a SAM-C dialog job through its back class on the loaded database (company RCD, user
+''' Tests of the SAM-C dialogs through their back classes on the loaded database (company RCD, user
 ''' admin): approval authorisation, my profile, company platforms, and SAM01200's batches and
 ''' assignments. Test rows use the company ZSC, users zsc*, approval codes ZAP* and type ZPT.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports R_BackEnd
 Imports SAM01400Back
 
 ''' <summary>
-''' One test a SAM-C job through its back class on the loaded database (db/load.sh: company RCD,
+''' Tests of the SAM-C screens through their back classes on the loaded database (db/load.sh: company RCD,
 ''' users admin and others, the parameters ChooseCompanyAtLoginPage and SecurityAndAccountPolicy
 ''' and the one general policy row). Rows a test changes are put back; test keys start with Z.
 ''' </summary>

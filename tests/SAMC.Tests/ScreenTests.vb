@@ -300,20 +300,20 @@ Public Class ScreenTests
     Public Sub GST0220_and_CompanyPlatform_show_the_next_record_after_deleting_one_that_is_not_the_last()
         SAMCFixture.Execute("INSERT INTO GST_USER_SECURITY_POLICY (CUSER_ID, LMAXIMUM_PASSWORD_AGE, CMAXIMUM_PASSWORD_AGE_OPTION, IMAXIMUM_PASSWORD_AGE_DAYS) VALUES ('admin', 1, 'days', 30), ('appr1', 1, 'days', 60)")
         SAMCFixture.Execute("INSERT INTO SAX_COMPANY_PLATFORM (CCOMPANY_ID, CPLATFORM_TYPE, CPLATFORM_ID, CASSEMBLY_NAME) VALUES ('SCT', 'ZPT', 'ZP1', 'A.dll'), ('SCT', 'ZPU', 'ZP2', 'B.dll')")
-        Dim lcShown As New List(Of String)
+        Dim loShown As New List(Of String)
         Try
             WithBoxes(Sub()
                           Using loForm = Open(New SAM01400Front.GST0220, Nothing)
                               Click(loForm, "R_Delete1")
-                              lcShown.Add(Find(Of R_RadSpinEditor)(loForm, "rrsePasswordExpirationAfter").Value & " " & Find(Of Control)(loForm, "R_Edit1").Enabled & " " & Find(Of Control)(loForm, "R_Delete1").Enabled)
+                              loShown.Add(Find(Of R_RadSpinEditor)(loForm, "rrsePasswordExpirationAfter").Value & " " & Find(Of Control)(loForm, "R_Edit1").Enabled & " " & Find(Of Control)(loForm, "R_Delete1").Enabled)
                           End Using
                           Using loForm = Open(New SAM01000Front.CompanyPlatform, "SCT")
                               Click(loForm, "btnDelete")
-                              lcShown.Add(Find(Of Control)(loForm, "txtPlatformID").Text & " " & Find(Of Control)(loForm, "btnEdit").Enabled & " " & Find(Of Control)(loForm, "btnDelete").Enabled)
+                              loShown.Add(Find(Of Control)(loForm, "txtPlatformID").Text & " " & Find(Of Control)(loForm, "btnEdit").Enabled & " " & Find(Of Control)(loForm, "btnDelete").Enabled)
                           End Using
                       End Sub, DialogResult.Yes)
             Assert.Equal(2, _Boxes.Count)
-            Assert.Equal({"60 True True", "ZP2 True True"}, lcShown)
+            Assert.Equal({"60 True True", "ZP2 True True"}, loShown)
             Assert.Equal("appr1 ZPU", SAMCFixture.Scalar("SELECT CONCAT((SELECT GROUP_CONCAT(CUSER_ID) FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID IN ('admin', 'appr1')), ' ', (SELECT GROUP_CONCAT(CPLATFORM_TYPE) FROM SAX_COMPANY_PLATFORM WHERE CCOMPANY_ID = 'SCT'))"))
         Finally
             SAMCFixture.Execute("DELETE FROM GST_USER_SECURITY_POLICY WHERE CUSER_ID IN ('admin', 'appr1')")

@@ -460,7 +460,7 @@ Namespace BPM00100ServiceRef
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0), Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
