@@ -150,7 +150,7 @@ Public Class SAM02700
             ' The code column is editable only on add, so it is checked only then. The name is
             ' checked in both add and edit.
             If peGridMode = R_FrontEnd.R_eGridMode.Add Then
-                If String.IsNullOrEmpty(poGridCellCollection("_CPLATFORM_TYPE").Value.ToString.Trim) Then
+                If String.IsNullOrEmpty(Convert.ToString(poGridCellCollection("_CPLATFORM_TYPE").Value).Trim) Then
                     loEx.Add("_err001", R_Common.R_Utility.R_GetMessage(GetType(Resources_Dummy_Class), "_err001", Nothing, ""))
                 Else
                     ' Length counts the untrimmed value. A 19-character code with two trailing
@@ -162,7 +162,7 @@ Public Class SAM02700
             End If
 
 
-            If String.IsNullOrEmpty(poGridCellCollection("_CPLATFORM_TYPE_NAME").Value.ToString.Trim) Then
+            If String.IsNullOrEmpty(Convert.ToString(poGridCellCollection("_CPLATFORM_TYPE_NAME").Value).Trim) Then
                 loEx.Add("_err003", R_Common.R_Utility.R_GetMessage(GetType(Resources_Dummy_Class), "_err003", Nothing, ""))
             Else
                 If poGridCellCollection("_CPLATFORM_TYPE_NAME").Value.Length > 50 Then
