@@ -51,6 +51,13 @@ Public Class GSM00510
             gvUser.R_RefreshGrid(loResult)
         Catch ex As Exception
             loException.Add(ex)
+        Finally
+            If (loClient IsNot Nothing) Then
+                If (loClient.State <> System.ServiceModel.CommunicationState.Closed) Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         If loException.Haserror Then
@@ -105,6 +112,13 @@ Public Class GSM00510
             bsCmbUserId.DataSource = loTempVariable
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If (loClient IsNot Nothing) Then
+                If (loClient.State <> System.ServiceModel.CommunicationState.Closed) Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         If loEx.Haserror Then
@@ -228,6 +242,13 @@ Public Class GSM00510
             loEx.Add(CType(ex, Exception))
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If (loClient IsNot Nothing) Then
+                If (loClient.State <> System.ServiceModel.CommunicationState.Closed) Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         If loEx.Haserror Then
@@ -308,6 +329,13 @@ Public Class GSM00510
             loEx.Add(CType(ex, Exception))
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If (loClient IsNot Nothing) Then
+                If (loClient.State <> System.ServiceModel.CommunicationState.Closed) Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         If loEx.Haserror Then
