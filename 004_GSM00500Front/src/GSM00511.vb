@@ -68,6 +68,13 @@ Public Class GSM00511
 
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If poStreamingService IsNot Nothing Then
+                If poStreamingService.State <> CommunicationState.Closed Then
+                    poStreamingService.Close()
+                End If
+                poStreamingService = Nothing
+            End If
         End Try
         ' Errors are collected inside the Try and raised here once.
         loEx.ThrowExceptionIfErrors()
@@ -101,6 +108,13 @@ Public Class GSM00511
             bsCmbFromDept.DataSource = DeptCodeFrom
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loService IsNot Nothing Then
+                If loService.State <> CommunicationState.Closed Then
+                    loService.Close()
+                End If
+                loService = Nothing
+            End If
         End Try
 
         If loEx.Haserror Then
@@ -271,7 +285,7 @@ Public Class GSM00511
                 loParam.BigObject = loParamBatches
                 loParam.UserParameters = loKeys
 
-                lcRtn = loPost.R_BatchProcess(loParam, lcHeaderList.Count)
+                lcRtn = loPost.R_BatchProcess(loParam, loParamBatches.Count)
             End If
 
         Catch ex As Exception
