@@ -60,6 +60,13 @@ Public Class GSM00512
             gvUserMultiple.R_RefreshGrid(loparam)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClientStreaming IsNot Nothing Then
+                If loClientStreaming.State <> ServiceModel.CommunicationState.Closed Then
+                    loClientStreaming.Close()
+                End If
+                loClientStreaming = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -225,7 +232,7 @@ Public Class GSM00512
                         .UserParameters = loUserParam
                     End With
 
-                    lcResult = loUploadClient.R_BatchProcess(loPar, loParam.Count)
+                    lcResult = loUploadClient.R_BatchProcess(loPar, loResult.Count)
             End Select
         Catch ex As Exception
             laError.Add(ex)
