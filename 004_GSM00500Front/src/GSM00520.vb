@@ -34,6 +34,7 @@ Public Class GSM00520
     Private Sub GSM00510_R_Init_From_Master(poParameter As Object) Handles Me.R_Init_From_Master
 
         GCPROPERTY_ID = poParameter._CPROPERTY_ID
+        lcCompId = R_FrontEnd.R_GlobalVar.CompId
         lcUserId = R_FrontEnd.R_GlobalVar.UserId
         lcLang = Globalization.CultureInfo.CurrentUICulture.TwoLetterISOLanguageName
 
@@ -73,8 +74,8 @@ Public Class GSM00520
             If String.IsNullOrWhiteSpace(txtSearch.Text) Then
                 loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS099", Nothing, ""))
             Else
-                ' getDataExcel shows its own validation error but still returns the mapped rows.
-                ' An empty list here means the sheet gave no rows or the read failed.
+                ' getDataExcel shows its own validation error and then returns no rows.
+                ' An empty list here means the sheet gave no rows, a row was invalid or the read failed.
                 loTemp = getDataExcel()
                 If loTemp.Count < 1 Then
                     loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PSEMPTY", Nothing, ""))
@@ -172,6 +173,9 @@ Public Class GSM00520
 
         If loEx.Haserror Then
             Me.R_DisplayException(loEx)
+            loResult = New List(Of GSM00500ExcelDTO)
+            goUploadData = New List(Of ExcelDTO)
+            bsGrid.Clear()
         End If
 
         Return loResult
@@ -389,6 +393,13 @@ Public Class GSM00520
 
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loService IsNot Nothing Then
+                If (loService.State = ServiceModel.CommunicationState.Closed) = False Then
+                    loService.Close()
+                End If
+                loService = Nothing
+            End If
         End Try
 
         If loEx.Haserror Then
