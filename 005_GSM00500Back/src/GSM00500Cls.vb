@@ -322,10 +322,8 @@ Public Class GSM00500Cls
                         Exit Try
                     End If
 
-                    lcQuery = String.Format(" SELECT TOP 1 1 FROM GSM_DEPARTMENT A (NOLOCK) " & _
-                                            " INNER JOIN GSM_DEPARTMENT B (NOLOCK)" & _
-                                            " ON A.CPROPERTY_ID = B.CPROPERTY_ID AND A.CPARENT_DEPT = B.CDEPT_CODE " & _
-                                            " WHERE A.CPROPERTY_ID = '" + Replace(.CPROPERTY_ID, "'", "''") + "'  AND A.CDEPT_CODE = '" + Replace(.cDeptCode, "'", "''") + "' " & _
+                    lcQuery = String.Format(" SELECT TOP 1 1 FROM GSM_DEPARTMENT B (NOLOCK) " & _
+                                            " WHERE B.CPROPERTY_ID = '" + Replace(.CPROPERTY_ID, "'", "''") + "'  AND B.CDEPT_CODE = '" + Replace(.cParentDept, "'", "''") + "' " & _
                                             " AND B.LACTIVE_FLAG = 0 ", {})
                     llRtn = loDb.SqlExecObjectQuery(Of Integer)(lcQuery, loConn, False).FirstOrDefault
 
@@ -377,7 +375,7 @@ Public Class GSM00500Cls
                     lcQuery = String.Format("Select IDEPT_LEVEL AS iDeptLevel From GSM_DEPARTMENT (Nolock) Where CPROPERTY_ID = '" + Replace(.CPROPERTY_ID, "'", "''") + "' And CDEPT_CODE = '" + Replace(.cParentDept, "'", "''") + "'", {})
                     lcCurrent = loDb.SqlExecObjectQuery(Of GSM00500DTO)(lcQuery, loConn, False).FirstOrDefault
 
-                    If Not (.iDeptLevel > lcCurrent.iDeptLevel) Then
+                    If lcCurrent IsNot Nothing AndAlso Not (.iDeptLevel > lcCurrent.iDeptLevel) Then
                         loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PSCOMPARE"))
                         Exit Try
                     End If
@@ -591,7 +589,6 @@ Public Class GSM00500Cls
         Dim loResult As List(Of ExcelDTO)
 
         loDb = New R_Db()
-        loConn = loDb.GetConnection()
 
         Try
             Dim lcUploadEncKey As Object = poBatchProcessPar.UserParameters.Where(Function(x) x.Key.Equals("encKey", StringComparison.InvariantCultureIgnoreCase)).FirstOrDefault.Value
@@ -601,6 +598,7 @@ Public Class GSM00500Cls
             ' The upload parameters are looked up by key without regard to case, so "ENCKEY" and
             ' "encKey" both match.
             Using loTx As New TransactionScope()
+                loConn = loDb.GetConnection()
                 loResult = DirectCast(R_Utility.Deserialize(poBatchProcessPar.BigObject), List(Of ExcelDTO))
                 ' #RAW_DATA is a session temp table, so the create, the bulk insert and
                 ' RSP_UPLOAD_DEPARTMENT must all run on this same loConn. The column widths bound
