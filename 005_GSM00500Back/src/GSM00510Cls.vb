@@ -34,7 +34,7 @@ Public Class GSM00510Cls
                         " ,('[' + convert(varchar,A.IDEPT_LEVEL) + ']'+ ' ' +  RTRIM(A.CDEPT_CODE) + ' ' + A.CDEPT_NAME) as cNodeName " + _
                         " FROM GSM_DEPARTMENT A (NOLOCK) " + _
                         " INNER JOIN GSM_DEPARTMENT C (NOLOCK)" + _
-                        " ON A.CPARENT_DEPT = C.CDEPT_CODE " + _
+                        " ON A.CPROPERTY_ID = C.CPROPERTY_ID AND A.CPARENT_DEPT = C.CDEPT_CODE " + _
                         " WHERE   A.CPROPERTY_ID = '" + EscapeSqlValue(poParam.CPROPERTY_ID) + "' " + _
                         " AND A.LEVERYONE_FLAG = 0")
             loRtn = loDb.SqlExecObjectQuery(Of GSM00510StreamingDTO)(lcQuery, loConn)
@@ -410,8 +410,6 @@ Public Class GSM00510Cls
         Dim lnCounter As Integer = 0
         Dim loPar As List(Of GSM00500CommonDTO)
 
-        loConn = loDb.GetConnection()
-
         Try
             lcCUserId = poBatchProcessPar.UserParameters.Where(Function(x) x.Key.Equals("cUserId", StringComparison.InvariantCultureIgnoreCase)).FirstOrDefault.Value
             lcCPropertyID = poBatchProcessPar.UserParameters.Where(Function(x) x.Key.Equals("CPROPERTY_ID", StringComparison.InvariantCultureIgnoreCase)).FirstOrDefault.Value
@@ -421,6 +419,7 @@ Public Class GSM00510Cls
             loPar = CType(R_Utility.Deserialize(poBatchProcessPar.BigObject), List(Of GSM00500CommonDTO))
 
             Using loCommonScope As New Transactions.TransactionScope(Transactions.TransactionScopeOption.Required)
+                loConn = loDb.GetConnection()
 
                 For Each loUser In loPar
 
