@@ -273,6 +273,13 @@ Public Class BPM00200
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStream IsNot Nothing Then
+                If loStream.State <> ServiceModel.CommunicationState.Closed Then
+                    loStream.Close()
+                End If
+                loStream = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -352,9 +359,10 @@ Public Class BPM00200
                 End If
             End If
         Catch ex As Exception
+            loEx.Add(ex)
         End Try
 
-
+        loEx.ThrowExceptionIfErrors()
     End Sub
 
     Private Sub conBPM00200_R_Saving(ByRef poEntity As Object, peMode As R_Conductor.e_Mode) Handles conBPM00200.R_Saving
@@ -364,7 +372,7 @@ Public Class BPM00200
         ' binding source is not a BPM00200StreamDTO.
         items = bsGvTenantDetails.List.Cast(Of BPM00200StreamDTO).ToList
         With loPar
-            ._CCOMPANY_ID = cmbProperty.SelectedValue
+            ._CCOMPANY_ID = VAR_CCOMP_ID
             ._CPROPERTY_ID = cmbProperty.SelectedValue
             ._CUSER_ID = VAR_CUSER_ID
             ._CLANG_ID = VAR_CLANG_ID
@@ -390,6 +398,13 @@ Public Class BPM00200
             loClient.Svc_R_Delete(loResult)
         Catch ex As System.Exception
             loEx.Add(ex)
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         'Throw error
@@ -637,6 +652,13 @@ Public Class BPM00200
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStream IsNot Nothing Then
+                If loStream.State <> ServiceModel.CommunicationState.Closed Then
+                    loStream.Close()
+                End If
+                loStream = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -737,6 +759,13 @@ Public Class BPM00200
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStream IsNot Nothing Then
+                If loStream.State <> ServiceModel.CommunicationState.Closed Then
+                    loStream.Close()
+                End If
+                loStream = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -782,9 +811,9 @@ Public Class BPM00200
         Dim pathName As String = ""
 
         Try
-            ' Example: user "U1" gives "U1_" plus a new GUID under TemporaryPath. Each view writes
-            ' a fresh file.
-            pathName = IO.Path.Combine(R_GlobalVar.TemporaryPath, R_GlobalVar.UserId & "_" & Guid.NewGuid.ToString)
+            ' Example: user "U1" gives "U1_" plus a new GUID and the document type under
+            ' TemporaryPath. Each view writes a fresh file.
+            pathName = IO.Path.Combine(R_GlobalVar.TemporaryPath, R_GlobalVar.UserId & "_" & Guid.NewGuid.ToString & CType(bsTenantDocumentList.Current, BPM00200DTO)._CDOCUMENT_TYPE)
 
 
             R_Utility.ConvertByteToFile(pathName, CType(bsTenantDocumentList.Current, BPM00200DTO)._OFILE_NAME)
@@ -873,7 +902,6 @@ Public Class BPM00200
 
             loKV.Key = "CDOCUMENT_TYPE"
             loKV.Value = cExt
-            llistKV.Add(loKV)
             llistKV.Add(loKV)
 
             loKV.Key = "AttachFile"
