@@ -89,8 +89,6 @@ Public Class BPM00201
             lcl_Key_value.Value = txtDocType.Text
             lcl_list.Add(lcl_Key_value)
 
-            lcl_list.Add(lcl_Key_value)
-
             lcl_Key_value.Key = "AttachFile"
             lcl_Key_value.Value = loTemp
             lcl_list.Add(lcl_Key_value)
