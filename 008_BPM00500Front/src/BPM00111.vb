@@ -86,6 +86,13 @@ Public Class BPM00111
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -114,6 +121,7 @@ Public Class BPM00111
                     Me.gvBPM00111.R_RefreshGrid(goParam)
                     Me.Close()
                 Case eProcessResultMode.Error
+                    btnProcess.Enabled = True
                     Try
                         Dim loUpload As R_UploadAndProcessKey
                         loUpload.COMPANY_ID = R_FrontEnd.R_GlobalVar.CompId
@@ -218,7 +226,7 @@ Public Class BPM00111
             ' 1 and equals the number of ticked users. For example, three ticked rows pass 3.
             Dim lcProcessId As String = loClientHelper.R_BatchProcess(loParam, CInt(IIf(goBigObject.Count <> 0, goBigObject.Count, 1)))
             ' This is only reached after the job is submitted. ProcessError or a successful
-            ' ProcessComplete turns the button back on.
+            ' ProcessComplete with either result turns the button back on.
             btnProcess.Enabled = False
         Catch ex As Exception
             loEx.Add(ex)
