@@ -205,6 +205,15 @@ Public Class BPM00500
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If (Proxy IsNot Nothing) Then
+                If (Proxy.State = ServiceModel.CommunicationState.Closed) Then
+                    Proxy = Nothing
+                Else
+                    Proxy.Close()
+                    Proxy = Nothing
+                End If
+            End If
         End Try
         loEx.ThrowExceptionIfErrors()
     End Sub
