@@ -541,6 +541,13 @@ Public Class GSM01300
             loException.Add(ex)
         Catch ex As Exception
             loException.Add(ex)
+        Finally
+            If loGsb01300Service IsNot Nothing Then
+                If loGsb01300Service.State <> ServiceModel.CommunicationState.Closed Then
+                    loGsb01300Service.Close()
+                End If
+                loGsb01300Service = Nothing
+            End If
         End Try
         loException.ThrowExceptionIfErrors()
     End Sub
@@ -632,6 +639,13 @@ Public Class GSM01300
 
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loGsm01300Service IsNot Nothing Then
+                If loGsm01300Service.State <> ServiceModel.CommunicationState.Closed Then
+                    loGsm01300Service.Close()
+                End If
+                loGsm01300Service = Nothing
+            End If
         End Try
         If loEx.Haserror Then
             plCancel = True
@@ -695,6 +709,13 @@ Public Class GSM01300
             loException.Add(ex)
         Catch ex As Exception
             loException.Add(ex)
+        Finally
+            If loGsb01300Service IsNot Nothing Then
+                If loGsb01300Service.State <> ServiceModel.CommunicationState.Closed Then
+                    loGsb01300Service.Close()
+                End If
+                loGsb01300Service = Nothing
+            End If
         End Try
         If loException.Haserror Then loException.ThrowExceptionIfErrors()
     End Sub
