@@ -154,7 +154,7 @@ Public Class GSM01301
             loExcelData = R_Utility.R_ConvertTo(Of GSM01300BackCommon.ExcelDTO)(loExcel)
 
             If loExcelData Is Nothing Then
-                llException.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS003"))
+                loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS003"))
                 Exit Sub
             Else
                 bsGSM01301.DataSource = loExcelData
