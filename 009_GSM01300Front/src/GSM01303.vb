@@ -98,8 +98,8 @@ Public Class GSM01303
             cmbAccountType.Text = poParameter._cGlAccountTpDesc
         Else
             getCmbAccountType()
-            ' The type is read once, just after binding. The lookups, the code checks and the
-            ' report all use this value.
+            ' The type is read just after binding and again whenever the selection changes. The
+            ' lookups, the code checks and the report all use this value.
             VAR_CGLACCOUNT_TP = cmbAccountType.SelectedValue
             VAR_CGLACCOUNT_TP_DESC = cmbAccountType.Text
         End If
@@ -173,6 +173,13 @@ Public Class GSM01303
             End If
         Catch ex As Exception
             lcException.Add(ex)
+        Finally
+            If laClient IsNot Nothing Then
+                If laClient.State <> ServiceModel.CommunicationState.Closed Then
+                    laClient.Close()
+                End If
+                laClient = Nothing
+            End If
         End Try
         ' Errors collected here are rethrown from the LostFocus handler.
         lcException.ThrowExceptionIfErrors()
@@ -236,6 +243,13 @@ Public Class GSM01303
             End If
         Catch ex As Exception
             lcException.Add(ex)
+        Finally
+            If laClient IsNot Nothing Then
+                If laClient.State <> ServiceModel.CommunicationState.Closed Then
+                    laClient.Close()
+                End If
+                laClient = Nothing
+            End If
         End Try
         lcException.ThrowExceptionIfErrors()
     End Sub
@@ -296,6 +310,13 @@ Public Class GSM01303
             loException.Add(ex)
         Catch ex As Exception
             loException.Add(ex)
+        Finally
+            If lServiceClient IsNot Nothing Then
+                If lServiceClient.State <> ServiceModel.CommunicationState.Closed Then
+                    lServiceClient.Close()
+                End If
+                lServiceClient = Nothing
+            End If
         End Try
         If loException.Haserror Then
             loException.ThrowExceptionIfErrors()
@@ -369,6 +390,13 @@ Public Class GSM01303
 
     Private Sub txtStartingAccountCode_TextChanging(sender As Object, e As TextChangingEventArgs) Handles txtStartingAccountCode.TextChanging
         txtStartingAccountDesc.Text = ""
+    End Sub
+
+    Private Sub cmbAccountType_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbAccountType.SelectedIndexChanged
+        If cmbAccountType.Enabled Then
+            VAR_CGLACCOUNT_TP = cmbAccountType.SelectedValue
+            VAR_CGLACCOUNT_TP_DESC = cmbAccountType.Text
+        End If
     End Sub
 
 End Class
