@@ -60,6 +60,7 @@ Public Class GSI01100
         ''set look up title
         btnLookActivity.R_Title = R_Utility.R_GetMessage(GetType(GSI01100FrontResources.Resources_Dummy_Class), "_btnlookActivity", Nothing, "")
         btnLookUser.R_Title = R_Utility.R_GetMessage(GetType(GSI01100FrontResources.Resources_Dummy_Class), "_btnlookUser", Nothing, "")
+        loGsmCust.Close()
     End Sub
 
     Private Sub PredefinedDock_R_InstantiateDock(ByRef poTargetForm As R_FrontEnd.R_FormBase) Handles PredefinedDock.R_InstantiateDock
@@ -94,7 +95,8 @@ Public Class GSI01100
         Call R_Utility.R_SetStreamingContext("cCompanyId", poParam._cCompanyId)
         Call R_Utility.R_SetStreamingContext("cLangId", poParam._cLangId)
 
-        loResultMessage = loClient.getComboList()
+        Try
+            loResultMessage = loClient.getComboList()
 
         loResultData = R_StreamUtility(Of Byte()).ReadFromMessage(loResultMessage)
         loRtnTemp = R_Utility.R_CombineData(Of GSI01100Common.GSI01100ComboboxDTO)(loResultData)
@@ -111,6 +113,15 @@ Public Class GSI01100
                 Exit For
             End If
         Next
+
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
+        End Try
 
         Return loRtn
 
@@ -189,6 +200,8 @@ Public Class GSI01100
         ElseIf String.IsNullOrWhiteSpace(txtActivityCode.Text) Then
             ErrorProvider.SetError(txtActivityDesc, "")
         End If
+        loClient.Close()
+        loClientNormal.Close()
     End Sub
 
     Private Sub txtUserCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUserCode.LostFocus
@@ -220,6 +233,8 @@ Public Class GSI01100
         ElseIf String.IsNullOrWhiteSpace(txtUserCode.Text) Then
             ErrorProvider.SetError(txtUserDesc, "")
         End If
+        loClient.Close()
+        loClientNormal.Close()
     End Sub
 #End Region
 #Region "handle Grid"
