@@ -100,6 +100,11 @@ Public Class TokenManagementCls
             Logger.Log.Info("Get API Info")
             loRtn = _GetAPIInfoByClientId(pcClientId, pcPropertyId)
 
+            If loRtn.CLIENT_ID.Trim().Equals(pcClientId.Trim()) = False Then
+                loEx.Add("4002", "Key not valid")
+                Exit Try
+            End If
+
             loResult = New PublicAPIInfoResultDTO With {
                 .CLIENT_ID = loRtn.CLIENT_ID,
                 .CCUSTOMER_ID = loRtn.CCUSTOMER_ID,
