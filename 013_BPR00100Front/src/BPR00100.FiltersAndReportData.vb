@@ -367,7 +367,11 @@ Partial Public Class BPR00100
             Else
                 ' Both dependent lists are reloaded for the newly selected property. Errors from
                 ' either load are shown once below.
-                Call GetCmbEFormType(Me.cmbProperty.SelectedValue)
+                Try
+                    Call GetCmbEFormType(Me.cmbProperty.SelectedValue)
+                Catch ex As Exception
+                    loEx.Add(ex)
+                End Try
                 Call GetCmbUnitType(Me.cmbProperty.SelectedValue)
 
             End If
@@ -485,6 +489,15 @@ Partial Public Class BPR00100
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+
+            If Proxy IsNot Nothing Then
+                If Proxy.State <> ServiceModel.CommunicationState.Closed Then
+                    Proxy.Close()
+                End If
+                Proxy = Nothing
+            End If
+
         End Try
 
         ' All errors from the call, the parsing and the empty check are thrown together in one
