@@ -334,7 +334,7 @@ Partial Public Class BPR00100
             End If
 
             If R_FrontEnd.R_RadMessageBox.Show(R_Utility.R_GetMessage(GetType(Resources_Dummy_Class), "_yesnoquestion"), "", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                ProgressBar1.Visible = False
+                ProgressBar1.Visible = True
 
                 ' Must run before sendEmail, because it sets GCPATH, the attachment path. If it
                 ' fails it throws, and no e-mail is queued.
@@ -352,6 +352,8 @@ Partial Public Class BPR00100
                 sendEmail(loResult)
 
                 ProgressBar1.Visible = False
+            Else
+                Exit Sub
             End If
 
         Catch ex As Exception
