@@ -111,6 +111,8 @@ Partial Public Class BPR00100
             lcErr.Add(ex)
         Catch ex As Exception
             lcErr.Add(ex)
+        Finally
+            If lcStreamingClient.State = ServiceModel.CommunicationState.Faulted Then lcStreamingClient.Abort() Else lcStreamingClient.Close()
         End Try
 
         ' Errors are thrown only here, after the Try, so any queued error reaches the caller,
@@ -184,7 +186,10 @@ Partial Public Class BPR00100
                     lcErr.Add(ex)
                 Catch ex As Exception
                     lcErr.Add(ex)
+                Finally
+                    If lcStreamingClient.State = ServiceModel.CommunicationState.Faulted Then lcStreamingClient.Abort() Else lcStreamingClient.Close()
                 End Try
+                lcErr.ThrowExceptionIfErrors()
 
             ' Uses getSubReport2 with the same parameters as the working permit sub-report. Only
             ' CASSIGNMENT_DATE is formatted for display.
@@ -245,7 +250,10 @@ Partial Public Class BPR00100
                     lcErr1.Add(ex)
                 Catch ex As Exception
                     lcErr1.Add(ex)
+                Finally
+                    If lcStreamingClient1.State = ServiceModel.CommunicationState.Faulted Then lcStreamingClient1.Abort() Else lcStreamingClient1.Close()
                 End Try
+                lcErr1.ThrowExceptionIfErrors()
         End Select
     End Sub
     ''' <summary>
@@ -269,6 +277,7 @@ Partial Public Class BPR00100
         Catch ex As Exception
             lcErr.Add(ex)
         End Try
+        lcErr.ThrowExceptionIfErrors()
     End Sub
 
 End Class
