@@ -92,6 +92,7 @@ Partial Public Class BPR00100
         Catch ex As Exception
             loEx.Add(ex)
         End Try
+        loEx.ThrowExceptionIfErrors()
     End Sub
 
     ''' <summary>
@@ -163,6 +164,7 @@ Partial Public Class BPR00100
         Catch ex As Exception
             loEx.Add(ex)
         End Try
+        loEx.ThrowExceptionIfErrors()
     End Sub
 
     Private Sub CLS_R_Prepare(ByRef plCancel As Boolean, poErrorList As R_Exception) Handles CLS.R_Prepare
@@ -200,13 +202,6 @@ Partial Public Class BPR00100
                     Me.dtpTo.Focus()
                 End If
                 loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS003"))
-            ElseIf dtpFrom.Value <> Nothing Then
-                If dtpFrom.Value > dtpTo.Value Then
-                    If Not loEx.Haserror Then
-                        Me.dtpFrom.Focus()
-                    End If
-                    loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS004"))
-                End If
             End If
 
             ' A specific form is required only when that option is checked; text made only of
