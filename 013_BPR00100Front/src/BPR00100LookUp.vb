@@ -154,6 +154,8 @@ Public Class BPR00100LookUp
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State <> ServiceModel.CommunicationState.Closed Then loClient.Abort()
         End Try
 
         If loEx.Haserror Then
