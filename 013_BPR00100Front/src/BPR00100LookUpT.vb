@@ -91,6 +91,7 @@ Public Class BPR00100LookUpT
             lcRtn.Add(ex)
         End Try
         If lcRtn.Haserror Then
+            lcls.Abort()
             ' Errors are raised to the caller here instead of being displayed.
             lcRtn.ThrowExceptionIfErrors()
         End If
