@@ -89,6 +89,7 @@ Public Class BPR00100LookUpU
         End Try
 
         If loEx.Haserror Then
+            loStreamSvcCaller.Abort()
             ' Errors are thrown back to the grid's caller rather than shown here.
             loEx.ThrowExceptionIfErrors()
         End If
