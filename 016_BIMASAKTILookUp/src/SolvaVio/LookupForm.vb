@@ -253,6 +253,13 @@ Public Class LookupForm
 
         Catch ex As Exception
             loMsgEx.Add(ex)
+        Finally
+            If Not loClientProxy Is Nothing Then
+                If Not loClientProxy.State = ServiceModel.CommunicationState.Closed Then
+                    loClientProxy.Close()
+                End If
+                loClientProxy = Nothing
+            End If
         End Try
         ' Collected errors are rethrown here after the Try, so the calling handler's general Catch
         ' receives them.
