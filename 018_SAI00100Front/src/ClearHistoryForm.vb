@@ -77,7 +77,9 @@ Public Class ClearHistoryForm
 
             'Dispose Client Proxy
             If lcProxy IsNot Nothing Then
-                If lcProxy.State <> ServiceModel.CommunicationState.Closed Then
+                If lcProxy.State = ServiceModel.CommunicationState.Faulted Then
+                    lcProxy.Abort()
+                ElseIf lcProxy.State <> ServiceModel.CommunicationState.Closed Then
                     lcProxy.Close()
                 End If
                 lcProxy = Nothing
@@ -117,7 +119,9 @@ Public Class ClearHistoryForm
 
             'Dispose Client Proxy
             If lcProxy IsNot Nothing Then
-                If lcProxy.State <> ServiceModel.CommunicationState.Closed Then
+                If lcProxy.State = ServiceModel.CommunicationState.Faulted Then
+                    lcProxy.Abort()
+                ElseIf lcProxy.State <> ServiceModel.CommunicationState.Closed Then
                     lcProxy.Close()
                 End If
                 lcProxy = Nothing
@@ -152,7 +156,7 @@ Public Class ClearHistoryForm
             lcFatalException.Add(ex)
         Finally
             ' The client is created whether or not a call is made, so it is always closed here.
-            lcClient.Close()
+            If lcClient.State = ServiceModel.CommunicationState.Faulted Then lcClient.Abort() Else lcClient.Close()
         End Try
         If lcFatalException.Haserror = True Then
             Me.R_DisplayException(lcFatalException)
@@ -177,7 +181,7 @@ Public Class ClearHistoryForm
         Catch ex As Exception
             lcFatalException.Add(ex)
         Finally
-            lcClient.Close()
+            If lcClient.State = ServiceModel.CommunicationState.Faulted Then lcClient.Abort() Else lcClient.Close()
         End Try
         If lcFatalException.Haserror = True Then
             Me.R_DisplayException(lcFatalException)
@@ -200,7 +204,7 @@ Public Class ClearHistoryForm
         Catch ex As Exception
             lcFatalException.Add(ex)
         Finally
-            lcClient.Close()
+            If lcClient.State = ServiceModel.CommunicationState.Faulted Then lcClient.Abort() Else lcClient.Close()
         End Try
         If lcFatalException.Haserror = True Then
             Me.R_DisplayException(lcFatalException)
@@ -240,7 +244,7 @@ Public Class ClearHistoryForm
             ' closed.
             plCancel = True
         Finally
-            lcClient.Close()
+            If lcClient.State = ServiceModel.CommunicationState.Faulted Then lcClient.Abort() Else lcClient.Close()
         End Try
         lcFatalException.ThrowExceptionIfErrors()
     End Sub
