@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Configuration
 
 ''' <summary>
-''' Borderless splash that downloads the application files on bwDownload; llOk marks completion,
+''' Borderless splash that downloads the application files on bwDownload; llOk marks successful completion,
 ''' llWait stays True until DownloadIt ends.
 ''' </summary>
 Public Class TelerikDownloadForm
@@ -14,6 +14,8 @@ Public Class TelerikDownloadForm
     Private loForm As Form1
     Private lcStatus As String
     Private iCount As Integer = 0
+    Private llDone As Boolean
+    Private loDownloadError As Exception
 
     Private _IniFile As R_IniFile
     Private _InfoFileName As String = "Version.ini"
@@ -58,8 +60,6 @@ Public Class TelerikDownloadForm
         Dim loException As New R_Exception
 
         Try
-            progBar.Maximum = 100
-
             R_Download.DownloadMainFile(AddressOf setTextBox, My.Settings.RemoteUrl, My.Settings.InfoFileName, _AppPath)
 
         Catch ex As Exception
@@ -78,7 +78,9 @@ Public Class TelerikDownloadForm
 
     Private Sub bwDownload_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwDownload.RunWorkerCompleted
         ' Runs on success or failure, and closing loForm ends the ShowDialog call in DownloadIt.
-        llOk = True
+        loDownloadError = e.Error
+        llOk = (e.Error Is Nothing)
+        llDone = True
         loForm.Close()
     End Sub
 
@@ -91,6 +93,9 @@ Public Class TelerikDownloadForm
 
             ' The worker starts before the modal dialog so the download runs while ShowDialog
             ' blocks.
+            progBar.Maximum = 100
+            llDone = False
+            loDownloadError = Nothing
             bwDownload.RunWorkerAsync()
 
             If loForm Is Nothing Then
@@ -99,8 +104,13 @@ Public Class TelerikDownloadForm
             loForm.Visible = False
             loForm.ShowDialog()
 
-            While llOk = False
+            While llDone = False
+                Application.DoEvents()
             End While
+
+            If loDownloadError IsNot Nothing Then
+                Throw loDownloadError
+            End If
 
             llOk = True
         Catch ex As Exception
