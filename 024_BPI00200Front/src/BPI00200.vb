@@ -64,8 +64,10 @@ Public Class BPI00200
             loEx.Add(ex)
         Finally
             If loClient IsNot Nothing Then
-                ' Close is skipped when the channel is already closed.
-                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                ' Close is skipped when the channel is already closed; a faulted channel is aborted.
+                If loClient.State = ServiceModel.CommunicationState.Faulted Then
+                    loClient.Abort()
+                ElseIf loClient.State <> ServiceModel.CommunicationState.Closed Then
                     loClient.Close()
                 End If
                 loClient = Nothing
@@ -108,7 +110,9 @@ Public Class BPI00200
             loEx.Add(ex)
         Finally
             If loClient IsNot Nothing Then
-                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                If loClient.State = ServiceModel.CommunicationState.Faulted Then
+                    loClient.Abort()
+                ElseIf loClient.State <> ServiceModel.CommunicationState.Closed Then
                     loClient.Close()
                 End If
                 loClient = Nothing
@@ -192,6 +196,8 @@ Public Class BPI00200
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State = ServiceModel.CommunicationState.Faulted Then loClient.Abort() Else loClient.Close()
         End Try
         ' Errors are raised to the grid framework instead of being returned as an empty list.
         loEx.ThrowExceptionIfErrors()
@@ -293,6 +299,8 @@ Public Class BPI00200
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State = ServiceModel.CommunicationState.Faulted Then loClient.Abort() Else loClient.Close()
         End Try
         loEx.ThrowExceptionIfErrors()
     End Sub
