@@ -97,6 +97,8 @@ Public Class BPI00200LookUp
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If lcls.State <> ServiceModel.CommunicationState.Closed Then lcls.Abort()
         End Try
 
         If loEx.Haserror Then
