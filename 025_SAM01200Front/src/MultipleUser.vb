@@ -21,6 +21,7 @@ Public Class MultipleUser
                 btnSaveBatch.Enabled = True
                 R_FrontEnd.R_RadMessageBox.Show(R_Utility.R_GetMessage(GetType(SAM01200FrontResources.Resources_Dummy_Class), "_ProcessComplete", Nothing, ""), MessageBoxButtons.OK)
             Case R_Common.eProcessResultMode.Failed
+                btnSaveBatch.Enabled = True
                 Dim loEx As New R_Exception
                 Dim llstError As List(Of R_Common.R_ErrorStatusReturn)
                 Dim loProcessUpload As R_FrontEnd.R_ProcessAndUploadClient
@@ -60,6 +61,7 @@ Public Class MultipleUser
 
     Private Sub ProcessError(pcKeyGuid As String, ex As R_Common.R_Exception)
         Dim ResultErr As New R_Exception
+        btnSaveBatch.Enabled = True
 
         If ex.Haserror = True Then
 
@@ -219,8 +221,8 @@ Public Class MultipleUser
         Dim loEmail As New EmailCls
 
         Try
-            ' Disabled before validation. It is re-enabled when errors are rethrown below, or in
-            ' ProcessComplete on success.
+            ' Disabled before validation. It is re-enabled when errors are rethrown below, when
+            ' nothing is submitted, or when the batch completes or reports an error.
             btnSaveBatch.Enabled = False
             If bsGvUser.List.Count = 0 Then
                 loEx.Add("", "Please load data!")
@@ -252,7 +254,7 @@ Public Class MultipleUser
             AddHandler loUploadClient.ProcessComplete, AddressOf ProcessComplete
 
             ' Without overwrite, rows flagged as existing are dropped. If every row already
-            ' exists, this exits with no error, so the save button stays disabled.
+            ' exists, this exits with no error and re-enables the save button.
             If Me.cbOverwrite.Checked = False Then
                 loList = CType(poEntityCollection, List(Of BatchUserDTO)).
                     Where(Function(x) x.LFLAG = False).
@@ -265,6 +267,7 @@ Public Class MultipleUser
                            }).ToList
 
                 If loList.Count = 0 Then
+                    btnSaveBatch.Enabled = True
                     Exit Try
                 End If
             Else
