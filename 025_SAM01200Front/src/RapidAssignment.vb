@@ -54,6 +54,8 @@ Public Class RapidAssignment
             poListEntityResult = loResult
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            loClientStream.Close()
         End Try
 
         ' Errors are collected and raised once at the end, so the grid framework reports them.
@@ -74,8 +76,8 @@ Public Class RapidAssignment
         Dim loClient As SAM01200ServiceRef.SAM01200ServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM01200ServiceRef.ISAM01200Service, SAM01200ServiceRef.SAM01200ServiceClient)(e_ServiceClientType.ClientService, C_ServiceName)
 
         Try
-            ' The button is re-enabled when this method fails, or when ProcessComplete reports
-            ' success.
+            ' The button is re-enabled when this method fails or submits nothing, or when the
+            ' batch completes or reports an error.
             btnSaveBatch.Enabled = False
             Dim loTempSource As List(Of SAM01200ServiceRef.SAM01200UserDTO) = CType(poEntityCollection, List(Of SAM01200ServiceRef.SAM01200UserDTO))
             ' Nothing is emailed or submitted unless at least one row differs from its stored
@@ -172,6 +174,8 @@ Public Class RapidAssignment
                 ' The batch runs through the background worker and reports on progBar and
                 ' lblProcess. Its outcome arrives through ProcessComplete or ProcessError.
                 lcResult = loProcessUpload.R_BatchProcess(loParameter, lnTotalUpload)
+            Else
+                btnSaveBatch.Enabled = True
             End If
         Catch ex As Exception
             loEx.Add(ex)
@@ -202,6 +206,7 @@ Public Class RapidAssignment
                 btnSaveBatch.Enabled = True
                 R_RadMessageBox.Show(R_Utility.R_GetMessage(GetType(SAM01200FrontResources.Resources_Dummy_Class), "_ProcessComplete", Nothing, ""), MessageBoxButtons.OK)
             Case eProcessResultMode.Error
+                btnSaveBatch.Enabled = True
                 Dim loEx As R_Common.R_Exception = New R_Common.R_Exception
                 ' The error rows are fetched by the batch key guid, using a fresh upload client.
                 Dim loProcessUpload As R_ProcessAndUploadClient = New R_ProcessAndUploadClient(bw, progBar, lblProcess)
@@ -234,6 +239,7 @@ Public Class RapidAssignment
     Private Sub ProcessError(pcKeyGuid As String, ex As R_Common.R_Exception)
         Dim loEx As R_Exception = New R_Exception
 
+        btnSaveBatch.Enabled = True
         ' The errors are copied and shown in a dialog, not thrown.
         If ex.Haserror Then
             For Each loErr In ex.ErrorList
