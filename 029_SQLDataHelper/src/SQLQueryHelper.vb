@@ -40,7 +40,7 @@ Public Class SQLQueryHelper
         Finally
             ' The State check skips a connection whose Open failed, so Close and Dispose run
             ' only on one that actually opened.
-            If plAutoCloseConnection AndAlso (Not loConnection Is Nothing) AndAlso Not loConnection.State = ConnectionState.Closed Then
+            If (Not loConnection Is Nothing) AndAlso Not loConnection.State = ConnectionState.Closed Then
                 loConnection.Close()
                 loConnection.Dispose()
             End If
@@ -66,7 +66,7 @@ Public Class SQLQueryHelper
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            If plAutoCloseConnection AndAlso (Not loConnection Is Nothing) AndAlso Not loConnection.State = ConnectionState.Closed Then
+            If (Not loConnection Is Nothing) AndAlso Not loConnection.State = ConnectionState.Closed Then
                 loConnection.Close()
                 loConnection.Dispose()
             End If
@@ -109,6 +109,7 @@ Public Class SQLQueryHelper
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
             If plAutoCloseConnection AndAlso (Not poDbConnection Is Nothing) AndAlso Not poDbConnection.State = ConnectionState.Closed Then
                 poDbConnection.Close()
                 poDbConnection.Dispose()
@@ -130,7 +131,8 @@ Public Class SQLQueryHelper
         Dim loDbCommand As Common.DbCommand
         Dim loDbConnection As Common.DbConnection
         If poDbConnection Is Nothing Then
-            ' Đoạn này chả thế làm gì, không có DBconnection thì rở đời, how can we execute commands on server??
+            ' Without a connection from the caller, one is created from the configured connection string.
+            loDbConnection = New SqlClient.SqlConnection(gcConnectionString)
         Else
             loDbConnection = poDbConnection
         End If
@@ -158,15 +160,17 @@ Public Class SQLQueryHelper
         poDbCommand.Connection = poDbConnection
         poDbCommand.CommandTimeout = COMMAND_TIMEOUT
         Dim liResult As Integer
-        If poDbConnection.State <> ConnectionState.Open Then poDbConnection.Open()
-        ' There is no Try here, so exceptions from Open or ExecuteNonQuery reach the caller
-        ' instead of a message box.
-        liResult = poDbCommand.ExecuteNonQuery()
-
-        If plAutoCloseConnection AndAlso Not (poDbConnection Is Nothing) AndAlso Not poDbConnection.State = ConnectionState.Closed Then
-            poDbConnection.Close()
-            poDbConnection.Dispose()
-        End If
+        Try
+            If poDbConnection.State <> ConnectionState.Open Then poDbConnection.Open()
+            ' There is no Catch here, so exceptions from Open or ExecuteNonQuery reach the caller
+            ' instead of a message box.
+            liResult = poDbCommand.ExecuteNonQuery()
+        Finally
+            If plAutoCloseConnection AndAlso Not (poDbConnection Is Nothing) AndAlso Not poDbConnection.State = ConnectionState.Closed Then
+                poDbConnection.Close()
+                poDbConnection.Dispose()
+            End If
+        End Try
         Return liResult
     End Function
 
@@ -181,6 +185,7 @@ Public Class SQLQueryHelper
 
         Try
             If poDbConnection Is Nothing Then
+                loDbConnection = New SqlClient.SqlConnection(gcConnectionString)
             Else
                 loDbConnection = poDbConnection
             End If
