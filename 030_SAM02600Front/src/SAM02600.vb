@@ -50,6 +50,7 @@ Public Class SAM02600
             ' record list.
             Dim loResultStream As IEnumerable(Of Byte()) = R_StreamUtility(Of Byte()).ReadFromMessage(loMessage)
             llo = R_Utility.R_CombineData(Of SAM02600Common.SAM02600DTOnon)(loResultStream)
+            loServiceStreamVc.Close()
 
             For Each loRtn In llo
 
@@ -73,6 +74,7 @@ Public Class SAM02600
             poListEntityResult = lloRtn
 
         Catch ex As Exception
+            loServiceStreamVc.Abort()
             loEx.Add(ex)
         End Try
 
@@ -88,6 +90,7 @@ Public Class SAM02600
             poEntityResult = loServiceVc.Svc_R_GetRecord(DirectCast(poEntity, SAM02600ServiceRef.SAM02600DTO))
             loServiceVc.Close()
         Catch lcEx As Exception
+            loServiceVc.Abort()
             lcRtn.Add(lcEx)
         End Try
 
@@ -127,7 +130,9 @@ Public Class SAM02600
         Dim lcRtn As New R_Exception
         Try
             loServiceVc.Svc_R_Delete(DirectCast(poEntity, SAM02600ServiceRef.SAM02600DTO))
+            loServiceVc.Close()
         Catch ex As Exception
+            loServiceVc.Abort()
             lcRtn.Add(ex)
         End Try
 
@@ -142,7 +147,9 @@ Public Class SAM02600
 
         Try
             poEntityResult = loServiceVc.Svc_R_Save(DirectCast(poEntity, SAM02600ServiceRef.SAM02600DTO), peMode)
+            loServiceVc.Close()
         Catch ex As Exception
+            loServiceVc.Abort()
             lcRtn.Add(ex)
         End Try
 
