@@ -58,8 +58,8 @@ Public Class GST01100
             ' only Cancel can close the dialog.
             If Not (loResult Is Nothing) Then
                 If Not (loUserRight Is Nothing) Then
-                    ' VAR_LINPUT becomes True only when CheckUserRight returns Nothing; every
-                    ' other path leaves it False, and Process then skips both validations.
+                    ' VAR_LINPUT becomes True only when no approval user is returned; a preset
+                    ' approver leaves it False, and Process then skips both validations.
                     If Not (loUserRight._cApprovalUser Is Nothing) Then
                         VAR_CAPPROVAL_USER = loUserRight._cApprovalUser
                         P_CAPPROVAL_USER = VAR_CAPPROVAL_USER
@@ -71,6 +71,12 @@ Public Class GST01100
 
                         txtUserId.Enabled = False
                         txtPassword.Enabled = False
+                    Else
+                        VAR_CAPPROVAL_USER = ""
+                        VAR_LINPUT = True
+                        txtUserId.Text = VAR_CAPPROVAL_USER
+                        txtUserId.Enabled = True
+                        txtPassword.Enabled = True
                     End If
 
                 Else
@@ -132,6 +138,8 @@ Public Class GST01100
             loEx.Add(fex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State <> CommunicationState.Closed Then loClient.Abort()
         End Try
 
         If (loEx.Haserror) Then
@@ -162,6 +170,8 @@ Public Class GST01100
             loEx.Add(fex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State <> CommunicationState.Closed Then loClient.Abort()
         End Try
 
         If (loEx.Haserror) Then
@@ -200,6 +210,8 @@ Public Class GST01100
             loEx.Add(fex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State <> CommunicationState.Closed Then loClient.Abort()
         End Try
 
         If (loEx.Haserror) Then
@@ -236,6 +248,8 @@ Public Class GST01100
             loEx.Add(fex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State <> CommunicationState.Closed Then loClient.Abort()
         End Try
 
     End Sub
