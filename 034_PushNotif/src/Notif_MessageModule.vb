@@ -106,6 +106,10 @@ Module Notif_MessageModule
                         ' Token and app id come from the first config row whose CAPP_TYPE matches
                         ' the recipient's, both trimmed before comparing. The token is sent as the
                         ' Basic authorization value.
+                        If Not loConfig.Any(Function(a) a.CAPP_TYPE.Trim = row.CAPP_TYPE.Trim) Then
+                            Logger.Log.Error("App type config not found: " & row.CAPP_TYPE)
+                            Continue For
+                        End If
                         Dim lcToken_id = loConfig.Where(Function(a) a.CAPP_TYPE.Trim = row.CAPP_TYPE.Trim) _
                                             .Select(Function(a) a.CTOKEN_ID).FirstOrDefault.ToString
                         Dim lcApp_id = loConfig.Where(Function(a) a.CAPP_TYPE.Trim = row.CAPP_TYPE.Trim) _
@@ -120,16 +124,18 @@ Module Notif_MessageModule
 
                         request.Headers.Add("authorization", "Basic " + lcToken_id)
 
+                        strApiNotif = Nothing
                         ' INDIVIDUAL sends to this row's single CFCM_ID. ALL sends to every
                         ' distinct non-empty CTOKEN_ID found for the app type.
                         If row.CRECIPIENT_TYPE.Trim = "INDIVIDUAL" Then
-                            strApiNotif = "{""app_id"": """ & lcApp_id & """,""headings"": {""en"": """ & row.CTITLE & """},""small_icon"": """ & lcSmall_icon & """,""large_icon"": """ & lcLarge_icon & """,""url"": """ & lcUrlRef & """,""android_group"": """ & row.CMESSAGE_GROUP & """,""contents"": {""en"": """ & row.CMESSAGE & """},""data"": {""page"":""" & lcPageRef & """,""cref_no"":""" & row.CMESSAGE_REF_ID & """},""include_player_ids"": [""" & row.CFCM_ID & """]}"
+                            strApiNotif = "{""app_id"": """ & lcApp_id & """,""headings"": {""en"": """ & JsonText(row.CTITLE) & """},""small_icon"": """ & lcSmall_icon & """,""large_icon"": """ & lcLarge_icon & """,""url"": """ & lcUrlRef & """,""android_group"": """ & row.CMESSAGE_GROUP & """,""contents"": {""en"": """ & JsonText(row.CMESSAGE) & """},""data"": {""page"":""" & lcPageRef & """,""cref_no"":""" & row.CMESSAGE_REF_ID & """},""include_player_ids"": [""" & row.CFCM_ID & """]}"
                         ElseIf row.CRECIPIENT_TYPE.Trim = "ALL" Then
 
                             Dim lcTokenIdAPP As New List(Of GetMobileNotificationMessageResultDTO)
                             Dim lcTokenAdress As String
 
-                            Select Case row.CAPP_TYPE
+                            lcQuery = ""
+                            Select Case row.CAPP_TYPE.Trim
                                 Case "EFORM_ADMIN"
                                     lcQuery = " SELECT DISTINCT CTOKEN_ID FROM BPM_USER_ADD_INFO(NOLOCK) WHERE CTOKEN_ID <> ''"
                                 Case "EFORM_PRIORITY"
@@ -138,7 +144,9 @@ Module Notif_MessageModule
                                             " AND CTOKEN_ID <> ''", Replace(lcPropertyId.Trim, "'", "''"))
                             End Select
 
-                            lcTokenIdAPP = R_Db.SqlExecObjectQuery(Of GetMobileNotificationMessageResultDTO)(lcQuery, ldbConnection, False)
+                            If lcQuery <> "" Then
+                                lcTokenIdAPP = R_Db.SqlExecObjectQuery(Of GetMobileNotificationMessageResultDTO)(lcQuery, ldbConnection, False)
+                            End If
                             lcTokenAdress = ""
                             If lcTokenIdAPP.Count > 0 Then
                                 For Each rowtoken As GetMobileNotificationMessageResultDTO In lcTokenIdAPP
@@ -150,11 +158,15 @@ Module Notif_MessageModule
                                 ' Left is never negative.
                                 lcTokenAdress = Left(lcTokenAdress, Len(lcTokenAdress) - 1)
 
-                                strApiNotif = "{""app_id"": """ & lcApp_id & """,""headings"": {""en"": """ & row.CTITLE & """},""small_icon"": """ & lcSmall_icon & """,""large_icon"": """ & lcLarge_icon & """,""url"": """ & lcUrlRef & """,""android_group"": """ & row.CMESSAGE_GROUP & """,""contents"": {""en"": """ & row.CMESSAGE & """},""data"": {""page"":""" & lcPageRef & """,""cref_no"":""" & row.CMESSAGE_REF_ID & """},""include_player_ids"": [" & lcTokenAdress & "]}"
+                                strApiNotif = "{""app_id"": """ & lcApp_id & """,""headings"": {""en"": """ & JsonText(row.CTITLE) & """},""small_icon"": """ & lcSmall_icon & """,""large_icon"": """ & lcLarge_icon & """,""url"": """ & lcUrlRef & """,""android_group"": """ & row.CMESSAGE_GROUP & """,""contents"": {""en"": """ & JsonText(row.CMESSAGE) & """},""data"": {""page"":""" & lcPageRef & """,""cref_no"":""" & row.CMESSAGE_REF_ID & """},""include_player_ids"": [" & lcTokenAdress & "]}"
 
                             End If
                         End If
 
+                        If String.IsNullOrEmpty(strApiNotif) Then
+                            Logger.Log.Error("No recipient for message " & row.CMESSAGE_ID)
+                            Continue For
+                        End If
                         Logger.Log.Debug(strApiNotif)
                         Dim byteArray = System.Text.Encoding.UTF8.GetBytes(strApiNotif)
 
@@ -166,10 +178,13 @@ Module Notif_MessageModule
                                 Try
                                     Dim writer = request.GetRequestStream()
                                     writer.Write(byteArray, 0, byteArray.Length)
+                                    writer.Close()
 
                                     Dim response = TryCast(request.GetResponse(), HttpWebResponse)
                                     Dim sr = New StreamReader(response.GetResponseStream())
                                     responseContent = sr.ReadToEnd()
+                                    sr.Close()
+                                    response.Close()
                                     Logger.Log.Debug(responseContent)
                                     ' The row is marked processed only after the response has been
                                     ' read. GetResponse throws for an error HTTP status, so a
@@ -191,7 +206,7 @@ Module Notif_MessageModule
                                     loException.ThrowExceptionIfErrors()
                                 Catch ex As Exception
                                     Logger.Log.Error("send Notif has Error Individual")
-                                    Logger.Log.Error(loException)
+                                    Logger.Log.Error(ex)
                                 End Try
                             End If
                         Else
@@ -200,6 +215,7 @@ Module Notif_MessageModule
                                 Dim writer = request.GetRequestStream()
                                 Logger.Log.Debug("mulai send2")
                                 writer.Write(byteArray, 0, byteArray.Length)
+                                writer.Close()
                                 Logger.Log.Debug("mulai send3")
 
                                 Dim response = TryCast(request.GetResponse(), HttpWebResponse)
@@ -207,6 +223,8 @@ Module Notif_MessageModule
                                 Dim sr = New StreamReader(response.GetResponseStream())
                                 Logger.Log.Debug("mulai send5")
                                 responseContent = sr.ReadToEnd()
+                                sr.Close()
+                                response.Close()
                                 Logger.Log.Debug("mulai send6")
                                 Logger.Log.Debug(responseContent)
 
@@ -223,7 +241,7 @@ Module Notif_MessageModule
 
                             Catch ex As Exception
                                 Logger.Log.Error("send Notif has Error all")
-                                Logger.Log.Error(loException)
+                                Logger.Log.Error(ex)
                             End Try
                         End If
 
@@ -238,7 +256,7 @@ Module Notif_MessageModule
 
         Catch ex As Exception
             Logger.Log.Error("Connection has Error")
-            Logger.Log.Error(loException)
+            loException.Add(ex)
         Finally
             ' Runs whether the loop finished, exited early or failed, so the connection is always
             ' closed and disposed.
@@ -256,5 +274,26 @@ Module Notif_MessageModule
         loException.ThrowExceptionIfErrors()
 
     End Sub
+
+    Private Function JsonText(ByVal pcText As String) As String
+        If pcText Is Nothing Then Return ""
+        Dim loSb As New System.Text.StringBuilder
+        For Each lcChar As Char In pcText
+            Select Case lcChar
+                Case """"c : loSb.Append("\""")
+                Case "\"c : loSb.Append("\\")
+                Case ControlChars.Cr : loSb.Append("\r")
+                Case ControlChars.Lf : loSb.Append("\n")
+                Case ControlChars.Tab : loSb.Append("\t")
+                Case Else
+                    If AscW(lcChar) < 32 Then
+                        loSb.Append("\u" & AscW(lcChar).ToString("x4"))
+                    Else
+                        loSb.Append(lcChar)
+                    End If
+            End Select
+        Next
+        Return loSb.ToString()
+    End Function
 
 End Module
