@@ -25,6 +25,16 @@ Public Class GSB01010
 
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loProxy IsNot Nothing Then
+                If loProxy.State = ServiceModel.CommunicationState.Faulted Then
+                    loProxy.Abort()
+                ElseIf loProxy.State <> ServiceModel.CommunicationState.Closed Then
+                    loProxy.Close()
+                End If
+
+                loProxy = Nothing
+            End If
         End Try
 
         ' Errors are collected first and then rethrown, so the caller's handler decides how to
@@ -110,6 +120,16 @@ Public Class GSB01010
 
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loProxy IsNot Nothing Then
+                If loProxy.State = ServiceModel.CommunicationState.Faulted Then
+                    loProxy.Abort()
+                ElseIf loProxy.State <> ServiceModel.CommunicationState.Closed Then
+                    loProxy.Close()
+                End If
+
+                loProxy = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
