@@ -185,6 +185,13 @@ Public Class BPM00300
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If lcls_client IsNot Nothing Then
+                If lcls_client.State <> System.ServiceModel.CommunicationState.Closed Then
+                    lcls_client.Close()
+                End If
+                lcls_client = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
