@@ -22,6 +22,7 @@ Partial Public Class GSM01000
                     ' Generate is hidden once numbering for the selected property has been used in
                     ' a transaction.
                     btnGenerate.Visible = Not loClient.NumberingHasUsedInTransaction(cmbProperty.SelectedValue)
+                    loClient.Close()
 
                     With DirectCast(poEntity, GSM01000ServiceRef.GSM01000DTO)
                         ' Each spinner gets the position (1-4) at which part "0N" appears in
@@ -111,7 +112,7 @@ Partial Public Class GSM01000
 
             ' When a stored delimiter is blank, the combo falls back to its first item, in normal
             ' mode and for peMode -1.
-            If peMode = -1 Or peMode = R_FrontEnd.R_Conductor.e_Mode.NormalMode Then
+            If (peMode = -1 Or peMode = R_FrontEnd.R_Conductor.e_Mode.NormalMode) AndAlso poEntity IsNot Nothing Then
                 With DirectCast(poEntity, GSM01000ServiceRef.GSM01000DTO)
 
                     If String.IsNullOrWhiteSpace(._cDeptDelim) Then
@@ -393,6 +394,14 @@ Partial Public Class GSM01000
 
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+
+                loClient = Nothing
+            End If
         End Try
 
 
