@@ -123,10 +123,12 @@ Partial Public Class GSM01000
 
         Finally
 
-            ' The channel is closed here whether or not the call succeeded. The Close inside the
-            ' Try covers only the success path.
+            ' The channel is closed here, or aborted if faulted, whether or not the call succeeded.
+            ' The Close inside the Try covers only the success path.
             If lo_Service IsNot Nothing Then
-                If lo_Service.State <> ServiceModel.CommunicationState.Closed Then
+                If lo_Service.State = ServiceModel.CommunicationState.Faulted Then
+                    lo_Service.Abort()
+                ElseIf lo_Service.State <> ServiceModel.CommunicationState.Closed Then
                     lo_Service.Close()
                 End If
                 lo_Service = Nothing
