@@ -321,6 +321,7 @@ Partial Public Class GSM01000
             gbApproval.Enabled = cbEnableApproval.Checked
             If Not cbEnableApproval.Checked Then
                 bsGSM01000.Current._lApprovalFlag = False
+                bsGSM01000.Current._lApprovalDept = False
                 bsGSM01000.Current._lUseThirdParty = False
                 bsGSM01000.Current._cApprovalMode = ""
                 cmbByDept1.SelectedValue = 0
@@ -341,6 +342,7 @@ Partial Public Class GSM01000
                 grp2.Visible = True
             End If
         Else
+            grp1.Visible = False
             grp2.Visible = False
         End If
     End Sub
@@ -386,6 +388,7 @@ Partial Public Class GSM01000
                 grp2.Visible = True
             End If
         Else
+            grp1.Visible = False
             grp2.Visible = False
         End If
     End Sub
@@ -494,6 +497,7 @@ Partial Public Class GSM01000
         Dim loCls As GSM01000ServiceRef.GSM01000ServiceClient = R_ServiceClientWrapper.R_GetServiceClient(Of GSM01000ServiceRef.IGSM01000Service, GSM01000ServiceRef.GSM01000ServiceClient)(e_ServiceClientType.RegularService, cServiceName)
 
         btnGenerate.Visible = Not loCls.NumberingHasUsedInTransaction(cmbProperty.SelectedValue)
+        loCls.Close()
         ' The service is asked on every close, whatever the result. btnGenerate is hidden once
         ' numbering for the selected property has been used in a transaction. The record is
         ' reloaded only on OK.
