@@ -288,10 +288,10 @@ Partial Class GSM01000
         Me.R_RadLabel15.Location = New System.Drawing.Point(3, 5)
         Me.R_RadLabel15.Name = "R_RadLabel15"
         Me.R_RadLabel15.R_FontType = CType(0, R_FrontEnd.R_FontTypeEnumeration.eFontType)
-        Me.R_RadLabel15.R_ResourceId = "Third Party URL"
-        Me.R_RadLabel15.Size = New System.Drawing.Size(100, 18)
+        Me.R_RadLabel15.R_ResourceId = "Third Party API URL"
+        Me.R_RadLabel15.Size = New System.Drawing.Size(115, 18)
         Me.R_RadLabel15.TabIndex = 6
-        Me.R_RadLabel15.Text = "Third Party URL"
+        Me.R_RadLabel15.Text = "Third Party API URL"
         '
         'R_RadLabel16
         '
@@ -300,10 +300,10 @@ Partial Class GSM01000
         Me.R_RadLabel16.Location = New System.Drawing.Point(3, 26)
         Me.R_RadLabel16.Name = "R_RadLabel16"
         Me.R_RadLabel16.R_FontType = CType(0, R_FrontEnd.R_FontTypeEnumeration.eFontType)
-        Me.R_RadLabel16.R_ResourceId = "Third Party API URL"
-        Me.R_RadLabel16.Size = New System.Drawing.Size(115, 18)
+        Me.R_RadLabel16.R_ResourceId = "Third Party URL"
+        Me.R_RadLabel16.Size = New System.Drawing.Size(100, 18)
         Me.R_RadLabel16.TabIndex = 8
-        Me.R_RadLabel16.Text = "Third Party API URL"
+        Me.R_RadLabel16.Text = "Third Party URL"
         '
         'txtUrl
         '
