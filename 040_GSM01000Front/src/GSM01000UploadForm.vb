@@ -75,9 +75,7 @@ Public Class GSM01000UploadForm
                 End Try
 
                 If loex.Haserror Then
-                    For Each ler As R_Common.R_Error In loex.ErrorList
-                        loex.Add(ler)
-                    Next
+                    R_DisplayException(loex)
                 End If
 
                 MsgBox("Process Complete with Error Validation", MsgBoxStyle.OkOnly, "Error")
