@@ -140,6 +140,8 @@ Partial Public Class BPT00200
             lcService.doApproveProcess(loParam)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            CloseServiceClient(CType(lcService, ServiceModel.ICommunicationObject))
         End Try
 
         If loEx.Haserror Then
@@ -166,6 +168,8 @@ Partial Public Class BPT00200
             lcService.doRejectProcess(loParam)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            CloseServiceClient(CType(lcService, ServiceModel.ICommunicationObject))
         End Try
 
         If loEx.Haserror Then
@@ -193,6 +197,8 @@ Partial Public Class BPT00200
             lcService.doSubmitProcess(loParam)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            CloseServiceClient(CType(lcService, ServiceModel.ICommunicationObject))
         End Try
 
         If loEx.Haserror Then
@@ -221,6 +227,8 @@ Partial Public Class BPT00200
             lcService.doRedraftProcess(loParam)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            CloseServiceClient(CType(lcService, ServiceModel.ICommunicationObject))
         End Try
 
         If loEx.Haserror Then
@@ -234,6 +242,15 @@ Partial Public Class BPT00200
 
 
 #End Region
+
+    Private Sub CloseServiceClient(poClient As ServiceModel.ICommunicationObject)
+        If poClient Is Nothing Then Exit Sub
+        If poClient.State = ServiceModel.CommunicationState.Faulted Then
+            poClient.Abort()
+        ElseIf poClient.State <> ServiceModel.CommunicationState.Closed Then
+            poClient.Close()
+        End If
+    End Sub
 
 #Region "Event Component & List"
     Private Sub cmbProperty_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles cmbProperty.SelectedIndexChanged
@@ -330,6 +347,8 @@ Partial Public Class BPT00200
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            CloseServiceClient(CType(lcStreamService, ServiceModel.ICommunicationObject))
         End Try
 
         ' Throws only when an error was collected; otherwise the grid receives llistResultHeader.
