@@ -129,6 +129,13 @@ Partial Public Class BPT00200
             loProxy.Svc_R_Delete(loTpEntity)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loProxy IsNot Nothing Then
+                If loProxy.State <> ServiceModel.CommunicationState.Closed Then
+                    loProxy.Close()
+                End If
+                loProxy = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -245,7 +252,7 @@ Partial Public Class BPT00200
 
             loProxy.Close()
 
-            ' Only the three date fields are rebuilt from their strings here. A null result from
+            ' The date and time fields are rebuilt from their strings here. A null result from
             ' the service sets poEntityResult to Nothing.
             If loRtn IsNot Nothing Then
                 With loRtn
@@ -265,6 +272,18 @@ Partial Public Class BPT00200
                         loRtn._DWORK_SCH_DATE_TO = SELLAREL_LookUp.Common.setDateTimeFromString(loRtn._CWORK_SCH_DATE_TO)
                     Else
                         loRtn._DWORK_SCH_DATE_TO = Date.MinValue
+                    End If
+
+                    If Not String.IsNullOrWhiteSpace(loRtn._CWORK_SCH_TIME_FROM) Then
+                        loRtn._DWORK_SCH_TIME_FROM = SELLAREL_LookUp.Common.setDateTimeFromString(loRtn._CWORK_SCH_TIME_FROM)
+                    Else
+                        loRtn._DWORK_SCH_TIME_FROM = DateTime.MinValue
+                    End If
+
+                    If Not String.IsNullOrWhiteSpace(loRtn._CWORK_SCH_TIME_TO) Then
+                        loRtn._DWORK_SCH_TIME_TO = SELLAREL_LookUp.Common.setDateTimeFromString(loRtn._CWORK_SCH_TIME_TO)
+                    Else
+                        loRtn._DWORK_SCH_TIME_TO = DateTime.MinValue
                     End If
                 End With
             End If
