@@ -238,7 +238,9 @@ Public Class SAM02200
         dialog.Filter = "Documents|*.docx"
         ' The suggested file name is the current row's template name. DefaultExt appends .docx
         ' when no extension is typed.
-        dialog.FileName = DirectCast(bsGvTemplate.Current, SAM02200DTO)._CTEMPLATE_NAME
+        If bsGvTemplate.Current IsNot Nothing Then
+            dialog.FileName = DirectCast(bsGvTemplate.Current, SAM02200DTO)._CTEMPLATE_NAME
+        End If
 
         If dialog.ShowDialog() = DialogResult.OK Then
             ' OpenFile creates or overwrites the chosen file, and Using closes it after export.
@@ -342,11 +344,9 @@ Public Class SAM02200
             loEx.Add(ex)
         End Try
 
-        ' Errors are shown here and not rethrown, so the caller's lines after saveTemplate run
-        ' whether or not the save succeeded.
-        If loEx.Haserror Then
-            Me.R_DisplayException(loEx)
-        End If
+        ' Errors are rethrown, so the caller's lines after saveTemplate run only when the save
+        ' succeeded.
+        loEx.ThrowExceptionIfErrors()
 
     End Sub
 
