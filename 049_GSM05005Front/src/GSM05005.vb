@@ -92,7 +92,7 @@ Public Class GSM05005
             CType(Me.gvGSM05005.Columns("_cTranslation"), R_FrontEnd.R_GridViewTextBoxColumn).MaxLength = pnDescMaxLength
 
             poEntity._cTableName = pcTableName
-            poEntity._cForeignLanguage = txtId.Text
+            poEntity._cForeignLanguage = txtId.Text.Trim
             poEntity._tRecordMemo = ""
             ' Create and update audit fields both get the current user and today's date, whatever
             ' peGridMode is.
@@ -484,6 +484,7 @@ Public Class GSM05005
         Catch ex As Exception
             loMessage.Add(ex)
         End Try
+        loMessage.ThrowExceptionIfErrors()
         If lcResLock.Exception IsNot Nothing Then
             lcResLock.Exception.ThrowExceptionIfErrors()
         End If
