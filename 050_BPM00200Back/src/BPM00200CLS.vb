@@ -53,9 +53,9 @@ Public Class BPM00200CLS
 				End If
 
 				' The procedure receives the same argument list as add and edit, in the same
-				' order, with 'DELETE' as the mode and no unit list. String.Format has no
-				' placeholders here, so the text is used as concatenated.
-				lcQuery = String.Format("EXEC RSP_BP_MAINTAIN_TENANT " & _
+				' order, with 'DELETE' as the mode and no unit list. The text is used as
+				' concatenated.
+				lcQuery = ("EXEC RSP_BP_MAINTAIN_TENANT " & _
 						  "'" & EscapeSqlValue(.CPROPERTY_ID) & "', " & _
 						  " '" & EscapeSqlValue(.CTENANT_ID) & "', " & _
 						  " '" & EscapeSqlValue(.CTENANT_NAME) & "', " & _
