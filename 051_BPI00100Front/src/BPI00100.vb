@@ -232,6 +232,13 @@ Public Class BPI00100
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If lcProxy IsNot Nothing Then
+                If lcProxy.State <> ServiceModel.CommunicationState.Closed Then
+                    lcProxy.Close()
+                End If
+                lcProxy = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
