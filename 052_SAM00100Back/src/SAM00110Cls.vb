@@ -204,7 +204,7 @@ Public Class SAM00110Cls
                     End If
 
                     ' Excluding the row's own code lets an edit keep its current description.
-                    lcQuery = String.Format("Select top 1 1 From GSM_RATETYPE (Nolock) Where CCOMPANY_ID='" & Replace(.cCompanyId, "'", "''") & "' AND CRATETYPE_DESCRIPTION='" & Replace(.cRateTypeDesc, "'", "''") & "' AND CRATETYPE_CODE <> '" & Replace(.cRateTypeCode, "'", "''") & "'")
+                    lcQuery = "Select top 1 1 From GSM_RATETYPE (Nolock) Where CCOMPANY_ID='" & Replace(.cCompanyId, "'", "''") & "' AND CRATETYPE_DESCRIPTION='" & Replace(.cRateTypeDesc, "'", "''") & "' AND CRATETYPE_CODE <> '" & Replace(.cRateTypeCode, "'", "''") & "'"
                     lnExistCur = loDb.SqlExecObjectQuery(Of Integer)(lcQuery, loConn, False).FirstOrDefault()
 
                     If lnExistCur > 0 Then
@@ -214,14 +214,14 @@ Public Class SAM00110Cls
 
                     ' Both dates come from the database's GETDATE(), so dates sent on the entity
                     ' are not stored.
-                    lcQuery = String.Format("INSERT INTO GSM_RATETYPE (CCOMPANY_ID,CRATETYPE_CODE,CRATETYPE_DESCRIPTION," & _
+                    lcQuery = "INSERT INTO GSM_RATETYPE (CCOMPANY_ID,CRATETYPE_CODE,CRATETYPE_DESCRIPTION," & _
                                                         "CUPDATE_BY,DUPDATE_DATE,CCREATE_BY,DCREATE_DATE) " & _
                                                 "VALUES " & _
                                                 "(" & _
                                                 "'" & Replace(.cCompanyId, "'", "''") & "','" & Replace(.cRateTypeCode, "'", "''") & "','" & Replace(.cRateTypeDesc, "'", "''") & "'," & _
                                                 "'" & Replace(.cUpdateBy, "'", "''") & "',GETDATE()," & _
                                                 "'" & Replace(.cCreateBy, "'", "''") & "',GETDATE()" & _
-                                                ")")
+                                                ")"
 
                     lnExistCur = loDb.SqlExecNonQuery(lcQuery, loConn, False)
 
@@ -232,7 +232,7 @@ Public Class SAM00110Cls
                         Exit Try
                     End If
 
-                    lcQuery = String.Format("Select top 1 1 From GSM_RATETYPE (Nolock) Where CCOMPANY_ID='" & Replace(.cCompanyId, "'", "''") & "' AND CRATETYPE_DESCRIPTION='" & Replace(.cRateTypeDesc, "'", "''") & "' AND CRATETYPE_CODE <> '" & Replace(.cRateTypeCode, "'", "''") & "'")
+                    lcQuery = "Select top 1 1 From GSM_RATETYPE (Nolock) Where CCOMPANY_ID='" & Replace(.cCompanyId, "'", "''") & "' AND CRATETYPE_DESCRIPTION='" & Replace(.cRateTypeDesc, "'", "''") & "' AND CRATETYPE_CODE <> '" & Replace(.cRateTypeCode, "'", "''") & "'"
                     lnExistCur = loDb.SqlExecObjectQuery(Of Integer)(lcQuery, loConn, False).FirstOrDefault()
 
                     If lnExistCur > 0 Then
@@ -242,11 +242,11 @@ Public Class SAM00110Cls
 
                     ' An edit changes only the description and the update stamp; the code and the
                     ' creator fields stay as stored.
-                    lcQuery = String.Format("UPDATE GSM_RATETYPE " & _
+                    lcQuery = "UPDATE GSM_RATETYPE " & _
                               " SET" & _
                               " CRATETYPE_DESCRIPTION='" & Replace(.cRateTypeDesc, "'", "''") & "'," & _
                               "CUPDATE_BY='" & Replace(.cUpdateBy, "'", "''") & "',DUPDATE_DATE=GETDATE()" & _
-                              " WHERE CCOMPANY_ID='" & Replace(.cCompanyId, "'", "''") & "' AND CRATETYPE_CODE='" & Replace(.cRateTypeCode, "'", "''") & "'")
+                              " WHERE CCOMPANY_ID='" & Replace(.cCompanyId, "'", "''") & "' AND CRATETYPE_CODE='" & Replace(.cRateTypeCode, "'", "''") & "'"
 
                     lnExistCur = loDb.SqlExecNonQuery(lcQuery, loConn, False)
                 End If
