@@ -161,7 +161,7 @@ Public Class SAM00200
             If peGridMode = R_eGridMode.Add Then
 
                 'validasi kosong A
-                If String.IsNullOrEmpty(poGridCellCollection("_CLOB_CODE").Value.ToString.Trim) Then
+                If poGridCellCollection("_CLOB_CODE").Value Is Nothing OrElse String.IsNullOrEmpty(poGridCellCollection("_CLOB_CODE").Value.ToString.Trim) Then
                     loEx.Add("PS001", R_Utility.R_GetMessage(GetType(Resources_Dummy_Class), "PS001"))
                 Else
                     'validasi length A
@@ -173,7 +173,7 @@ Public Class SAM00200
             End If
 
             'validasi kosong B
-            If String.IsNullOrEmpty(poGridCellCollection("_CLOB_NAME").Value.ToString.Trim) Then
+            If poGridCellCollection("_CLOB_NAME").Value Is Nothing OrElse String.IsNullOrEmpty(poGridCellCollection("_CLOB_NAME").Value.ToString.Trim) Then
                 loEx.Add("PS003", R_Utility.R_GetMessage(GetType(Resources_Dummy_Class), "PS003"))
             Else
                 'validasi length B
