@@ -148,12 +148,13 @@ Public Class SAM00210
                         Next
                     End If
                 Next
-                lcclient.Close()
             End If
 
         Catch ex As Exception
             loEx.Add(ex)
 
+        Finally
+            lcclient.Close()
         End Try
         If loEx.Haserror Then
             Me.R_DisplayException(loEx)
@@ -251,9 +252,9 @@ EndProcess:
         Try
             svfd.InitialDirectory = My.Application.Info.DirectoryPath
             svfd.Filter = "Excel File (*.xls) |*.xls"
-            svfd.ShowDialog()
-            ' Nothing is written when no file name is set.
-            If Not String.IsNullOrWhiteSpace(svfd.FileName) Then
+            Dim loResult As DialogResult = svfd.ShowDialog()
+            ' Nothing is written when the dialog is cancelled or no file name is set.
+            If loResult = DialogResult.OK AndAlso Not String.IsNullOrWhiteSpace(svfd.FileName) Then
                 R_Utility.ConvertByteToFile(svfd.FileName, My.Resources.Template_LOB)
                 R_RadMessageBox.Show(R_Utility.R_GetMessage(GetType(SAM00200FrontResources.Resources_Dummy_Class), "_Saved"))
             End If
