@@ -90,6 +90,8 @@ Public Class CompanyPlatform
 
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStreamingService.State = CommunicationState.Faulted Then loStreamingService.Abort() Else loStreamingService.Close()
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -162,10 +164,10 @@ Public Class CompanyPlatform
             End With
 
             poEntityResult = loSvc.Svc_R_GetRecord(loData)
-
-            loSvc.Close()
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loSvc.State = CommunicationState.Faulted Then loSvc.Abort() Else loSvc.Close()
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -203,6 +205,8 @@ Public Class CompanyPlatform
             poEntityResult = loSvc.Svc_R_Save(DirectCast(poEntity, SAM01000PlatformServiceRef.PlatformDTO), peMode)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loSvc.State = CommunicationState.Faulted Then loSvc.Abort() Else loSvc.Close()
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -217,6 +221,8 @@ Public Class CompanyPlatform
             loSvc.Svc_R_Delete(DirectCast(poEntity, SAM01000PlatformServiceRef.PlatformDTO))
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loSvc.State = CommunicationState.Faulted Then loSvc.Abort() Else loSvc.Close()
         End Try
 
         loEx.ThrowExceptionIfErrors()
