@@ -42,7 +42,7 @@ Partial Public Class BPT00400
 
         If loEx.Haserror Then
             R_DisplayException(loEx)
-        Else
+        ElseIf loResult = Windows.Forms.DialogResult.Yes Then
             '*testing
             MsgBox("Success")
             '*Refresh Screen
