@@ -103,6 +103,10 @@ Public Class BPT00400LookUp
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State <> System.ServiceModel.CommunicationState.Closed Then
+                loClient.Abort()
+            End If
         End Try
 
         If loEx.Haserror Then
