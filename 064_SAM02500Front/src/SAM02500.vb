@@ -102,10 +102,12 @@ Public Class SAM02500
         If peMode = R_Conductor.e_Mode.NORMAL Then
 
             If (Not String.IsNullOrWhiteSpace(loTempDTO._CPROCESS_DATE)) Then
-                ' dtpValidUntil has no data binding, so it is only set here. A blank date leaves
-                ' the previous record's value on screen. A value that is not exactly yyyyMMdd
+                ' dtpValidUntil has no data binding, so it is only set here. A blank date empties
+                ' it. A value that is not exactly yyyyMMdd
                 ' throws a FormatException.
                 Me.dtpValidUntil.Value = Date.ParseExact(loTempDTO._CPROCESS_DATE, "yyyyMMdd", Nothing)
+            Else
+                Me.dtpValidUntil.SetToNullValue()
             End If
 
 
