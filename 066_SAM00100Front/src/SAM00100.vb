@@ -71,6 +71,7 @@ Public Class SAM00100
 
         Catch ex As Exception
             lcErrorList.Add(ex)
+            lcProxy.Abort()
         End Try
 
         lcErrorList.ThrowExceptionIfErrors()
@@ -100,6 +101,7 @@ Public Class SAM00100
         Try
 
             lcProxy.Svc_R_Delete(DirectCast(poEntity, SAM0100ServiceRef.SAM00100DTO))
+            lcProxy.Close()
 
         Catch ex As Exception
             lcErrorList.Add(ex)
@@ -125,6 +127,7 @@ Public Class SAM00100
             loResult = R_Common.R_StreamUtility(Of Byte()).ReadFromMessage(loMessage)
 
             lcResultDTO = R_Utility.R_CombineData(Of SAM00100Common.SAM00100StreamingDTO)(loResult)
+            lcProxy.Close()
 
             ' Conversion stops at the first Nothing entry; any entries after it are dropped from
             ' the list.
@@ -159,6 +162,7 @@ Public Class SAM00100
         Try
 
             poEntityResult = lcProxy.Svc_R_GetRecord(DirectCast(poEntity, SAM0100ServiceRef.SAM00100DTO))
+            lcProxy.Close()
 
         Catch ex As Exception
             lcErrorList.Add(ex)
@@ -174,6 +178,7 @@ Public Class SAM00100
 
         Try
             poEntityResult = lcProxy.Svc_R_Save(DirectCast(poEntity, SAM0100ServiceRef.SAM00100DTO), peGridMode)
+            lcProxy.Close()
 
         Catch ex As Exception
             lcErrorList.Add(ex)
