@@ -141,6 +141,8 @@ Public Class SAM00110
             lcproxy.Close()
         Catch ex As Exception
             lcResult.Add(ex)
+        Finally
+            lcproxy.Abort()
         End Try
         'Check if Error is Detected
 link_exit:
