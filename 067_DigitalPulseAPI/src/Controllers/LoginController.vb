@@ -14,11 +14,11 @@ Namespace Controllers
         Public Function Login(ByVal poPar As LoginPar) As LoginDto
             Dim loEx As New R_Exception
             Dim loReturn As New LoginDto
+            Dim loConn As Common.DbConnection = Nothing
             Try
 
                 Dim loDb As New R_Db()
                 Dim cSql As String = String.Empty
-                Dim loConn As Common.DbConnection
                 Dim lcConnstring As String
                 Dim loCls As CredentialClass.CredentialCls
 
@@ -59,6 +59,10 @@ Namespace Controllers
 
             Catch ex As Exception
                 loEx.Add(ex)
+            Finally
+                If loConn IsNot Nothing Then
+                    loConn.Close()
+                End If
             End Try
 
             loEx.ThrowExceptionIfErrors()
