@@ -4,6 +4,7 @@ Imports System.Web.Optimization
 Imports System.Web.Routing
 Imports R_Web.API
 Imports System.Web.Http
+Imports System.Web.Configuration
 
 
 Public Class WebApiApplication
@@ -15,12 +16,17 @@ Public Class WebApiApplication
     ''' arrives.
     ''' </summary>
     Sub Application_Start()
+        Dim lcSecretCode As String = WebConfigurationManager.AppSettings("TokenSecretCode")
+        ' Without the setting, the built-in secret is used.
+        If String.IsNullOrEmpty(lcSecretCode) Then
+            lcSecretCode = "YOUR_SECRET_CODE"
+        End If
         Dim loRegParam As New R_WebAPIUtility.R_TokenGeneratorParameter
         With loRegParam
             .ExpiredMode = R_WebAPIUtility.R_ExpiredMode.FromModuleSetting
             .ExpiredValue = 1
             .ExpiredToleranceValueInMinutes = 1
-            .SecretCode = "YOUR_SECRET_CODE"
+            .SecretCode = lcSecretCode
             .TokenAudience = "mobile"
             .TokenIssuer = "tokenissuer.example"
         End With

@@ -1,7 +1,7 @@
 Imports R_Cryptography
 
 Friend Class R_PublicTokenConstant
-    Private Shared _PUBLIC_SECRET_CODE As [Object] = "YOUR_PUBLIC_SECRET_CODE"
+    Private Shared _PUBLIC_SECRET_CODE As [Object] = If(System.Web.Configuration.WebConfigurationManager.AppSettings("PublicTokenSecretCode"), "YOUR_PUBLIC_SECRET_CODE")
     Private Shared _PUBLIC_TOKEN_ISSUER As [Object] = "http://platform.example"
     Private Shared _PUBLIC_TOKEN_AUDIENCE As [Object] = "http://platform.example"
     Private Shared _APPLICATION_TOKEN_PARAMETER_NAME As [Object] = "R_PUBLIC_TOKEN_PARAMETER"
