@@ -78,6 +78,8 @@ Partial Public Class BPT00100
             loClient.doApproveProcess(WP)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            closeClient(loClient)
         End Try
         If loEx.Haserror Then
             loEx.ThrowExceptionIfErrors()
@@ -97,6 +99,8 @@ Partial Public Class BPT00100
             loClient.doRejectProcess(WP)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            closeClient(loClient)
         End Try
         If loEx.Haserror Then
             loEx.ThrowExceptionIfErrors()
@@ -116,6 +120,8 @@ Partial Public Class BPT00100
             loClient.doSubmitProcess(WP)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            closeClient(loClient)
         End Try
         If loEx.Haserror Then
             loEx.ThrowExceptionIfErrors()
@@ -136,12 +142,21 @@ Partial Public Class BPT00100
             loClient.doRedraftProcess(WP)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            closeClient(loClient)
         End Try
         If loEx.Haserror Then
             loEx.ThrowExceptionIfErrors()
         Else
             MsgBox("Success")
             gvList.R_RefreshGrid(New Object)
+        End If
+    End Sub
+    Private Sub closeClient(poClient As ICommunicationObject)
+        If poClient.State = CommunicationState.Faulted Then
+            poClient.Abort()
+        ElseIf poClient.State <> CommunicationState.Closed Then
+            poClient.Close()
         End If
     End Sub
     Private Sub cmbProperty_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles cmbProperty.SelectedIndexChanged
@@ -228,6 +243,9 @@ Partial Public Class BPT00100
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStreamMsg IsNot Nothing Then loStreamMsg.Close()
+            closeClient(loClient)
         End Try
 
         ' poListEntityResult is assigned only when the whole read succeeds. Any collected error is
