@@ -129,6 +129,13 @@ Partial Public Class BPT00100
             loServices.Svc_R_Delete(loRtn)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loServices IsNot Nothing Then
+                If loServices.State <> CommunicationState.Closed Then
+                    loServices.Close()
+                End If
+                loServices = Nothing
+            End If
         End Try
         ' Errors collected in the catch are rethrown so the conductor can report them.
         loEx.ThrowExceptionIfErrors()
