@@ -88,6 +88,10 @@ Public Class BPT00100LookUp
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient IsNot Nothing AndAlso loClient.State <> CommunicationState.Closed Then
+                loClient.Abort()
+            End If
         End Try
 
         If loEx.Haserror Then
