@@ -36,6 +36,8 @@ Public Class MyProfile
             poEntityResult = loProxy.Svc_R_GetRecord(New MyProfileServiceRef.MyProfileDTO With {._CUSER_ID = CType(poEntity, MyProfileServiceRef.MyProfileDTO)._CUSER_ID})
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            loProxy.Close()
         End Try
 
         ' Errors are collected, then rethrown after the call so the conductor receives them.
@@ -58,9 +60,10 @@ Public Class MyProfile
         Dim loEx As New R_Exception
         Try
             poEntityResult = loProxy.Svc_R_Save(DirectCast(poEntity, MyProfileServiceRef.MyProfileDTO), peMode)
-            loProxy.Close()
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            loProxy.Close()
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -95,7 +98,7 @@ Public Class MyProfile
             If IsEmail(txtEmail.Text) = False Then
                 errProvider.SetError(txtEmail, getResMsg("_err003"))
                 plCancel = True
-            Else
+            ElseIf txtEmail.Text.Length <= 100 Then
                 errProvider.SetError(txtEmail, "")
             End If
         End If
