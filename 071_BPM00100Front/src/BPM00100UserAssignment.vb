@@ -92,7 +92,9 @@ Public Class BPM00100UserAssignment
             loEx.Add(ex)
         End Try
 
-        ' Only errors reported in the locking result are thrown here; plSuccessLockUnlock tells
+        loEx.ThrowExceptionIfErrors()
+
+        ' Errors reported in the locking result are thrown here too; plSuccessLockUnlock tells
         ' the grid whether the lock or unlock took effect.
         If loResult.Exception IsNot Nothing Then
             loResult.Exception.ThrowExceptionIfErrors()
@@ -388,6 +390,13 @@ Public Class BPM00100UserAssignment
             loClient.Svc_R_Delete(loDelete)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()
@@ -453,6 +462,13 @@ Public Class BPM00100UserAssignment
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         If loEx.Haserror Then
@@ -504,6 +520,13 @@ Public Class BPM00100UserAssignment
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         If loEx.Haserror Then
