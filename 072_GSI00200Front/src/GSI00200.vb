@@ -338,6 +338,7 @@ Public Class GSI00200
 
         Dim loDTO As New RHAPSODY_LookUp.RHAPSODY_PUB_ServiceRef.GENERAL_PUB_DTO
 
+        Try
         If Not String.IsNullOrWhiteSpace(txtProgramId.Text) Then
             With loDTO
                 ._cCompanyId = VAR_COMP_ID
@@ -366,6 +367,20 @@ Public Class GSI00200
             Me.ErrorProvider.SetError(txtProgramdesc, "")
             txtProgramdesc.Text = ""
         End If
+        Finally
+            If lcClientNonstreaming IsNot Nothing Then
+                If lcClientNonstreaming.State <> ServiceModel.CommunicationState.Closed Then
+                    lcClientNonstreaming.Close()
+                End If
+                lcClientNonstreaming = Nothing
+            End If
+            If lcClient IsNot Nothing Then
+                If lcClient.State <> ServiceModel.CommunicationState.Closed Then
+                    lcClient.Close()
+                End If
+                lcClient = Nothing
+            End If
+        End Try
     End Sub
 #End Region
 
