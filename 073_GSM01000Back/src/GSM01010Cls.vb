@@ -82,6 +82,7 @@ Public Class GSM01010Cls
                 If poCRUDMode = eCRUDMode.EditMode Then
                     If lcResult Is Nothing Then
                         loEx.Add(R_Utility.R_GetError(GetType(GSM01000BackResources.Resources_Dummy_Class), "PS011", Nothing, ""))
+                        loConn.Close()
                         Exit Try
                     Else
 
@@ -94,6 +95,7 @@ Public Class GSM01010Cls
                 Else
                     If lcResult IsNot Nothing Then
                         loEx.Add(R_Utility.R_GetError(GetType(GSM01000BackResources.Resources_Dummy_Class), "PS011", Nothing, ""))
+                        loConn.Close()
                         Exit Try
                     Else
                         ' Both the create and update audit columns take the same @DATENOW value
