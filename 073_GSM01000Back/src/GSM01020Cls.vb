@@ -152,7 +152,7 @@ Public Class GSM01020Cls
                               " UPDATE [dbo].[GSM_TRANSACTION_APPROVAL] SET [ISEQUENCE] = " & .iSequence.ToString & _
                               " ,[NVALUE] = " & .nValue.ToString & _
                               " ,[LREPLACEMENT] = " & Convert.ToInt16(.lReplacement).ToString & _
-                              ",[CUPDATE_BY] = '" & EscapeSql(.cUserId) & "' " & _
+                              ",[CUPDATE_BY] = '" & EscapeSql(.cUserLogin) & "' " & _
                               ",[DUPDATE_DATE] = @DATENOW " & _
                               " WHERE CPROPERTY_ID = '" & EscapeSql(.CPROPERTY_ID) & "' And " & _
                               "CTRANSACTION_CODE = '" & EscapeSql(.cTransactionCode) & "' " & _
@@ -187,9 +187,9 @@ Public Class GSM01020Cls
                         "," & .iSequence.ToString & _
                         "," & .nValue.ToString & _
                         "," & Convert.ToInt16(.lReplacement).ToString & _
-                        ",'" & EscapeSql(.cUserId) & "'" & _
+                        ",'" & EscapeSql(.cUserLogin) & "'" & _
                         ",@DATENOW" & _
-                        ",'" & EscapeSql(.cUserId) & "'" & _
+                        ",'" & EscapeSql(.cUserLogin) & "'" & _
                         ",@DATENOW " & _
                     ")"
 
