@@ -167,6 +167,32 @@ Public Class GSM01030Cls
                 Case Else
                     If liDummy = 1 Then 'error if data was available
                         loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS011"))
+                    Else
+                        With poNewEntity
+                            lcQuery = " DECLARE @DATENOW DATETIME = " &
+                                        "dbo.RFN_GET_DB_TODAY (@CCOMPANY_ID)  " &
+                                        "INSERT INTO GSM_TRANSACTION_PARAM " &
+                                        "(CPROPERTY_ID, CTRANSACTION_CODE, CCODE, CDESCRIPTION, LACTIVE_FLAG, IUSER_LEVEL, IVALUE, CUPDATE_BY, DUPDATE_DATE, CCREATE_BY, DCREATE_DATE) " &
+                                        "VALUES (@CPROPERTY_ID, @CTRANSACTION_CODE, @CCODE, @CDESCRIPTION, @LACTIVE_FLAG, @IUSER_LEVEL, @IVALUE, @CUSER_ID, @DATENOW, @CUSER_ID, @DATENOW)"
+
+                            If loConn.State <> ConnectionState.Open Then
+                                loConn.Open()
+                            End If
+
+                            Using loCmd As System.Data.Common.DbCommand = loConn.CreateCommand()
+                                loCmd.CommandText = lcQuery
+                                AddCommandParameter(loCmd, "@CCOMPANY_ID", .cCompanyId)
+                                AddCommandParameter(loCmd, "@CPROPERTY_ID", .CPROPERTY_ID)
+                                AddCommandParameter(loCmd, "@CTRANSACTION_CODE", .cTransactionCode)
+                                AddCommandParameter(loCmd, "@CCODE", .cCode)
+                                AddCommandParameter(loCmd, "@CDESCRIPTION", .cDescription)
+                                AddCommandParameter(loCmd, "@LACTIVE_FLAG", Convert.ToInt16(.lActiveFlag))
+                                AddCommandParameter(loCmd, "@IUSER_LEVEL", .iUserLevel)
+                                AddCommandParameter(loCmd, "@IVALUE", .iValue)
+                                AddCommandParameter(loCmd, "@CUSER_ID", .cUpdateBy)
+                                loCmd.ExecuteNonQuery()
+                            End Using
+                        End With
                     End If
 
             End Select
