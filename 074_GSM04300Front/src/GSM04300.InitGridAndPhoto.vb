@@ -71,6 +71,10 @@ Partial Public Class GSM04300
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                loClient.Abort()
+            End If
         End Try
 
         ' Errors from any of the catches are raised to the caller only after the client call has
