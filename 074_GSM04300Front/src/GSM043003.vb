@@ -244,7 +244,9 @@ Public Class GSM043003
             If loClass IsNot Nothing Then
                 ' After a successful call the channel is already closed. Only the failure paths
                 ' reach this Close.
-                If loClass.State <> ServiceModel.CommunicationState.Closed Then
+                If loClass.State = ServiceModel.CommunicationState.Faulted Then
+                    loClass.Abort()
+                ElseIf loClass.State <> ServiceModel.CommunicationState.Closed Then
                     loClass.Close()
                 End If
                 loClass = Nothing
