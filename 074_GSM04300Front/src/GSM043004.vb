@@ -339,6 +339,10 @@ Public Class GSM043004
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStreamClient.State <> CommunicationState.Closed Then
+                loStreamClient.Abort()
+            End If
         End Try
 
         If loEx.Haserror Then
