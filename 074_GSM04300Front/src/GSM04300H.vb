@@ -317,6 +317,7 @@ Partial Public Class GSM04300
         cmbPrchseUnit.SelectedIndex = -1
         bsComboBox.DataSource = Nothing
         bsComboBox.ResetBindings(True)
+        cmbPrchseUnit.DataSource = bsComboBox
     End Sub
 
     ''' <summary>
