@@ -40,14 +40,30 @@ Public Class SAM01600
             cmbInstanceName.SelectedIndex = -1
             ' In mode 1 no login is needed, so the database list loads as soon as the option is
             ' picked.
-            bsCmbDatabaseName.DataSource = LoadDatabaseName()
+            Dim loEx As New R_Exception
+            Try
+                bsCmbDatabaseName.DataSource = LoadDatabaseName()
+            Catch ex As Exception
+                loEx.Add(ex)
+            End Try
+            If loEx.Haserror Then
+                Me.R_DisplayException(loEx)
+            End If
         End If
     End Sub
     Private Sub rbOtherInstance_ToggleStateChanged(sender As Object, args As Telerik.WinControls.UI.StateChangedEventArgs) Handles rbOtherInstance.ToggleStateChanged
         If (args.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On) Then
             gcInstance = 2
             ' gcInstance is set first because GetInstance sends it through the streaming context.
-            bsCmbInstanceName.DataSource = GetInstance()
+            Dim loEx As New R_Exception
+            Try
+                bsCmbInstanceName.DataSource = GetInstance()
+            Catch ex As Exception
+                loEx.Add(ex)
+            End Try
+            If loEx.Haserror Then
+                Me.R_DisplayException(loEx)
+            End If
             grpBoxCredential.Enabled = True
             cmbInstanceName.Enabled = True
             grpBoxDatabase.Enabled = False
@@ -125,6 +141,13 @@ Public Class SAM01600
             Return lcListInstanceResult
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If Not lc_SAM01600StreamingService Is Nothing Then
+                If lc_SAM01600StreamingService.State <> ServiceModel.CommunicationState.Closed Then
+                    lc_SAM01600StreamingService.Close()
+                End If
+                lc_SAM01600StreamingService = Nothing
+            End If
         End Try
         loEx.ThrowExceptionIfErrors()
     End Function
@@ -186,6 +209,13 @@ Public Class SAM01600
             R_FrontEnd.R_RadMessageBox.Show(R_Utility.R_GetMessage(GetType(SAM01600FrontResources.Resources_Dummy_Class), "_Success"))
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If Not lcSAM01600Service Is Nothing Then
+                If lcSAM01600Service.State <> ServiceModel.CommunicationState.Closed Then
+                    lcSAM01600Service.Close()
+                End If
+                lcSAM01600Service = Nothing
+            End If
         End Try
         If loEx.Haserror Then
             Me.R_DisplayException(loEx)
