@@ -102,8 +102,8 @@ Public Class R_EmailEngineBack
                     lcQuery = String.Format(lcQuery, _SqlText(podata.COMPANY_ID.Trim()))
                     loResult = loDb.SqlExecQuery(lcQuery, loConn, False)
 
-                    ' Exit Try leaves only the inner block. The staged chunks below are still
-                    ' deleted, and EBC009 is raised at the end with an empty result.
+                    ' Exit Try leaves only the inner block. No GUID has been made, so the staged
+                    ' chunks below are kept, and EBC009 is raised at the end with an empty result.
                     If loResult.Rows.Count <= 0 Then
                         loException.Add("EBC009", R_ExternalException.R_GetMessageError("EBC009"))
                         Exit Try
@@ -206,6 +206,10 @@ Public Class R_EmailEngineBack
                 ' Any insert error goes to the outer Catch, which skips the chunk deletion below.
                 Throw ex
             End Try
+
+            If String.IsNullOrEmpty(lcGuid) Then
+                Exit Try
+            End If
 
             ' This is reached only when every insert succeeded, so after a failure the chunks stay
             ' staged and can be retried.
