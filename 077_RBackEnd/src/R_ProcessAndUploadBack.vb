@@ -170,8 +170,13 @@ Public Class R_ProcessAndUploadBack
                 loEx.Add("01", "Setting for R_SQL_TEMP_DIR not found at web.config")
                 Exit Try
             End If
-            lcFilePath = IO.Path.Combine(lcTempFileFolder, podata.Key.USER_ID.Trim() + "_" + podata.Key.KEY_GUID.Trim() +
-                                         IIf(podata.File.FileExtension.Trim().StartsWith("."), "", ".") + podata.File.FileExtension)
+            lcFilePath = podata.Key.USER_ID.Trim() + "_" + podata.Key.KEY_GUID.Trim() +
+                                         IIf(podata.File.FileExtension.Trim().StartsWith("."), "", ".") + podata.File.FileExtension
+            If lcFilePath.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 Then
+                loEx.Add("01", "Invalid upload file name " + lcFilePath)
+                Exit Try
+            End If
+            lcFilePath = IO.Path.Combine(lcTempFileFolder, lcFilePath)
 
             _CombineAndCreateFile(podata.Key, lcFilePath)
 
