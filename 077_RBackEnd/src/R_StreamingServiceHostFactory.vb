@@ -23,7 +23,7 @@ Public Class R_StreamingServiceHostFactory
         If listInterfaceCount < 1 Then
             Throw New Exception(R_ExternalException.R_GetMessageError("EBC002") & " " & serviceType.Name)
         Else
-            If listInterfaceCount >= 1 Then
+            If listInterfaceCount > 1 Then
                 Dim compareName As Boolean = False
                 For Each servContract As Type In serviceType.GetInterfaces
                     If servContract.Name.Equals("I" + serviceType.Name, StringComparison.InvariantCultureIgnoreCase) Then
