@@ -17,7 +17,7 @@ Public Class R_TokenHelper
 
             loDic.Add(R_AuthenticationData.KEYWORD_TYPE, poData.TokenType)
             loDic.Add(R_AuthenticationData.KEYWORD_USERID, poData.UserID)
-            loDic.Add(R_AuthenticationData.KEYWORD_PASSWORD, poData.Password)
+            loDic.Add(R_AuthenticationData.KEYWORD_PASSWORD, String.Empty)
             loDic.Add(R_AuthenticationData.KEYWORD_EXPIRED, lnDaysToAdd)
 
             lcToken = JWT.JsonWebToken.Encode(loDic, UYAH, JWT.JwtHashAlgorithm.HS256)
