@@ -77,8 +77,8 @@ Namespace Reporting
             Dim loLanguageDatasource As Object = Nothing
 
             Try
-                ' A cancel from the R_Prepare handler, or an error it records, ends the call here
-                ' without raising anything.
+                ' A cancel from the R_Prepare handler ends the call here without raising anything.
+                ' An error it records or throws is raised to the caller.
                 If _Prepare() = False Then
                     Exit Sub
                 End If
@@ -180,7 +180,7 @@ Namespace Reporting
 
 #Region "Private Method"
         ''' <summary>
-        ''' Returns False when a handler cancels, adds an error to the container, or throws.
+        ''' Returns False when a handler cancels. An error a handler adds to the container or throws is raised.
         ''' </summary>
         Private Function _Prepare() As Boolean
             Dim llRtn As Boolean = True
@@ -198,6 +198,7 @@ Namespace Reporting
                 loEx.Add(ex)
             End Try
 
+            loEx.ThrowExceptionIfErrors()
             Return llRtn
         End Function
 
@@ -275,7 +276,9 @@ Namespace Reporting
                     ' other object keeps its own font.
                     If loObj.Kind = ReportObjectKind.TextObject Or loObj.Kind = ReportObjectKind.FieldObject Then
                         ' The original point size is kept. Only the typeface changes.
-                        loObj.ApplyFont(New Font("Arial Unicode MS", loObj.Font.Size))
+                        Using loFont As New Font("Arial Unicode MS", loObj.Font.Size)
+                            loObj.ApplyFont(loFont)
+                        End Using
                     End If
                     loObj = Nothing
                 Next
