@@ -40,7 +40,7 @@ Public Class R_CrystalInvoker
             loException.Add(ex)
         Finally
             ' Clears both references so that no class instance or process outlives this call.
-            If R_CrystalProcess.R_CrystalClass IsNot Nothing Then
+            If R_CrystalProcess IsNot Nothing AndAlso R_CrystalProcess.R_CrystalClass IsNot Nothing Then
                 R_CrystalProcess.R_CrystalClass = Nothing
             End If
 
