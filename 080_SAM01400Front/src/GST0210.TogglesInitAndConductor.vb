@@ -151,6 +151,8 @@ Partial Public Class GST0210
 
         Catch ex As Exception
             lcResult.Add(ex)
+        Finally
+            lcService.Close()
         End Try
 
         lcResult.ThrowExceptionIfErrors()
@@ -170,7 +172,7 @@ Partial Public Class GST0210
     Private Sub rcCompanyExceptionSecurityPolicy_R_Display(poEntity As Object, peMode As R_Conductor.e_Mode) Handles rcCompanyExceptionSecurityPolicy.R_Display
         If poEntity IsNot Nothing Then
 
-            If peMode = R_Conductor.e_Mode.Normal OrElse R_Conductor.e_Mode.Edit Then
+            If peMode = R_Conductor.e_Mode.Normal OrElse peMode = R_Conductor.e_Mode.Edit Then
                 Dim loEntity As GST0210DTO = CType(poEntity, GST0210DTO)
 
                 ' These option strings must match the ones R_Saving writes. Any other value leaves
@@ -240,6 +242,8 @@ Partial Public Class GST0210
             lcService.Svc_R_Delete(CType(poEntity, GST0210DTO))
         Catch ex As Exception
             lcResult.Add(ex)
+        Finally
+            lcService.Close()
         End Try
 
         lcResult.ThrowExceptionIfErrors()
@@ -254,6 +258,8 @@ Partial Public Class GST0210
             poEntityResult = lcService.Svc_R_GetRecord(CType(poEntity, GST0210DTO))
         Catch ex As Exception
             lcResult.Add(ex)
+        Finally
+            lcService.Close()
         End Try
 
         lcResult.ThrowExceptionIfErrors()
@@ -269,6 +275,8 @@ Partial Public Class GST0210
             poEntityResult = lcService.Svc_R_Save(CType(poEntity, GST0210DTO), peMode)
         Catch ex As Exception
             lcResult.Add(ex)
+        Finally
+            lcService.Close()
         End Try
 
         lcResult.ThrowExceptionIfErrors()
