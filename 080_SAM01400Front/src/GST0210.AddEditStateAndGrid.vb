@@ -120,8 +120,9 @@ Partial Public Class GST0210
     Private Sub rrsePasswordExpirationAtCertainDayOfMonth_ValueChanged(sender As Object, e As EventArgs) Handles rrsePasswordExpirationAtCertainDayOfMonth.ValueChanged
         ' Recomputes only while the conductor is adding or editing. In any other mode the picker
         ' keeps the date it already shows.
-        If rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.EDIT _
-        OrElse rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.ADD Then
+        If (rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.EDIT _
+        OrElse rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.ADD) _
+        AndAlso rrsePasswordExpirationAtCertainDayOfMonth.Value > 0 Then
             ' New Date needs the chosen day to exist in the current month and the year, so a day
             ' of 31 throws in a 30-day month. The start point is always the current month, even
             ' when that day has already passed.
@@ -138,8 +139,9 @@ Partial Public Class GST0210
     ''' from the current month.
     ''' </summary>
     Private Sub rrsePasswordExpirationEvery_ValueChanged(sender As Object, e As EventArgs) Handles rrsePasswordExpirationEvery.ValueChanged
-        If rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.EDIT _
-        OrElse rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.ADD Then
+        If (rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.EDIT _
+        OrElse rcCompanyExceptionSecurityPolicy.R_Mode = R_FrontEnd.R_Conductor.e_Mode.ADD) _
+        AndAlso rrsePasswordExpirationAtCertainDayOfMonth.Value > 0 Then
             ' The same rule applies here: the chosen day must exist in the current month and year.
             Me.rrdtpNextPasswordChange.Value = New Date(DateTime.Now.Year, DateTime.Now.Month, Convert.ToInt32(rrsePasswordExpirationAtCertainDayOfMonth.Value))
             Me.rrdtpNextPasswordChange.Value = DateAdd(DateInterval.Month, Convert.ToDouble(rrsePasswordExpirationEvery.Value), rrdtpNextPasswordChange.Value)
@@ -165,6 +167,8 @@ Partial Public Class GST0210
             poListEntityResult = loServiceClient.svcGetCompanyExceptionList()
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            loServiceClient.Close()
         End Try
         loEx.ThrowExceptionIfErrors()
     End Sub
