@@ -11,7 +11,7 @@ Public Class SAM01400
     Private C_ServiceName As String = "SAM01400Service/SAM01400Service.svc"
 
     Private Sub rcSystemParameter_R_Display(poEntity As Object, peMode As R_Conductor.e_Mode) Handles rcSystemParameter.R_Display
-        If peMode = R_Conductor.e_Mode.None Or R_Conductor.e_Mode.EDIT Then
+        If peMode = R_Conductor.e_Mode.Normal OrElse peMode = R_Conductor.e_Mode.EDIT Then
             Dim loEntity As SAM01400DTO
 
             loEntity = CType(poEntity, SAM01400DTO)
@@ -77,6 +77,8 @@ Public Class SAM01400
             poEntityResult = loClient.Svc_R_GetRecord(CType(poEntity, SAM01400DTO))
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            loClient.Close()
         End Try
         loEx.ThrowExceptionIfErrors()
     End Sub
@@ -90,6 +92,8 @@ Public Class SAM01400
             poEntityResult = loClient.Svc_R_Save(CType(poEntity, SAM01400DTO), peMode)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            loClient.Close()
         End Try
         loEx.ThrowExceptionIfErrors()
     End Sub
