@@ -141,7 +141,7 @@ Public Class ViewTemplate
             poResult.Add("DeleteFiles", oArrDelImg)
             poEntityResult = poResult
             If Not oArrDelImg Is Nothing Then
-                oArrDelImg.Clear()
+                oArrDelImg = New ArrayList
             End If
         Catch ex As Exception
             loEx.Add(ex)
