@@ -250,6 +250,13 @@ Public Class BPM00110
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStreamingClient IsNot Nothing Then
+                If Not (loStreamingClient.State = ServiceModel.CommunicationState.Closed) Then
+                    loStreamingClient.Close()
+                End If
+                loStreamingClient = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()

@@ -95,6 +95,8 @@ Partial Public Class BPR00100
                 loEx.Add(ex)
             Catch ex As Exception
                 loEx.Add(ex)
+            Finally
+                If loSvc.State = ServiceModel.CommunicationState.Faulted Then loSvc.Abort() Else loSvc.Close()
             End Try
             ' Raised after the Try so that all three catch paths report through one R_Exception.
             loEx.ThrowExceptionIfErrors()
@@ -166,6 +168,8 @@ Partial Public Class BPR00100
                 loEx.Add(ex)
             Catch ex As Exception
                 loEx.Add(ex)
+            Finally
+                If loSvc.State = ServiceModel.CommunicationState.Faulted Then loSvc.Abort() Else loSvc.Close()
             End Try
             loEx.ThrowExceptionIfErrors()
 
@@ -237,8 +241,8 @@ Partial Public Class BPR00100
 
             End If
 
-            ' Each date is checked for being unset. The range check runs in both date blocks, so
-            ' either order of entry is caught.
+            ' Each date is checked for being unset. The range check runs once, when both dates
+            ' are set.
             If dtpFrom.Value = Nothing Then
                 If Not loEx.Haserror Then
                     dtpFrom.Focus()
@@ -261,14 +265,6 @@ Partial Public Class BPR00100
                 End If
 
                 loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS003"))
-            ElseIf dtpFrom.Value <> Nothing Then
-                If dtpFrom.Value > dtpTo.Value Then
-                    If Not loEx.Haserror Then
-                        dtpFrom.Focus()
-                    End If
-
-                    loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS004"))
-                End If
             End If
 
             ' Form type, unit or tenant text and transaction statuses are required only for the

@@ -195,6 +195,13 @@ Partial Public Class BPT00200
             loError.Add(ex)
         Catch ex As Exception
             loError.Add(ex)
+        Finally
+            If loProxy IsNot Nothing Then
+                If loProxy.State <> ServiceModel.CommunicationState.Closed Then
+                    loProxy.Close()
+                End If
+                loProxy = Nothing
+            End If
         End Try
 
         ' Rethrows everything gathered above as one R_Exception so the grid reports it.

@@ -88,6 +88,10 @@ Public Class BPT00200LookUp
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loResultStream IsNot Nothing AndAlso loResultStream.State <> CommunicationState.Closed Then
+                loResultStream.Abort()
+            End If
         End Try
 
         If loEx.Haserror Then

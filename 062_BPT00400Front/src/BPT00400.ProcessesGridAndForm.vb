@@ -15,6 +15,13 @@ Partial Class BPT00400
 
         Catch ex As Exception
             lc_Exception.Add(ex)
+        Finally
+            If lcClient IsNot Nothing Then
+                If lcClient.State <> System.ServiceModel.CommunicationState.Closed Then
+                    lcClient.Close()
+                End If
+                lcClient = Nothing
+            End If
         End Try
 
         ' The success message and the grid reload run only when the service call did not throw.
@@ -36,6 +43,13 @@ Partial Class BPT00400
 
         Catch ex As Exception
             lc_Exception.Add(ex)
+        Finally
+            If lcClient IsNot Nothing Then
+                If lcClient.State <> System.ServiceModel.CommunicationState.Closed Then
+                    lcClient.Close()
+                End If
+                lcClient = Nothing
+            End If
         End Try
 
         If lc_Exception.Haserror = True Then
@@ -56,6 +70,13 @@ Partial Class BPT00400
 
         Catch ex As Exception
             lc_Exception.Add(ex)
+        Finally
+            If lcClient IsNot Nothing Then
+                If lcClient.State <> System.ServiceModel.CommunicationState.Closed Then
+                    lcClient.Close()
+                End If
+                lcClient = Nothing
+            End If
         End Try
 
         If lc_Exception.Haserror = True Then
@@ -76,6 +97,13 @@ Partial Class BPT00400
 
         Catch ex As Exception
             lc_Exception.Add(ex)
+        Finally
+            If lcClient IsNot Nothing Then
+                If lcClient.State <> System.ServiceModel.CommunicationState.Closed Then
+                    lcClient.Close()
+                End If
+                lcClient = Nothing
+            End If
         End Try
 
         If lc_Exception.Haserror = True Then
@@ -177,6 +205,13 @@ Partial Class BPT00400
             lcErrorList.Add(ex)
         Catch ex As Exception
             lcErrorList.Add(ex)
+        Finally
+            If lcClient IsNot Nothing Then
+                If lcClient.State <> System.ServiceModel.CommunicationState.Closed Then
+                    lcClient.Close()
+                End If
+                lcClient = Nothing
+            End If
         End Try
 
         lcErrorList.ThrowExceptionIfErrors()
@@ -482,6 +517,13 @@ Partial Class BPT00400
 
         Catch ex As Exception
             lcErr.Add(ex)
+        Finally
+            If lcClient IsNot Nothing Then
+                If lcClient.State <> System.ServiceModel.CommunicationState.Closed Then
+                    lcClient.Close()
+                End If
+                lcClient = Nothing
+            End If
         End Try
 
         lcErr.ThrowExceptionIfErrors()

@@ -178,6 +178,13 @@ Partial Public Class BPT00100
             lcError.Add(ex)
         Catch ex As Exception
             lcError.Add(ex)
+        Finally
+            If loClient IsNot Nothing Then
+                If loClient.State <> CommunicationState.Closed Then
+                    loClient.Close()
+                End If
+                loClient = Nothing
+            End If
         End Try
 
         lcError.ThrowExceptionIfErrors()

@@ -305,6 +305,13 @@ Public Class BPM00100
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If loStreamingClient IsNot Nothing Then
+                If loStreamingClient.State <> CommunicationState.Closed Then
+                    loStreamingClient.Close()
+                End If
+                loStreamingClient = Nothing
+            End If
         End Try
         loEx.ThrowExceptionIfErrors()
     End Sub
