@@ -257,6 +257,41 @@ Public Class BPIFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPR00100_sends_no_email_and_no_success_when_the_user_answers_No()
+        Dim lcBefore As String = CStr(BPIFrontFixture.Scalar("SELECT COUNT(*) FROM GST_EMAIL_OUTBOX WHERE CCOMPANY_ID = 'BPQ'"))
+        WithDialogs(DialogResult.No, Sub()
+            Using loForm = Open("BPR00100")
+                Ctl(loForm, "rbSelectedeForm").IsChecked = True
+                loForm.GetType().GetMethod("btnlSelectedeForm_R_Return_LookUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, {New BPR00100Front.BPR00100ServiceRef.BPR00100DTO With {
+                    ._CREFERENCE_NO = "QW-1", ._CTRANSACTION_CODE = "110010", ._CTENANT_ID = "Q001"}})
+                Click(loForm, "btnEmail")
+                loForm.Close()
+            End Using
+        End Sub)
+        Assert.Equal({"Send the selected e-form by e-mail?"}, _Boxes)
+        Assert.Equal(lcBefore, CStr(BPIFrontFixture.Scalar("SELECT COUNT(*) FROM GST_EMAIL_OUTBOX WHERE CCOMPANY_ID = 'BPQ'")))
+    End Sub
+
+    <Fact>
+    Public Sub BPR00100_reports_a_period_from_after_to_once_on_print_and_email()
+        Const PS004 As String = "The period from date may not be after the period to date."
+        WithDialogs(DialogResult.Yes, Sub()
+            Using loForm = Open("BPR00100")
+                Ctl(loForm, "rbSelectedeForm").IsChecked = True
+                loForm.GetType().GetMethod("btnlSelectedeForm_R_Return_LookUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(loForm, {New BPR00100Front.BPR00100ServiceRef.BPR00100DTO With {
+                    ._CREFERENCE_NO = "QW-1", ._CTRANSACTION_CODE = "110010", ._CTENANT_ID = "Q001"}})
+                Ctl(loForm, "dtpFrom").Value = New Date(2024, 2, 1)
+                Ctl(loForm, "dtpTo").Value = New Date(2024, 1, 1)
+                Click(loForm, "btnPrint")
+                Click(loForm, "btnEmail")
+                loForm.Close()
+            End Using
+        End Sub)
+        ' one box from the print button, one after the e-mail question, each naming the error once
+        Assert.Equal({1, 1}, _Boxes.Where(Function(b) b.Contains(PS004)).Select(Function(b) (b.Length - b.Replace(PS004, "").Length) \ PS004.Length))
+    End Sub
+
+    <Fact>
     Public Sub BPR00100_lookups_list_the_eforms_tenants_and_unit_types_of_the_property()
         Dim loLists As New List(Of String)
         WithDialogs(DialogResult.OK, Sub()

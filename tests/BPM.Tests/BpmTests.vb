@@ -140,6 +140,15 @@ Public Class BpmTests
     End Sub
 
     <Fact>
+    Public Sub TenantWithABraceInItsNameIsDeleted()
+        Dim loCls As New BPM00200CLS()
+        Dim loTenant As New BPM00200DTO With {.CPROPERTY_ID = "P001", .CTENANT_ID = "T101", .CTENANT_NAME = "Tenant {A}", .CUSER_ID = "admin"}
+        loCls.R_Save(loTenant, eCRUDMode.AddMode)
+        loCls.R_Delete(loTenant)
+        Assert.DoesNotContain("T101", loCls.GetTenantList("P001").Select(Function(x) x.CTENANT_ID))
+    End Sub
+
+    <Fact>
     Public Sub TenantDocumentIsUploadedOncePerType()
         Dim loCls As New BPM00200CLS()
         Dim loPar As New R_AttachFilePar With {.Key = New R_UploadAndProcessKey With {.COMPANY_ID = "RCD", .USER_ID = "admin", .KEY_GUID = "TGUID1"},

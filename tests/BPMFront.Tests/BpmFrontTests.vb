@@ -295,6 +295,8 @@ Public Class BpmFrontTests
                         poPopUp.DialogResult = DialogResult.Cancel
                     End Sub)
         Assert.Equal("1 20270131 20271231", Stored("SELECT CONCAT(LTIME_LIMITATION, ' ', CSTART_DATE, ' ', CEND_DATE) FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1' AND CUSER_ID = 'tbmuser'"))
+        ' the user who saved is stored as the updater (the front hands it over in CLANG_ID)
+        Assert.Equal("admin", Stored("SELECT CUPDATE_BY FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1' AND CUSER_ID = 'tbmuser'"))
         Assert.Equal("admin,tbmuser", Stored("SELECT GROUP_CONCAT(CUSER_ID ORDER BY CUSER_ID) FROM BPM_PROPERTY_USER WHERE CPROPERTY_ID = 'TBM1'"))
         Assert.Equal("1 0 0", lcLocks)
         loForm.Close()

@@ -698,6 +698,25 @@ Public Class BPTFrontTests
     End Sub
 
     <Fact>
+    Public Sub BPT00400_redraft_answered_No_keeps_the_request_submitted_and_reports_no_success()
+        BPTFrontFixture.Execute("INSERT INTO BPT_TRANSACTION_HD (CPROPERTY_ID, CTRANSACTION_CODE, CREFERENCE_NO, CREFERENCE_DATE, CTENANT_ID, CUNIT_TYPE, CPIC_NAME, CPHONE_NO," &
+                                " CTRANSACTION_STATUS, CWORKING_STATUS, CWORK_SCH_DATE_FROM, CWORK_SCH_DATE_TO, CWORK_SCH_TIME_FROM, CWORK_SCH_TIME_TO, CVENDOR_NAME, CCREATE_BY)" &
+                                " VALUES ('BPF01', '110040', 'OT-N1', '20240209', 'T001', 'KIOSK', 'Nia', '0831', '01', '', '20240210', '20240210', '18:00', '21:00', '', 'admin')")
+        Try
+            WithBoxes(DialogResult.No, Sub()
+                Using loForm = OpenAt("BPT00400", "OT-N1")
+                    Ctl(loForm, "btnRedraft").PerformClick()
+                    Application.DoEvents()
+                End Using
+            End Sub)
+            Assert.Equal("01", Status("OT-N1"))
+            Assert.Equal({"Redraft this request?"}, _Boxes)
+        Finally
+            BPTFrontFixture.Execute("DELETE FROM BPT_TRANSACTION_HD WHERE CREFERENCE_NO = 'OT-N1'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BPT00100_and_BPT00200_approve_and_reject_submitted_requests()
         Decide("BPT00100", "WP-A1", "btnApprove")
         Decide("BPT00100", "WP-R1", "btnReject")

@@ -142,6 +142,23 @@ Public Class FrameworkTests
     End Sub
 
     <Fact>
+    Public Sub EmailEngine_KeepsTheAttachmentWhenTheCompanyHasNoSmtp()
+        Dim loSvc = _Host.Client(Of IR_EmailEngineService)("R_EmailEngineService.svc")
+        Dim loKey As New R_EmailEngineKey With {.COMPANY_ID = HostFixture.LICENSED, .USER_ID = "admin", .KEY_GUID = Guid.NewGuid().ToString("N")}
+        HostFixture.SetSession(HostFixture.LICENSED, _Host.Login(HostFixture.LICENSED))
+
+        loSvc.Svc_R_EmailEngineLoadData(New R_EmailEngineDataPar With {.Key = loKey, .SEQ_NO = 1, .DATA = Text.Encoding.ASCII.GetBytes("report")})
+        Assert.ThrowsAny(Of FaultException)(Function() loSvc.Svc_R_EmailEngineProcessData(New R_EmailEngineCommandPar With {
+            .COMPANY_ID = "NOSMTP", .USER_ID = "admin", .PROGRAM_ID = "SAM01400",
+            .Message = New R_EmailEngineMessage With {.EMAIL_FROM = "admin@localhost", .EMAIL_TO = "user@localhost", .EMAIL_SUBJECT = "Report", .EMAIL_BODY = "Attached"},
+            .Attachments = New List(Of R_EmailEngineBackFile) From {New R_EmailEngineBackFile With {.FileId = "1", .FileName = "report", .FileExtension = "txt", .Key = loKey}}}))
+
+        ' the uploaded part stays for a retry
+        Assert.Equal(1L, CLng(HostFixture.Scalar("SELECT COUNT(*) FROM GST_SPLIT_UPLOAD WHERE CKEY_GUID = @G", "@G", loKey.KEY_GUID)))
+        HostFixture.Execute("DELETE FROM GST_SPLIT_UPLOAD WHERE CKEY_GUID = @G", "@G", loKey.KEY_GUID)
+    End Sub
+
+    <Fact>
     Public Sub AccessButton_ListsTheProgramsOfTheUsersMenu()
         Dim loSvc = _Host.Client(Of IXVEVIK.IAccessButtonService)("AccessButtonService.svc", True)
         HostFixture.SetSession(HostFixture.LICENSED, "")

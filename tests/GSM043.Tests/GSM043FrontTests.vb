@@ -121,6 +121,8 @@ Public Class GSM04300RecordTest
 
             ' an empty product ID is refused with the screen's own message
             Click(loForm, "btnAdd")
+            ' the add offers none of the units of the product shown before
+            Assert.Empty(Member(Of ComboBox)(loForm, "cmbPrchseUnit").Items)
             Click(loForm, "btnSave")
             Assert.Contains(_Boxes, Function(x) x.Contains("Product ID is required"))
             Click(loForm, "btnCancel")

@@ -73,6 +73,7 @@ Public Class GSM00500Tests
         loTaxOff.lActiveFlag = False
         loCls.R_Save(loTaxOff, eCRUDMode.EditMode)
         loCls.R_Save(loOff, eCRUDMode.EditMode)
+        Assert.Contains("Parent department is inactive", Message(Sub() Save(loCls, "SUB", "Sub", "FIN", 2, eCRUDMode.AddMode)))
         Assert.Equal({"[0] TGS - TGS"}, Tree(False))
         Assert.Equal(3, Tree(True).Count)
         Assert.Contains("cannot be activated", Message(Sub() loCls.ActivateProcess(Dept("TAX", "", "FIN", 2))))
@@ -100,6 +101,9 @@ Public Class GSM00500Tests
         Assert.Contains("already assigned", Message(Sub() loCls.R_Save(loUser, eCRUDMode.AddMode)))
         Assert.Contains("User not found", Message(Sub() loCls.R_Save(New GSM00510DTO With {.CPROPERTY_ID = PROP, .cDeptCode = "FIN", .cUserId = "nobody"}, eCRUDMode.AddMode)))
         Assert.Equal({"admin"}, loCls.getListOfUser(loUser).Select(Function(x) x.cUserId))
+        ' P001 has a FIN too: TAX is listed once, under this property's FIN.
+        Assert.Equal({"FIN:TGS", "TAX:FIN"}, loCls.getListOfUserDepartment(New GSM00510DTO With {.CPROPERTY_ID = PROP}).
+                     Select(Function(x) x.cDeptCode & ":" & x.cParentDept).OrderBy(Function(x) x))
 
         ' GSM00511: the users of FIN that TAX lacks are offered unselected.
         Dim loCopy = loCls.getListUserCopyDepartment(New GSM00511DTO With {.CPROPERTY_ID = PROP, .cDeptCode = "TAX", .cFromDeptCode = "FIN"})

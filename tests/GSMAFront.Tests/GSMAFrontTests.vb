@@ -504,6 +504,8 @@ Public Class GSMAFrontTests
     Public Sub GSM00520_previews_the_Excel_departments_and_stops_at_the_bulk_copy_on_the_stand_in()
         Dim lcFile = Workbook({New String() {"ParentDepartment", "DepartmentLevel", "DepartmentCode", "DepartmentName", "IsAvailableForEveryone", "IsActive"},
                                New String() {"GSF02", "1", "OPS", "Operations", "true", "true"}})
+        Dim lcNoName = Workbook({New String() {"ParentDepartment", "DepartmentLevel", "DepartmentCode", "DepartmentName", "IsAvailableForEveryone", "IsActive"},
+                                 New String() {"GSF02", "1", "OPS", "", "true", "true"}})
         GSMAFrontFixture.Execute("INSERT INTO BPM_PROPERTY_USER (CCOMPANY_ID, CPROPERTY_ID, CUSER_ID) VALUES ('GSF', 'GSF02', 'admin')")
         Try
             WithBoxes(DialogResult.Yes, Sub()
@@ -516,6 +518,10 @@ Public Class GSMAFrontTests
                     _Boxes.Clear()
                     Popup(Of GSM00500Front.GSM00520)(Sub() Click(loForm, "btnLoad"),
                         Sub(f)
+                            ' a row without a name is refused: nothing is previewed to process
+                            CType(Ctl(f, "txtSearch"), Control).Text = lcNoName
+                            Click(f, "btnBrowse")
+                            Assert.Empty(CType(Ctl(f, "bsGrid"), BindingSource).Cast(Of Object))
                             CType(Ctl(f, "txtSearch"), Control).Text = lcFile
                             Click(f, "btnBrowse")
                             Dim loRow = CType(Ctl(f, "bsGrid"), BindingSource).Cast(Of Object).Single()
@@ -555,10 +561,19 @@ Public Class GSMAFrontTests
                         loGrid.CurrentRow = loGrid.Rows(1)
                         Assert.False(loGrid.DeleteCurrentRow())
                         Assert.Equal(4, loGrid.Rows.Count)
+                        ' a language code typed with a leading space is stored trimmed, as the list reads it
+                        CType(Ctl(f, "txtId"), Control).Text = " id"
+                        loGrid.CurrentRow = loGrid.Rows(2)
+                        loGrid.CurrentColumn = loGrid.Columns("_cTranslation")
+                        loGrid.BeginEdit()
+                        loGrid.EndEdit()
+                        loGrid.Rows(2).Cells("_cTranslation").Value = "Orang"
+                        loGrid.CurrentRow = loGrid.Rows(3)
                     End Sub)
             End Using
         End Sub)
         Assert.Equal("Keuangan", GSMAFrontFixture.Scalar("SELECT CTRANSLATION FROM GSB_TRANSLATE WHERE CCOMPANY_ID = 'GSF' AND CTABLE_NAME = 'GSM_DEPARTMENT' AND CLANG_ID = 'id' AND CKEY_ID = 'GSF01|FIN'"))
+        Assert.Equal("Orang", GSMAFrontFixture.Scalar("SELECT CTRANSLATION FROM GSB_TRANSLATE WHERE CCOMPANY_ID = 'GSF' AND CTABLE_NAME = 'GSM_DEPARTMENT' AND CLANG_ID = 'id' AND CKEY_ID = 'GSF01|HRD'"))
         Assert.Equal(0L, GSMAFrontFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'GSB_TRANSLATE'"))
     End Sub
 End Class

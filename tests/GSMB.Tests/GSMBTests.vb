@@ -105,6 +105,12 @@ Public Class GSMBTests
         Assert.Equal("Dept two", loCls.getCmbDepartmentDESC(New GSM01000Back.GSM01020DTO With {.CPROPERTY_ID = "ZP01", .cDeptCode = "ZD2"}))
         Assert.Equal("", loCls.getCmbDepartmentDESC(New GSM01000Back.GSM01020DTO With {.CPROPERTY_ID = "ZP01", .cDeptCode = "NONE"}))
         Assert.Contains("appr1", loCls.getListUserDesc(New GSM01000Back.GSM01020DTO With {.CPROPERTY_ID = "ZP01", .cDeptCode = "ZD1", .lDeptMode = True, .cUserId = ""}).Select(Function(x) x.cUserId))
+        Dim loAppr As New GSM01000Back.GSM01020DTO With {.CPROPERTY_ID = "ZP01", .cCompanyId = "RCD", .cTransactionCode = "ZT1", .cDeptCode = "ZD1", .cUserId = "appr1",
+                                                         .cUserLogin = "ztest", .iSequence = 1, .lDeptMode = True}
+        loCls.R_Save(loAppr, eCRUDMode.AddMode)
+        Assert.Equal("ztest ztest", Scalar("SELECT CONCAT(CCREATE_BY, ' ', CUPDATE_BY) FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'ZP01' AND CUSER_ID = 'appr1'"))
+        loAppr.cUserLogin = "zedit" : loCls.R_Save(loAppr, eCRUDMode.EditMode)
+        Assert.Equal("zedit", Scalar("SELECT CUPDATE_BY FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'ZP01' AND CUSER_ID = 'appr1'"))
     End Sub
 
     <Fact>
@@ -118,6 +124,9 @@ Public Class GSMBTests
         loCls.R_Save(loPar, eCRUDMode.EditMode)
         Assert.Equal({"3", "50", "False"}, loCls.getTransParam(loPar).Select(Function(x) {CStr(x.iUserLevel), CStr(x.iValue), CStr(x.lActiveFlag)}).Single())
         Assert.Contains("already exists", Refused(Sub() loCls.R_Save(loPar, eCRUDMode.AddMode)))
+        loCls.R_Save(New GSM01000Back.GSM01030ParamDTO With {.CPROPERTY_ID = "ZP01", .cTransactionCode = "ZT1", .cCompanyId = "RCD", .cCode = "ZP2", .cDescription = "Cap",
+                                                             .lActiveFlag = True, .iUserLevel = 1, .iValue = 20, .cUpdateBy = "ztest"}, eCRUDMode.AddMode)
+        Assert.Equal({"Cap", "1", "20", "True", "ztest"}, loCls.getTransParam(loPar).Where(Function(x) x.cCode = "ZP2").Select(Function(x) {x.cDescription, CStr(x.iUserLevel), CStr(x.iValue), CStr(x.lActiveFlag), x.cUpdateBy}).Single())
     End Sub
 
     <Fact>

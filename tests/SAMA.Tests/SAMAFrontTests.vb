@@ -253,6 +253,26 @@ Public Class SAM02500Test
             Assert.Null(SamaFixture.Scalar("SELECT CEMAIL_ID FROM GST_EMAIL_OUTBOX WHERE CEMAIL_ID = 'ZE1'"))
         End Sub))
     End Sub
+
+    <Fact>
+    Public Sub SAM02500_shows_no_valid_until_date_for_a_mail_without_a_process_date()
+        For Each lcRow In {"'ZE3', '20240301'", "'ZE4', ''"}
+            SamaFixture.Execute("INSERT INTO GST_EMAIL_OUTBOX (CEMAIL_ID, CPROCESS_DATE, CEMAIL_TO, CEMAIL_SUBJECT, CEMAIL_BODY, CCOMPANY_ID, CUSER_ID, CPROGRAM_ID, LFLAG_PRIORITY, LFLAG_HTML, LFLAG_ACTIVE, " &
+                                "LFLAG_ERROR, CERROR_MESSAGE) VALUES (" & lcRow & ", 'a@localhost', 'Subject', '<p>body</p>', 'SMA', 'admin', 'SAM02500', 0, 1, 1, 1, 'refused')")
+        Next
+        WithBoxes(DialogResult.Yes, Sub() InProgram("SAM02500", Sub(loForm)
+            Dim loGrid = Member(Of R_RadGridView)(loForm, "gvOutbox")
+            Dim loDate = Member(Of R_RadDateTimePicker)(loForm, "dtpValidUntil")
+            loGrid.CurrentRow = loGrid.Rows(0)
+            Application.DoEvents()
+            Assert.Equal(New Date(2024, 3, 1), loDate.NullableValue.Value)
+            loGrid.CurrentRow = loGrid.Rows(1)
+            Application.DoEvents()
+            Assert.Equal("ZE4", Member(Of Control)(loForm, "txtEmailId").Text)
+            Assert.Null(loDate.NullableValue)
+        End Sub))
+        SamaFixture.Execute("DELETE FROM GST_EMAIL_OUTBOX WHERE CEMAIL_ID IN ('ZE3', 'ZE4')")
+    End Sub
 End Class
 
 <Collection("SAMA screens")>
@@ -369,6 +389,10 @@ Public Class SAM02100Test
         Assert.Contains("zlogo.png", loData.Message.EMAIL_BODY)
         Assert.Equal("zlogo.png", loData.Embeddeds.Single().FileId)
         Assert.Equal(("EDIT", "Welcome 2"), (loParam._CFLAGSAVE, loParam._CTEMPLATE_DESC))
+        ' the image's temporary file is handed over for the caller to delete
+        Dim lcFile = CStr(CType(loResult("DeleteFiles"), ArrayList).Cast(Of Object).Single())
+        Assert.True(IO.File.Exists(lcFile))
+        IO.File.Delete(lcFile)
         Dim loClient = R_ServiceClientWrapper.R_GetServiceClient(Of SAM02100Front.GSM00200ServiceRef.ISAM02100Service, SAM02100Front.GSM00200ServiceRef.SAM02100ServiceClient)(e_ServiceClientType.RegularService, "SAM02100Service/SAM02100Service.svc")
         loClient.saveData(New R_Common.R_EmailEngineCommandPar With {.Message = loData.Message}, loParam)
         Assert.Equal("Welcome 2", SamaFixture.Scalar("SELECT CTEMPLATE_DESC FROM GSM_EMAIL_TEMPLATE WHERE CCOMPANY_ID = 'SMA' AND CTEMPLATE_ID = 'ZT1'"))

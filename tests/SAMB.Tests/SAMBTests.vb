@@ -94,6 +94,12 @@ Public Class SAMBTests
         Assert.Contains("already used", Refused(Sub() loCls.R_Save(New SAM00100Back.SAM00110DTO With {.cCompanyId = "RCD", .cRateTypeCode = "ZR2", .cRateTypeDesc = "Test rate", .cCreateBy = "ztest", .cUpdateBy = "ztest"}, eCRUDMode.AddMode)))
         Assert.Equal("Test rate", loCls.getListRateType("RCD").Single(Function(x) x.cRateTypeCode = "ZR1").cRateTypeDesc)
         Assert.Contains("BI is used", Refused(Sub() loCls.R_Delete(New SAM00100Back.SAM00110DTO With {.cCompanyId = "RCD", .cRateTypeCode = "BI"})))
+        ' a description with braces is stored as typed, on add and on edit
+        loType.cRateTypeDesc = "Rate {1} {{x}}"
+        loCls.R_Save(loType, eCRUDMode.EditMode)
+        Assert.Equal("Rate {1} {{x}}", loCls.R_GetRecord(loType).cRateTypeDesc)
+        loCls.R_Save(New SAM00100Back.SAM00110DTO With {.cCompanyId = "RCD", .cRateTypeCode = "ZR3", .cRateTypeDesc = "{0} rate", .cCreateBy = "ztest", .cUpdateBy = "ztest"}, eCRUDMode.AddMode)
+        Assert.Equal("{0} rate", Scalar("SELECT CRATETYPE_DESCRIPTION FROM GSM_RATETYPE WHERE CRATETYPE_CODE = 'ZR3'"))
         loCls.R_Delete(loType)
         Assert.Null(loCls.R_GetRecord(loType))
     End Sub

@@ -238,6 +238,11 @@ Public Class ScreenTests
                               SetText(loForm, "txtEmail", "not an address")
                               Click(loForm, "R_Save1")
                               Assert.Equal(lcOld, SAMCFixture.Scalar("SELECT CUSER_NAME FROM SAM_USER WHERE CUSER_ID = 'admin'"))
+                              ' a well-formed address over 100 characters is refused with its own mark on the box
+                              SetText(loForm, "txtEmail", New String("a"c, 95) & "@example.com")
+                              Click(loForm, "R_Save1")
+                              Assert.Equal("E-mail may not be longer than 100 characters.", CType(loForm.GetType().GetProperty("errProvider", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(loForm), ErrorProvider).GetError(Find(Of Control)(loForm, "txtEmail")))
+                              Assert.Equal(lcOld, SAMCFixture.Scalar("SELECT CUSER_NAME FROM SAM_USER WHERE CUSER_ID = 'admin'"))
                               SetText(loForm, "txtEmail", "admin@example.com")
                               Click(loForm, "R_Save1")
                               Assert.Equal("Admin Renamed admin@example.com id", SAMCFixture.Scalar("SELECT CONCAT(CUSER_NAME, ' ', CEMAIL_ADDRESS, ' ', CCULTURE_ID) FROM SAM_USER WHERE CUSER_ID = 'admin'"))
@@ -345,6 +350,14 @@ Public Class ScreenTests
                               Click(loForm, "R_Save1")
                           End Using
                           Assert.Equal("12 1 3", SAMCFixture.Scalar("SELECT CONCAT(IMINIMUM_PASSWORD_LENGTH, ' ', LENFORCE_PASSWORD_HISTORY, ' ', IENFORCE_PASSWORD_HISTORY) FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'"))
+                          ' a day-of-month expiry switched back to a number of days while editing
+                          SAMCFixture.Execute("UPDATE GST_COMPANY_SECURITY_POLICY SET LMAXIMUM_PASSWORD_AGE = 1, CMAXIMUM_PASSWORD_AGE_OPTION = 'daysofmonth', IMAXIMUM_PASSWORD_AGE_CERTAIN_DAY_OF_MONTH = 15, IMAXIMUM_PASSWORD_AGE_MONTH = 1, CMAXIMUM_PASSWORD_AGE_MONTH_EFFECTIVE_DATE = '20240315' WHERE CCOMPANY_ID = 'SCT'")
+                          Using loForm = Open(New SAM01400Front.GST0210, Nothing)
+                              Click(loForm, "R_Edit1")
+                              Find(Of R_RadRadioButton)(loForm, "rrrbPasswordExpirationAfter").IsChecked = True
+                              Click(loForm, "R_Save1")
+                          End Using
+                          Assert.Equal("days", SAMCFixture.Scalar("SELECT CMAXIMUM_PASSWORD_AGE_OPTION FROM GST_COMPANY_SECURITY_POLICY WHERE CCOMPANY_ID = 'SCT'"))
                           Using loForm = Open(New SAM01400Front.GST0220, Nothing)
                               Assert.Equal({"admin"}, Find(Of R_RadGridView)(loForm, "R_RadGridView1").Rows.Select(Function(r) CStr(r.DataBoundItem._CUSER_ID)))
                               Click(loForm, "R_Edit1")
@@ -408,6 +421,10 @@ Public Class ScreenTests
         Try
             WithBoxes(Sub()
                           Using loForm = Open(New SAM01200Front.RapidAssignment, Nothing)
+                              ' a save with nothing changed submits nothing and leaves the button usable
+                              Click(loForm, "btnSaveBatch")
+                              Assert.True(Find(Of Control)(loForm, "btnSaveBatch").Enabled)
+                              Assert.Empty(_Boxes)
                               Tick(loForm, "zra1")
                               SaveBatch(loForm)
                           End Using

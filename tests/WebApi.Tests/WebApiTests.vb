@@ -103,6 +103,21 @@ Public Class WebApiTests
     End Sub
 
     <Fact>
+    Public Sub PushNotif_sends_a_title_and_message_with_quotes_and_line_breaks_as_written()
+        AddNotification("TSTAPI4", "INDIVIDUAL", "tst-player")
+        ApiFixture.Execute("UPDATE GSM_MOBILE_NOTIFICATION SET CTITLE = @TITLE, CMESSAGE = @MSG WHERE CREF_NO = 'TSTAPI4'",
+            "@TITLE", "Permit ""A-1""", "@MSG", "Approved" & vbCrLf & "Folder C:\Permits")
+
+        ApiFixture.Run("PushNotif.exe", ApiFixture.ProgramConfig("PushNotif.exe"))
+
+        Assert.True(Processed("TSTAPI4"))
+        Dim loSent = Directory.GetFiles(_Api.PushFolder).Select(Function(f) JObject.Parse(File.ReadAllText(f))).
+            Single(Function(x) CStr(x("notification")("data")("cref_no")) = "TSTAPI4")
+        Assert.Equal("Permit ""A-1""", CStr(loSent("notification")("headings")("en")))
+        Assert.Equal("Approved" & vbCrLf & "Folder C:\Permits", CStr(loSent("notification")("contents")("en")))
+    End Sub
+
+    <Fact>
     Public Sub PushNotif_leaves_a_notification_pending_when_the_endpoint_cannot_be_reached()
         AddNotification("TSTAPI3", "INDIVIDUAL", "tst-player")
         Dim lcUrl = ApiFixture.Setting(Path.Combine(ApiFixture.Bin, "PushNotif.exe.config"), "URL_NOTIF")
