@@ -196,12 +196,7 @@ Partial Public Class BPT00200
         Catch ex As Exception
             loError.Add(ex)
         Finally
-            If loProxy IsNot Nothing Then
-                If loProxy.State <> ServiceModel.CommunicationState.Closed Then
-                    loProxy.Close()
-                End If
-                loProxy = Nothing
-            End If
+            CloseServiceClient(loProxy)
         End Try
 
         ' Rethrows everything gathered above as one R_Exception so the grid reports it.

@@ -130,12 +130,7 @@ Partial Public Class BPT00200
         Catch ex As Exception
             loEx.Add(ex)
         Finally
-            If loProxy IsNot Nothing Then
-                If loProxy.State <> ServiceModel.CommunicationState.Closed Then
-                    loProxy.Close()
-                End If
-                loProxy = Nothing
-            End If
+            CloseServiceClient(loProxy)
         End Try
 
         loEx.ThrowExceptionIfErrors()

@@ -179,12 +179,7 @@ Partial Public Class BPT00100
         Catch ex As Exception
             lcError.Add(ex)
         Finally
-            If loClient IsNot Nothing Then
-                If loClient.State <> CommunicationState.Closed Then
-                    loClient.Close()
-                End If
-                loClient = Nothing
-            End If
+            closeClient(loClient)
         End Try
 
         lcError.ThrowExceptionIfErrors()

@@ -130,12 +130,7 @@ Partial Public Class BPT00100
         Catch ex As Exception
             loEx.Add(ex)
         Finally
-            If loServices IsNot Nothing Then
-                If loServices.State <> CommunicationState.Closed Then
-                    loServices.Close()
-                End If
-                loServices = Nothing
-            End If
+            closeClient(loServices)
         End Try
         ' Errors collected in the catch are rethrown so the conductor can report them.
         loEx.ThrowExceptionIfErrors()
