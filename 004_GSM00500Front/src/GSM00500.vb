@@ -280,8 +280,10 @@ Public Class GSM00500
                 If Not chkShowInactive.Checked Then
 
                     ' When inactive data is hidden, an inactive record is left out of the tree. In
-                    ' that case the first child of the selected node is chosen instead.
-                    trvDepartment.SelectedNode = trvDepartment.Find(trvDepartment.SelectedNode.FirstNode.Name)
+                    ' that case the first child of the selected node, if there is one, is chosen instead.
+                    If trvDepartment.SelectedNode IsNot Nothing AndAlso trvDepartment.SelectedNode.FirstNode IsNot Nothing Then
+                        trvDepartment.SelectedNode = trvDepartment.Find(trvDepartment.SelectedNode.FirstNode.Name)
+                    End If
                 Else
 
                     trvDepartment.SelectedNode = trvDepartment.Find(selectNodeTree)

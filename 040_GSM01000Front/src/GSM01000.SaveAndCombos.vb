@@ -199,7 +199,9 @@ Partial Public Class GSM01000
             lo_Exc.Add(ex)
         Finally
             If loComboPropertyService IsNot Nothing Then
-                If loComboPropertyService.State <> ServiceModel.CommunicationState.Closed Then
+                If loComboPropertyService.State = ServiceModel.CommunicationState.Faulted Then
+                    loComboPropertyService.Abort()
+                ElseIf loComboPropertyService.State <> ServiceModel.CommunicationState.Closed Then
                     loComboPropertyService.Close()
                 End If
                 loComboPropertyService = Nothing
@@ -308,7 +310,9 @@ Partial Public Class GSM01000
             lo_Exc.Add(ex)
         Finally
             If loDelimeterService IsNot Nothing Then
-                If loDelimeterService.State <> ServiceModel.CommunicationState.Closed Then
+                If loDelimeterService.State = ServiceModel.CommunicationState.Faulted Then
+                    loDelimeterService.Abort()
+                ElseIf loDelimeterService.State <> ServiceModel.CommunicationState.Closed Then
                     loDelimeterService.Close()
                 End If
                 loDelimeterService = Nothing

@@ -121,7 +121,10 @@ Public Class GSM01000ChangeUserSequence
         Try
             ' Read-only flags are set on the current row's cells, so they are applied again each
             ' time the current row changes. The value column is editable only when the approval
-            ' mode is not "3".
+            ' mode is not "3". A department without users leaves the grid with no current row.
+            If e.CurrentRow Is Nothing Then
+                Exit Try
+            End If
             If goTemp.FirstOrDefault._lApprovalDept = True Then 'kalo Sequence per departement yes
                 e.CurrentRow.Cells(0).ReadOnly = True
                 e.CurrentRow.Cells(1).ReadOnly = True
@@ -170,8 +173,8 @@ Public Class GSM01000ChangeUserSequence
                 ' Rows are shown in their stored _iSequence order, so an unmoved row keeps its
                 ' number when saved.
                 Dim loCmbDept As List(Of GSM01020ServiceRef.GSM01020UserAppDTO) = goTemp.Where(Function(x) x._cDeptCode = cmbDept.SelectedValue).OrderBy(Function(x) x._iSequence).ToList()
-                ' When no user matches the department, the grid is not refreshed and keeps
-                ' whatever it showed before.
+                ' When no user matches the department, the grid is refreshed empty, so it does
+                ' not keep the users of the department shown before.
                 If loCmbDept.Count <> 0 Then
                     For Each loData In loCmbDept
                         loLists.Add(New ChangeUserSeqDTO With {
@@ -180,8 +183,8 @@ Public Class GSM01000ChangeUserSequence
                                     .cUserName = loData._cUserName,
                                     .nValue = loData._nValue})
                     Next
-                    gvUnbound.R_RefreshGrid(loLists)
                 End If
+                gvUnbound.R_RefreshGrid(loLists)
             End If
         Catch ex As Exception
             loEx.Add(ex)

@@ -127,8 +127,8 @@ Public Class GSM01010
 
                 If loTemp IsNot Nothing AndAlso String.IsNullOrEmpty(loTemp._cDeptCode) = False Then
                     ' Both sides are trimmed so padded codes from the service still match the
-                    ' list.
-                    cDesc = loTempList.Where(Function(x) x._cCode.Trim = loTemp._cDeptCode.Trim).Select(Function(y) y._cDesc).ToList().FirstOrDefault.ToString()
+                    ' list. A code that matches no item gives no name.
+                    cDesc = loTempList.Where(Function(x) x._cCode.Trim = loTemp._cDeptCode.Trim).Select(Function(y) y._cDesc).ToList().FirstOrDefault
                     gvGSM01010List.CurrentRow.Cells("_cDeptName").Value = cDesc
                 End If
             End If

@@ -697,7 +697,7 @@ Public Class BPM00100
             ' Exactly one approval rule whose user is "All" skips the reason and approval popups
             ' and goes straight to confirmation. Any other result, including several rules, goes
             ' through both popups.
-            If _loRtnSpValidity.Count = 1 And _loRtnSpValidity.FirstOrDefault._CAPPROVAL_USER = "All" Then
+            If _loRtnSpValidity.Count = 1 AndAlso _loRtnSpValidity.FirstOrDefault._CAPPROVAL_USER = "All" Then
                 GoTo MAIN
             Else
                 ' The popup results are read right after PerformClick, so this flow relies on the
@@ -749,7 +749,7 @@ END_PROG:
 
             ' Same gate as activation, under the same approval code "BP00300", so both actions
             ' share one set of approval rules.
-            If _loRtnSpValidity.Count = 1 And _loRtnSpValidity.FirstOrDefault._CAPPROVAL_USER = "All" Then
+            If _loRtnSpValidity.Count = 1 AndAlso _loRtnSpValidity.FirstOrDefault._CAPPROVAL_USER = "All" Then
                 GoTo MAIN
             Else
                 btnReason.PerformClick()

@@ -245,7 +245,7 @@ Public Class GSM01000Cls
     End Function
 
     ''' <summary>
-    ''' Returns True only when GSM_TRANSACTION_NUMBER has no row for the property and transaction
+    ''' Returns True only when GSM_TRANSACTION_APPROVAL has no row for the property and transaction
     ''' code.
     ''' </summary>
     Public Function cekApproval(poParam As GSM01000DTO) As Boolean
@@ -257,7 +257,7 @@ Public Class GSM01000Cls
         Dim loResult As List(Of Object)
         loConn = loDb.GetConnection("")
         Try
-            lcQuery = String.Format("select CPROPERTY_ID from GSM_TRANSACTION_NUMBER where CPROPERTY_ID = '" + EscapeQuote(poParam.CPROPERTY_ID) + "' And CTRANSACTION_CODE = '" + EscapeQuote(poParam.cTransactionCode) + "'")
+            lcQuery = String.Format("select CPROPERTY_ID from GSM_TRANSACTION_APPROVAL where CPROPERTY_ID = '" + EscapeQuote(poParam.CPROPERTY_ID) + "' And CTRANSACTION_CODE = '" + EscapeQuote(poParam.cTransactionCode) + "'")
 
             loResult = loDb.SqlExecObjectQuery(Of Object)(lcQuery, loConn, True)
             If loResult.Count = 0 Then

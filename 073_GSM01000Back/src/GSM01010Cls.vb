@@ -231,8 +231,7 @@ Public Class GSM01010Cls
     End Function
 
     ''' <summary>
-    ''' Reads GSM_DEPARTMENT by department code with the same query as cekDeptMode. The transaction
-    ''' code on the parameter is not read.
+    ''' True when the transaction code exists for the property.
     ''' </summary>
     Public Function cekTransCode(ByVal poParam As GSM01010DTO) As Boolean
         Dim lcQuery As String
@@ -240,7 +239,7 @@ Public Class GSM01010Cls
         Dim loConn As DbConnection
         Dim loRtn As Boolean = False
         loConn = loDb.GetConnection("")
-        lcQuery = String.Format("select * from GSM_DEPARTMENT where CPROPERTY_ID = '" + EscapeSql(poParam.CPROPERTY_ID) + "' And CDEPT_CODE = '" + EscapeSql(poParam.cDeptCode) + "'")
+        lcQuery = String.Format("select * from GSM_TRANSACTION_CODE where CPROPERTY_ID = '" + EscapeSql(poParam.CPROPERTY_ID) + "' And CTRANSACTION_CODE = '" + EscapeSql(poParam.cTransactionCode) + "'")
         Dim R = loDb.SqlExecObjectQuery(Of Object)(lcQuery, loConn, True).FirstOrDefault()
         If R IsNot Nothing Then
             loRtn = True

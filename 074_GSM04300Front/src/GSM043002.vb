@@ -254,9 +254,11 @@ Public Class GSM043002
             loEx.Add(ex)
         Finally
             If loClient IsNot Nothing Then
-                ' On success Close has already run, so this closes the client only on the failure
-                ' paths.
-                If loClient.State <> ServiceModel.CommunicationState.Closed Then
+                ' On success Close has already run, so this closes the client, or aborts a faulted
+                ' one, only on the failure paths.
+                If loClient.State = ServiceModel.CommunicationState.Faulted Then
+                    loClient.Abort()
+                ElseIf loClient.State <> ServiceModel.CommunicationState.Closed Then
                     loClient.Close()
                 End If
                 loClient = Nothing

@@ -368,6 +368,17 @@ Public Class BpmFrontTests
         Assert.Contains("is not a user of company", _Boxes(1))
         Assert.Equal("09", Stored("SELECT CPROPERTY_STATUS FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
         Assert.Equal("admin TBM1|Renovation", Stored("SELECT CONCAT(CAPPROVAL_USER_ID, ' ', CREFERENCE_INFO) FROM GST_ACTIVITY_APPROVAL_LOG WHERE CREFERENCE_NO = 'TBM1'"))
+        ' with no approval rules at all, Activate asks for the reason all the same
+        HostFixture.Execute("DELETE FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00300'")
+        _Boxes.Clear()
+        Dim lcPopUp As String = Nothing
+        WithDialogs(DialogResult.Yes, Sub() Click(loForm.Controls.Find("btnActive", True).Single()),
+                    Sub(poPopUp)
+                        lcPopUp = poPopUp.Name
+                        poPopUp.DialogResult = DialogResult.Cancel
+                    End Sub)
+        Assert.Empty(_Boxes)
+        Assert.Equal("BPM00100Reason", lcPopUp)
         loForm.Close()
     End Sub
 

@@ -153,6 +153,14 @@ Public Class FrameworkTests
             .Message = New R_EmailEngineMessage With {.EMAIL_FROM = "admin@localhost", .EMAIL_TO = "user@localhost", .EMAIL_SUBJECT = "Report", .EMAIL_BODY = "Attached"},
             .Attachments = New List(Of R_EmailEngineBackFile) From {New R_EmailEngineBackFile With {.FileId = "1", .FileName = "report", .FileExtension = "txt", .Key = loKey}}}))
 
+        ' an attachment insert that fails (the same file twice) keeps no outbox row without its files
+        Dim loFile As New R_EmailEngineBackFile With {.FileId = "1", .FileName = "report", .FileExtension = "txt", .Key = loKey}
+        Assert.ThrowsAny(Of FaultException)(Function() loSvc.Svc_R_EmailEngineProcessData(New R_EmailEngineCommandPar With {
+            .COMPANY_ID = HostFixture.LICENSED, .USER_ID = "admin", .PROGRAM_ID = "SAM01400",
+            .Message = New R_EmailEngineMessage With {.EMAIL_FROM = "admin@localhost", .EMAIL_TO = "user@localhost", .EMAIL_SUBJECT = loKey.KEY_GUID, .EMAIL_BODY = "Attached"},
+            .Attachments = New List(Of R_EmailEngineBackFile) From {loFile, loFile}}))
+        Assert.Equal(0L, CLng(HostFixture.Scalar("SELECT COUNT(*) FROM GST_EMAIL_OUTBOX WHERE CEMAIL_SUBJECT = @G", "@G", loKey.KEY_GUID)))
+
         ' the uploaded part stays for a retry
         Assert.Equal(1L, CLng(HostFixture.Scalar("SELECT COUNT(*) FROM GST_SPLIT_UPLOAD WHERE CKEY_GUID = @G", "@G", loKey.KEY_GUID)))
         HostFixture.Execute("DELETE FROM GST_SPLIT_UPLOAD WHERE CKEY_GUID = @G", "@G", loKey.KEY_GUID)

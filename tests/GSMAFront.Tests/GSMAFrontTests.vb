@@ -249,6 +249,16 @@ Public Class GSMAFrontTests
                     Assert.Equal("Finance", CType(Ctl(loForm, "txtDeptName"), Control).Text)
                     ' and its users in the users dock
                     Assert.Equal({"appr2"}, Rows(Ctl(Ctl(CType(loForm.R_DockCollection(1), Form), "_Form"), "gvUser")))
+                    ' FIN, then ENG saved inactive while inactive rows are hidden: the root is left without children
+                    For Each lcNode In {"[1] FIN - Finance", "[1] ENG - Engineering"}
+                        loTree.SelectedNode = loTree.Find(lcNode)
+                        Application.DoEvents()
+                        Click(loForm, "btnEdit")
+                        CType(Ctl(loForm, "chkActive"), CheckBox).Checked = False
+                        Click(loForm, "btnSave")
+                    Next
+                    Assert.Equal({"[0] RCD - All departments"}, Nodes(loTree))
+                    Assert.Equal(0L, GSMAFrontFixture.Scalar("SELECT COUNT(*) FROM GSM_DEPARTMENT WHERE CPROPERTY_ID = 'GSF03' AND LACTIVE_FLAG = 1 AND IDEPT_LEVEL > 0"))
                 End Using
             End Sub)
         Finally

@@ -68,6 +68,7 @@ Public Class GSMBTests
         Assert.Equal("AB/001", Number("ZT1"))
         Assert.True(loCls.NumberingHasUsedInTransaction("ZP01"))
         Assert.False(loCls.cekNumbering(loCode))
+        Assert.True(loCls.cekApproval(loCode))
         Assert.Contains("already exists", Refused(Sub() loCls.R_Save(loCode, eCRUDMode.AddMode)))
 
         loCls.generateNumbering("ZP01")
@@ -91,6 +92,8 @@ Public Class GSMBTests
                                                          .cDeptCode = "ZD1", .iLastNumber = 7, .cUserId = "ztest"}
         loCls.R_Save(loNum, eCRUDMode.AddMode)
         Assert.Contains("already exists", Refused(Sub() loCls.R_Save(loNum, eCRUDMode.AddMode)))
+        Assert.True(loCls.cekTransCode(loNum))
+        Assert.False(loCls.cekTransCode(New GSM01000Back.GSM01010DTO With {.CPROPERTY_ID = "ZP01", .cTransactionCode = "NONE", .cDeptCode = "ZD1"}))
         loNum.iLastNumber = 9
         loCls.R_Save(loNum, eCRUDMode.EditMode)
         Dim loRow = loCls.getDataGridTransNum(loNum).Single()

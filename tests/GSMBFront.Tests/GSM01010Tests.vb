@@ -306,6 +306,32 @@ Public Class GSM01010Tests
             End Sub)
         Assert.True(_Boxes.Count = 1, String.Join("|", _Boxes))
         Assert.Equal("1 admin 200, 2 appr1 100", Approvers())
+
+        ' in department mode FIN, whose approver was added after the list was read, shows none of ENG's approvers
+        GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_DEPT = 1 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040';" &
+                                 "UPDATE GSM_TRANSACTION_APPROVAL SET CDEPT_CODE = 'ENG' WHERE CPROPERTY_ID = 'GBF01'")
+        Try
+            Run(Sub()
+                    Using loForm = OpenSetup()
+                        Dialog(Of GSM01000Front.GSM01020)(Sub() Click(loForm, "btnApproval"),
+                            Sub(f)
+                                GSMBFrontFixture.Execute("INSERT INTO GSM_TRANSACTION_APPROVAL (CPROPERTY_ID, CTRANSACTION_CODE, CDEPT_CODE, CUSER_ID, ISEQUENCE, NVALUE) VALUES ('GBF01', '110040', 'FIN', 'appr2', 1, 300)")
+                                Dialog(Of GSM01000Front.GSM01000ChangeUserSequence)(Sub() Click(f, "popUpChangeUserSeq"),
+                                    Sub(p)
+                                        Dim loGrid = CType(Ctl(p, "gvUnbound"), R_RadGridView)
+                                        For Each lcDept In {"ENG", "FIN"}
+                                            Ctl(p, "cmbDept").SelectedValue = lcDept
+                                            Application.DoEvents()
+                                            Assert.Equal(If(lcDept = "ENG", 2, 0), loGrid.Rows.Count)
+                                        Next
+                                    End Sub)
+                            End Sub)
+                    End Using
+                End Sub)
+            Assert.True(_Boxes.Count = 1, String.Join("|", _Boxes))
+        Finally
+            GSMBFrontFixture.Execute("UPDATE GSM_TRANSACTION_CODE SET LAPPROVAL_DEPT = 0 WHERE CPROPERTY_ID = 'GBF01' AND CTRANSACTION_CODE = '110040'; DELETE FROM GSM_TRANSACTION_APPROVAL WHERE CPROPERTY_ID = 'GBF01'")
+        End Try
     End Sub
 
     <Fact>

@@ -37,6 +37,12 @@ Public Class R_CommonTests
         loReply.Headers.Add(MessageHeader.CreateHeader("R_CustomContext", "", New Dictionary(Of String, Object) From {{"CUSER_ID", "U2"}}))
         loInspector.AfterReceiveReply(loReply, Nothing)
         Assert.Equal("U2", Task.Run(Function() R_Utility.R_GetContext("CUSER_ID")).Result)
+
+        ' The server's encrypt key is decrypted each time it is set, also on a second set.
+        For Each lcKey In {"first key", "second key"}
+            R_Context._SetServerContext("_ENCRYPTKEY", {R_Utility.Encrypt(lcKey, "inner"), R_Utility.Encrypt("inner", "YOUR_DECRYPTION_KEY")})
+            Assert.Equal(lcKey, TryCast(R_Context._GetServerContext("_ENCRYPTKEY"), String))
+        Next
     End Sub
 
     <Fact>
@@ -186,5 +192,8 @@ Public Class R_CommonTests
         Assert.Contains("Sheet Items", Assert.Throws(Of R_Exception)(Function() R_Excel.R_ReadFromExcel(_MakeWorkbook(), _ItemTable("Items"), Nothing, "", True)).Message)
         Assert.Equal("Decrypt process Fail", Assert.Throws(Of Exception)(Function() R_Utility.Decrypt(R_Utility.Encrypt("pw", "key1"), "key2")).Message)
         Assert.Equal("PS001 not found on resources!", R_Utility.R_GetMessage(GetType(Assert), "PS001"))
+#Disable Warning BC40000
+        Assert.Throws(Of R_Exception)(Sub() BelriVik.R_ImageResizer.R_BatchImageResize(Path.Combine(Path.GetTempPath(), "no such folder"), Path.GetTempPath(), 500))
+#Enable Warning BC40000
     End Sub
 End Class

@@ -18,8 +18,8 @@ namespace BelriVik
         [Obsolete("This method is deprecated, use ResizeImage or ResizeImageInKb instead.")]
         public static void R_BatchImageResize(string pcSourceFolder, string pcTargetFolder, long piMaxImageSize)
         {
-            // Failures are collected here but never rethrown, so the batch call always returns
-            // normally even if the source folder is missing or a file fails.
+            // Failures are collected here and rethrown after the batch stops, so the caller sees a
+            // missing source folder or a failed file.
             R_Exception loEx = new R_Exception();
 
             try
@@ -47,6 +47,7 @@ namespace BelriVik
             {
                 loEx.Add(ex);
             }
+            loEx.ThrowExceptionIfErrors();
         }
 
         [Obsolete("This method is deprecated, use ResizeImage or ResizeImageInKb instead.")]
@@ -105,7 +106,7 @@ namespace BelriVik
                 loEx.Add(ex);
             }
 
-            // Unlike the batch method, this rethrows any collected error to the caller.
+            // Like the batch method, this rethrows any collected error to the caller.
             loEx.ThrowExceptionIfErrors();
         }
 

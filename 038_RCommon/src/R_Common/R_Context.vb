@@ -184,18 +184,17 @@ Public Class R_Context
         Dim loInternalData As Dictionary(Of String, Object) = _GetServerContext()
         If loInternalData Is Nothing Then loInternalData = New Dictionary(Of String, Object)
 
-        ' Decryption happens only when the key is first added; overwriting an existing key stores
-        ' poObject as given.
-        If Not loInternalData.ContainsKey(pcKey) Then
-            ' Match ignores surrounding spaces and case, so " _encryptkey" also triggers
-            ' decryption.
-            If pcKey.Trim.Equals(_GetKey(eContextKey.EncryptKey), StringComparison.InvariantCultureIgnoreCase) Then
-                ' Expects a String array of at least two items: item 1 is decrypted first and its
-                ' result is the key for item 0.
-                Dim lcKey() As String = CType(poObject, String())
-                poObject = R_Utility.Decrypt(lcKey(0), R_Utility.Decrypt(lcKey(1), "YOUR_DECRYPTION_KEY"))
-            End If
+        ' Decryption happens on every set of the key, the first and any later one.
+        ' Match ignores surrounding spaces and case, so " _encryptkey" also triggers
+        ' decryption.
+        If pcKey.Trim.Equals(_GetKey(eContextKey.EncryptKey), StringComparison.InvariantCultureIgnoreCase) Then
+            ' Expects a String array of at least two items: item 1 is decrypted first and its
+            ' result is the key for item 0.
+            Dim lcKey() As String = CType(poObject, String())
+            poObject = R_Utility.Decrypt(lcKey(0), R_Utility.Decrypt(lcKey(1), "YOUR_DECRYPTION_KEY"))
+        End If
 
+        If Not loInternalData.ContainsKey(pcKey) Then
             loInternalData.Add(pcKey, poObject)
         Else
             loInternalData(pcKey) = poObject

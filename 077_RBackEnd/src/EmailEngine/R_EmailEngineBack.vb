@@ -82,12 +82,16 @@ Public Class R_EmailEngineBack
         Dim loResult As DataTable
         Dim lcSMTPID As String
         Dim loSplitData As R_EmailEngineDataPar
+        Dim loTx As Transactions.TransactionScope
 
         Try
 
             R_EmailEngineLogger.Log.Info("Start Sub R_EmailEngineProcessData")
 
             R_EmailEngineLogger.Log.Debug("Get Connection and Command")
+            ' The outbox row, its attachment and embedded rows and the deletion of the staged
+            ' chunks are kept or rolled back together.
+            loTx = New Transactions.TransactionScope(Transactions.TransactionScopeOption.Required)
             loConn = loDb.GetConnection()
             loCmd = loDb.GetCommand()
 
@@ -203,7 +207,8 @@ Public Class R_EmailEngineBack
                 End If
 
             Catch ex As Exception
-                ' Any insert error goes to the outer Catch, which skips the chunk deletion below.
+                ' Any insert error goes to the outer Catch, which skips the chunk deletion below;
+                ' the rows already inserted are rolled back with the transaction.
                 Throw ex
             End Try
 
@@ -233,10 +238,17 @@ Public Class R_EmailEngineBack
                 Next
             End If
 
+            loTx.Complete()
+            loTx.Dispose()
+
         Catch ex As Exception
             loException.Add(ex)
             R_EmailEngineLogger.Log.Error(ex)
         Finally
+            If Not loTx Is Nothing Then
+                loTx.Dispose()
+            End If
+
             If Not loCmd Is Nothing Then
                 loCmd.Parameters.Clear()
                 loCmd.Connection = Nothing
