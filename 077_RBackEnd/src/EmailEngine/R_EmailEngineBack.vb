@@ -239,7 +239,6 @@ Public Class R_EmailEngineBack
             End If
 
             loTx.Complete()
-            loTx.Dispose()
 
         Catch ex As Exception
             loException.Add(ex)
