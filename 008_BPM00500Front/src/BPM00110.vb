@@ -272,10 +272,13 @@ Public Class BPM00110
 
         Try
 
-            ' The request carries only company and language.
+            ' The request carries company, language, the approval code from goParam (list rows do
+            ' not carry it) and the row's approver, the key the server reads the record by.
             loRtn = loClient.Svc_R_GetRecord(New BPM00110DTO With {
             ._CCOMPANY_ID = VAR_CCOMP_ID,
-            ._CLANG_ID = VAR_CLANG_ID
+            ._CLANG_ID = VAR_CLANG_ID,
+            ._CAPPROVAL_CODE = goParam._CAPPROVAL_CODE,
+            ._CAPPROVAL_USER = loResult._CAPPROVAL_USER
             })
             poEntityResult = loRtn
 

@@ -151,6 +151,13 @@ Public Class GSM01100
             loEx.Add(ex)
         Catch ex As Exception
             loEx.Add(ex)
+        Finally
+            If lcService IsNot Nothing Then
+                If lcService.State <> ServiceModel.CommunicationState.Closed Then
+                    lcService.Close()
+                End If
+                lcService = Nothing
+            End If
         End Try
 
         loEx.ThrowExceptionIfErrors()

@@ -38,8 +38,8 @@ Public Class BPM00100
 
     Dim gcFlagTabApproval As String = ""
     ''' <summary>
-    ''' Only writeProcess sets this flag. While it is False, R_Validation cancels every save, so the
-    ''' internal id must be checked successfully before a record can be saved.
+    ''' Only writeProcess sets this flag. While it is False, R_Validation cancels every save of a
+    ''' record linked to the core, so its internal id must be checked successfully before it is saved.
     ''' </summary>
     Dim glCompanyInternalIdValid As Boolean
 
@@ -187,7 +187,7 @@ Public Class BPM00100
         loTempHeader = bsBPM00100.Current
 
         Try
-            loTmp._CCOMPANY_ID = loTempHeader._CPROPERTY_ID                         'com
+            loTmp._CCOMPANY_ID = VAR_CCOMP_ID                                     'com
             loTmp._CAPPROVAL_CODE = "BP00300"                                     'Master Code
             loTmp._CREFERENCE_NO = CType(bsGvBPM00100.Current, BPM00100ServiceRef.BPM00100DTO)._CPROPERTY_ID          'com
             ' The reference info is "propertyId|reason", e.g. "P001|moved out". The approval form
@@ -471,10 +471,10 @@ Public Class BPM00100
                 If String.IsNullOrWhiteSpace(._CCITY) Then
                     loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS007"))
                 End If
-                ' This cancels the save even when every required field is filled. Focus moves to
-                ' the internal id only when no field error is being shown, so the field messages
-                ' take priority.
-                If Not glCompanyInternalIdValid Then
+                ' For a record linked to the core, this cancels the save even when every required
+                ' field is filled. Focus moves to the internal id only when no field error is being
+                ' shown, so the field messages take priority.
+                If ._LLINK_TO_BIMASAKTI_CORE AndAlso Not glCompanyInternalIdValid Then
                     plCancel = True
                     If Not loEx.Haserror Then
                         txtPropertyInternalId.Focus()
@@ -909,9 +909,9 @@ END_PROG:
                 loEx.Add(R_Utility.R_GetError(GetType(Resources_Dummy_Class), "PS008"))
                 GoTo EndProcess
             Else
-                ' When the lookup succeeds, the returned PropertyId overwrites the internal URL
+                ' When the lookup succeeds, the returned PropertyId is written to the internal id
                 ' textbox and the flag becomes True.
-                txtPropertyInternalURL.Text = loTempPropertyDTO.PropertyId
+                txtPropertyInternalId.Text = loTempPropertyDTO.PropertyId
                 glCompanyInternalIdValid = True
             End If
         Catch ex As Exception

@@ -20,6 +20,15 @@ Public Class R_TokenContextInspector
 
         Try
             R_ContextLogger.Log.Debug("call service " & lcServiceName.Trim & " | " & lcOperation.Trim)
+            ' Init value
+            R_BackGlobalVar._USER_ID = ""
+            R_BackGlobalVar._PROGRAM_ID = ""
+            R_BackGlobalVar._COMPANY_ID = ""
+            R_BackGlobalVar._AUTO_INCREMENT_IsAutoIncrement = False
+            R_BackGlobalVar._AUTO_INCREMENT_KeyGUID = ""
+            R_BackGlobalVar._CULTURE_MENU = 1
+            R_BackGlobalVar._CHUNK_SIZE = 131072
+
             'Get CONTEXT SESSION , CONTEXT TEMPORARY and CONTEXT STREAMING
             lnIdx = request.Headers.FindHeader(R_Common.R_Context.eContextType.R_InternalContext.ToString, String.Empty)
             If lnIdx <> -1 Then
@@ -49,15 +58,6 @@ Public Class R_TokenContextInspector
                         End If
                     Catch ex As Exception
                     End Try
-
-                    ' Init value
-                    R_BackGlobalVar._USER_ID = ""
-                    R_BackGlobalVar._PROGRAM_ID = ""
-                    R_BackGlobalVar._COMPANY_ID = ""
-                    R_BackGlobalVar._AUTO_INCREMENT_IsAutoIncrement = False
-                    R_BackGlobalVar._AUTO_INCREMENT_KeyGUID = ""
-                    R_BackGlobalVar._CULTURE_MENU = 1
-                    R_BackGlobalVar._CHUNK_SIZE = 131072
 
                     Try
                         R_BackGlobalVar._USER_ID = R_Common.R_Context._GetInternalContext(R_TokenContextInspector.USER_ID)

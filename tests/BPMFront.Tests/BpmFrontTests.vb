@@ -172,13 +172,14 @@ Public Class BpmFrontTests
                 Assert.Contains("The internal company id is not found in Bimasakti core.", _Boxes.Last())
                 Ctl("txtPropertyInternalId").Text = "CORE2"
                 LostFocus(Ctl("txtPropertyInternalId"))
-                Assert.Equal("CORE2", Ctl("txtPropertyInternalURL").Text)
+                Assert.Equal(lcCore, Ctl("txtPropertyInternalURL").Text)
                 Click(Ctl("R_Save1"))
             Finally
                 loCore.Kill()
             End Try
         End Using
         Assert.Equal("1 CORE2", Stored("SELECT CONCAT(LLINK_TO_BIMASAKTI_CORE, ' ', CINTERNAL_CO_ID) FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
+        Assert.Equal(lcCore, Stored("SELECT CINTERNAL_CO_ID_URL FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
         Assert.Equal(0L, HostFixture.Scalar("SELECT COUNT(*) FROM SAM_USER_LOCKING WHERE CTABLE_NAME = 'BPM_PROPERTY'"))
         ' a profile's edit leaves the fields nobody changed as stored (TBM1's zip code NULL)
         CType(Ctl("pvProperty"), R_RadPageView).SelectedPage = CType(Ctl("pvPropertyProfile"), Telerik.WinControls.UI.RadPageViewPage)
@@ -210,6 +211,23 @@ Public Class BpmFrontTests
         loGv.CurrentRow = loGv.Rows.Cast(Of Object).Single(Function(r) CStr(r.Cells("_CPROPERTY_ID").Value) = "TBM3")
         WithDialogs(DialogResult.Yes, Sub() Click(Ctl("R_Delete1")))
         Assert.Null(HostFixture.Scalar("SELECT CPROPERTY_NAME FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM3'"))
+        loForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BPM00100_adds_a_property_not_linked_to_the_core_with_no_internal_id_checked()
+        Dim loForm = Open("BPM00100")
+        Dim Ctl = Function(pcName As String) loForm.Controls.Find(pcName, True).Single()
+        Click(Ctl("R_Add1"))
+        Ctl("tbPropertyId").Text = "TBM3"
+        Ctl("tbPropertyName").Text = "Test Plaza"
+        Ctl("tbPicName").Text = "Andi"
+        Ctl("tbPicEmail").Text = "andi@localhost"
+        CType(Ctl("cmbState"), R_RadDropDownList).SelectedValue = "JBR"
+        CType(Ctl("cmbCity"), R_RadDropDownList).SelectedValue = "BGR"
+        Written(Ctl("tbPropertyId"), Ctl("tbPropertyName"), Ctl("tbPicName"), Ctl("tbPicEmail"), Ctl("cmbState"), Ctl("cmbCity"))
+        Click(Ctl("R_Save1"))
+        Assert.Equal("Test Plaza", Stored("SELECT CPROPERTY_NAME FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM3'"))
         loForm.Close()
     End Sub
 
@@ -368,6 +386,8 @@ Public Class BpmFrontTests
         Assert.Contains("is not a user of company", _Boxes(1))
         Assert.Equal("09", Stored("SELECT CPROPERTY_STATUS FROM BPM_PROPERTY WHERE CPROPERTY_ID = 'TBM1'"))
         Assert.Equal("admin TBM1|Renovation", Stored("SELECT CONCAT(CAPPROVAL_USER_ID, ' ', CREFERENCE_INFO) FROM GST_ACTIVITY_APPROVAL_LOG WHERE CREFERENCE_NO = 'TBM1'"))
+        ' the log is the company's (GSI01100 reads it by company)
+        Assert.Equal("TBM", Stored("SELECT CCOMPANY_ID FROM GST_ACTIVITY_APPROVAL_LOG WHERE CREFERENCE_NO = 'TBM1'"))
         ' with no approval rules at all, Activate asks for the reason all the same
         HostFixture.Execute("DELETE FROM GSX_ACTAPPV_USER WHERE CCOMPANY_ID = 'TBM' AND CAPPROVAL_CODE = 'BP00300'")
         _Boxes.Clear()

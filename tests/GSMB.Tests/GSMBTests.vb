@@ -73,6 +73,11 @@ Public Class GSMBTests
 
         loCls.generateNumbering("ZP01")
         Assert.Equal("ZT2-202401-000001", Number("ZT2"))
+
+        loCode.cTransactionCode = "ZT3" : loCode.cDeptDelim = "." : loCode.cTransDelim = "-" : loCode.cPeriodDelim = "/" : loCode.cNumberDelim = "."
+        loCls.R_Save(loCode, eCRUDMode.AddMode)
+        Dim loAdded = loCls.R_GetRecord(New GSM01000Back.GSM01000DTO With {.CPROPERTY_ID = "ZP01", .cTransactionCode = "ZT3"})
+        Assert.Equal({".", "-", "/", ".", "/"}, {loAdded.cDeptDelim, loAdded.cTransDelim, loAdded.cPeriodDelim, loAdded.cNumberDelim, loAdded.cPrefixDelim})
     End Sub
 
     <Fact>

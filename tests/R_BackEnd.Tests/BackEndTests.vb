@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The parts of R_BackEnd that need no database: the record cycle of R_BusinessObject, R_Db's
-''' connection settings from R_DBSection with the MeldaFen messages of its errors, and the access
-''' token of R_TokenHelper.
+''' connection settings from R_DBSection with the MeldaFen messages of its errors, the access
+''' token of R_TokenHelper, and the session values the token inspector sets for each request.
 ''' </summary>
 Public Class BackEndTests
 
@@ -97,6 +97,28 @@ Public Class BackEndTests
         Assert.Contains("Session Token Expired", Assert.Throws(Of R_Exception)(Function() R_TokenHelper.ValidateTokeAccess(R_TokenHelper.GenerateTokenAccess(loData))).Message)
         ' Another payload under this token's signature fails verification.
         Assert.Throws(Of R_Exception)(Function() R_TokenHelper.ValidateTokeAccess(laParts(0) & "." & laOther(1) & "." & laParts(2)))
+    End Sub
+
+    ''' <summary>
+    ''' Named as the login service, for which the inspector asks no token and no licence.
+    ''' </summary>
+    Private Class LoginService
+    End Class
+
+    <Fact>
+    Public Sub TokenInspector_ClearsTheSessionForARequestWithoutContextHeader()
+        Dim loChannel = CType(New ServiceModel.ChannelFactory(Of IR_SecurityPolicyService)(New ServiceModel.BasicHttpBinding(), "http://127.0.0.1/").CreateChannel(), ServiceModel.IContextChannel)
+        ServiceModel.OperationContext.Current = New ServiceModel.OperationContext(loChannel)
+        ' One thread: a request with a session header, then one without; each starts with an empty call context, as in the host.
+        For Each llHeader In {True, False}
+            R_Context._SetInternalContext(Nothing)
+            Dim loRequest = ServiceModel.Channels.Message.CreateMessage(ServiceModel.Channels.MessageVersion.Soap11, "urn:test/Op")
+            If llHeader Then loRequest.Headers.Add(ServiceModel.Channels.MessageHeader.CreateHeader("R_InternalContext", "", New Dictionary(Of String, Object) From {{"USER_ID", "admin"}, {"COMPANY_ID", "RCD"}}))
+            GetType(ServiceModel.OperationContext).GetProperty("IncomingMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ServiceModel.OperationContext.Current, loRequest)
+            Call New R_TokenContextInspector().AfterReceiveRequest(loRequest, Nothing, New ServiceModel.InstanceContext(New LoginService()))
+            Assert.Equal(If(llHeader, "admin RCD", " "), R_BackGlobalVar.USER_ID & " " & R_BackGlobalVar.COMPANY_ID)
+        Next
+        ServiceModel.OperationContext.Current = Nothing
     End Sub
 
 End Class

@@ -43,6 +43,9 @@ Public Class R_CommonTests
             R_Context._SetServerContext("_ENCRYPTKEY", {R_Utility.Encrypt(lcKey, "inner"), R_Utility.Encrypt("inner", "YOUR_DECRYPTION_KEY")})
             Assert.Equal(lcKey, TryCast(R_Context._GetServerContext("_ENCRYPTKEY"), String))
         Next
+
+        R_Utility.R_SetStreamingContext(New Dictionary(Of String, Object) From {{"CPROPERTY_ID", "P1"}})
+        Assert.Equal("P1", R_Utility.R_GetStreamingContext()("CPROPERTY_ID"))
     End Sub
 
     <Fact>
@@ -89,6 +92,11 @@ Public Class R_CommonTests
         R_Text.R_WriteToFile(goLines, lcFile, loDelimited, ";", plWithHeader:=True)
         Assert.Equal({"CCODE;NQTY", """A01"";7", """B02"";12"}, File.ReadAllLines(lcFile))
         Assert.Equal({"A017", "B0212"}, R_Text.R_ReadFromFile(Of LineDTO)(lcFile, loDelimited, ";").Select(Function(x) x.CCODE & x.NQTY))
+
+        ' A file that another reader holds open is still read.
+        Using loReader As New FileStream(lcFile, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Assert.Equal(File.ReadAllBytes(lcFile), R_Utility.GetByteFromFile(lcFile))
+        End Using
     End Sub
 
     ''' <summary>
@@ -192,6 +200,7 @@ Public Class R_CommonTests
         Assert.Contains("Sheet Items", Assert.Throws(Of R_Exception)(Function() R_Excel.R_ReadFromExcel(_MakeWorkbook(), _ItemTable("Items"), Nothing, "", True)).Message)
         Assert.Equal("Decrypt process Fail", Assert.Throws(Of Exception)(Function() R_Utility.Decrypt(R_Utility.Encrypt("pw", "key1"), "key2")).Message)
         Assert.Equal("PS001 not found on resources!", R_Utility.R_GetMessage(GetType(Assert), "PS001"))
+        Assert.Throws(Of R_Exception)(Function() R_Utility.HashPassword(Nothing, "U1"))
 #Disable Warning BC40000
         Assert.Throws(Of R_Exception)(Sub() BelriVik.R_ImageResizer.R_BatchImageResize(Path.Combine(Path.GetTempPath(), "no such folder"), Path.GetTempPath(), 500))
 #Enable Warning BC40000

@@ -169,7 +169,7 @@ Namespace R_Common
         End Function
 
         Public Shared Function R_GetStreamingContext() As Dictionary(Of String, Object)
-            Return R_Context.R_GetContext()
+            Return R_Context.R_GetStreamingContext()
         End Function
 
         Public Shared Sub R_SetContext(ByVal poData As Dictionary(Of String, Object))
@@ -693,6 +693,7 @@ Namespace R_Common
             Catch ex As Exception
                 loEx.Add(ex)
             End Try
+            loEx.ThrowExceptionIfErrors()
 
             Return lcResult
         End Function
@@ -794,7 +795,7 @@ Namespace R_Common
             Dim loFileInBinary As FileStream = Nothing
             Dim loBinaryReader As BinaryReader = Nothing
             Try
-                loFileInBinary = New FileStream(pcFile, FileMode.Open)
+                loFileInBinary = New FileStream(pcFile, FileMode.Open, FileAccess.Read)
                 loBinaryReader = New BinaryReader(loFileInBinary)
                 Dim loResult(CInt(loFileInBinary.Length - 1)) As Byte
                 loBinaryReader.Read(loResult, 0, Convert.ToInt32(loFileInBinary.Length))
